@@ -1,0 +1,4 @@
+Partial Friend Class frmPatterns
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

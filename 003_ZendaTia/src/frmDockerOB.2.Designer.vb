@@ -1,0 +1,51 @@
+Partial Class frmDockerOB
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents fraCH As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents btnCHApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboCHStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboCHColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents Label52 As Label
+    Friend WithEvents chkCHWidth As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCHStyle As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCHColor As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chbtnCHWidth4 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents Label54 As Label
+    Public WithEvents Label61 As Label
+    Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSF As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdSFReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSFApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboSFStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboSFObject As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend WithEvents chbtnSFWidth4 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents _Label3_3 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label63 As Label
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraPS As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboPSColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents cmdYPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optYPScale2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYPScale1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmdYPScale As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPRotate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPFlip1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPFlip0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPAlign As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPTilt1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPTilt0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPDown1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPUp1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPDown0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPDelete As DevExpress.XtraEditors.SimpleButton
+End Class

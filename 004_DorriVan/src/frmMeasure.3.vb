@@ -1,0 +1,5 @@
+Partial Public Class frmMeasure
+
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmSettings
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
