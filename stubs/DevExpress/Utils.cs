@@ -88,6 +88,18 @@ namespace DevExpress.Utils
         public int ImageIndex { get => imageIndex; set { imageIndex = value; OnChanged(); } }
     }
 
+    /// <summary>Reads image i from what a control is given as its image list (a WinForms ImageList or an ImageCollection).</summary>
+    internal static class ImageSource
+    {
+        internal static Image Get(object list, int index)
+        {
+            if (index < 0) return null;
+            if (list is ImageList il) return index < il.Images.Count ? il.Images[index] : null;
+            if (list is ImageCollection ic) return index < ic.Images.Count ? ic.Images[index] : null;
+            return null;
+        }
+    }
+
     /// <summary>The images of an ImageCollection as they are kept in a form's resources.</summary>
     [Serializable]
     public class ImageCollectionStreamer

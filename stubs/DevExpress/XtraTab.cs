@@ -1,0 +1,183 @@
+// Stands in for DevExpress.XtraTab: a tab control (WinForms TabControl) whose TabPages list keeps every page, shown or
+// hidden, in its place; a hidden page (PageVisible False) is taken out of the WinForms tabs and put back where it was.
+// SelectedPageChanged reports the new and previous page.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.Utils.Animation;
+
+namespace DevExpress.XtraTab
+{
+    public class TabPageChangedEventArgs : EventArgs
+    {
+        public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
+        public XtraTabPage PrevPage { get; }
+        public XtraTabPage Page { get; }
+    }
+
+    public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
+
+    /// <summary>The header appearances of a page (or of all pages).</summary>
+    public class PageAppearance
+    {
+        public AppearanceObject Header { get; } = new AppearanceObject();
+        public AppearanceObject HeaderActive { get; } = new AppearanceObject();
+        public AppearanceObject HeaderDisabled { get; } = new AppearanceObject();
+        public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject();
+        public AppearanceObject PageClient { get; } = new AppearanceObject();
+    }
+
+    /// <summary>The animation setting used when the page changes (kept only).</summary>
+    public class TabTransition
+    {
+        public DefaultBoolean AllowTransition { get; set; } = DefaultBoolean.Default;
+        public BaseTransition TransitionType { get; set; }
+    }
+
+    /// <summary>All pages of a tab control in order, the hidden ones too.</summary>
+    public class XtraTabPageCollection : IEnumerable
+    {
+        private readonly XtraTabControl owner;
+        private readonly List<XtraTabPage> pages = new List<XtraTabPage>();
+        internal XtraTabPageCollection(XtraTabControl owner) { this.owner = owner; }
+
+        public int Count => pages.Count;
+        public XtraTabPage this[int index] => pages[index];
+        public int IndexOf(XtraTabPage page) => pages.IndexOf(page);
+        public bool Contains(XtraTabPage page) => pages.Contains(page);
+
+        public XtraTabPage Add(XtraTabPage page)
+        {
+            pages.Add(page);
+            page.Owner = owner;
+            owner.ShowOrHide(page);
+            return page;
+        }
+
+        public XtraTabPage Add(string text) => Add(new XtraTabPage { Text = text });
+
+        public void AddRange(XtraTabPage[] newPages) { foreach (var p in newPages) Add(p); }
+
+        public void Remove(XtraTabPage page)
+        {
+            if (!pages.Remove(page)) return;
+            owner.TakeOut(page);
+            page.Owner = null;
+        }
+
+        public void RemoveAt(int index) => Remove(pages[index]);
+
+        public IEnumerator GetEnumerator() => pages.GetEnumerator();
+
+        /// <summary>Where a page goes among the shown WinForms tabs: after every shown page that comes before it.</summary>
+        internal int ShownIndexOf(XtraTabPage page)
+        {
+            int n = 0;
+            foreach (var p in pages) { if (p == page) break; if (p.PageVisible) n++; }
+            return n;
+        }
+    }
+
+    public class XtraTabControl : TabControl, ISupportInitialize
+    {
+        private XtraTabPage previous;
+        private ImageList headerImages;
+
+        public XtraTabControl()
+        {
+            TabPages = new XtraTabPageCollection(this);
+            Appearance = AppearanceObject.For(this);
+        }
+
+        public new XtraTabPageCollection TabPages { get; }
+        public new AppearanceObject Appearance { get; }
+        public PageAppearance AppearancePage { get; } = new PageAppearance();
+        public TabTransition Transition { get; } = new TabTransition();
+
+        /// <summary>The page shown; a hidden page cannot be selected.</summary>
+        public XtraTabPage SelectedTabPage
+        {
+            get => SelectedTab as XtraTabPage;
+            set { if (value != null && base.TabPages.Contains(value)) SelectedTab = value; }
+        }
+
+        public event TabPageChangedEventHandler SelectedPageChanged;
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            base.OnSelectedIndexChanged(e);
+            var page = SelectedTabPage;
+            if (page == previous) return;
+            var prev = previous;
+            previous = page;
+            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, page));
+        }
+
+        /// <summary>Puts a page among the WinForms tabs, or takes it out, as its PageVisible says.</summary>
+        internal void ShowOrHide(XtraTabPage page)
+        {
+            bool shown = base.TabPages.Contains(page);
+            if (page.PageVisible && !shown)
+            {
+                base.TabPages.Insert(TabPages.ShownIndexOf(page), page);
+                if (previous == null) OnSelectedIndexChanged(EventArgs.Empty);
+            }
+            else if (!page.PageVisible && shown) TakeOut(page);
+            ShowImage(page);
+        }
+
+        internal void TakeOut(XtraTabPage page)
+        {
+            if (!base.TabPages.Contains(page)) return;
+            base.TabPages.Remove(page);
+            if (previous == page) OnSelectedIndexChanged(EventArgs.Empty);
+        }
+
+        /// <summary>Shows a page's image in its header through the control's image list.</summary>
+        internal void ShowImage(XtraTabPage page)
+        {
+            var img = page.ImageOptions.Image;
+            if (img == null) { page.ImageIndex = -1; return; }
+            if (headerImages == null) { headerImages = new ImageList { ColorDepth = ColorDepth.Depth32Bit }; ImageList = headerImages; }
+            int i = headerImages.Images.IndexOf(img);
+            if (i < 0) { headerImages.Images.Add(img); i = headerImages.Images.Count - 1; }
+            page.ImageIndex = i;
+        }
+
+        public void BeginInit() => SuspendLayout();
+        public void EndInit() => ResumeLayout();
+
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing) headerImages?.Dispose();
+            base.Dispose(disposing);
+        }
+    }
+
+    public class XtraTabPage : TabPage
+    {
+        private bool pageVisible = true;
+
+        public XtraTabPage()
+        {
+            UseVisualStyleBackColor = true;
+            ImageOptions.Changed += (s, e) => Owner?.ShowImage(this);
+        }
+
+        internal XtraTabControl Owner { get; set; }
+
+        public PageAppearance Appearance { get; } = new PageAppearance();
+        public ImageOptions ImageOptions { get; } = new ImageOptions();
+
+        /// <summary>False takes the page's tab away; True puts it back in its place.</summary>
+        public bool PageVisible
+        {
+            get => pageVisible;
+            set { if (pageVisible == value) return; pageVisible = value; Owner?.ShowOrHide(this); }
+        }
+    }
+}
