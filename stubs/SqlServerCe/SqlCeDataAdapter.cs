@@ -17,7 +17,7 @@ namespace System.Data.SqlServerCe
         public SqlCeDataAdapter(string selectCommandText, string selectConnectionString)
             : this(selectCommandText, new SqlCeConnection(selectConnectionString)) { }
 
-        public SqlCeCommand SelectCommand { get; set; }
+        public SqlCeCommand SelectCommand { get; }
 
         /// <summary>Adds the result's columns that the table lacks and its rows; opens and closes the connection if it was closed.</summary>
         public int Fill(DataTable dataTable)
