@@ -86,6 +86,7 @@ namespace DevExpress.XtraTab
     {
         private XtraTabPage previous;
         private ImageList headerImages;
+        private bool reshowing;
 
         public XtraTabControl()
         {
@@ -102,7 +103,7 @@ namespace DevExpress.XtraTab
         public XtraTabPage SelectedTabPage
         {
             get => SelectedTab as XtraTabPage;
-            set { if (value != null && base.TabPages.Contains(value)) SelectedTab = value; }
+            set { if (value != null && base.TabPages.Contains(value)) { SelectedTab = value; CheckSelection(); } }
         }
 
         public event TabPageChangedEventHandler SelectedPageChanged;
@@ -110,8 +111,14 @@ namespace DevExpress.XtraTab
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);
+            CheckSelection();
+        }
+
+        /// <summary>Raises SelectedPageChanged when the page shown is not the one last reported.</summary>
+        private void CheckSelection()
+        {
             var page = SelectedTabPage;
-            if (page == previous) return;
+            if (reshowing || page == previous) return;
             var prev = previous;
             previous = page;
             SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, page));
@@ -123,18 +130,37 @@ namespace DevExpress.XtraTab
             bool shown = base.TabPages.Contains(page);
             if (page.PageVisible && !shown)
             {
-                base.TabPages.Insert(TabPages.ShownIndexOf(page), page);
-                if (previous == null) OnSelectedIndexChanged(EventArgs.Empty);
+                int at = TabPages.ShownIndexOf(page);
+                if (at == base.TabPages.Count) base.TabPages.Add(page);
+                else Reshow(at, page);
+                CheckSelection();
             }
             else if (!page.PageVisible && shown) TakeOut(page);
             ShowImage(page);
+        }
+
+        /// <summary>Puts a page back before the shown tab at index at: the tabs after it are taken out and added again
+        /// behind it, so they show in order; the selected page stays selected.</summary>
+        private void Reshow(int at, XtraTabPage page)
+        {
+            var selected = SelectedTab;
+            var after = new List<TabPage>();
+            reshowing = true;
+            try
+            {
+                while (base.TabPages.Count > at) { after.Add(base.TabPages[at]); base.TabPages.RemoveAt(at); }
+                base.TabPages.Add(page);
+                foreach (var p in after) base.TabPages.Add(p);
+                if (selected != null) SelectedTab = selected;
+            }
+            finally { reshowing = false; }
         }
 
         internal void TakeOut(XtraTabPage page)
         {
             if (!base.TabPages.Contains(page)) return;
             base.TabPages.Remove(page);
-            if (previous == page) OnSelectedIndexChanged(EventArgs.Empty);
+            CheckSelection();
         }
 
         /// <summary>Shows a page's image in its header through the control's image list.</summary>
