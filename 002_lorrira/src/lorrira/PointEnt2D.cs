@@ -1,0 +1,48 @@
+using System;
+using System.Drawing;
+
+namespace lorrira
+{
+    /// <summary>
+    /// A single point entity (kind 2), drawn as a small cross.
+    /// </summary>
+    [Serializable]
+    public class PointEnt2D : Entity
+    {
+        public PointEnt2D()
+        {
+            m_Points.Add(new Point2D());
+        }
+
+        public PointEnt2D(Point2D p)
+        {
+            m_Points.Add(new Point2D(p));
+        }
+
+        public override int GetKind()
+        {
+            return 2;
+        }
+
+        public override Entity Clone(Matrix M)
+        {
+            PointEnt2D P = new PointEnt2D(GetPoint(0) * M);
+            P.AssignBaseProperties(this);
+            return P;
+        }
+
+        public override double DistanceToPoint(ref DBase DB, Point2D p, Matrix M)
+        {
+            return Math2D.Dist(GetPoint(0) * M, p);
+        }
+
+        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
+        {
+            Entity pThis = this;
+            Pen pen = DB.m_PenMgr.GetPen(ref pThis);
+            Point c = PL.WorldToScreen(GetPoint(0) * M);
+            graphics.DrawLine(pen, c.X - 2, c.Y, c.X + 2, c.Y);
+            graphics.DrawLine(pen, c.X, c.Y - 2, c.X, c.Y + 2);
+        }
+    }
+}
