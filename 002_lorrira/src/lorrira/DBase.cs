@@ -977,6 +977,7 @@ namespace lorrira
 					// can still leave endpoints moved in the input.
 					if (!CloseGap(closestMinPoint, ref list, ref layers))
 					{
+						noSortList = noSort;
 						return false;
 					}
 					// These are reassigned by the out parameters of SortEntListCore anyway;
@@ -990,6 +991,7 @@ namespace lorrira
 			}
 			if (!sortIsGood)
 			{
+				noSortList = noSort;
 				return false;
 			}
 			// the notches in noSort are inserted into the sorted list where possible,
@@ -1507,7 +1509,7 @@ namespace lorrira
 			m_PixelSearchTolerance = PixelTol;
 
 			bool found = false;
-			if (m_Pipeline.WorldToScreen(minDist) < m_PixelSearchTolerance)
+			if ((minDist < double.MaxValue) && (m_Pipeline.WorldToScreen(minDist) < m_PixelSearchTolerance))
 			{
 				found = true;
 			}

@@ -37,10 +37,10 @@ namespace lorrira
 		/// Writes group 5 with the handle in hex, then advances the counter. For example, 1000 is
 		/// written as "3E8".
 		/// </summary>
-		private void WriteHandle(ref int handle)
+		private void WriteHandle(StreamWriter writer, ref int handle)
 		{
-			this.m_writer.WriteLine("  5");
-			this.m_writer.WriteLine(handle.ToString("X"));
+			writer.WriteLine("  5");
+			writer.WriteLine(handle.ToString("X"));
 			handle++;
 		}
 
@@ -52,7 +52,7 @@ namespace lorrira
 		{
 			writer.WriteLine("  0");
 			writer.WriteLine(entityName);
-			this.WriteHandle(ref handle);
+			this.WriteHandle(writer, ref handle);
 			writer.WriteLine("100");
 			writer.WriteLine("AcDbEntity");
 			this.m_dxfUtils.WriteProperties(writer, ref DB, ref e);
@@ -133,6 +133,7 @@ namespace lorrira
 								if (string.IsNullOrEmpty(text))
 								{
 									point2D = Math2D.PolarPoint(point2D, height * 1.05, sweepAngle);
+									text2D.SetPoint(0, point2D);
 								}
 								else
 								{

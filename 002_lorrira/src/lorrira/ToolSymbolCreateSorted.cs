@@ -30,6 +30,8 @@ namespace lorrira
                 this.m_name = symbolCreateSortedDlg.GetName();
                 this.m_replace = symbolCreateSortedDlg.GetReplace();
                 this.m_clockwise = symbolCreateSortedDlg.GetClockwise();
+                // The dialog names no layers, so the path is taken from layer 1, as SetData does.
+                this.m_layers.Add(1);
                 return;
             }
             this.IAmDone();
