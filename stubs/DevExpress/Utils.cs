@@ -150,6 +150,7 @@ namespace DevExpress.Utils
     public class ToolTipItemCollection : List<ToolTipItem>
     {
         public ToolTipTitleItem AddTitle(string text) { var t = new ToolTipTitleItem { Text = text }; Add(t); return t; }
+        public ToolTipItem Add(string text) { var t = new ToolTipItem { Text = text }; Add(t); return t; }
     }
 
     /// <summary>A tooltip of a title and text lines; shown as plain text by the controls and bar items that carry it.</summary>
