@@ -118,6 +118,7 @@ namespace lorrira.Tests
             Assert.True(db.TransformSelectedMakeUndoable(ref sel, ref M, false, true));
             Entity moved = db.m_EntList[1];
             Assert.True(original.IsErased());
+            Assert.False(moved.IsErased());
             Assert.Equal(5.0, moved.GetPoint(0).y);
 
             db.Undo();

@@ -144,19 +144,7 @@ namespace lorrira
 
         public override Point2DArray GeneratePoints(ref DBase DB, double dt)
         {
-            Point2DArray pts = new Point2DArray();
-            pts.Add(GetPoint(1));
-            if (dt > 0)
-            {
-                for (double t = dt; t < 1 - 1e-9; t += dt)
-                {
-                    Point2D p = null;
-                    Eval(ref p, t);
-                    pts.Add(p);
-                }
-            }
-            pts.Add(GetPoint(2));
-            return pts;
+            return Sample(dt);
         }
 
         public override BRect2D ComputeBounds(ref DBase DB, Matrix M)

@@ -87,6 +87,26 @@ namespace lorrira
         }
 
         /// <summary>
+        /// The first point, Eval at dt, 2dt, ... below 1, and the last point.
+        /// </summary>
+        protected Point2DArray Sample(double dt)
+        {
+            Point2DArray pts = new Point2DArray();
+            pts.Add(GetFirstPoint());
+            if (dt > 0)
+            {
+                for (double t = dt; t < 1 - 1e-9; t += dt)
+                {
+                    Point2D p = null;
+                    Eval(ref p, t);
+                    pts.Add(p);
+                }
+            }
+            pts.Add(GetLastPoint());
+            return pts;
+        }
+
+        /// <summary>
         /// The point at parameter t (0 = start, 1 = end) along the points.
         /// </summary>
         public virtual bool Eval(ref Point2D p, double t)
@@ -224,7 +244,8 @@ namespace lorrira
         }
 
         /// <summary>
-        /// Copies layer, colour, linetype, width, fill, selection, erase flag, handle and XData.
+        /// Copies layer, colour, linetype, width, fill, selection, handle and XData. A copy is
+        /// never erased: a modify erases the originals before it clones them.
         /// </summary>
         public void AssignBaseProperties(Entity e)
         {
@@ -234,7 +255,6 @@ namespace lorrira
             m_Width = e.m_Width;
             m_Fill = e.m_Fill;
             m_Selected = e.m_Selected;
-            m_Erased = e.m_Erased;
             m_Handle = e.m_Handle;
             m_XData = new Dictionary<int, int>(e.m_XData);
         }
