@@ -1,8 +1,10 @@
 // Stands in for DevExpress.XtraPrinting: a printing system with its preview form, and a link that prints a component
-// (the text of a control, in the control's font, wrapped and paged) through a WinForms PrintDocument shown in a
-// PrintPreviewControl.
+// (the text of a control, in the control's font, wrapped and paged on Letter pages with one-inch margins). The
+// preview shows the pages drawn as images, so it needs no printer; its Print button prints them through a
+// WinForms PrintDocument.
 using System;
 using System.Collections;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Printing;
@@ -13,31 +15,56 @@ namespace DevExpress.XtraPrinting
 {
     public enum PrintingSystemCommand { None, Print, PrintDirect, PageSetup, FitToPage, ZoomToWholePage, ClosePreview }
 
-    /// <summary>The preview window of a printing system: the pages, a Print button and a Close button.</summary>
+    /// <summary>The preview window of a printing system: the pages one under another, a Print and a Close button.</summary>
     public class PrintPreviewFormEx : Form
     {
-        internal readonly PrintPreviewControl Preview = new PrintPreviewControl { Dock = DockStyle.Fill };
+        private readonly FlowLayoutPanel pagesPanel = new FlowLayoutPanel
+        {
+            Dock = DockStyle.Fill, AutoScroll = true, FlowDirection = FlowDirection.TopDown, WrapContents = false, BackColor = Color.Gray
+        };
+        private List<Bitmap> pages = new List<Bitmap>();
+        private bool fitToPage;
 
         public PrintPreviewFormEx()
         {
             Text = "Print Preview";
-            Size = new Size(800, 700);
+            Size = new Size(900, 750);
             StartPosition = FormStartPosition.CenterScreen;
             var bar = new ToolStrip { Dock = DockStyle.Top };
-            bar.Items.Add("Print", null, (s, e) =>
-            {
-                var doc = Preview.Document;
-                if (doc == null) return;
-                using (var dlg = new PrintDialog { Document = doc, UseEXDialog = true })
-                    if (dlg.ShowDialog(this) == DialogResult.OK) doc.Print();
-            });
+            bar.Items.Add("Print", null, (s, e) => PrintRequested?.Invoke(this, EventArgs.Empty));
             bar.Items.Add("Close", null, (s, e) => Close());
-            Controls.Add(Preview);
+            Controls.Add(pagesPanel);
             Controls.Add(bar);
+            pagesPanel.Resize += (s, e) => { if (fitToPage) SizePages(); };
         }
 
         public bool AllowFormSkin { get; set; }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+
+        internal event EventHandler PrintRequested;
+
+        /// <summary>Shows these pages.</summary>
+        internal void ShowPages(List<Bitmap> newPages)
+        {
+            pages = newPages;
+            while (pagesPanel.Controls.Count > 0) pagesPanel.Controls[0].Dispose();
+            foreach (var page in pages)
+                pagesPanel.Controls.Add(new PictureBox { Image = page, SizeMode = PictureBoxSizeMode.Zoom, Margin = new Padding(10) });
+            SizePages();
+        }
+
+        /// <summary>Zooms so that a whole page shows at once.</summary>
+        internal void FitToPage() { fitToPage = true; SizePages(); }
+
+        private void SizePages()
+        {
+            foreach (PictureBox box in pagesPanel.Controls)
+            {
+                var img = box.Image;
+                int h = fitToPage ? Math.Max(50, pagesPanel.ClientSize.Height - box.Margin.Vertical) : img.Height;
+                box.Size = new Size(img.Width * h / img.Height, h);
+            }
+        }
     }
 
     /// <summary>The links to print and the preview form that shows them.</summary>
@@ -52,23 +79,31 @@ namespace DevExpress.XtraPrinting
         {
             get
             {
-                if (previewForm == null || previewForm.IsDisposed) previewForm = new PrintPreviewFormEx();
+                if (previewForm == null || previewForm.IsDisposed)
+                {
+                    previewForm = new PrintPreviewFormEx();
+                    previewForm.PrintRequested += (s, e) => ExecCommand(PrintingSystemCommand.Print);
+                }
                 return previewForm;
             }
         }
 
-        /// <summary>FitToPage and ZoomToWholePage zoom the preview so that a whole page shows.</summary>
+        /// <summary>The link whose document the preview shows.</summary>
+        internal PrintableComponentLink Shown { get; set; }
+
+        /// <summary>FitToPage and ZoomToWholePage zoom the preview to whole pages; Print asks for a printer and prints
+        /// the shown document; ClosePreview closes the preview.</summary>
         public void ExecCommand(PrintingSystemCommand command)
         {
             switch (command)
             {
                 case PrintingSystemCommand.FitToPage:
                 case PrintingSystemCommand.ZoomToWholePage:
-                    PreviewFormEx.Preview.AutoZoom = true;
+                    PreviewFormEx.FitToPage();
                     break;
                 case PrintingSystemCommand.Print:
                 case PrintingSystemCommand.PrintDirect:
-                    PreviewFormEx.Preview.Document?.Print();
+                    Shown?.Print(command == PrintingSystemCommand.Print ? previewForm : null);
                     break;
                 case PrintingSystemCommand.ClosePreview:
                     previewForm?.Close();
@@ -91,14 +126,17 @@ namespace DevExpress.XtraPrinting
         public void EndInit() { }
     }
 
-    /// <summary>Prints a component: the text of a control, laid out in its font on the pages of a PrintDocument.</summary>
+    /// <summary>Prints a component: the text of a control, laid out in its font page after page.</summary>
     public class PrintableComponentLink : Component
     {
+        // A Letter page at 100 dots per inch with one-inch margins, as a PrintDocument lays it out by default.
+        private static readonly Size PageSize = new Size(850, 1100);
+        private static readonly Rectangle PageArea = new Rectangle(100, 100, 650, 900);
+
         private PrintingSystemBase printingSystem;
-        private PrintDocument document;
         private string text = "";
-        private Font font;
-        private int position;
+        private Font font = Control.DefaultFont;
+        private List<Bitmap> pages;
 
         public PrintableComponentLink() { }
         public PrintableComponentLink(IContainer container) : this() { container?.Add(this); }
@@ -114,35 +152,59 @@ namespace DevExpress.XtraPrinting
 
         public PrintingSystemBase PrintingSystem => PrintingSystemBase;
 
-        /// <summary>Takes the component's current content and makes the pages from it.</summary>
+        /// <summary>Takes the component's current content and draws the pages from it.</summary>
         public void CreateDocument()
         {
             var c = Component as Control;
             text = c?.Text ?? Component?.ToString() ?? "";
             font = c?.Font ?? Control.DefaultFont;
-            document?.Dispose();
-            document = new PrintDocument { DocumentName = c?.FindForm()?.Text ?? "Document" };
-            document.BeginPrint += (s, e) => position = 0;
-            document.PrintPage += PrintPage;
-            if (printingSystem != null) printingSystem.PreviewFormEx.Preview.Document = document;
+            pages?.ForEach(p => p.Dispose());
+            pages = new List<Bitmap>();
+            int position = 0;
+            do
+            {
+                var page = new Bitmap(PageSize.Width, PageSize.Height);
+                using (var g = Graphics.FromImage(page))
+                {
+                    g.Clear(Color.White);
+                    position = DrawPage(g, PageArea, position);
+                }
+                pages.Add(page);
+            } while (position < text.Length);
+            if (printingSystem != null) printingSystem.Shown = this;
         }
 
-        private void PrintPage(object sender, PrintPageEventArgs e)
+        /// <summary>Draws as much of the text from position as fits in area; returns where the next page starts.</summary>
+        private int DrawPage(Graphics g, Rectangle area, int position)
         {
-            var area = e.MarginBounds;
             string rest = text.Substring(position);
-            e.Graphics.MeasureString(rest, font, area.Size, StringFormat.GenericTypographic, out int chars, out int lines);
+            g.MeasureString(rest, font, area.Size, StringFormat.GenericTypographic, out int chars, out _);
             if (chars == 0 && rest.Length > 0) chars = rest.Length;
-            e.Graphics.DrawString(rest.Substring(0, chars), font, Brushes.Black, area, StringFormat.GenericTypographic);
-            position += chars;
-            e.HasMorePages = position < text.Length;
+            g.DrawString(rest.Substring(0, chars), font, Brushes.Black, area, StringFormat.GenericTypographic);
+            return position + chars;
+        }
+
+        /// <summary>Prints the text on the printer picked in a print dialog (or the default one when owner is null).</summary>
+        internal void Print(IWin32Window owner)
+        {
+            using (var doc = new PrintDocument { DocumentName = (Component as Control)?.FindForm()?.Text ?? "Document" })
+            {
+                int position = 0;
+                doc.PrintPage += (s, e) => { position = DrawPage(e.Graphics, e.MarginBounds, position); e.HasMorePages = position < text.Length; };
+                if (owner != null)
+                    using (var dlg = new PrintDialog { Document = doc, UseEXDialog = true })
+                        if (dlg.ShowDialog(owner) != DialogResult.OK) return;
+                doc.Print();
+            }
         }
 
         private PrintPreviewFormEx PreparedPreview()
         {
-            if (document == null) CreateDocument();
-            var form = (printingSystem ?? (printingSystem = new PrintingSystem())).PreviewFormEx;
-            form.Preview.Document = document;
+            if (pages == null) CreateDocument();
+            if (printingSystem == null) PrintingSystemBase = new PrintingSystem();
+            printingSystem.Shown = this;
+            var form = printingSystem.PreviewFormEx;
+            form.ShowPages(pages);
             return form;
         }
 
@@ -152,7 +214,7 @@ namespace DevExpress.XtraPrinting
 
         protected override void Dispose(bool disposing)
         {
-            if (disposing) document?.Dispose();
+            if (disposing) pages?.ForEach(p => p.Dispose());
             base.Dispose(disposing);
         }
     }
