@@ -46,6 +46,7 @@ namespace CADEngine.NET
         internal class PrintJob
         {
             public CADControl Source;          // a hidden control holding the file's drawing
+            public string FileName;
             public int Scale;                  // percent, 0 = fit
             public bool AllBlack;
             public int LineWidth;
@@ -55,7 +56,9 @@ namespace CADEngine.NET
             public bool[] TileOn;              // row-major
             public HashSet<int> PiecesOff = new HashSet<int>();   // handles of symbols left out
             public int NextTile;
-            public double PageW, PageH;        // printable size, inches
+            public double PaperW = 8.5, PaperH = 11, Margin = 0.5;   // inches (Letter unless a printer says)
+            public double PageW { get { return PaperW - 2 * Margin; } }
+            public double PageH { get { return PaperH - 2 * Margin; } }
         }
 
         /// <summary>
@@ -68,16 +71,13 @@ namespace CADEngine.NET
             bool reprint = m_Reprint;
             m_Reprint = false;
             if (job == null) return false;
-            using (PrintDocument doc = CreatePrintDocument(job))
+            using (PrintDocument doc = HasPrinter() ? CreatePrintDocument(job) : null)
             {
-                if (m_PrintSetup)
+                if (doc != null && m_PrintSetup)
                 {
-                    try
-                    {
-                        using (PageSetupDialog ps = new PageSetupDialog { Document = doc })
-                            if (ps.ShowDialog(this) != DialogResult.OK) return false;
-                    }
-                    catch (InvalidPrinterException) { }
+                    using (PageSetupDialog ps = new PageSetupDialog { Document = doc })
+                        if (ps.ShowDialog(this) != DialogResult.OK) return false;
+                    PaperFrom(job, doc.DefaultPageSettings);
                 }
                 using (PrintForm form = new PrintForm(this, job, doc))
                     form.ShowDialog(this);
@@ -95,6 +95,20 @@ namespace CADEngine.NET
             return true;
         }
 
+        private static bool HasPrinter()
+        {
+            try { return PrinterSettings.InstalledPrinters.Count > 0 && new PrinterSettings().IsValid; }
+            catch (Exception) { return false; }
+        }
+
+        private static void PaperFrom(PrintJob job, PageSettings ps)
+        {
+            job.PaperW = ps.Bounds.Width / 100.0;
+            job.PaperH = ps.Bounds.Height / 100.0;
+            job.Margin = ps.Margins.Left / 100.0;
+            job.TileOn = null;
+        }
+
         /// <summary>Reads the file into a hidden control and lays it out with the current settings.</summary>
         internal PrintJob CreatePrintJob(string fileName)
         {
@@ -102,29 +116,34 @@ namespace CADEngine.NET
             if (!src.LoadLAS(fileName) && !src.LoadDXF(fileName)) { src.Dispose(); return null; }
             PrintJob job = new PrintJob
             {
-                Source = src, Scale = m_PrintScale, AllBlack = m_PrintAllToBlack,
+                Source = src, FileName = fileName, Scale = m_PrintScale, AllBlack = m_PrintAllToBlack,
                 LineWidth = Math.Max(1, m_PrintLineWidth), MarkStyle = m_RefMarkStyle
             };
             if (!src.GetDrawingExtents(out job.X0, out job.Y0, out job.X1, out job.Y1)) { job.X1 = job.Y1 = 1; }
+            if (HasPrinter())
+            {
+                try { PaperFrom(job, new PrinterSettings().DefaultPageSettings); }
+                catch (InvalidPrinterException) { }
+            }
+            LayoutTiles(job);
             return job;
         }
 
         internal PrintDocument CreatePrintDocument(PrintJob job)
         {
-            PrintDocument doc = new PrintDocument { DocumentName = "Drawing" };
-            doc.BeginPrint += (s, e) => { LayoutTiles(job, doc.DefaultPageSettings); job.NextTile = 0; };
-            doc.PrintPage += (s, e) => PrintPage(job, e);
+            PrintDocument doc = new PrintDocument { DocumentName = Path.GetFileName(job.FileName) };
+            doc.BeginPrint += (s, e) => { job.NextTile = 0; };
+            doc.PrintPage += (s, e) =>
+            {
+                e.HasMorePages = PrintNextPage(job, e.Graphics, e.MarginBounds, 100);
+            };
             return doc;
         }
 
         /// <summary>Rows and columns of pages the drawing needs at the job's scale.</summary>
-        internal static void LayoutTiles(PrintJob job, PageSettings ps)
+        internal static void LayoutTiles(PrintJob job)
         {
-            Rectangle b = ps.Bounds;
-            int ml = ps.Margins.Left, mr = ps.Margins.Right, mt = ps.Margins.Top, mb = ps.Margins.Bottom;
-            job.PageW = Math.Max(1, b.Width - ml - mr) / 100.0;
-            job.PageH = Math.Max(1, b.Height - mt - mb) / 100.0;
-            double w = (job.X1 - job.X0), h = (job.Y1 - job.Y0);
+            double w = job.X1 - job.X0, h = job.Y1 - job.Y0;
             if (job.Scale <= 0)
             {
                 job.Rows = job.Cols = 1;
@@ -142,16 +161,17 @@ namespace CADEngine.NET
             }
         }
 
-        private static void PrintPage(PrintJob job, PrintPageEventArgs e)
+        /// <summary>
+        /// Draws the next chosen tile into area (device units, unitsPerInch of them to the inch).
+        /// Returns whether more chosen tiles follow.
+        /// </summary>
+        internal static bool PrintNextPage(PrintJob job, Graphics g, RectangleF area, double unitsPerInch)
         {
             while (job.NextTile < job.TileOn.Length && !job.TileOn[job.NextTile]) job.NextTile++;
-            if (job.NextTile >= job.TileOn.Length) { e.HasMorePages = false; return; }
+            if (job.NextTile >= job.TileOn.Length) return false;
             int tile = job.NextTile++;
             int row = tile / job.Cols, col = tile % job.Cols;
-            RectangleF area = e.MarginBounds;           // hundredths of an inch
-            Graphics g = e.Graphics;
-            g.PageUnit = GraphicsUnit.Display;
-            double ppu;                                  // hundredths of an inch per drawing unit
+            double ppu;                                  // device units per drawing unit
             double ox, oy;                               // drawing point at the area's lower left
             if (job.Scale <= 0)
             {
@@ -161,34 +181,70 @@ namespace CADEngine.NET
             }
             else
             {
-                ppu = job.Scale;                         // 100 % = 1 inch per unit
-                ox = job.X0 + col * job.PageW * 100 / ppu;
-                // Row 0 is the top row of the drawing.
-                oy = job.Y1 - (row + 1) * job.PageH * 100 / ppu;
+                ppu = unitsPerInch * job.Scale / 100.0;  // 100 % = 1 inch per unit
+                ox = job.X0 + col * area.Width / ppu;
+                oy = job.Y1 - (row + 1) * area.Height / ppu;   // row 0 is the top of the drawing
             }
             g.SetClip(area);
+            float pen = (float)(job.LineWidth * unitsPerInch / 100.0);
             RenderOptions ro = new RenderOptions
             {
                 Map = (x, y) => new PointF((float)(area.Left + (x - ox) * ppu), (float)(area.Bottom - (y - oy) * ppu)),
                 PixelsPerUnit = ppu,
                 AllBlack = job.AllBlack,
-                LineWidthScale = job.LineWidth * 0.75f,
-                MinLineWidth = job.LineWidth * 0.75f
+                LineWidthScale = pen,
+                MinLineWidth = pen
             };
             job.Source.RenderPrint(g, ro, job.PiecesOff);
             g.ResetClip();
-            if (job.MarkStyle >= 0) DrawReferenceMarks(g, area, job.MarkStyle, row, col);
-            int left = 0;
-            for (int i = job.NextTile; i < job.TileOn.Length; i++) if (job.TileOn[i]) left++;
-            e.HasMorePages = left > 0;
+            if (job.MarkStyle >= 0) DrawReferenceMarks(g, area, job.MarkStyle, row, col, (float)(unitsPerInch / 100.0));
+            for (int i = job.NextTile; i < job.TileOn.Length; i++) if (job.TileOn[i]) return true;
+            return false;
+        }
+
+        /// <summary>The chosen pages as pictures at dpi, each the whole sheet.</summary>
+        internal static List<Bitmap> RenderPages(PrintJob job, int dpi)
+        {
+            List<Bitmap> pages = new List<Bitmap>();
+            job.NextTile = 0;
+            bool more = Array.IndexOf(job.TileOn, true) >= 0;
+            while (more)
+            {
+                Bitmap bmp = new Bitmap((int)(job.PaperW * dpi), (int)(job.PaperH * dpi));
+                using (Graphics g = Graphics.FromImage(bmp))
+                {
+                    g.Clear(Color.White);
+                    RectangleF area = new RectangleF((float)(job.Margin * dpi), (float)(job.Margin * dpi), (float)(job.PageW * dpi), (float)(job.PageH * dpi));
+                    more = PrintNextPage(job, g, area, dpi);
+                }
+                pages.Add(bmp);
+            }
+            return pages;
+        }
+
+        /// <summary>
+        /// The file printer, used when no printer is installed: the chosen pages as PNG files
+        /// base + "_page1.png" … at dpi. Returns the files written.
+        /// </summary>
+        internal static List<string> PrintPagesToFiles(PrintJob job, string basePath, int dpi)
+        {
+            List<string> files = new List<string>();
+            foreach (Bitmap page in RenderPages(job, dpi))
+            {
+                string f = basePath + "_page" + (files.Count + 1) + ".png";
+                page.Save(f, System.Drawing.Imaging.ImageFormat.Png);
+                page.Dispose();
+                files.Add(f);
+            }
+            return files;
         }
 
         /// <summary>Marks in the four corners of the page area and the tile's row and column.</summary>
-        internal static void DrawReferenceMarks(Graphics g, RectangleF area, int style, int row, int col)
+        internal static void DrawReferenceMarks(Graphics g, RectangleF area, int style, int row, int col, float k)
         {
-            const float s = 25;   // quarter inch
-            using (Pen p = new Pen(Color.Black, 1))
-            using (Font f = new Font(FontFamily.GenericSansSerif, 8))
+            float s = 25 * k;     // quarter inch
+            using (Pen p = new Pen(Color.Black, k))
+            using (Font f = new Font(FontFamily.GenericSansSerif, 8 * k, GraphicsUnit.Point))
             {
                 PointF[] corners = { new PointF(area.Left, area.Top), new PointF(area.Right, area.Top),
                                      new PointF(area.Left, area.Bottom), new PointF(area.Right, area.Bottom) };
@@ -240,24 +296,24 @@ namespace CADEngine.NET
         }
 
         /// <summary>
-        /// The print window: a preview of the pages, with the scale, tiles and pieces to print
-        /// where the host enabled them, Help (the print help file) and Print.
+        /// The print window: the pages as they will print, with the scale, tiles and pieces to
+        /// print where the host enabled them, Help (the print help file) and Print (to the
+        /// printer, or to PNG files beside the drawing when no printer is installed).
         /// </summary>
         internal class PrintForm : Form
         {
             private readonly PrintJob m_Job;
-            private readonly PrintDocument m_Doc;
-            private readonly PrintPreviewControl m_Preview;
+            private readonly FlowLayoutPanel m_Pages;
             private readonly CheckedListBox m_Tiles, m_Pieces;
+            private bool m_Filling;
 
             public PrintForm(CADControl owner, PrintJob job, PrintDocument doc)
             {
                 m_Job = job;
-                m_Doc = doc;
                 Text = "Print";
                 Size = new Size(900, 650);
                 StartPosition = FormStartPosition.CenterParent;
-                m_Preview = new PrintPreviewControl { Dock = DockStyle.Fill, Document = doc, AutoZoom = true };
+                m_Pages = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, BackColor = Color.DarkGray };
                 FlowLayoutPanel side = new FlowLayoutPanel { Dock = DockStyle.Right, Width = 200, FlowDirection = FlowDirection.TopDown };
                 if (owner.m_EnablePrintScale)
                 {
@@ -275,7 +331,12 @@ namespace CADEngine.NET
                     side.Controls.Add(scale);
                 }
                 m_Tiles = new CheckedListBox { Width = 180, Height = 160, CheckOnClick = true, Visible = owner.m_EnableTileSelect };
-                m_Tiles.ItemCheck += (s, e) => { job.TileOn[e.Index] = e.NewValue == CheckState.Checked; BeginInvoke((Action)(() => m_Preview.InvalidatePreview())); };
+                m_Tiles.ItemCheck += (s, e) =>
+                {
+                    if (m_Filling) return;
+                    job.TileOn[e.Index] = e.NewValue == CheckState.Checked;
+                    BeginInvoke((Action)ShowPages);
+                };
                 m_Pieces = new CheckedListBox { Width = 180, Height = 160, CheckOnClick = true, Visible = owner.m_EnablePieceSelect };
                 List<KeyValuePair<int, string>> pieces = job.Source.Pieces();
                 foreach (KeyValuePair<int, string> p in pieces) m_Pieces.Items.Add(p.Value, true);
@@ -283,7 +344,7 @@ namespace CADEngine.NET
                 {
                     int h = pieces[e.Index].Key;
                     if (e.NewValue == CheckState.Checked) job.PiecesOff.Remove(h); else job.PiecesOff.Add(h);
-                    BeginInvoke((Action)(() => m_Preview.InvalidatePreview()));
+                    BeginInvoke((Action)ShowPages);
                 };
                 if (owner.m_EnableTileSelect) side.Controls.Add(new Label { Text = "Pages", AutoSize = true });
                 side.Controls.Add(m_Tiles);
@@ -292,8 +353,17 @@ namespace CADEngine.NET
                 Button print = new Button { Text = "Print", Width = 180 };
                 print.Click += (s, e) =>
                 {
-                    try { m_Doc.Print(); DialogResult = DialogResult.OK; }
-                    catch (InvalidPrinterException ex) { MessageBox.Show(this, ex.Message, "Print"); }
+                    if (doc != null)
+                    {
+                        doc.Print();
+                    }
+                    else
+                    {
+                        string basePath = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(job.FileName)), Path.GetFileNameWithoutExtension(job.FileName));
+                        List<string> files = PrintPagesToFiles(job, basePath, 150);
+                        MessageBox.Show(this, "No printer is installed. The pages were written to:\n" + string.Join("\n", files), "Print");
+                    }
+                    DialogResult = DialogResult.OK;
                 };
                 side.Controls.Add(print);
                 if (owner.m_PrintHelpFile.Length > 0)
@@ -306,18 +376,28 @@ namespace CADEngine.NET
                 Button close = new Button { Text = "Close", Width = 180, DialogResult = DialogResult.Cancel };
                 side.Controls.Add(close);
                 CancelButton = close;
-                Controls.Add(m_Preview);
+                Controls.Add(m_Pages);
                 Controls.Add(side);
                 Refill();
             }
 
             private void Refill()
             {
-                LayoutTiles(m_Job, m_Doc.DefaultPageSettings);
+                LayoutTiles(m_Job);
+                m_Filling = true;
                 m_Tiles.Items.Clear();
                 for (int i = 0; i < m_Job.TileOn.Length; i++)
                     m_Tiles.Items.Add("Row " + (i / m_Job.Cols + 1) + ", Col " + (i % m_Job.Cols + 1), m_Job.TileOn[i]);
-                m_Preview.InvalidatePreview();
+                m_Filling = false;
+                ShowPages();
+            }
+
+            private void ShowPages()
+            {
+                foreach (Control c in m_Pages.Controls) ((PictureBox)c).Image.Dispose();
+                m_Pages.Controls.Clear();
+                foreach (Bitmap page in RenderPages(m_Job, 40))
+                    m_Pages.Controls.Add(new PictureBox { Image = page, Size = page.Size, Margin = new Padding(8) });
             }
         }
     }

@@ -1,0 +1,315 @@
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.IO;
+using CADEngine.NET;
+using Xunit;
+
+namespace lorrira.Tests
+{
+    /// <summary>
+    /// The control as the programs use it: entities through handles, selection and its edits,
+    /// symbols from a DXF file, .las and .dxf files, tools driven by clicks and keys, printing.
+    /// </summary>
+    public class CADControlTests
+    {
+        private static CADControl NewCad()
+        {
+            return new CADControl { Size = new Size(400, 300) };
+        }
+
+        /// <summary>The 10 x 6 outline with an arched top (lines and an arc) on layer 1, blue.</summary>
+        private static void DrawPiece(CADControl cad)
+        {
+            cad.SetLayer(-1, 1);
+            cad.SetColor(-1, Color.Blue);
+            cad.AddLine(0, 0, 10, 0);
+            cad.AddLine(10, 0, 10, 6);
+            cad.AddArc(10, 6, 5, 9, 0, 6);
+            cad.AddLine(0, 6, 0, 0);
+        }
+
+        private static int LastHandle(CADControl cad)
+        {
+            int h = -1;
+            Assert.True(cad.Last(ref h));
+            return h;
+        }
+
+        [Fact]
+        public void AddedEntities_ReadBackThroughHandles()
+        {
+            CADControl cad = NewCad();
+            DrawPiece(cad);
+            int arc = LastHandle(cad) - 1;
+            double cx = 0, cy = 0, r = 0, start = 0, span = 0, x = 0, y = 0, len = 0;
+            Assert.Equal(8, cad.GetKind(arc));
+            Assert.True(cad.GetArcData(arc, ref cx, ref cy, ref r, ref start, ref span));
+            Assert.Equal(5.0, cx, 6);                      // circle through (10,6), (5,9), (0,6)
+            Assert.Equal(10.0 / 3, cy, 6);
+            Assert.Equal(17.0 / 3, r, 6);
+            Assert.True(span > 0);                         // start (10,6) to end (0,6) through the top: counter-clockwise
+            Assert.True(cad.GetPoint(arc, 1, ref x, ref y));
+            Assert.Equal(0.0, x, 9);                       // host numbering: 0 start, 1 end, 2 middle
+            Assert.True(cad.GetPoint(arc, 2, ref x, ref y));
+            Assert.Equal(5.0, x, 6);
+            Assert.Equal(9.0, y, 6);
+            Assert.True(cad.EntityLength(0, ref len));
+            Assert.Equal(10.0, len, 9);
+
+            cad.SetTextHeight(-1, 0.5);
+            Assert.True(cad.AddText(1, 2, "Front"));
+            int t = LastHandle(cad);
+            Assert.Equal((int)CADDefs.Kind.kText, cad.GetKind(t));
+            Assert.Equal("Front", cad.GetTextString(t));
+            Assert.Equal(0.5, cad.GetTextHeight(t));
+            Assert.Equal(1, cad.GetLayer(t));
+
+            int red = 0, green = 0, blue = 0;
+            cad.SetColor(t, Color.FromArgb(10, 20, 30));
+            Assert.True(cad.GetColorRGB(t, ref red, ref green, ref blue));
+            Assert.Equal(new[] { 10, 20, 30 }, new[] { red, green, blue });
+            Assert.True(cad.SetXData(t, 5, 42));
+            Assert.Equal(42, cad.GetXData(t, 5));
+
+            Assert.True(cad.SetErased(t, true));
+            Assert.False(cad.IsValid(t));
+            cad.PurgeErased();
+            Assert.Equal(3, LastHandle(cad));
+            cad.ClearDrawing();
+            Assert.True(cad.IsDrawingEmpty());
+        }
+
+        [Fact]
+        public void FilteredSelection_IsMovedMirroredAndErased()
+        {
+            CADControl cad = NewCad();
+            DrawPiece(cad);
+            cad.SetLayer(-1, 2);
+            cad.SetColor(-1, Color.Red);
+            cad.AddCircle(5, 3, 6, 3);
+
+            // Colour filter (the Color overload) picks the red circle only.
+            cad.SetSelectionFilter(-1, -1, Color.Red, -1, -1);
+            cad.SetSelectionFilterActive(true);
+            Assert.True(cad.SelectAll());
+            Assert.Equal(1, cad.GetSelectionCount());
+            cad.ClearSelectionFilter();
+            cad.DeSelectAll();
+
+            // Layer filter and a window round the whole piece.
+            Assert.True(cad.SetSelectionFilter(-1, 1, -1, -1, -1));
+            cad.SetSelectionFilterActive(true);
+            Assert.True(cad.SelectWindow(-1, -1, 11, 10));
+            Assert.Equal(4, cad.GetSelectionCount());
+            cad.ClearSelectionFilter();
+
+            Assert.True(cad.MoveSelected(0, 0, 20, 0));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            int h = -1;
+            Assert.True(cad.FirstSelected(ref h));
+            Assert.True(cad.GetEntityExtents(h, ref x0, ref y0, ref x1, ref y1));
+            Assert.Equal(20.0, x0, 9);
+            Assert.Equal(30.0, x1, 9);
+
+            // Mirror a copy across x = 40: the moved piece stays, its copy lands on 50..60.
+            Assert.True(cad.MirrorSelected(40, 0, 40, 1, true));
+            Assert.Equal(4, cad.GetSelectionCount());
+            Assert.True(cad.FirstSelected(ref h));
+            Assert.True(cad.GetEntityExtents(h, ref x0, ref y0, ref x1, ref y1));
+            Assert.Equal(50.0, x0, 9);
+
+            Assert.True(cad.EraseSelected());
+            cad.PurgeErased();
+            int count = 0;
+            for (bool more = cad.First(ref h); more; more = cad.Next(ref h)) count++;
+            Assert.Equal(5, count);                        // the moved piece and the circle
+            Assert.False(cad.IsAnythingSelected());
+        }
+
+        [Fact]
+        public void SymbolFromDxfFile_IsInsertedScaledTurnedAndExploded()
+        {
+            // A symbol library: the piece made into symbol "FRONT" and saved as DXF.
+            string dxf = KernelTestData.TempFile("lib.dxf");
+            CADControl lib = NewCad();
+            DrawPiece(lib);
+            lib.SelectAll();
+            Assert.True(lib.SymbolCreateAutoRefPoint("FRONT"));
+            Assert.True(lib.SaveDXF(dxf));
+
+            CADControl cad = NewCad();
+            Assert.True(cad.LoadDXFDefs(dxf));
+            Assert.True(cad.IsDrawingEmpty());
+            Assert.Equal(1, cad.GetSymbolDefinitionCount());
+            Assert.Equal("FRONT", cad.GetFirstSymbolDefName());
+            Assert.Equal("", cad.GetNextSymbolDefName());
+
+            Assert.True(cad.AddSymbol("FRONT", 100, 100));
+            int s = LastHandle(cad);
+            Assert.Equal(14, cad.GetKind(s));
+            Assert.Equal("FRONT", cad.GetSymbolName(s));
+            Assert.True(cad.SetSymScale(s, 2, 2));
+            Assert.True(cad.SetSymAngle(s, Math.PI / 2));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            Assert.True(cad.GetEntityExtents(s, ref x0, ref y0, ref x1, ref y1));
+            Assert.Equal(18.0, x1 - x0, 2);                // 10 x 9 piece, doubled and turned upright
+            Assert.Equal(20.0, y1 - y0, 2);
+
+            cad.SelectAll();
+            cad.ExplodeTool();
+            List<int> kinds = new List<int>();
+            int h = -1;
+            for (bool more = cad.First(ref h); more; more = cad.Next(ref h)) kinds.Add(cad.GetKind(h));
+            kinds.Sort();
+            Assert.Equal(new[] { 1, 1, 1, 8 }, kinds.ToArray());
+            cad.UnloadUnusedSymbolDefinitions();
+            Assert.Equal(0, cad.GetSymbolDefinitionCount());
+        }
+
+        [Fact]
+        public void LasAndDxfFiles_RoundTrip()
+        {
+            CADControl cad = NewCad();
+            DrawPiece(cad);
+            cad.SetTextHeight(-1, 0.75);
+            cad.SetTextAngle(-1, 0.5);
+            cad.AddText(2, 2, "Size 12");
+            cad.SetXData(LastHandle(cad), 4, 7);
+            cad.AddArc(0, 0, 1, 1, 2, 0);                  // clockwise arc
+            cad.SetLayerDisplay(5, false);
+
+            string las = KernelTestData.TempFile("piece.las");
+            Assert.True(cad.SaveLAS(las));
+            CADControl back = NewCad();
+            Assert.True(back.LoadLAS(las));
+            int t = 4, a = 5;
+            Assert.Equal("Size 12", back.GetTextString(t));
+            Assert.Equal(0.5, back.GetTextAngle(t), 12);
+            Assert.Equal(7, back.GetXData(t, 4));
+            double cx = 0, cy = 0, r = 0, start = 0, span = 0;
+            Assert.True(back.GetArcData(a, ref cx, ref cy, ref r, ref start, ref span));
+            Assert.True(span < 0);
+            Assert.False(back.GetLayerDisplay(5));
+            int red = 0, g = 0, b = 0;
+            back.GetColorRGB(0, ref red, ref g, ref b);
+            Assert.Equal(255, b);
+
+            string dxf = KernelTestData.TempFile("piece.dxf");
+            Assert.True(cad.SaveDXF(dxf));
+            CADControl fromDxf = NewCad();
+            Assert.True(fromDxf.LoadDXF(dxf));
+            double x = 0, y = 0;
+            Assert.Equal(1, fromDxf.GetKind(1));
+            Assert.True(fromDxf.GetPoint(1, 1, ref x, ref y));
+            Assert.Equal(10.0, x, 9);
+            Assert.Equal(6.0, y, 9);
+            Assert.Equal("Size 12", fromDxf.GetTextString(4));
+
+            // Merging at a point adds the file's entities moved by that point.
+            Assert.True(fromDxf.MergeDXFWithPoint(las, 100, 0));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            Assert.True(fromDxf.GetEntityExtents(6, ref x0, ref y0, ref x1, ref y1));
+            Assert.Equal(100.0, x0, 9);
+            Assert.False(NewCad().LoadLAS(dxf));
+        }
+
+        [Fact]
+        public void ToolClicksAndKeys_RaiseTheHostEvents()
+        {
+            CADControl cad = NewCad();
+            List<string> events = new List<string>();
+            cad.UserToolLButtonDown += (x, y) => events.Add("down " + x + "," + y);
+            cad.ToolComplete += id => events.Add("complete " + id);
+            cad.NewCommand += id => events.Add("command " + id);
+            cad.DrawingModified += () => events.Add("modified");
+            cad.EscapeKey += () => events.Add("escape");
+            cad.XY += (x, y) => events.Add("xy " + x + "," + y);
+
+            cad.UserTool(2);
+            cad.SetXYPoint(1, 2);
+            Assert.Equal(1, cad.GetCurrentToolState());
+            cad.SetXYPoint(3, 4);
+            Assert.Equal(new[] { "down 1,2", "down 3,4", "complete 2245" }, events.ToArray());
+            Assert.Equal(2245, cad.GetCurrentToolId());
+
+            events.Clear();
+            cad.LineTool();
+            cad.SetXYPoint(0, 0);
+            cad.SetXYPoint(5, 0);
+            Assert.Equal(new[] { "modified", "complete 2120" }, events.ToArray());
+            double len = 0;
+            Assert.True(cad.EntityLength(LastHandle(cad), ref len));
+            Assert.Equal(5.0, len);
+
+            // Typed commands go to the host while it intercepts them; Enter sends typed x,y.
+            events.Clear();
+            cad.AbortTool();
+            cad.InterceptCommand(true);
+            cad.TypeChar('z');
+            cad.TypeChar('w');
+            cad.TypeChar('2');
+            cad.TypeChar(',');
+            cad.TypeChar('3');
+            Assert.Equal("2,3", cad.GetCommandLine());
+            cad.ProcessEnterKey();
+            cad.ProcessKey(System.Windows.Forms.Keys.Escape);
+            Assert.Equal(new[] { "command 2273", "xy 2,3", "escape" }, events.ToArray());
+        }
+
+        [Fact]
+        public void GeometryHelpers_IntersectAndLocate()
+        {
+            double x1 = 0, y1 = 0, x2 = 0, y2 = 0;
+            // Half circle of radius 5 over the x axis, cut by the vertical line x = 3.
+            Assert.Equal(1, CADControl.ComputeLineArcIntersection(3, -10, 3, -9, 5, 0, 0, 5, -5, 0, ref x1, ref y1, ref x2, ref y2));
+            Assert.Equal(3.0, x1, 9);
+            Assert.Equal(4.0, y1, 9);
+            Assert.Equal(0.0, x2);
+            Assert.Equal(2, CADControl.ComputeLineArcIntersection(-10, 3, 10, 3, 5, 0, 0, 5, -5, 0, ref x1, ref y1, ref x2, ref y2));
+            Assert.Equal(0, CADControl.ComputeLineArcIntersection(-10, 6, 10, 6, 5, 0, 0, 5, -5, 0, ref x1, ref y1, ref x2, ref y2));
+
+            Assert.Equal(1, CADControl.LocatePointAlongAnArc(5, 0, 0, 5, -5, 0, 5, 0, 5 * Math.PI / 2, ref x1, ref y1));
+            Assert.Equal(0.0, x1, 9);
+            Assert.Equal(5.0, y1, 9);
+            Assert.Equal(1, CADControl.LocatePointAlongALine(0, 0, 3, 4, 0, 0, 10, ref x1, ref y1));
+            Assert.Equal(6.0, x1, 9);
+            Assert.Equal(0, CADControl.LocatePointAlongALine(1, 1, 1, 1, 0, 0, 10, ref x1, ref y1));
+            Assert.Equal(Math.PI / 4, CADControl.ComputeLineAngle(0, 0, 1, 1), 12);
+        }
+
+        [Fact]
+        public void PrintJob_TilesTheDrawingOverPagesWithMarks()
+        {
+            CADControl cad = NewCad();
+            cad.AddLine(0, 0, 20, 0);
+            cad.AddLine(20, 0, 20, 5);
+            string las = KernelTestData.TempFile("print.las");
+            cad.SaveLAS(las);
+
+            cad.SetPrintScale(100);
+            cad.SetPrintReferenceMarkStyle(0);
+            CADControl.PrintJob job = cad.CreatePrintJob(las);
+            job.Margin = 0.25;                             // 8 x 10.5 in printable on Letter
+            job.TileOn = null;
+            CADControl.LayoutTiles(job);
+            Assert.Equal(3, job.Cols);                     // 20 in over 8 in wide pages
+            Assert.Equal(1, job.Rows);
+
+            job.TileOn[1] = false;                         // the middle page is not wanted
+            List<string> pages = CADControl.PrintPagesToFiles(job, Path.ChangeExtension(las, null), 20);
+            Assert.Equal(2, pages.Count);
+            using (Bitmap page = new Bitmap(pages[0]))
+            {
+                Assert.Equal(170, page.Width);
+                Assert.Equal(Color.Black.ToArgb(), page.GetPixel(5, 5).ToArgb());   // corner mark at the margin
+            }
+
+            job.Scale = 0;                                 // fit: one page
+            job.TileOn = null;
+            CADControl.LayoutTiles(job);
+            Assert.Single(job.TileOn);
+            Assert.Null(cad.CreatePrintJob(KernelTestData.TempFile("missing.las")));
+        }
+    }
+}
