@@ -164,9 +164,12 @@ namespace DevExpress.XtraBars
         {
             var t = v.Strip;
             Image img = CurrentImage;
-            t.Text = caption;
-            t.Image = img;
-            t.DisplayStyle = DisplayStyleFor(v, img);
+            if (!(t is ToolStripControlHost))
+            {
+                t.Text = caption;
+                t.Image = img;
+                t.DisplayStyle = DisplayStyleFor(v, img);
+            }
             t.Enabled = enabled;
             t.Visible = (visibility == BarItemVisibility.Always || visibility == BarItemVisibility.OnlyInRuntime) && (v.Link == null || v.Link.Visible);
             t.Alignment = alignment == BarItemLinkAlignment.Right ? ToolStripItemAlignment.Right : ToolStripItemAlignment.Left;
@@ -297,7 +300,7 @@ namespace DevExpress.XtraBars
         internal override ToolStripItem NewStripItem(LinkPersistInfo link, BarPlace place)
         {
             if (place == BarPlace.Menu || checkBoxVisibility == CheckBoxVisibility.None) return base.NewStripItem(link, place);
-            var box = new CheckBox { AutoCheck = false, AutoSize = true, BackColor = Color.Transparent };
+            var box = new CheckBox { AutoCheck = false, AutoSize = true };
             box.Click += (s, e) => PerformClick();
             return new ToolStripControlHost(box);
         }
@@ -316,6 +319,8 @@ namespace DevExpress.XtraBars
                 box.CheckAlign = checkBoxVisibility == CheckBoxVisibility.AfterText ? ContentAlignment.MiddleRight : ContentAlignment.MiddleLeft;
                 box.TextAlign = checkBoxVisibility == CheckBoxVisibility.AfterText ? ContentAlignment.MiddleLeft : ContentAlignment.MiddleRight;
                 box.Image = null;
+                h.AutoSize = false;
+                h.Size = box.PreferredSize;
             }
         }
     }
@@ -396,25 +401,21 @@ namespace DevExpress.XtraBars
         internal override ToolStripItem NewStripItem(LinkPersistInfo link, BarPlace place)
         {
             if (editor != null && !editor.IsDisposed) return new ToolStripLabel();
-            editor = BarEditors.Create(edit, () => editValue, v => { if (!showing) EditValue = v; });
+            editor = BarEditors.Create(edit, v => { if (!showing) EditValue = v; });
             editor.Disposed += (s, e) => editor = null;
             int w = link != null && (link.UserDefine & BarLinkUserDefines.Width) != 0 && link.Width > 0 ? link.Width : editWidth > 0 ? editWidth : 100;
             editor.Width = w;
-            edit?.Attach(editor);
+            showing = true;
+            try { edit?.Attach(editor); }
+            finally { showing = false; }
             ShowValue();
             return new ToolStripControlHost(editor) { AutoSize = false, Size = new Size(w, editor.Height) };
         }
 
         internal override void UpdateView(ItemView v)
         {
-            Image img = v.Strip.Image;
             base.UpdateView(v);
-            if (v.Strip is ToolStripControlHost h)
-            {
-                h.Text = "";
-                h.Image = img;
-                h.Control.Enabled = Enabled;
-            }
+            if (v.Strip is ToolStripControlHost h) h.Control.Enabled = Enabled;
         }
 
         /// <summary>Shows EditValue in the hosted editor without reporting it back as a user change.</summary>
@@ -431,7 +432,7 @@ namespace DevExpress.XtraBars
     internal static class BarEditors
     {
         /// <summary>Makes the editor for a repository item; a user change calls changed with the new value.</summary>
-        internal static Control Create(RepositoryItem edit, Func<object> current, Action<object> changed)
+        internal static Control Create(RepositoryItem edit, Action<object> changed)
         {
             switch (edit)
             {
@@ -439,14 +440,14 @@ namespace DevExpress.XtraBars
                     {
                         var c = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList, DrawMode = DrawMode.OwnerDrawFixed, ItemHeight = 18 };
                         c.DrawItem += (s, e) => DrawImageComboItem(ic, c, e);
-                        c.SelectedIndexChanged += (s, e) => { if (c.SelectedItem is ImageComboBoxItem it) changed(it.Value); };
+                        c.SelectionChangeCommitted += (s, e) => { if (c.SelectedItem is ImageComboBoxItem it) changed(it.Value); };
                         return c;
                     }
                 case RepositoryItemComboBox cb:
                     {
                         var c = new ComboBox { DropDownStyle = cb.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
-                        c.SelectedIndexChanged += (s, e) => { if (c.SelectedIndex >= 0) changed(c.SelectedItem); };
-                        c.TextChanged += (s, e) => { if (c.SelectedIndex < 0 && c.DropDownStyle == ComboBoxStyle.DropDown) changed(c.Text); };
+                        c.SelectionChangeCommitted += (s, e) => { if (c.SelectedIndex >= 0) changed(c.SelectedItem); };
+                        c.TextChanged += (s, e) => { if (c.Focused && c.SelectedIndex < 0 && c.DropDownStyle == ComboBoxStyle.DropDown) changed(c.Text); };
                         return c;
                     }
                 case RepositoryItemColorEdit ce:
@@ -700,6 +701,9 @@ namespace DevExpress.XtraBars
             Strip = s;
             Restyle();
             BarLayout.AddLinks(s.Items, LinksPersistInfo, place);
+            // A strip lays right-aligned items out from its right edge in turn; reversed, they keep the links' order.
+            var right = s.Items.Cast<ToolStripItem>().Where(t => t.Alignment == ToolStripItemAlignment.Right).Reverse().ToArray();
+            foreach (var t in right) { s.Items.Remove(t); s.Items.Add(t); }
             return s;
         }
 
@@ -858,13 +862,15 @@ namespace DevExpress.XtraBars
         public Guid Guid { get; set; }
     }
 
-    /// <summary>A list with an owner that is told of each element added.</summary>
+    /// <summary>A list with an owner that is told of each element added and removed.</summary>
     public class OwnedCollection<T> : Collection<T>
     {
-        private readonly Action<T> added;
-        internal OwnedCollection(Action<T> added) { this.added = added; }
+        private readonly Action<T> added, removed;
+        internal OwnedCollection(Action<T> added, Action<T> removed = null) { this.added = added; this.removed = removed; }
         protected override void InsertItem(int index, T item) { base.InsertItem(index, item); added?.Invoke(item); }
-        protected override void SetItem(int index, T item) { base.SetItem(index, item); added?.Invoke(item); }
+        protected override void SetItem(int index, T item) { T old = this[index]; base.SetItem(index, item); removed?.Invoke(old); added?.Invoke(item); }
+        protected override void RemoveItem(int index) { T old = this[index]; base.RemoveItem(index); removed?.Invoke(old); }
+        protected override void ClearItems() { var old = this.ToArray(); base.ClearItems(); foreach (var o in old) removed?.Invoke(o); }
         public void AddRange(T[] items) { foreach (var i in items) Add(i); }
     }
 
