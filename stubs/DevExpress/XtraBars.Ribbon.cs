@@ -106,7 +106,7 @@ namespace DevExpress.XtraBars.Ribbon
             Items = new OwnedCollection<GalleryItem>(i => { i.GalleryGroup = this; Gallery?.Owner?.SyncTiles(); },
                                                      i => { i.GalleryGroup = null; Gallery?.Owner?.SyncTiles(); });
         }
-        public GalleryControlGallery Gallery { get; internal set; }
+        internal GalleryControlGallery Gallery { get; set; }
         public OwnedCollection<GalleryItem> Items { get; }
         public string Caption { get => caption; set { caption = value ?? ""; Gallery?.Owner?.SyncTiles(); } }
     }

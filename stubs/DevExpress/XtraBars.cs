@@ -95,7 +95,7 @@ namespace DevExpress.XtraBars
             ItemInMenuAppearance.Changed += (s, e) => Refresh();
         }
 
-        public BarManager Manager { get; internal set; }
+        internal BarManager Manager { get; set; }
         public string Name { get; set; }
         public int Id { get; set; }
         public Guid CategoryGuid { get; set; }
@@ -582,18 +582,18 @@ namespace DevExpress.XtraBars
             DropDownKeyTip = dropDownKeyTip; UserHint = userHint;
         }
 
-        public BarItem Item { get; set; }
-        public bool BeginGroup { get; set; }
-        public BarLinkUserDefines UserDefine { get; set; }
-        public BarItemPaintStyle UserPaintStyle { get; set; }
-        public string KeyTip { get; set; } = "";
-        public string DropDownKeyTip { get; set; } = "";
-        public string UserCaption { get; set; }
-        public string UserHint { get; set; }
-        public bool MostRecentlyUsed { get; set; } = true;
-        public bool Visible { get; set; } = true;
-        public bool ActAsButtonGroup { get; set; }
-        public int Width { get; set; }
+        internal BarItem Item { get; set; }
+        internal bool BeginGroup { get; set; }
+        internal BarLinkUserDefines UserDefine { get; set; }
+        internal BarItemPaintStyle UserPaintStyle { get; set; }
+        internal string KeyTip { get; set; } = "";
+        internal string DropDownKeyTip { get; set; } = "";
+        internal string UserCaption { get; set; }
+        internal string UserHint { get; set; }
+        internal bool MostRecentlyUsed { get; set; } = true;
+        internal bool Visible { get; set; } = true;
+        internal bool ActAsButtonGroup { get; set; }
+        internal int Width { get; set; }
     }
 
     /// <summary>The links of a bar or sub item, in order.</summary>
@@ -653,7 +653,7 @@ namespace DevExpress.XtraBars
 
         public Bar() { OptionsBar = new BarOptions(this); BarAppearance.Changed += (s, e) => Restyle(); }
 
-        public BarManager Manager { get; internal set; }
+        internal BarManager Manager { get; set; }
         public string BarName { get; set; } = "";
         public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
         public BarDockStyle DockStyle { get; set; } = BarDockStyle.None;
@@ -858,8 +858,8 @@ namespace DevExpress.XtraBars
     {
         public BarManagerCategory() { }
         public BarManagerCategory(string name, Guid guid) { Name = name; Guid = guid; }
-        public string Name { get; set; }
-        public Guid Guid { get; set; }
+        internal string Name { get; }
+        internal Guid Guid { get; }
     }
 
     /// <summary>A list with an owner that is told of each element added and removed.</summary>

@@ -30,7 +30,7 @@ namespace DevExpress.XtraNavBar
         internal NavBarHitInfo(NavBarHitTest hitTest, NavBarGroup group, NavBarItemLink link) { HitTest = hitTest; Group = group; Link = link; }
         public NavBarHitTest HitTest { get; }
         public NavBarGroup Group { get; }
-        public NavBarItemLink Link { get; }
+        internal NavBarItemLink Link { get; }
     }
 
     /// <summary>An item of the bar; it is shown through its links in groups.</summary>
