@@ -588,7 +588,7 @@ namespace CADEngine.NET
 
         public void SetColor(int h, Color c)
         {
-            if (h == -1) { m_NewColor = c; return; }
+            if (h == -1) { m_NewColor = c; m_DB.SetCurrentColor(c.ToArgb()); return; }
             Entity e = Ent(h);
             if (e != null) { e.SetColor(c.ToArgb()); OnDrawingModified(); }
         }

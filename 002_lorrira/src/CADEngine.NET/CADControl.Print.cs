@@ -311,8 +311,9 @@ namespace CADEngine.NET
             {
                 m_Job = job;
                 Text = "Print";
-                Size = new Size(900, 650);
-                StartPosition = FormStartPosition.CenterParent;
+                Rectangle screen = Screen.PrimaryScreen.WorkingArea;
+                Size = new Size(Math.Min(900, screen.Width), Math.Min(650, screen.Height));
+                StartPosition = FormStartPosition.CenterScreen;
                 m_Pages = new FlowLayoutPanel { Dock = DockStyle.Fill, AutoScroll = true, BackColor = Color.DarkGray };
                 FlowLayoutPanel side = new FlowLayoutPanel { Dock = DockStyle.Right, Width = 200, FlowDirection = FlowDirection.TopDown };
                 if (owner.m_EnablePrintScale)

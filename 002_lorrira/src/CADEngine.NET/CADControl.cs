@@ -255,6 +255,7 @@ namespace CADEngine.NET
         {
             base.OnMouseDown(e);
             if (m_PreviewMode) return;
+            if (!Focused) Focus();
             if (m_IgnoreMouseMessages > 0)
             {
                 m_IgnoreMouseMessages--;
@@ -339,7 +340,9 @@ namespace CADEngine.NET
                 case Keys.Enter:
                     if (m_Tool != null && m_Tool.EndsOnEnter && m_CommandLine.Length == 0)
                         FinishTool();
-                    EnterKey?.Invoke();
+                    // A host that does not handle Enter leaves the typed entry to the control.
+                    if (EnterKey != null) EnterKey();
+                    else ProcessEnterKey();
                     return true;
                 case Keys.Delete:
                     DeleteKey?.Invoke();
@@ -422,12 +425,15 @@ namespace CADEngine.NET
                 double.TryParse(parts[0], System.Globalization.NumberStyles.Float, inv, out x) &&
                 double.TryParse(parts[1], System.Globalization.NumberStyles.Float, inv, out y))
             {
-                XY?.Invoke(x, y);
+                // Without a handler (that converts units) the point is used as typed.
+                if (XY != null) XY(x, y);
+                else SetXYPoint(x, y);
             }
             else if (parts.Length == 1 && double.TryParse(line, System.Globalization.NumberStyles.Float, inv, out x))
             {
                 if (m_Tool != null && m_Tool.Id == IdLinDim) DimDistInput?.Invoke(x);
-                DirectDistance?.Invoke(x);
+                if (DirectDistance != null) DirectDistance(x);
+                else SetDirectDistancePoint(x);
             }
             NewCommandLine?.Invoke();
         }
