@@ -1,5 +1,4 @@
 using System;
-using System.Collections;
 using System.Collections.Generic;
 using System.Drawing;
 using lorrira;
@@ -55,46 +54,41 @@ namespace CADEngine.NET
             return found;
         }
 
-        public bool First(ref int h)
+        private delegate bool DbStep(out Entity e);
+
+        /// <summary>One step of a walk through DBase; Next steps go on from the current entity.</summary>
+        private bool Walk(DbStep step, bool fromCurrent, ref int h)
         {
             Entity e;
-            bool ok = Walked(m_DB.FirstValid(out e));
+            if (fromCurrent) m_DB.SetCurrentIndex(m_CurHandle);
+            bool ok = Walked(step(out e));
             h = m_CurHandle;
             return ok;
+        }
+
+        public bool First(ref int h)
+        {
+            return Walk(m_DB.FirstValid, false, ref h);
         }
 
         public bool Next(ref int h)
         {
-            Entity e;
-            m_DB.SetCurrentIndex(m_CurHandle);
-            bool ok = Walked(m_DB.NextValid(out e));
-            h = m_CurHandle;
-            return ok;
+            return Walk(m_DB.NextValid, true, ref h);
         }
 
         public bool Last(ref int h)
         {
-            Entity e;
-            bool ok = Walked(m_DB.LastValid(out e));
-            h = m_CurHandle;
-            return ok;
+            return Walk(m_DB.LastValid, false, ref h);
         }
 
         public bool FirstSelected(ref int h)
         {
-            Entity e;
-            bool ok = Walked(m_DB.FirstSelected(out e));
-            h = m_CurHandle;
-            return ok;
+            return Walk(m_DB.FirstSelected, false, ref h);
         }
 
         public bool NextSelected(ref int h)
         {
-            Entity e;
-            m_DB.SetCurrentIndex(m_CurHandle);
-            bool ok = Walked(m_DB.NextSelected(out e));
-            h = m_CurHandle;
-            return ok;
+            return Walk(m_DB.NextSelected, true, ref h);
         }
 
         public bool GetCurrentEntity(ref int h)

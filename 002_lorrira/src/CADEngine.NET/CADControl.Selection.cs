@@ -151,14 +151,14 @@ namespace CADEngine.NET
         /// <summary>Selects the entity at (x,y) (added to the selection) and raises SelectObjectEvent.</summary>
         public bool SelectObject(double x, double y)
         {
-            return PickSelect(new Point2D(x, y), true);
+            return PickSelect(new Point2D(x, y), true, false);
         }
 
         /// <summary>
-        /// A pick with no tool running: the entity under the mouse is selected (toggled when
-        /// adding to the selection), else everything is deselected.
+        /// A pick: the entity at p is selected (added to the selection when add is set, toggled
+        /// when toggle is set); a pick on nothing deselects everything unless adding.
         /// </summary>
-        private bool PickSelect(Point2D p, bool add)
+        private bool PickSelect(Point2D p, bool add, bool toggle)
         {
             SyncPipeline();
             int h = FindEntityAt(p);
@@ -173,7 +173,7 @@ namespace CADEngine.NET
                 return false;
             }
             if (!add) DeSelectAll();
-            e.SetSelected(add ? !e.IsSelected() : true);
+            e.SetSelected(toggle ? !e.IsSelected() : true);
             m_CurHandle = h;
             Invalidate();
             RaiseSelectObject();

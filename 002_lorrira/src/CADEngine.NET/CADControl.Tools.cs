@@ -118,7 +118,8 @@ namespace CADEngine.NET
         {
             if (m_Tool == null)
             {
-                PickSelect(p, m_AddToSelection || (modifiers & Keys.Shift) != 0);
+                bool add = m_AddToSelection || (modifiers & Keys.Shift) != 0;
+                PickSelect(p, add, add);
                 return;
             }
             ControlTool t = m_Tool;
@@ -255,9 +256,15 @@ namespace CADEngine.NET
 
         #region Drawing tools
 
+        /// <summary>A tool that adds one shape from its clicks.</summary>
+        private void ShapeTool(int id, int clicks, Action<List<Point2D>> add)
+        {
+            StartTool(new ControlTool { Id = id, Clicks = clicks, OnDone = t => { add(t.Points); OnDrawingModified(); } });
+        }
+
         public void LineTool()
         {
-            StartTool(new ControlTool { Id = 2120, Clicks = 2, OnDone = t => AddLineAndTell(t.Points[0], t.Points[1]) });
+            ShapeTool(2120, 2, p => AddLine(p[0].x, p[0].y, p[1].x, p[1].y));
         }
 
         /// <summary>Each click after the first adds a line from the previous click; Enter ends.</summary>
@@ -277,41 +284,25 @@ namespace CADEngine.NET
         /// <summary>Curve: start, end, then a point the curve passes through.</summary>
         public void CurveTool()
         {
-            StartTool(new ControlTool
-            {
-                Id = 2031, Clicks = 3,
-                OnDone = t => { AddParabola(t.Points[0].x, t.Points[0].y, t.Points[2].x, t.Points[2].y, t.Points[1].x, t.Points[1].y); OnDrawingModified(); }
-            });
+            ShapeTool(2031, 3, p => AddParabola(p[0].x, p[0].y, p[2].x, p[2].y, p[1].x, p[1].y));
         }
 
         /// <summary>Parabola: start, vertex (a point it passes through), end.</summary>
         public void ParabolaTool()
         {
-            StartTool(new ControlTool
-            {
-                Id = 2039, Clicks = 3,
-                OnDone = t => { AddParabola(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y, t.Points[2].x, t.Points[2].y); OnDrawingModified(); }
-            });
+            ShapeTool(2039, 3, p => AddParabola(p[0].x, p[0].y, p[1].x, p[1].y, p[2].x, p[2].y));
         }
 
         /// <summary>Arc: start, a point on the arc, end.</summary>
         public void ArcTool()
         {
-            StartTool(new ControlTool
-            {
-                Id = 2004, Clicks = 3,
-                OnDone = t => { AddArc(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y, t.Points[2].x, t.Points[2].y); OnDrawingModified(); }
-            });
+            ShapeTool(2004, 3, p => AddArc(p[0].x, p[0].y, p[1].x, p[1].y, p[2].x, p[2].y));
         }
 
         /// <summary>Circle: centre, then a point on the rim.</summary>
         public void CircleTool()
         {
-            StartTool(new ControlTool
-            {
-                Id = 2033, Clicks = 2,
-                OnDone = t => { AddCircle(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y); OnDrawingModified(); }
-            });
+            ShapeTool(2033, 2, p => AddCircle(p[0].x, p[0].y, p[1].x, p[1].y));
         }
 
         /// <summary>Rectangle: two opposite corners, drawn as four lines.</summary>
@@ -334,7 +325,7 @@ namespace CADEngine.NET
 
         public void PointTool()
         {
-            StartTool(new ControlTool { Id = 2181, Clicks = 1, OnDone = t => { AddPoint(t.Points[0].x, t.Points[0].y); OnDrawingModified(); } });
+            ShapeTool(2181, 1, p => AddPoint(p[0].x, p[0].y));
         }
 
         /// <summary>
