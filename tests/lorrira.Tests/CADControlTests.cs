@@ -228,10 +228,11 @@ namespace lorrira.Tests
 
             cad.UserTool(2);
             cad.SetXYPoint(1, 2);
+            Assert.Equal(2245, cad.GetCurrentToolId());
             Assert.Equal(1, cad.GetCurrentToolState());
             cad.SetXYPoint(3, 4);
             Assert.Equal(new[] { "down 1,2", "down 3,4", "complete 2245" }, events.ToArray());
-            Assert.Equal(2245, cad.GetCurrentToolId());
+            Assert.Equal(0, cad.GetCurrentToolId());
 
             events.Clear();
             cad.LineTool();
@@ -244,7 +245,6 @@ namespace lorrira.Tests
 
             // Typed commands go to the host while it intercepts them; Enter sends typed x,y.
             events.Clear();
-            cad.AbortTool();
             cad.InterceptCommand(true);
             cad.TypeChar('z');
             cad.TypeChar('w');

@@ -9,8 +9,7 @@ namespace CADEngine.NET
     /// <summary>
     /// Interactive tools. A tool collects clicks (in drawing units); after each click the host
     /// gets NewMessage (GetCurrentToolState = clicks taken so far), and when the tool has what it
-    /// needs it does its job and raises ToolComplete with its id. Drawing tools then start over
-    /// until the host aborts them. The ids are the command ids of the hosts and of CommandMgr.
+    /// needs it does its job, ends and raises ToolComplete with its id. The ids are the command ids of the hosts and of CommandMgr.
     /// With no tool active a click picks an entity (selection).
     /// </summary>
     public partial class CADControl
@@ -25,7 +24,6 @@ namespace CADEngine.NET
             public int Id;
             public int Clicks;                 // clicks that complete it; 0 = until Enter
             public bool EndsOnEnter;
-            public bool Restart = true;        // start over after completing
             public bool Transparent;           // runs inside another tool (zoom window, snaps)
             public ControlTool Suspended;      // the tool a transparent tool interrupted
             public List<Point2D> Points = new List<Point2D>();
@@ -138,26 +136,14 @@ namespace CADEngine.NET
             }
         }
 
-        /// <summary>Completes the current tool: its job, ToolComplete, then restart or resume.</summary>
+        /// <summary>Completes the current tool: its job, then ToolComplete; an interrupted tool resumes.</summary>
         internal void FinishTool()
         {
             ControlTool t = m_Tool;
             if (t == null) return;
             t.OnDone?.Invoke(t);
             if (m_Tool != t) return;
-            if (t.Transparent)
-            {
-                m_Tool = t.Suspended;
-            }
-            else if (t.Restart)
-            {
-                t.Points.Clear();
-                t.Picks.Clear();
-            }
-            else
-            {
-                m_Tool = null;
-            }
+            m_Tool = t.Transparent ? t.Suspended : null;
             ToolComplete?.Invoke(t.Id);
             NewMessage?.Invoke();
             Invalidate();
@@ -272,7 +258,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2040, EndsOnEnter = true, Restart = false,
+                Id = 2040, EndsOnEnter = true,
                 OnClick = t =>
                 {
                     int n = t.Points.Count;
@@ -351,7 +337,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2020, Clicks = 3, Restart = true,
+                Id = 2020, Clicks = 3,
                 OnClick = t => { if (t.Points.Count == 1 && t.Picks[0] < 0) AbortOperation(); },
                 OnDone = t =>
                 {
@@ -494,7 +480,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2136, EndsOnEnter = true, Restart = false,
+                Id = 2136, EndsOnEnter = true,
                 OnClick = t =>
                 {
                     int n = t.Points.Count;
@@ -535,7 +521,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2212, Clicks = 2, Restart = false, Rubber = false, RubberBox = true,
+                Id = 2212, Clicks = 2, Rubber = false, RubberBox = true,
                 OnDone = t => { if (SelectCrossing(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y)) RaiseSelectObject(); }
             });
         }
@@ -544,7 +530,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2227, Clicks = 2, Restart = false, Rubber = false, RubberBox = true,
+                Id = 2227, Clicks = 2, Rubber = false, RubberBox = true,
                 OnDone = t => { if (SelectWindow(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y)) RaiseSelectObject(); }
             });
         }
@@ -554,7 +540,7 @@ namespace CADEngine.NET
         {
             StartTool(new ControlTool
             {
-                Id = 2217, Clicks = 1, Restart = false, Rubber = false,
+                Id = 2217, Clicks = 1, Rubber = false,
                 OnDone = t => { if (t.Picks[0] >= 0 && SelectAdjoining(t.Picks[0])) RaiseSelectObject(); }
             });
         }
@@ -598,7 +584,7 @@ namespace CADEngine.NET
 
         /// <summary>
         /// The host's own tool: every click is passed on as UserToolLButtonDown in drawing units;
-        /// after nClicks clicks ToolComplete is raised and the count starts over.
+        /// after nClicks clicks the tool ends with ToolComplete.
         /// </summary>
         public void UserTool(int nClicks)
         {

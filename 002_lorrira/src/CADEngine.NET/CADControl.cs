@@ -206,12 +206,13 @@ namespace CADEngine.NET
         }
 
         /// <summary>
-        /// Preview mode shows the drawing only: mouse and keys do not reach the tools and the
-        /// selection is not highlighted.
+        /// Preview mode shows the drawing as it will print: no selection highlight, handle or
+        /// construction points, and no tool feedback.
         /// </summary>
         public void SetPreviewMode(bool preview)
         {
             m_PreviewMode = preview;
+            Invalidate();
         }
 
         #endregion
@@ -248,13 +249,12 @@ namespace CADEngine.NET
         protected override void OnMouseEnter(EventArgs e)
         {
             base.OnMouseEnter(e);
-            if (m_AutoFocus && !m_PreviewMode) Focus();
+            if (m_AutoFocus) Focus();
         }
 
         protected override void OnMouseDown(MouseEventArgs e)
         {
             base.OnMouseDown(e);
-            if (m_PreviewMode) return;
             if (!Focused) Focus();
             if (m_IgnoreMouseMessages > 0)
             {
@@ -307,14 +307,12 @@ namespace CADEngine.NET
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);
-            if (m_PreviewMode) return;
             if (ProcessKey(e.KeyCode)) e.Handled = true;
         }
 
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
             base.OnKeyPress(e);
-            if (m_PreviewMode) return;
             char c = e.KeyChar;
             if (char.IsLetterOrDigit(c) || c == '.' || c == ',' || c == '-')
             {
