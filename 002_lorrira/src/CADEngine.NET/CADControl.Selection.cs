@@ -8,7 +8,7 @@ namespace CADEngine.NET
 {
     /// <summary>
     /// Selection (through the kernel's SelMgr filter: while it is active only entities that
-    /// match pass; locked layers never pass; hidden layers are skipped) and the edits that work
+    /// match pass; locked layers never pass; picks and windows skip hidden layers) and the edits that work
     /// on the selection. Moves, rotations and the like go through DBase's undoable transform,
     /// which erases the originals and adds transformed copies, so the selection then holds new
     /// handles.
@@ -52,7 +52,7 @@ namespace CADEngine.NET
         private bool Selectable(Entity e)
         {
             DBase db = m_DB;
-            return !e.IsErased() && m_DB.LayerOK(e.GetLayer()) && m_DB.m_SelMgr.PassSelectTest(ref db, ref e);
+            return !e.IsErased() && m_DB.m_SelMgr.PassSelectTest(ref db, ref e);
         }
 
         #endregion
@@ -137,7 +137,7 @@ namespace CADEngine.NET
             bool any = false;
             foreach (Entity e in m_DB.m_EntList)
             {
-                if (!Selectable(e)) continue;
+                if (!Selectable(e) || !m_DB.LayerOK(e.GetLayer())) continue;
                 BRect2D r = e.GetBounds(ref db);
                 if (r.IsEmpty()) continue;
                 bool inside = box.Inside(r.Min()) && box.Inside(r.Max());
