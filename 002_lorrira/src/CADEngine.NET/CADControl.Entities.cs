@@ -220,7 +220,7 @@ namespace CADEngine.NET
         {
             if (!System.IO.File.Exists(path)) return false;
             int w, h;
-            using (Image img = Image.FromFile(path))
+            using (Image img = ReadImage(path))
             {
                 w = img.Width;
                 h = img.Height;

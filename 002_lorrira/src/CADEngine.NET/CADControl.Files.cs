@@ -68,7 +68,6 @@ namespace CADEngine.NET
             if (!IsLasFile(fileName)) return false;
             m_DB.ClearAll();
             m_DB.RemoveAll();
-            m_DB.m_LayerMgr = new LayerMgr();
             SetEntitySection();
             bool ok = ReadLas(fileName, true, true, null);
             m_DB.SetDrawingName(fileName);
@@ -344,7 +343,8 @@ namespace CADEngine.NET
                         Map = (x, y) => new PointF((float)((x - cx) * scale + w / 2.0), (float)(h / 2.0 - (y - cy) * scale)),
                         PixelsPerUnit = scale
                     });
-                    bmp.Save(fileName, FormatFor(fileName));
+                    // Saved through a managed stream, so that Mono's path mapping applies.
+                    using (FileStream fs = File.Create(fileName)) bmp.Save(fs, FormatFor(fileName));
                 }
                 return true;
             }

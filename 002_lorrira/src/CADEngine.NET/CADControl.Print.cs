@@ -232,7 +232,7 @@ namespace CADEngine.NET
             foreach (Bitmap page in RenderPages(job, dpi))
             {
                 string f = basePath + "_page" + (files.Count + 1) + ".png";
-                page.Save(f, System.Drawing.Imaging.ImageFormat.Png);
+                using (FileStream fs = File.Create(f)) page.Save(fs, System.Drawing.Imaging.ImageFormat.Png);
                 page.Dispose();
                 files.Add(f);
             }

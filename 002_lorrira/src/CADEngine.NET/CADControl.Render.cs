@@ -196,13 +196,19 @@ namespace CADEngine.NET
             }
         }
 
+        /// <summary>An image read through a managed stream (so Mono's path mapping applies).</summary>
+        internal static Image ReadImage(string path)
+        {
+            return Image.FromStream(new System.IO.MemoryStream(System.IO.File.ReadAllBytes(path)));
+        }
+
         private readonly Dictionary<string, Image> m_Images = new Dictionary<string, Image>(StringComparer.OrdinalIgnoreCase);
 
         private Image LoadImage(string path)
         {
             Image img;
             if (m_Images.TryGetValue(path ?? "", out img)) return img;
-            try { img = System.IO.File.Exists(path) ? Image.FromFile(path) : null; }
+            try { img = System.IO.File.Exists(path) ? ReadImage(path) : null; }
             catch (Exception) { img = null; }
             m_Images[path ?? ""] = img;
             return img;
