@@ -386,9 +386,18 @@ namespace CADEngine.NET
             });
         }
 
-        /// <summary>Copies the selection: base point, then destination (SetToolNumCopies copies).</summary>
+        /// <summary>
+        /// Copies the selection: base point, then destination. The number of copies is asked for
+        /// (unless SetUseToolDialogs(False); then SetToolNumCopies gives it).
+        /// </summary>
         public void CopyTool()
         {
+            if (m_UseToolDialogs)
+            {
+                double[] v = AskValues("Copy", new[] { "Number of copies" }, new double[] { m_ToolNumCopies });
+                if (v == null) return;
+                SetToolNumCopies((int)v[0]);
+            }
             StartTool(new ControlTool
             {
                 Id = 2035, Clicks = 2,
@@ -398,10 +407,19 @@ namespace CADEngine.NET
 
         /// <summary>
         /// Copies the selection around a centre: centre, then a point giving the start direction.
-        /// SetRadCopyNumCopies copies are spread over SetRadCopySpanAngle degrees.
+        /// SetRadCopyNumCopies copies are spread over SetRadCopySpanAngle degrees (asked for
+        /// unless SetUseToolDialogs(False)).
         /// </summary>
         public void RadialCopyTool()
         {
+            if (m_UseToolDialogs)
+            {
+                double[] v = AskValues("Radial copy", new[] { "Number of copies", "Span angle (degrees)" },
+                                       new double[] { m_RadCopyNumCopies, m_RadCopySpanDeg });
+                if (v == null) return;
+                SetRadCopyNumCopies((int)v[0]);
+                SetRadCopySpanAngle(v[1]);
+            }
             StartTool(new ControlTool
             {
                 Id = 2195, Clicks = 2,
@@ -596,6 +614,32 @@ namespace CADEngine.NET
         }
 
         #endregion
+
+        /// <summary>A small modal window asking for numbers; null when cancelled.</summary>
+        private double[] AskValues(string title, string[] labels, double[] values)
+        {
+            using (Form f = new Form { Text = title, FormBorderStyle = FormBorderStyle.FixedDialog, MinimizeBox = false, MaximizeBox = false,
+                                       StartPosition = FormStartPosition.CenterParent, ClientSize = new Size(260, 40 + 30 * labels.Length) })
+            {
+                NumericUpDown[] boxes = new NumericUpDown[labels.Length];
+                for (int i = 0; i < labels.Length; i++)
+                {
+                    f.Controls.Add(new Label { Text = labels[i], Location = new Point(8, 10 + 30 * i), AutoSize = true });
+                    boxes[i] = new NumericUpDown { Location = new Point(160, 8 + 30 * i), Width = 90, Minimum = 1, Maximum = 3600, DecimalPlaces = labels[i].Contains("angle") ? 1 : 0, Value = (decimal)Math.Max(1, values[i]) };
+                    f.Controls.Add(boxes[i]);
+                }
+                Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Location = new Point(90, 10 + 30 * labels.Length) };
+                Button cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel, Location = new Point(175, 10 + 30 * labels.Length) };
+                f.Controls.Add(ok);
+                f.Controls.Add(cancel);
+                f.AcceptButton = ok;
+                f.CancelButton = cancel;
+                if (f.ShowDialog(this) != DialogResult.OK) return null;
+                double[] result = new double[labels.Length];
+                for (int i = 0; i < labels.Length; i++) result[i] = (double)boxes[i].Value;
+                return result;
+            }
+        }
 
         #region Tool feedback
 

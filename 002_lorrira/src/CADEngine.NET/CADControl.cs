@@ -21,7 +21,6 @@ namespace CADEngine.NET
         // View: world point at the centre of the client area and pixels per drawing unit.
         private double m_ViewCx, m_ViewCy, m_ViewScale = 20.0;
         private readonly Stack<double[]> m_ZoomStack = new Stack<double[]>();
-        private int m_DelayZoomAllMs;
         private Timer m_DelayZoomTimer;
 
         // Display switches.
@@ -29,7 +28,6 @@ namespace CADEngine.NET
         private bool m_ShowHandlePoints;
         private bool m_PreviewMode;
         private bool m_AutoFocus = true;
-        private bool m_ShowScrollBars;
         private HScrollBar m_HScroll;
         private VScrollBar m_VScroll;
 
@@ -111,14 +109,13 @@ namespace CADEngine.NET
         /// </summary>
         public void DelayZoomAllTool(int ms)
         {
-            m_DelayZoomAllMs = Math.Max(ms, 1);
             if (m_DelayZoomTimer == null)
             {
                 m_DelayZoomTimer = new Timer();
                 m_DelayZoomTimer.Tick += (s, e) => { m_DelayZoomTimer.Stop(); ZoomAllTool(); };
             }
             m_DelayZoomTimer.Stop();
-            m_DelayZoomTimer.Interval = m_DelayZoomAllMs;
+            m_DelayZoomTimer.Interval = Math.Max(ms, 1);
             m_DelayZoomTimer.Start();
         }
 
@@ -157,7 +154,6 @@ namespace CADEngine.NET
 
         public void ShowScrollBars(bool show)
         {
-            m_ShowScrollBars = show;
             if (show && m_HScroll == null)
             {
                 m_HScroll = new HScrollBar { Dock = DockStyle.Bottom, Minimum = -100, Maximum = 100, Value = 0 };
