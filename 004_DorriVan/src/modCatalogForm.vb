@@ -882,7 +882,7 @@ Module modCatalogForm
 
     Friend Sub CatalogOpenPhotoBtn(sender As Object)
 
-        Dim sFileName$ = "", sFile$, sDoc As String
+        Dim sFileName$ = "", sFile$, sDoc$
 
         sDoc = GetFilePathForSummaries(giGarmentType) & "\Photos\"
 

@@ -711,4 +711,119 @@ Module modConstants
     Friend gsOrangeStar As String = "<span class=""orange-star"">*</span>"
     Friend gsGrayStar As String = "<span class=""gray-star"">*</span>"
 
+#Region "Codes the garment modules compare without a group name"
+
+    ''' <summary>
+    ''' udtGlobal.iUnits: 0 inches, 1 centimetres.
+    ''' </summary>
+    Friend Const giINCHES As Integer = 0
+    Friend Const giCENT As Integer = 1
+
+    ''' <summary>
+    ''' The waistline modules' closure and garment codes in upper case: the same values as
+    ''' NoClosure, FrontZipper and LBackZipper above, and the waist casing codes. This edition has no
+    ''' pajama garment type, so PAJAMA is "not in list" (100).
+    ''' </summary>
+    Friend Const NO_CLOSURE As Integer = NoClosure
+    Friend Const FRONT_ZIPPER As Integer = FrontZipper
+    Friend Const BACK_ZIPPER As Integer = LBackZipper
+    Friend Const ELASTIC As Integer = WaistElasticBack
+    Friend Const ELASTIC_CASING As Integer = WaistCasing
+    Friend Const PAJAMA As Integer = 100 'Not in list
+    Friend Const JUMPSUIT As Integer = gtJumpsuit
+
+    ''' <summary>
+    ''' Garment types and notions of the PMB edition's guide sheets. None is a garment type of this
+    ''' edition, so like gtPMB05 they are "not in list" (100).
+    ''' </summary>
+    Friend Const gtPMB As Integer = 100
+    Friend Const gtPMBTest As Integer = 100
+    Friend Const gtPMBFit As Integer = 100
+    Friend Const gtPMBBlouses As Integer = 100
+    Friend Const gtPMBDresses As Integer = 100
+    Friend Const gtPMBSkirts As Integer = 100
+    Friend Const gtPMBPants As Integer = 100
+    Friend Const gtPMBPantSuits As Integer = 100
+    Friend Const gtPMBToppers As Integer = 100
+    Friend Const gtPMBEvening As Integer = 100
+    Friend Const gtPMBHistoric As Integer = 100
+    Friend Const gtPMBAccessories As Integer = 100
+    Friend Const gtZipper As Integer = 100
+    Friend Const gtHook As Integer = 100
+    Friend Const gtButtonsLeft As Integer = 100
+
+    ''' <summary>
+    ''' Sleeve cuffs (udtStyle.SleeveCuff): the cuff codes above (BarrelCuffs …) under the guide
+    ''' sheet's names; conNoCuff is 0. Cuffs this edition does not draw are 100.
+    ''' </summary>
+    Friend Const conNoCuff As Integer = 0
+    Friend Const conBarrelCuff As Integer = BarrelCuffs
+    Friend Const conBandCuff As Integer = BandCuffs
+    Friend Const conCuffWestern As Integer = WesternCuffs
+    Friend Const conCuffRollUp As Integer = RollUpCuffs
+    Friend Const conCuffWing As Integer = WingCuffs
+    Friend Const conCuffAngled As Integer = AngledCuffs
+    Friend Const conMockFrenchCuff As Integer = MockFrenchCuffs
+    Friend Const conCuffTabbed As Integer = TabCuffs
+    Friend Const conRibbingCuff As Integer = RibCuffs
+    Friend Const conShirtCuff As Integer = ShirtCuffs
+    Friend Const conCuffRuffle As Integer = RuffleCuffs
+    Friend Const conCuffFlounce As Integer = FlounceCuffs
+    Friend Const conCuffZipperFacing As Integer = FacedZipperCuffs
+    Friend Const conFrenchCuffWing As Integer = 100 'Not in list
+    Friend Const conShortSleeveCuff As Integer = 100 'Not in list
+
+    ''' <summary>
+    ''' Sleeve hem shapes and sleeve families of the cuff guide sheet (udtStyle.SleeveHemShape,
+    ''' udtStyle.SleeveStyle), numbered in their own group.
+    ''' </summary>
+    Friend Const conStraight As Integer = 1
+    Friend Const conGathered As Integer = 2
+    Friend Const conCurved As Integer = 3
+    Friend Const conPointed As Integer = 4
+    Friend Const conNotched As Integer = 5
+    Friend Const conPleated As Integer = 6
+    Friend Const conWing As Integer = 7
+    Friend Const conSleeveHem As Integer = 8
+    Friend Const conSleeveHemFacing As Integer = 9
+    Friend Const conElasticCasingHem As Integer = 10
+    Friend Const conBishop As Integer = BishopSlv
+    Friend Const conKimono As Integer = KimonoSlv
+    Friend Const conKimonoModified As Integer = 100 'Not in list
+    Friend Const conKirtle As Integer = 100 'Not in list
+    Friend Const conLappet As Integer = 100 'Not in list
+    Friend Const conDresses As Integer = 100 'Not in list
+
+    ''' <summary>
+    ''' Upper options the designer sets and tests: yoke seams (udtStyle.YokeSeam), yoke styles
+    ''' (udtStyle.YokeStyle), the jewel necklines, no darts, and the back closures that hide a
+    ''' gallery item (udtStyle.BClosure; 100 for notions not offered).
+    ''' </summary>
+    Friend Const eSEAMLESS As Integer = 0
+    Friend Const eCHEST As Integer = 1
+    Friend Const eSHOULDERS As Integer = 2
+    Friend Const eSIDE_SEAM As Integer = 3
+    Friend Const eARMSCYE_SEAM As Integer = 4
+    Friend Const eSTRAIGHT As Integer = 1
+    Friend Const eVEE As Integer = 2
+    Friend Const eFJEWEL As Integer = JewelNeck
+    Friend Const eBJEWEL As Integer = BJewelNeck
+    Friend Const eNO_DARTS As Integer = 0
+    Friend Const eZIPPER As Integer = BBackZipper
+    Friend Const eBUTTON As Integer = BPlacket
+    Friend Const eVELCRO As Integer = 100 'Not in list
+    Friend Const eHOOK As Integer = BackHooks
+    Friend Const eTIE As Integer = 100 'Not in list
+
+    ''' <summary>
+    ''' Component flags and garment type used bare in modShowAllPatterns (TORSOFLAG … LOWERFLAG).
+    ''' </summary>
+    Friend Const idTorso As Integer = TORSOFLAG
+    Friend Const idCollar As Integer = COLLARFLAG
+    Friend Const idSleeve As Integer = SLEEVEFLAG
+    Friend Const idLower As Integer = LOWERFLAG
+    Friend Const idMensAccessory2D As Integer = gtAccessories
+
+#End Region
+
 End Module

@@ -5,7 +5,7 @@ Module modFitDefaultSettings
     ''' </summary>
     Friend Sub LoadFactoryFitDefaultSettings()
 
-        Dim dTummy As Double = modDraw.GetTummyAdjustment
+        Call modDraw.GetTummyAdjustment()
 
         With udtDefault
             .FitNotes = String.Empty

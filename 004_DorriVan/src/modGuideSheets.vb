@@ -526,7 +526,7 @@ Module modGuideSheets
 
     End Sub
 
-    Friend Sub PlaceImageWithCaptionAboveHTML(ByVal sImageName As String, ByVal sImageTitle As String)
+    Friend Sub PlaceImageWithCaptionAboveHTML(ByVal sImageName As String, Optional ByVal sImageTitle As String = "")
 
         Dim dDiv As Double = 1
 
@@ -567,7 +567,7 @@ Module modGuideSheets
 
     End Sub
 
-    Friend Sub PlaceImagesTwoWithCaptionHTML(ByVal sImageName1 As String, ByVal sImageName2 As String, ByVal sImageTitle1 As String, ByVal sImageTitle2 As String)
+    Friend Sub PlaceImagesTwoWithCaptionHTML(ByVal sImageName1 As String, ByVal sImageName2 As String, Optional ByVal sImageTitle1 As String = "", Optional ByVal sImageTitle2 As String = "")
 
         Dim dDiv As Double = 1
 
@@ -617,7 +617,7 @@ Module modGuideSheets
 
     End Sub
 
-    Friend Sub PlaceImagesThreeWithCaptionHTML(ByVal sImageName1 As String, ByVal sImageName2 As String, ByVal sImageName3 As String, ByVal sImageTitle1 As String, ByVal sImageTitle2 As String, ByVal sImageTitle3 As String)
+    Friend Sub PlaceImagesThreeWithCaptionHTML(ByVal sImageName1 As String, ByVal sImageName2 As String, ByVal sImageName3 As String, Optional ByVal sImageTitle1 As String = "", Optional ByVal sImageTitle2 As String = "", Optional ByVal sImageTitle3 As String = "")
 
         Dim dDiv As Double = 1
 

@@ -9,7 +9,7 @@ Module modHTML
     '        sBodyText - the current html body text
     'Outputs:
     '        Returns a string with the HTML for the new list 
-    Friend Sub CreateNumberedListRowHTML(ByVal bStepLabel As Boolean, ByVal sColSpan As String, ByRef sBodyText As String)
+    Friend Sub CreateNumberedListRowHTML(Optional ByVal bStepLabel As Boolean = False, Optional ByVal sColSpan As String = "", Optional ByRef sBodyText As String = "")
 
         'Start new row
         sBodyText = sBodyText & "<tr>" & vbCrLf

@@ -734,7 +734,7 @@ Module modMarkings
 	''' While colSeams differs from lLayerColor, a second call does not pick up the allowances made
 	''' by the first.
 	''' </summary>
-	Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, ByVal Mitre As Boolean)
+	Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, Optional ByVal Mitre As Boolean = True)
 		
 		'   This routine adds seam allowance to pieces on LayerNum
 		'   argument variables are LayerNumber, LayerColor and Mitre bevel
