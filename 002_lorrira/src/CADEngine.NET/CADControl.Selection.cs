@@ -252,11 +252,7 @@ namespace CADEngine.NET
             EntList sel = new EntList();
             m_DB.GetSelectedEntities(ref sel);
             if (sel.Count == 0) return false;
-            int first = m_DB.m_EntList.Count;
             bool ok = m_DB.TransformSelectedMakeUndoable(ref sel, ref M, copy, false);
-            // The kernel marks the originals erased before cloning them, and clones copy the
-            // erase flag: the transformed copies it appended must be shown.
-            for (int i = first; i < m_DB.m_EntList.Count; i++) m_DB.m_EntList[i].SetErased(false);
             if (ok) OnDrawingModified();
             return ok;
         }
@@ -359,7 +355,6 @@ namespace CADEngine.NET
                 {
                     Entity c = p;
                     c.SetSelected(false);
-                    c.SetErased(false);
                     m_DB.AddNewUndo(ref c);
                 }
                 any = true;
