@@ -290,13 +290,7 @@ namespace CADEngine.NET
         public int GetKind(int h)
         {
             Entity e = Ent(h);
-            return e == null ? 0 : HostKind(e);
-        }
-
-        internal static int HostKind(Entity e)
-        {
-            int k = e.GetKind();
-            return k == 20 ? (int)CADDefs.Kind.kRasterImage : k;
+            return e == null ? 0 : e.GetKind();
         }
 
         public int GetLayer(int h)

@@ -20,7 +20,7 @@ namespace CADEngine.NET
         /// <summary>Filter by kind, layer, colour (-1 = any), line type and width; -1 = any.</summary>
         public bool SetSelectionFilter(int kind, int layer, int color, int lineType, int width)
         {
-            m_DB.m_SelMgr.SetFilter(KernelKind(kind), layer, color, lineType, width);
+            m_DB.m_SelMgr.SetFilter(kind, layer, color, lineType, width);
             return true;
         }
 
@@ -42,11 +42,6 @@ namespace CADEngine.NET
         public void ClearSelectionFilter()
         {
             m_DB.m_SelMgr.ClearFilter();
-        }
-
-        private static int KernelKind(int hostKind)
-        {
-            return hostKind == (int)CADDefs.Kind.kRasterImage ? 20 : hostKind;
         }
 
         private bool Selectable(Entity e)

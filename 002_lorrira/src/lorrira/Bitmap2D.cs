@@ -4,7 +4,7 @@ using System.Drawing;
 namespace lorrira
 {
     /// <summary>
-    /// A raster image (kind 20) from a file, stretched over the box from point 0 (lower left) to
+    /// A raster image (kind 125) from a file, stretched over the box from point 0 (lower left) to
     /// point 1 (upper right).
     /// </summary>
     [Serializable]
@@ -29,7 +29,7 @@ namespace lorrira
 
         public override int GetKind()
         {
-            return 20;
+            return 125;
         }
 
         public string GetPath()
