@@ -1158,5 +1158,4 @@ Partial Public Class frmReport
     Friend WithEvents RichEditBarController1 As DevExpress.XtraRichEdit.UI.RichEditBarController
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
-    Friend WithEvents Font As System.Drawing.Font
 End Class

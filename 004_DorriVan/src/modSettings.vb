@@ -207,6 +207,18 @@ Module modSettings
                         .RemText4 = CStr(ReadValue(r, "RemText4", .RemText4))
                         .RemText5 = CStr(ReadValue(r, "RemText5", .RemText5))
                     End With
+                    With udtOptionalChart
+                        .DMeasText1 = CStr(ReadValue(r, "DMeasText1", .DMeasText1))
+                        .DMeasText2 = CStr(ReadValue(r, "DMeasText2", .DMeasText2))
+                        .DMeasText3 = CStr(ReadValue(r, "DMeasText3", .DMeasText3))
+                        .DMeasText4 = CStr(ReadValue(r, "DMeasText4", .DMeasText4))
+                        .DMeasText5 = CStr(ReadValue(r, "DMeasText5", .DMeasText5))
+                        .DMeasText6 = CStr(ReadValue(r, "DMeasText6", .DMeasText6))
+                        .DMeasText7 = CStr(ReadValue(r, "DMeasText7", .DMeasText7))
+                        .DMeasText8 = CStr(ReadValue(r, "DMeasText8", .DMeasText8))
+                        .DMeasText9 = CStr(ReadValue(r, "DMeasText9", .DMeasText9))
+                        .DMeasText10 = CStr(ReadValue(r, "DMeasText10", .DMeasText10))
+                    End With
                 End If
             End If
         Catch ex As Exception
@@ -383,6 +395,18 @@ Module modSettings
                 oValues("RemText3") = .RemText3
                 oValues("RemText4") = .RemText4
                 oValues("RemText5") = .RemText5
+            End With
+            With udtOptionalChart
+                oValues("DMeasText1") = .DMeasText1
+                oValues("DMeasText2") = .DMeasText2
+                oValues("DMeasText3") = .DMeasText3
+                oValues("DMeasText4") = .DMeasText4
+                oValues("DMeasText5") = .DMeasText5
+                oValues("DMeasText6") = .DMeasText6
+                oValues("DMeasText7") = .DMeasText7
+                oValues("DMeasText8") = .DMeasText8
+                oValues("DMeasText9") = .DMeasText9
+                oValues("DMeasText10") = .DMeasText10
             End With
             UpdateRow("Config", oValues)
         Catch ex As Exception
