@@ -1,11 +1,10 @@
 using System;
 using System.Drawing;
-using lorrira;
 
-namespace CADEngine.NET
+namespace lorrira
 {
     /// <summary>
-    /// A parabola (host kind 102): point 0 the start, point 1 a point it passes through halfway,
+    /// A parabola (kind 102): point 0 the start, point 1 a point it passes through halfway,
     /// point 2 the end. It is the quadratic curve B(t) = (1-t)^2 P0 + 2t(1-t) C + t^2 P2 whose
     /// control point C = 2 P1 - (P0 + P2) / 2 makes B(0.5) = P1.
     /// </summary>
