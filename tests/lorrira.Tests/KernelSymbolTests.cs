@@ -161,13 +161,8 @@ namespace lorrira.Tests
         [Fact]
         public void J13_SortedSymbolTool_ReplacesTheSelectionWithAnInsert()
         {
-            DBase db = new DBase();
-            foreach (Entity s in Square())
-            {
-                s.SetSelected(true);
-                Entity a = s;
-                db.Add(ref a);
-            }
+            DBase db = Add(new DBase(), Square().ToArray());
+            db.m_EntList.ForEach(s => s.SetSelected(true));
             ToolSymbolCreateSorted tool = new ToolSymbolCreateSorted();
             int boxes = Answering(() => tool.SetData(ref db, "PANEL", new Point2D(0, 0), true, new Point2D(0, 0), true, new int[0]), f => DialogResult.OK);
             Assert.Equal(1, boxes);
@@ -186,13 +181,8 @@ namespace lorrira.Tests
         [Fact]
         public void SortedSymbolTool_FromTheDialog_SortsTheOutline()
         {
-            DBase db = new DBase();
-            foreach (Entity s in Square())
-            {
-                s.SetSelected(true);
-                Entity a = s;
-                db.Add(ref a);
-            }
+            DBase db = Add(new DBase(), Square().ToArray());
+            db.m_EntList.ForEach(s => s.SetSelected(true));
             ToolSymbolCreateSorted tool = new ToolSymbolCreateSorted();
             Answering(() => db.m_ToolMgr.StartTool(tool, ref db), f =>
             {

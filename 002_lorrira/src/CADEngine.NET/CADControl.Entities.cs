@@ -440,18 +440,7 @@ namespace CADEngine.NET
         {
             int c = e.GetColor();
             if ((c & unchecked((int)0xFF000000)) != 0) return Color.FromArgb(c);
-            switch (c)
-            {
-                case 1: return Color.Red;
-                case 2: return Color.Yellow;
-                case 3: return Color.Lime;
-                case 4: return Color.Cyan;
-                case 5: return Color.Blue;
-                case 6: return Color.Magenta;
-                case 8: return Color.Gray;
-                case 9: return Color.LightGray;
-                default: return Color.Black;
-            }
+            return PenMgr.GetColor(c);
         }
 
         /// <summary>The entity nearest (x,y) within the pick tolerance, or -1.</summary>
