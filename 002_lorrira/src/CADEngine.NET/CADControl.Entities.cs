@@ -480,11 +480,9 @@ namespace CADEngine.NET
             if (e == null) return false;
             if (e is Arc2D)
             {
-                Arc2D a = (Arc2D)e;
-                Point2D c = a.GetCenter();
-                double ang = Math.Atan2(y - c.y, x - c.x) + Math.Sign(a.GetSweep()) * d / a.GetRadius();
-                rx = c.x + a.GetRadius() * Math.Cos(ang);
-                ry = c.y + a.GetRadius() * Math.Sin(ang);
+                Point2D p = AlongArc((Arc2D)e, x, y, d);
+                rx = p.x;
+                ry = p.y;
                 return true;
             }
             DBase db = m_DB;

@@ -1,4 +1,5 @@
 using System;
+using lorrira;
 
 namespace CADEngine.NET
 {
@@ -85,14 +86,20 @@ namespace CADEngine.NET
         public static int LocatePointAlongAnArc(double x0, double y0, double x1, double y1, double x2, double y2,
             double fx, double fy, double dist, ref double rx, ref double ry)
         {
-            double cx, cy, r, start, span;
-            if (!CircleFrom3Points(x0, y0, x1, y1, x2, y2, out cx, out cy, out r)) return 0;
-            ArcAngles(cx, cy, x0, y0, x1, y1, x2, y2, out start, out span);
-            double from = Math.Atan2(fy - cy, fx - cx);
-            double a = from + Math.Sign(span) * dist / r;
-            rx = cx + r * Math.Cos(a);
-            ry = cy + r * Math.Sin(a);
+            Arc2D arc = MakeArc(x0, y0, x1, y1, x2, y2);
+            if (arc == null) return 0;
+            Point2D p = AlongArc(arc, fx, fy, dist);
+            rx = p.x;
+            ry = p.y;
             return 1;
+        }
+
+        /// <summary>The point dist along the arc (its way) from the point of it nearest (fx,fy).</summary>
+        internal static Point2D AlongArc(Arc2D arc, double fx, double fy, double dist)
+        {
+            Point2D c = arc.GetCenter();
+            double a = Math2D.Angle(c, new Point2D(fx, fy)) + Math.Sign(arc.GetSweep()) * dist / arc.GetRadius();
+            return Math2D.PolarPoint(c, arc.GetRadius(), a);
         }
 
         /// <summary>
@@ -104,9 +111,9 @@ namespace CADEngine.NET
             double a1x, double a1y, double a2x, double a2y, double a3x, double a3y,
             ref double i1x, ref double i1y, ref double i2x, ref double i2y)
         {
-            double cx, cy, r, start, span;
-            if (!CircleFrom3Points(a1x, a1y, a2x, a2y, a3x, a3y, out cx, out cy, out r)) return 0;
-            ArcAngles(cx, cy, a1x, a1y, a2x, a2y, a3x, a3y, out start, out span);
+            Arc2D arc = MakeArc(a1x, a1y, a2x, a2y, a3x, a3y);
+            if (arc == null) return 0;
+            double cx = arc.GetCenter().x, cy = arc.GetCenter().y, r = arc.GetRadius();
             double dx = l2x - l1x, dy = l2y - l1y;
             double a = dx * dx + dy * dy;
             if (a < 1e-18) return 0;
@@ -122,18 +129,11 @@ namespace CADEngine.NET
             foreach (double t in ts)
             {
                 double px = l1x + t * dx, py = l1y + t * dy;
-                if (!AngleOnArc(Math.Atan2(py - cy, px - cx), start, span)) continue;
+                if (arc.TurnTo(new Point2D(px, py)) > Math.Abs(arc.GetSweep()) + 1e-9) continue;
                 if (n == 0) { i1x = px; i1y = py; } else { i2x = px; i2y = py; }
                 n++;
             }
             return n;
-        }
-
-        internal static bool AngleOnArc(double ang, double start, double span)
-        {
-            const double eps = 1e-9;
-            if (span >= 0) return NormAngle(ang - start) <= span + eps || NormAngle(ang - start) > 2 * Math.PI - eps;
-            return NormAngle(start - ang) <= -span + eps || NormAngle(start - ang) > 2 * Math.PI - eps;
         }
     }
 }

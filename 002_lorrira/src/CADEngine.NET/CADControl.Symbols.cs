@@ -144,10 +144,7 @@ namespace CADEngine.NET
             if (!m_DB.AddSymDef(name, basePt, ref sel, false)) return false;
             m_DB.InitUndo(DBase.OP_ERASE);
             m_DB.MarkOriginalUndo(ref sel);
-            Insert2D ins = new Insert2D();
-            ins.SetName(name);
-            ins.SetPoint(0, basePt);
-            AddEntity(ins);
+            AddSymbol(name, basePt.x, basePt.y);
             OnDrawingModified();
             return true;
         }

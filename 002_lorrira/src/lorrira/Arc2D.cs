@@ -75,6 +75,22 @@ namespace lorrira
             return sweep;
         }
 
+        /// <summary>
+        /// The turn from the start to p's direction from the centre, going the arc's way: in
+        /// (-1e-9, 2pi - 1e-9], so a point on the arc has a turn up to the sweep's size.
+        /// </summary>
+        public double TurnTo(Point2D p)
+        {
+            double a = Math2D.Angle(GetPoint(0), p) - GetStartAngle();
+            if (GetSweep() < 0)
+            {
+                a = -a;
+            }
+            while (a <= -1e-9) a += 2 * Math.PI;
+            while (a > 2 * Math.PI - 1e-9) a -= 2 * Math.PI;
+            return a;
+        }
+
         public override Point2D GetCenter()
         {
             return GetPoint(0);
@@ -164,19 +180,9 @@ namespace lorrira
         public override double DistanceToPoint(ref DBase DB, Point2D p, Matrix M)
         {
             Arc2D A = (Arc2D)Clone(M);
-            Point2D c = A.GetPoint(0);
-            double a = Math2D.Angle(c, p) - A.GetStartAngle();
-            double sweep = A.GetSweep();
-            if (sweep < 0)
+            if (A.TurnTo(p) <= Math.Abs(A.GetSweep()))
             {
-                a = -a;
-                sweep = -sweep;
-            }
-            while (a < 0) a += 2 * Math.PI;
-            while (a > 2 * Math.PI) a -= 2 * Math.PI;
-            if (a <= sweep)
-            {
-                return Math.Abs(Math2D.Dist(c, p) - A.GetRadius());
+                return Math.Abs(Math2D.Dist(A.GetPoint(0), p) - A.GetRadius());
             }
             return Math.Min(Math2D.Dist(p, A.GetPoint(1)), Math2D.Dist(p, A.GetPoint(2)));
         }

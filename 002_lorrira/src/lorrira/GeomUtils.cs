@@ -115,15 +115,7 @@ namespace lorrira
             Arc2D arc = e as Arc2D;
             if (arc != null)
             {
-                double sweep = arc.GetSweep();
-                double a = Math2D.Angle(arc.GetCenter(), p) - arc.GetStartAngle();
-                if (sweep < 0)
-                {
-                    a = -a;
-                }
-                while (a < 0) a += 2 * Math.PI;
-                while (a > 2 * Math.PI) a -= 2 * Math.PI;
-                t = Math.Min(1, a / Math.Abs(sweep));
+                t = Math.Min(1, arc.TurnTo(p) / Math.Abs(arc.GetSweep()));
                 return true;
             }
             return false;

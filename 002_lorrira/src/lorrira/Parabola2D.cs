@@ -58,15 +58,7 @@ namespace lorrira
 
         public override Point2DArray GeneratePoints(ref DBase DB, double dt)
         {
-            Point2DArray pts = new Point2DArray();
-            int n = (int)Math.Ceiling(1.0 / Math.Max(0.001, Math.Abs(dt)));
-            for (int i = 0; i <= n; i++)
-            {
-                Point2D p = null;
-                Eval(ref p, (double)i / n);
-                pts.Add(p);
-            }
-            return pts;
+            return Sample(dt);
         }
 
         public override double GetLength()
