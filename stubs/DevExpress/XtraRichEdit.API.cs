@@ -1,0 +1,1169 @@
+// Stands in for DevExpress.XtraRichEdit.API.Native (the rich-text document model) and DevExpress.XtraRichEdit.API.Layout
+// (pages of a laid-out document). A document is held in memory as a run of characters, each with its own character
+// formatting; a paragraph ends with a paragraph mark that carries the paragraph formatting and, inside a table, the
+// cell it belongs to. Positions count characters (a paragraph mark, a picture and a field count one each), so ranges,
+// positions, tables, rows and cells all map onto that run. Sizes are kept in points and read and written in the
+// document's Unit.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Drawing;
+using System.IO;
+using System.Linq;
+using System.Text;
+using DevExpress.Drawing.Printing;
+using DevExpress.Office;
+
+namespace DevExpress.XtraRichEdit.API.Native
+{
+    public enum ParagraphAlignment { Left, Right, Center, Justify }
+    public enum UnderlineType { None, Single, Double, Dotted, Dashed, Thick }
+    public enum WidthType { None, Auto, Fixed, FiftiethsOfPercent }
+    public enum HeightType { Auto, AtLeast, Exact }
+    public enum TableCellVerticalAlignment { Top, Center, Bottom }
+    public enum BorderLineStyle { None, Single, Thick, Double, Dotted, Dashed, DotDash, DotDotDash, Triple, Nil = -1 }
+    public enum AutoFitBehaviorType { AutoFitToContents, AutoFitToWindow, FixedColumnWidth }
+    public enum HeaderFooterType { First, Odd, Primary, Even }
+    public enum ParagraphLineSpacing { Single, Sesquialteral, Double, Multiple, Exactly, AtLeast }
+
+    // ------------------------------------------------------------------ the character run
+    /// <summary>Character formatting set directly on a character (null: not set here, taken from the styles).</summary>
+    internal sealed class RunProps
+    {
+        internal string FontName;
+        internal float? FontSize;
+        internal bool? Bold, Italic;
+        internal UnderlineType? Underline;
+        internal Color? ForeColor, BackColor;
+        internal CharacterStyle Style;
+        internal RunProps Clone() => (RunProps)MemberwiseClone();
+    }
+
+    /// <summary>Paragraph formatting set directly on a paragraph (sizes in points).</summary>
+    internal sealed class ParaProps
+    {
+        internal ParagraphAlignment? Alignment;
+        internal float? LeftIndent, RightIndent, FirstLineIndent, SpaceBefore, SpaceAfter, LineSpacingMultiplier;
+        internal ParagraphStyle Style;
+        internal ParaProps Clone() => (ParaProps)MemberwiseClone();
+    }
+
+    /// <summary>One character of a document: a letter, a tab, a page break ('\f'), or one of the kinds below.</summary>
+    internal class Node
+    {
+        internal char Ch;
+        internal RunProps Run;
+        internal Node(char ch, RunProps run) { Ch = ch; Run = run ?? new RunProps(); }
+    }
+
+    /// <summary>The mark that ends a paragraph; inside a table, the cell whose paragraph it ends.</summary>
+    internal sealed class ParaNode : Node
+    {
+        internal ParaProps Para;
+        internal TableCell Cell;
+        internal ParaNode(RunProps run, ParaProps para, TableCell cell) : base('\r', run) { Para = para ?? new ParaProps(); Cell = cell; }
+    }
+
+    /// <summary>A picture: inline, or floating at an offset from the page's top left corner (sizes in points).</summary>
+    internal sealed class PictureNode : Node
+    {
+        internal byte[] Png;
+        internal SizeF Size;
+        internal bool Floating;
+        internal float OffsetX, OffsetY;
+        internal PictureNode(RunProps run, Image img) : base('\uFFFC', run)
+        {
+            using (var ms = new MemoryStream()) { img.Save(ms, System.Drawing.Imaging.ImageFormat.Png); Png = ms.ToArray(); }
+            float dx = img.HorizontalResolution > 1 ? img.HorizontalResolution : 96, dy = img.VerticalResolution > 1 ? img.VerticalResolution : 96;
+            Size = new SizeF(img.Width * 72f / dx, img.Height * 72f / dy);
+        }
+        internal PictureNode(RunProps run, byte[] png, SizeF size) : base('\uFFFC', run) { Png = png; Size = size; }
+        internal Image ToImage() => Image.FromStream(new MemoryStream(Png));
+    }
+
+    /// <summary>A field (PAGE, NUMPAGES …) shown as its result where the document is laid out.</summary>
+    internal sealed class FieldNode : Node
+    {
+        internal string Code;
+        internal FieldNode(RunProps run, string code) : base('\u0013', run) { Code = (code ?? "").Trim(); }
+    }
+
+    internal static class UnitConv
+    {
+        internal static float PerPoint(DocumentUnit u)
+        {
+            switch (u)
+            {
+                case DocumentUnit.Inch: return 1f / 72f;
+                case DocumentUnit.Millimeter: return 25.4f / 72f;
+                case DocumentUnit.Centimeter: return 2.54f / 72f;
+                case DocumentUnit.Point: return 1f;
+                default: return 300f / 72f;
+            }
+        }
+        internal static float ToPt(float v, DocumentUnit u) => v / PerPoint(u);
+        internal static float FromPt(float v, DocumentUnit u) => v * PerPoint(u);
+    }
+
+    // ------------------------------------------------------------------ positions and ranges
+    public class DocumentPosition : IComparable<DocumentPosition>
+    {
+        internal readonly int Pos;
+        internal DocumentPosition(int pos) { Pos = pos; }
+        public int ToInt() => Pos;
+        public override string ToString() => Pos.ToString();
+        public int CompareTo(DocumentPosition other) => Pos.CompareTo(other?.Pos ?? 0);
+    }
+
+    public class DocumentRange
+    {
+        internal readonly SubDocument Owner;
+        internal readonly int S, L;
+        internal DocumentRange(SubDocument owner, int start, int length) { Owner = owner; S = Math.Max(0, start); L = Math.Max(0, length); }
+        public DocumentPosition Start => new DocumentPosition(S);
+        public DocumentPosition End => new DocumentPosition(S + L);
+        public int Length => L;
+        public bool Contains(DocumentPosition p) => p.Pos >= S && p.Pos <= S + L;
+        public override string ToString() => Owner.GetText(this);
+    }
+
+    // ------------------------------------------------------------------ character and paragraph properties
+    /// <summary>The character formatting of a range: reading gives the value all characters share (else null);
+    /// setting applies it to every character of the range.</summary>
+    public class CharacterProperties
+    {
+        private readonly SubDocument doc;
+        private readonly int start, length;
+        internal CharacterProperties(SubDocument d, int s, int l) { doc = d; start = s; length = Math.Max(1, l); }
+
+        private IEnumerable<RunProps> Runs()
+        {
+            int end = Math.Min(doc.Nodes.Count, start + length);
+            for (int i = start; i < end; i++) yield return doc.Nodes[i].Run;
+        }
+        private T? Common<T>(Func<Eff, T> f) where T : struct
+        {
+            T? v = null;
+            int end = Math.Min(doc.Nodes.Count, start + length);
+            for (int i = start; i < end; i++)
+            {
+                var e = doc.OwnerDoc.Effective(doc, i);
+                T x = f(e);
+                if (v == null) v = x; else if (!v.Value.Equals(x)) return null;
+            }
+            return v;
+        }
+        private void Set(Action<RunProps> a) { foreach (var r in Runs()) a(r); doc.Changed(); }
+
+        public string FontName
+        {
+            get
+            {
+                string f = null;
+                int end = Math.Min(doc.Nodes.Count, start + length);
+                for (int i = start; i < end; i++) { var x = doc.OwnerDoc.Effective(doc, i).Font; if (f == null) f = x; else if (f != x) return null; }
+                return f;
+            }
+            set => Set(r => r.FontName = value);
+        }
+        public float? FontSize { get => Common(e => e.Size); set => Set(r => r.FontSize = value); }
+        public bool? Bold { get => Common(e => e.Bold); set => Set(r => r.Bold = value); }
+        public bool? Italic { get => Common(e => e.Italic); set => Set(r => r.Italic = value); }
+        public UnderlineType? Underline { get => Common(e => e.Underline ? UnderlineType.Single : UnderlineType.None); set => Set(r => r.Underline = value); }
+        public Color? ForeColor { get => Common(e => e.Color); set => Set(r => r.ForeColor = value); }
+        public Color? BackColor { get => Common(e => e.Back); set => Set(r => r.BackColor = value); }
+        public Color? HighlightColor { get => BackColor; set => BackColor = value; }
+        public CharacterStyle Style { get => doc.Nodes[Math.Min(start, doc.Nodes.Count - 1)].Run.Style; set => Set(r => r.Style = value); }
+    }
+
+    /// <summary>The paragraph formatting of the paragraphs a range touches (sizes in the document's Unit).</summary>
+    public class ParagraphProperties
+    {
+        private readonly SubDocument doc;
+        private readonly List<ParaNode> marks;
+        internal ParagraphProperties(SubDocument d, int s, int l) { doc = d; marks = d.MarksIn(s, l); }
+
+        private T? Common<T>(Func<ParaProps, T?> f) where T : struct
+        {
+            T? v = null;
+            foreach (var m in marks) { var x = f(m.Para); if (v == null) v = x; else if (!Equals(v, x)) return null; }
+            return v;
+        }
+        private void Set(Action<ParaProps> a) { foreach (var m in marks) a(m.Para); doc.Changed(); }
+        private float? Get(Func<ParaProps, float?> f) { var v = Common(f); return v == null ? (float?)null : doc.FromPt(v.Value); }
+        private float? Pt(float? v) => v == null ? (float?)null : doc.ToPt(v.Value);
+
+        public ParagraphAlignment? Alignment { get => Common<ParagraphAlignment>(p => p.Alignment ?? p.Style?.EffAlignment ?? ParagraphAlignment.Left); set => Set(p => p.Alignment = value); }
+        public float? LeftIndent { get => Get(p => p.LeftIndent); set => Set(p => p.LeftIndent = Pt(value)); }
+        public float? RightIndent { get => Get(p => p.RightIndent); set => Set(p => p.RightIndent = Pt(value)); }
+        public float? FirstLineIndent { get => Get(p => p.FirstLineIndent); set => Set(p => p.FirstLineIndent = Pt(value)); }
+        public float? SpacingBefore { get => Get(p => p.SpaceBefore); set => Set(p => p.SpaceBefore = Pt(value)); }
+        public float? SpacingAfter { get => Get(p => p.SpaceAfter); set => Set(p => p.SpaceAfter = Pt(value)); }
+        public float? LineSpacingMultiplier { get => Common(p => p.LineSpacingMultiplier); set => Set(p => p.LineSpacingMultiplier = value); }
+        public ParagraphStyle Style { get => marks.Count > 0 ? marks[0].Para.Style : null; set => Set(p => p.Style = value); }
+    }
+
+    /// <summary>Formatting resolved through direct formatting, character style, paragraph style and defaults.</summary>
+    internal struct Eff
+    {
+        internal string Font;
+        internal float Size;
+        internal bool Bold, Italic, Underline;
+        internal Color Color, Back;
+    }
+
+    // ------------------------------------------------------------------ styles
+    /// <summary>What paragraph and character styles share: a name, a parent and character formatting.</summary>
+    public abstract class StyleBase
+    {
+        public string Name { get; set; } = "";
+        public string FontName { get; set; }
+        public float? FontSize { get; set; }
+        public bool? Bold { get; set; }
+        public bool? Italic { get; set; }
+        public UnderlineType? Underline { get; set; }
+        public Color? ForeColor { get; set; }
+        public Color? BackColor { get; set; }
+        internal abstract StyleBase ParentBase { get; }
+
+        internal void ApplyTo(ref Eff e)
+        {
+            ParentBase?.ApplyTo(ref e);
+            if (FontName != null) e.Font = FontName;
+            if (FontSize != null) e.Size = FontSize.Value;
+            if (Bold != null) e.Bold = Bold.Value;
+            if (Italic != null) e.Italic = Italic.Value;
+            if (Underline != null) e.Underline = Underline.Value != UnderlineType.None;
+            if (ForeColor != null) e.Color = ForeColor.Value;
+            if (BackColor != null) e.Back = BackColor.Value;
+        }
+        public override string ToString() => Name;
+    }
+
+    public class CharacterStyle : StyleBase
+    {
+        public CharacterStyle Parent { get; set; }
+        public ParagraphStyle LinkedStyle { get; set; }
+        internal override StyleBase ParentBase => Parent;
+    }
+
+    /// <summary>A paragraph style: character formatting plus paragraph formatting (sizes in points here; the
+    /// document converts them from its Unit when they are set through it).</summary>
+    public class ParagraphStyle : StyleBase
+    {
+        internal Document Doc;
+        private float? leftIndent, firstLineIndent, spaceBefore, spaceAfter, rightIndent;
+        public ParagraphStyle Parent { get; set; }
+        public ParagraphStyle NextStyle { get; set; }
+        public CharacterStyle LinkedStyle { get; set; }
+        public ParagraphAlignment? Alignment { get; set; }
+        public float? LineSpacingMultiplier { get; set; }
+        public float? LeftIndent { get => From(leftIndent); set => leftIndent = To(value); }
+        public float? RightIndent { get => From(rightIndent); set => rightIndent = To(value); }
+        public float? FirstLineIndent { get => From(firstLineIndent); set => firstLineIndent = To(value); }
+        public float? SpacingBefore { get => From(spaceBefore); set => spaceBefore = To(value); }
+        public float? SpacingAfter { get => From(spaceAfter); set => spaceAfter = To(value); }
+        internal override StyleBase ParentBase => Parent;
+
+        private float? To(float? v) => v == null ? (float?)null : (Doc != null ? Doc.ToPt(v.Value) : v);
+        private float? From(float? v) => v == null ? (float?)null : (Doc != null ? Doc.FromPt(v.Value) : v);
+
+        internal float? EffLeftOwn => leftIndent;
+        internal float? EffRightOwn => rightIndent;
+        internal float? EffFirstOwn => firstLineIndent;
+        internal float? EffBeforeOwn => spaceBefore;
+        internal float? EffAfterOwn => spaceAfter;
+        internal void SetOwn(ParaProps p) { leftIndent = p.LeftIndent; rightIndent = p.RightIndent; firstLineIndent = p.FirstLineIndent; spaceBefore = p.SpaceBefore; spaceAfter = p.SpaceAfter; }
+
+        internal ParagraphAlignment? EffAlignment => Alignment ?? Parent?.EffAlignment;
+        internal float? EffLeft => leftIndent ?? Parent?.EffLeft;
+        internal float? EffRight => rightIndent ?? Parent?.EffRight;
+        internal float? EffFirst => firstLineIndent ?? Parent?.EffFirst;
+        internal float? EffBefore => spaceBefore ?? Parent?.EffBefore;
+        internal float? EffAfter => spaceAfter ?? Parent?.EffAfter;
+        internal float? EffLineSpacing => LineSpacingMultiplier ?? Parent?.EffLineSpacing;
+    }
+
+    /// <summary>Styles by index or by name; CreateNew makes one that Add puts in the document.</summary>
+    public class StyleCollection<T> : IEnumerable<T> where T : StyleBase
+    {
+        private readonly List<T> items = new List<T>();
+        private readonly Func<T> make;
+        internal StyleCollection(Func<T> make) { this.make = make; }
+        public int Count => items.Count;
+        public T this[int index] => items[index];
+        public T this[string name] => items.FirstOrDefault(s => string.Equals(s.Name, name, StringComparison.OrdinalIgnoreCase));
+        public T CreateNew() => make();
+        public void Add(T style) { var old = this[style.Name]; if (old != null) items.Remove(old); items.Add(style); }
+        internal void Clear() => items.Clear();
+        public IEnumerator<T> GetEnumerator() => items.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => items.GetEnumerator();
+    }
+
+    public class ParagraphStyleCollection : StyleCollection<ParagraphStyle>
+    {
+        internal ParagraphStyleCollection(Document d) : base(() => new ParagraphStyle { Doc = d }) { }
+    }
+
+    public class CharacterStyleCollection : StyleCollection<CharacterStyle>
+    {
+        internal CharacterStyleCollection() : base(() => new CharacterStyle()) { }
+    }
+
+    // ------------------------------------------------------------------ paragraphs
+    public class Paragraph
+    {
+        private readonly SubDocument doc;
+        internal readonly ParaNode Mark;
+        internal Paragraph(SubDocument d, ParaNode mark) { doc = d; Mark = mark; }
+        private ParagraphProperties Props { get { var r = Range; return new ParagraphProperties(doc, r.S, r.L + 1); } }
+
+        public DocumentRange Range
+        {
+            get
+            {
+                int end = doc.IndexOf(Mark), s = doc.ParagraphStart(end);
+                return new DocumentRange(doc, s, end - s);
+            }
+        }
+        public int Index => doc.Nodes.OfType<ParaNode>().TakeWhile(m => m != Mark).Count();
+        public ParagraphAlignment Alignment { get => Props.Alignment ?? ParagraphAlignment.Left; set => Props.Alignment = value; }
+        public float LeftIndent { get => Props.LeftIndent ?? 0; set => Props.LeftIndent = value; }
+        public float RightIndent { get => Props.RightIndent ?? 0; set => Props.RightIndent = value; }
+        public float FirstLineIndent { get => Props.FirstLineIndent ?? 0; set => Props.FirstLineIndent = value; }
+        public float SpacingBefore { get => Props.SpacingBefore ?? 0; set => Props.SpacingBefore = value; }
+        public float SpacingAfter { get => Props.SpacingAfter ?? 0; set => Props.SpacingAfter = value; }
+        public float LineSpacingMultiplier { get => Props.LineSpacingMultiplier ?? 1; set => Props.LineSpacingMultiplier = value; }
+        public ParagraphStyle Style { get => Mark.Para.Style; set { Mark.Para.Style = value; doc.Changed(); } }
+    }
+
+    public class ParagraphCollection : IEnumerable<Paragraph>
+    {
+        private readonly SubDocument doc;
+        internal ParagraphCollection(SubDocument d) { doc = d; }
+        private List<ParaNode> Marks => doc.Nodes.OfType<ParaNode>().ToList();
+        public int Count => Marks.Count;
+        public Paragraph this[int index] => new Paragraph(doc, Marks[index]);
+        public Paragraph First => this[0];
+        public Paragraph Last => this[Count - 1];
+        public Paragraph Get(DocumentPosition pos) => new Paragraph(doc, doc.MarkAt(pos.Pos));
+        public Paragraph Insert(DocumentPosition pos) => doc.InsertParagraph(pos);
+        public Paragraph Append() => doc.AppendParagraph();
+        public IEnumerator<Paragraph> GetEnumerator() => Marks.Select(m => new Paragraph(doc, m)).GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    // ------------------------------------------------------------------ fields, shapes, images
+    public class Field
+    {
+        private readonly SubDocument doc;
+        internal readonly FieldNode Node;
+        internal Field(SubDocument d, FieldNode n) { doc = d; Node = n; }
+        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
+        public DocumentRange CodeRange => Range;
+        public DocumentRange ResultRange => Range;
+        public string Code => Node.Code;
+    }
+
+    public class FieldCollection : IEnumerable<Field>
+    {
+        private readonly SubDocument doc;
+        internal FieldCollection(SubDocument d) { doc = d; }
+        private List<Field> All => doc.Nodes.OfType<FieldNode>().Select(n => new Field(doc, n)).ToList();
+        public int Count => All.Count;
+        public Field this[int index] => All[index];
+        /// <summary>Inserts a field with this code (PAGE, NUMPAGES …) at pos.</summary>
+        public Field Create(DocumentPosition pos, string code)
+        {
+            var n = new FieldNode(doc.RunAt(pos.Pos).Clone(), code);
+            doc.InsertNodes(pos.Pos, new List<Node> { n });
+            return new Field(doc, n);
+        }
+        public Field Create(DocumentRange range) => Create(range.Start, doc.GetText(range));
+        /// <summary>Field results are worked out where the document is laid out (page numbers per page).</summary>
+        public void Update() => doc.Changed();
+        public IEnumerator<Field> GetEnumerator() => All.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    /// <summary>A picture of a document; OffsetX/Y place a floating picture from the page's top left corner.</summary>
+    public class Shape
+    {
+        private readonly SubDocument doc;
+        internal readonly PictureNode Node;
+        internal Shape(SubDocument d, PictureNode n) { doc = d; Node = n; }
+        public float OffsetX { get => doc.FromPt(Node.OffsetX); set { Node.OffsetX = doc.ToPt(value); doc.Changed(); } }
+        public float OffsetY { get => doc.FromPt(Node.OffsetY); set { Node.OffsetY = doc.ToPt(value); doc.Changed(); } }
+        public PointF Offset { get => new PointF(OffsetX, OffsetY); set { OffsetX = value.X; OffsetY = value.Y; } }
+        public SizeF Size
+        {
+            get => new SizeF(doc.FromPt(Node.Size.Width), doc.FromPt(Node.Size.Height));
+            set { Node.Size = new SizeF(doc.ToPt(value.Width), doc.ToPt(value.Height)); doc.Changed(); }
+        }
+        public float ScaleX { get; set; } = 1;
+        public float ScaleY { get; set; } = 1;
+        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
+    }
+
+    public class ShapeCollection : IEnumerable<Shape>
+    {
+        private readonly SubDocument doc;
+        internal ShapeCollection(SubDocument d) { doc = d; }
+        private List<Shape> All => doc.Nodes.OfType<PictureNode>().Where(n => n.Floating).Select(n => new Shape(doc, n)).ToList();
+        public int Count => All.Count;
+        public Shape this[int index] => All[index];
+        /// <summary>Inserts a floating picture anchored at pos.</summary>
+        public Shape InsertPicture(DocumentPosition pos, Image image)
+        {
+            var n = new PictureNode(doc.RunAt(pos.Pos).Clone(), image) { Floating = true };
+            doc.InsertNodes(pos.Pos, new List<Node> { n });
+            return new Shape(doc, n);
+        }
+        public Shape InsertPicture(DocumentPosition pos, DocumentImageSource source) => InsertPicture(pos, source.Image);
+        public IEnumerator<Shape> GetEnumerator() => All.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    /// <summary>Where a picture comes from: an Image, a file or a stream.</summary>
+    public class DocumentImageSource
+    {
+        internal Image Image;
+        private DocumentImageSource(Image img) { Image = img; }
+        public static DocumentImageSource FromImage(Image image) => new DocumentImageSource(image);
+        public static DocumentImageSource FromFile(string fileName) => new DocumentImageSource(Image.FromStream(new MemoryStream(File.ReadAllBytes(fileName))));
+        public static DocumentImageSource FromStream(Stream stream) => new DocumentImageSource(Image.FromStream(stream));
+    }
+
+    /// <summary>An inline picture; Size is in the document's Unit, ScaleX/ScaleY scale its own size.</summary>
+    public class DocumentImage
+    {
+        private readonly SubDocument doc;
+        internal readonly PictureNode Node;
+        private readonly SizeF original;
+        internal DocumentImage(SubDocument d, PictureNode n) { doc = d; Node = n; original = n.Size; }
+        public SizeF Size
+        {
+            get => new SizeF(doc.FromPt(Node.Size.Width), doc.FromPt(Node.Size.Height));
+            set { Node.Size = new SizeF(doc.ToPt(value.Width), doc.ToPt(value.Height)); doc.Changed(); }
+        }
+        public float ScaleX { get => Node.Size.Width / original.Width; set { Node.Size = new SizeF(original.Width * value, Node.Size.Height); doc.Changed(); } }
+        public float ScaleY { get => Node.Size.Height / original.Height; set { Node.Size = new SizeF(Node.Size.Width, original.Height * value); doc.Changed(); } }
+        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
+    }
+
+    public class DocumentImageCollection : IEnumerable<DocumentImage>
+    {
+        private readonly SubDocument doc;
+        internal DocumentImageCollection(SubDocument d) { doc = d; }
+        private List<DocumentImage> All => doc.Nodes.OfType<PictureNode>().Where(n => !n.Floating).Select(n => new DocumentImage(doc, n)).ToList();
+        public int Count => All.Count;
+        public DocumentImage this[int index] => All[index];
+        public DocumentImage Insert(DocumentPosition pos, Image image)
+        {
+            var n = new PictureNode(doc.RunAt(pos.Pos).Clone(), image);
+            doc.InsertNodes(pos.Pos, new List<Node> { n });
+            return new DocumentImage(doc, n);
+        }
+        public DocumentImage Insert(DocumentPosition pos, DocumentImageSource source) => Insert(pos, source.Image);
+        public DocumentImage Append(Image image) => Insert(doc.Range.End, image);
+        public DocumentImage Append(DocumentImageSource source) => Insert(doc.Range.End, source.Image);
+        public IEnumerator<DocumentImage> GetEnumerator() => All.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    // ------------------------------------------------------------------ tables
+    public class TableCellBorder
+    {
+        private readonly TableCell cell;
+        private BorderLineStyle style = BorderLineStyle.Single;
+        private Color color = Color.Black;
+        private float width = 0.5f;
+        internal TableCellBorder(TableCell c) { cell = c; }
+        public BorderLineStyle LineStyle { get => style; set { style = value; cell.Changed(); } }
+        public Color LineColor { get => color; set { color = value; cell.Changed(); } }
+        /// <summary>The line's thickness in points.</summary>
+        public float LineThickness { get => width; set { width = value; cell.Changed(); } }
+        internal void CopyFrom(TableCellBorder b) { style = b.style; color = b.color; width = b.width; }
+    }
+
+    public class TableCellBorders
+    {
+        internal TableCellBorders(TableCell c) { Top = new TableCellBorder(c); Bottom = new TableCellBorder(c); Left = new TableCellBorder(c); Right = new TableCellBorder(c); }
+        public TableCellBorder Top { get; }
+        public TableCellBorder Bottom { get; }
+        public TableCellBorder Left { get; }
+        public TableCellBorder Right { get; }
+        internal TableCellBorder[] All => new[] { Top, Right, Bottom, Left };
+    }
+
+    public class TableCell
+    {
+        internal ParaNode End;
+        private float height, preferredWidth;
+        private Color background = Color.Empty;
+        private WidthType widthType = WidthType.Auto;
+        private HeightType heightType = HeightType.AtLeast;
+        private TableCellVerticalAlignment vAlign;
+
+        internal TableCell(TableRow row) { Row = row; Borders = new TableCellBorders(this); }
+        internal Document Doc => Row.Table.Doc;
+        internal void Changed() => Row.Table.Owner.Changed();
+
+        public TableRow Row { get; internal set; }
+        public Table Table => Row.Table;
+        public int Index => Row.CellList.IndexOf(this);
+        public TableCellBorders Borders { get; }
+
+        /// <summary>From the cell's first character up to (not including) its end mark.</summary>
+        public DocumentRange Range
+        {
+            get
+            {
+                var d = Row.Table.Owner;
+                int e = d.IndexOf(End), s = e;
+                while (s > 0 && !(d.Nodes[s - 1] is ParaNode p && p.Cell != this)) s--;
+                return new DocumentRange(d, s, e - s);
+            }
+        }
+        public DocumentRange ContentRange => Range;
+        public Color BackgroundColor { get => background; set { background = value; Changed(); } }
+        public float Height { get => Doc.FromPt(height); set { height = Doc.ToPt(value); Changed(); } }
+        public HeightType HeightType { get => heightType; set { heightType = value; Changed(); } }
+        public float PreferredWidth { get => Doc.FromPt(preferredWidth); set { preferredWidth = Doc.ToPt(value); if (widthType == WidthType.Auto) widthType = WidthType.Fixed; Changed(); } }
+        public WidthType PreferredWidthType { get => widthType; set { widthType = value; Changed(); } }
+        public TableCellVerticalAlignment VerticalAlignment { get => vAlign; set { vAlign = value; Changed(); } }
+
+        internal float HeightPt { get => height; set => height = value; }
+        internal float WidthPt { get => preferredWidth; set => preferredWidth = value; }
+
+        internal void CopyFormat(TableCell c)
+        {
+            height = c.height; preferredWidth = c.preferredWidth; background = c.background; widthType = c.widthType;
+            heightType = c.heightType; vAlign = c.vAlign;
+            for (int i = 0; i < 4; i++) Borders.All[i].CopyFrom(c.Borders.All[i]);
+        }
+    }
+
+    public class TableCellCollection : IEnumerable<TableCell>
+    {
+        private readonly TableRow row;
+        internal TableCellCollection(TableRow r) { row = r; }
+        public int Count => row.CellList.Count;
+        public TableCell this[int index] => row.CellList[index];
+        public TableCell First => row.CellList[0];
+        public TableCell Last => row.CellList[row.CellList.Count - 1];
+        /// <summary>Adds an empty cell at the end of the row, formatted as the last one.</summary>
+        public TableCell Append() => InsertAfter(Count - 1);
+        public TableCell InsertAfter(int index)
+        {
+            var t = row.Table;
+            var src = row.CellList[index];
+            var c = new TableCell(row);
+            c.CopyFormat(src);
+            c.End = t.NewMark(src.End, c);
+            t.Owner.InsertNodes(t.Owner.IndexOf(src.End) + 1, new List<Node> { c.End });
+            row.CellList.Insert(index + 1, c);
+            return c;
+        }
+        public TableCell InsertBefore(int index)
+        {
+            var t = row.Table;
+            var src = row.CellList[index];
+            var c = new TableCell(row);
+            c.CopyFormat(src);
+            c.End = t.NewMark(src.End, c);
+            t.Owner.InsertNodes(src.Range.S, new List<Node> { c.End });
+            row.CellList.Insert(index, c);
+            return c;
+        }
+        public IEnumerator<TableCell> GetEnumerator() => row.CellList.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    public class TableRow
+    {
+        internal readonly List<TableCell> CellList = new List<TableCell>();
+        internal TableRow(Table t) { Table = t; Cells = new TableCellCollection(this); }
+        public Table Table { get; }
+        public TableCellCollection Cells { get; }
+        public TableCell FirstCell => CellList[0];
+        public TableCell LastCell => CellList[CellList.Count - 1];
+        public int Index => Table.RowList.IndexOf(this);
+        public TableCell this[int column] => CellList[column];
+        public float Height
+        {
+            get => Table.Doc.FromPt(CellList.Max(c => c.HeightPt));
+            set { foreach (var c in CellList) c.HeightPt = Table.Doc.ToPt(value); Table.Owner.Changed(); }
+        }
+        public HeightType HeightType
+        {
+            get => FirstCell.HeightType;
+            set { foreach (var c in CellList) c.HeightType = value; }
+        }
+        public DocumentRange Range
+        {
+            get { int s = FirstCell.Range.S, e = Table.Owner.IndexOf(LastCell.End) + 1; return new DocumentRange(Table.Owner, s, e - s); }
+        }
+    }
+
+    public class TableRowCollection : IEnumerable<TableRow>
+    {
+        private readonly Table table;
+        internal TableRowCollection(Table t) { table = t; }
+        public int Count => table.RowList.Count;
+        public TableRow this[int index] => table.RowList[index];
+        public TableRow First => table.RowList[0];
+        public TableRow Last => table.RowList[table.RowList.Count - 1];
+        /// <summary>Adds a row after row index with as many empty cells, formatted as that row's cells.</summary>
+        public TableRow InsertAfter(int index) => table.InsertRow(index, true);
+        public TableRow InsertBefore(int index) => table.InsertRow(index, false);
+        public TableRow Append() => table.InsertRow(Count - 1, true);
+        public IEnumerator<TableRow> GetEnumerator() => table.RowList.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    public class Table
+    {
+        internal readonly List<TableRow> RowList = new List<TableRow>();
+        internal readonly SubDocument Owner;
+        private float preferredWidth;
+        private WidthType widthType = WidthType.Auto;
+        private int updates;
+
+        internal Table(SubDocument owner) { Owner = owner; Rows = new TableRowCollection(this); }
+        internal Document Doc => Owner.OwnerDoc;
+
+        public TableRowCollection Rows { get; }
+        public TableRow FirstRow => RowList[0];
+        public TableRow LastRow => RowList[RowList.Count - 1];
+        public TableCell this[int row, int column] => RowList[row].CellList[column];
+        public TableCell Cell(int row, int column) => this[row, column];
+        public int Index => Owner.TableList.IndexOf(this);
+        public float PreferredWidth { get => Doc.FromPt(preferredWidth); set { preferredWidth = Doc.ToPt(value); Owner.Changed(); } }
+        public WidthType PreferredWidthType { get => widthType; set { widthType = value; Owner.Changed(); } }
+        internal float WidthPt { get => preferredWidth; set => preferredWidth = value; }
+        /// <summary>Columns as wide as their contents (else the table takes the page's width).</summary>
+        internal bool FitContents;
+        public DocumentRange Range
+        {
+            get { int s = FirstRow.Range.S, e = Owner.IndexOf(LastRow.LastCell.End) + 1; return new DocumentRange(Owner, s, e - s); }
+        }
+
+        public void SetPreferredWidth(float width, WidthType type) { preferredWidth = Doc.ToPt(width); widthType = type; Owner.Changed(); }
+        public void BeginUpdate() { if (updates++ == 0) Owner.BeginUpdate(); }
+        public void EndUpdate() { if (updates > 0 && --updates == 0) Owner.EndUpdate(); }
+        public void ForEachCell(Action<TableCell, int, int> action)
+        {
+            for (int r = 0; r < RowList.Count; r++) for (int c = 0; c < RowList[r].CellList.Count; c++) action(RowList[r].CellList[c], r, c);
+        }
+
+        /// <summary>A cell's end mark with the paragraph and run formatting of another mark.</summary>
+        internal ParaNode NewMark(ParaNode like, TableCell cell) => new ParaNode(like?.Run.Clone(), like?.Para.Clone(), cell);
+
+        internal TableRow InsertRow(int index, bool after)
+        {
+            var src = RowList[index];
+            var row = new TableRow(this);
+            var marks = new List<Node>();
+            foreach (var sc in src.CellList)
+            {
+                var c = new TableCell(row);
+                c.CopyFormat(sc);
+                c.End = NewMark(sc.End, c);
+                row.CellList.Add(c);
+                marks.Add(c.End);
+            }
+            int at = after ? Owner.IndexOf(src.LastCell.End) + 1 : src.FirstCell.Range.S;
+            Owner.InsertNodes(at, marks);
+            RowList.Insert(after ? index + 1 : index, row);
+            return row;
+        }
+    }
+
+    public class TableCollection : IEnumerable<Table>
+    {
+        private readonly SubDocument doc;
+        internal TableCollection(SubDocument d) { doc = d; }
+        public int Count => doc.TableList.Count;
+        public Table this[int index] => doc.TableList[index];
+        public Table First => doc.TableList.FirstOrDefault();
+        public Table Last => doc.TableList.LastOrDefault();
+        public Table Create(DocumentPosition pos, int rows, int columns) => Create(pos, rows, columns, AutoFitBehaviorType.AutoFitToWindow);
+
+        /// <summary>Inserts an empty table at the paragraph of pos (a paragraph holding text before pos is split there),
+        /// with single black borders on every cell.</summary>
+        public Table Create(DocumentPosition pos, int rows, int columns, AutoFitBehaviorType autoFit)
+        {
+            int p = pos.Pos;
+            if (p > 0 && !(doc.Nodes[p - 1] is ParaNode)) { doc.InsertText(new DocumentPosition(p), "\r"); p++; }
+            var like = doc.MarkAt(p);
+            var t = new Table(doc) { PreferredWidthType = autoFit == AutoFitBehaviorType.FixedColumnWidth ? WidthType.Auto : WidthType.Auto };
+            var marks = new List<Node>();
+            for (int r = 0; r < Math.Max(1, rows); r++)
+            {
+                var row = new TableRow(t);
+                for (int c = 0; c < Math.Max(1, columns); c++)
+                {
+                    var cell = new TableCell(row);
+                    cell.End = new ParaNode(like.Run.Clone(), like.Para.Clone(), cell);
+                    row.CellList.Add(cell);
+                    marks.Add(cell.End);
+                }
+                t.RowList.Add(row);
+            }
+            doc.InsertNodes(p, marks);
+            doc.TableList.Add(t);
+            doc.SortTables();
+            doc.Changed();
+            return t;
+        }
+        public bool Remove(Table table) { doc.Delete(table.Range); return true; }
+        public IEnumerator<Table> GetEnumerator() => doc.TableList.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    // ------------------------------------------------------------------ sections
+    public class SectionMargins
+    {
+        private readonly Document doc;
+        internal float L = 72, R = 72, T = 72, B = 72, FooterOffset = 36, HeaderOffset = 36;
+        internal SectionMargins(Document d) { doc = d; }
+        public float Left { get => doc.FromPt(L); set { L = doc.ToPt(value); doc.Changed(); } }
+        public float Right { get => doc.FromPt(R); set { R = doc.ToPt(value); doc.Changed(); } }
+        public float Top { get => doc.FromPt(T); set { T = doc.ToPt(value); doc.Changed(); } }
+        public float Bottom { get => doc.FromPt(B); set { B = doc.ToPt(value); doc.Changed(); } }
+        public float FooterOffsetValue { get => doc.FromPt(FooterOffset); set { FooterOffset = doc.ToPt(value); doc.Changed(); } }
+    }
+
+    /// <summary>The paper of a section; Landscape turns it.</summary>
+    public class SectionPage
+    {
+        private readonly Document doc;
+        private DXPaperKind kind = DXPaperKind.Letter;
+        internal float W = 612, H = 792;   // portrait, points
+        internal bool IsLandscape;
+        internal SectionPage(Document d) { doc = d; }
+
+        public bool Landscape { get => IsLandscape; set { IsLandscape = value; doc.Changed(); } }
+        public DXPaperKind PaperKind
+        {
+            get => kind;
+            set { kind = value; var s = PaperSize(value); W = s.Width; H = s.Height; doc.Changed(); }
+        }
+        public float Width { get => doc.FromPt(IsLandscape ? H : W); set { if (IsLandscape) H = doc.ToPt(value); else W = doc.ToPt(value); kind = DXPaperKind.Custom; doc.Changed(); } }
+        public float Height { get => doc.FromPt(IsLandscape ? W : H); set { if (IsLandscape) W = doc.ToPt(value); else H = doc.ToPt(value); kind = DXPaperKind.Custom; doc.Changed(); } }
+        internal SizeF SizePt => IsLandscape ? new SizeF(H, W) : new SizeF(W, H);
+
+        /// <summary>Portrait size of a paper kind in points.</summary>
+        internal static SizeF PaperSize(DXPaperKind k)
+        {
+            switch (k)
+            {
+                case DXPaperKind.Legal: return new SizeF(612, 1008);
+                case DXPaperKind.A4: case DXPaperKind.A4Small: return new SizeF(595.3f, 841.9f);
+                case DXPaperKind.A3: return new SizeF(841.9f, 1190.6f);
+                case DXPaperKind.A5: return new SizeF(419.5f, 595.3f);
+                case DXPaperKind.B4: return new SizeF(708.7f, 1000.6f);
+                case DXPaperKind.B5: return new SizeF(498.9f, 708.7f);
+                case DXPaperKind.Executive: return new SizeF(522, 756);
+                case DXPaperKind.Statement: return new SizeF(396, 612);
+                case DXPaperKind.Tabloid: return new SizeF(792, 1224);
+                case DXPaperKind.Ledger: return new SizeF(1224, 792);
+                default: return new SizeF(612, 792);
+            }
+        }
+    }
+
+    public class Section
+    {
+        private readonly Document doc;
+        internal SubDocument Footer, Header;
+        internal bool FooterLinked, HeaderLinked;
+        private bool differentFirstPage;
+        internal Section(Document d) { doc = d; Page = new SectionPage(d); Margins = new SectionMargins(d); }
+
+        public SectionPage Page { get; }
+        public SectionMargins Margins { get; }
+        public bool DifferentFirstPage { get => differentFirstPage; set { differentFirstPage = value; doc.Changed(); } }
+
+        public SubDocument BeginUpdateFooter() => BeginUpdateFooter(HeaderFooterType.Primary);
+        /// <summary>The footer to edit (an own copy is made of a footer taken from the section before).</summary>
+        public SubDocument BeginUpdateFooter(HeaderFooterType type)
+        {
+            if (Footer == null) { Footer = EffectiveFooter?.Copy() ?? new SubDocument(doc); FooterLinked = false; }
+            return Footer;
+        }
+        public void EndUpdateFooter(SubDocument document) => doc.Changed();
+        public SubDocument BeginUpdateHeader() => BeginUpdateHeader(HeaderFooterType.Primary);
+        public SubDocument BeginUpdateHeader(HeaderFooterType type)
+        {
+            if (Header == null) { Header = EffectiveHeader?.Copy() ?? new SubDocument(doc); HeaderLinked = false; }
+            return Header;
+        }
+        public void EndUpdateHeader(SubDocument document) => doc.Changed();
+        public bool HasFooter(HeaderFooterType type) => EffectiveFooter != null;
+        public bool HasHeader(HeaderFooterType type) => EffectiveHeader != null;
+        /// <summary>Drops the section's own footer: it shows the footer of the section before.</summary>
+        public void LinkFooterToPrevious() { if (Index > 0) { Footer = null; FooterLinked = true; doc.Changed(); } }
+        public void LinkFooterToPrevious(HeaderFooterType type) => LinkFooterToPrevious();
+        public void LinkHeaderToPrevious() { if (Index > 0) { Header = null; HeaderLinked = true; doc.Changed(); } }
+        public int Index => doc.SectionList.IndexOf(this);
+
+        internal SubDocument EffectiveFooter => Footer ?? (Index > 0 ? doc.SectionList[Index - 1].EffectiveFooter : null);
+        internal SubDocument EffectiveHeader => Header ?? (Index > 0 ? doc.SectionList[Index - 1].EffectiveHeader : null);
+    }
+
+    public class SectionCollection : IEnumerable<Section>
+    {
+        private readonly Document doc;
+        internal SectionCollection(Document d) { doc = d; }
+        public int Count => doc.SectionList.Count;
+        public Section this[int index] => doc.SectionList[index];
+        public Section First => doc.SectionList[0];
+        public Section Last => doc.SectionList[doc.SectionList.Count - 1];
+        public IEnumerator<Section> GetEnumerator() => doc.SectionList.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    // ------------------------------------------------------------------ sub-documents and the document
+    /// <summary>A run of paragraphs (the main body, a header or a footer) with the calls that edit it.</summary>
+    public class SubDocument
+    {
+        internal readonly List<Node> Nodes = new List<Node>();
+        internal readonly List<Table> TableList = new List<Table>();
+        private readonly Document owner;
+        private int updates;
+
+        internal SubDocument(Document owner)
+        {
+            this.owner = owner;
+            Nodes.Add(new ParaNode(null, null, null));
+            Tables = new TableCollection(this);
+            Paragraphs = new ParagraphCollection(this);
+            Fields = new FieldCollection(this);
+            Shapes = new ShapeCollection(this);
+            Images = new DocumentImageCollection(this);
+        }
+
+        internal Document OwnerDoc => owner ?? (Document)this;
+        internal float ToPt(float v) => UnitConv.ToPt(v, OwnerDoc.Unit);
+        internal float FromPt(float v) => UnitConv.FromPt(v, OwnerDoc.Unit);
+
+        public TableCollection Tables { get; }
+        public ParagraphCollection Paragraphs { get; }
+        public FieldCollection Fields { get; }
+        public ShapeCollection Shapes { get; }
+        public DocumentImageCollection Images { get; }
+
+        /// <summary>All of the text: from 0 up to the final paragraph mark.</summary>
+        public DocumentRange Range => new DocumentRange(this, 0, Nodes.Count - 1);
+        public int Length => Nodes.Count;
+
+        public DocumentPosition CreatePosition(int pos) => new DocumentPosition(Math.Max(0, Math.Min(pos, Nodes.Count - 1)));
+        public DocumentRange CreateRange(int start, int length) => new DocumentRange(this, start, Math.Min(length, Nodes.Count - start));
+        public DocumentRange CreateRange(DocumentPosition start, int length) => CreateRange(start.Pos, length);
+        public DocumentRange CreateRange(DocumentPosition start, DocumentPosition end) => CreateRange(start.Pos, end.Pos - start.Pos);
+
+        public void BeginUpdate() => updates++;
+        public void EndUpdate() { if (updates > 0 && --updates == 0) Changed(); }
+
+        internal void Changed()
+        {
+            if (updates > 0) return;
+            if (owner != null) owner.Changed(); else ((Document)this).RaiseChanged();
+        }
+
+        internal int IndexOf(Node n) => Nodes.IndexOf(n);
+
+        /// <summary>The paragraph mark that ends the paragraph holding pos.</summary>
+        internal ParaNode MarkAt(int pos)
+        {
+            for (int i = Math.Max(0, pos); i < Nodes.Count; i++) if (Nodes[i] is ParaNode p) return p;
+            return (ParaNode)Nodes[Nodes.Count - 1];
+        }
+
+        internal int ParagraphStart(int markIndex)
+        {
+            int s = markIndex;
+            while (s > 0 && !(Nodes[s - 1] is ParaNode)) s--;
+            return s;
+        }
+
+        internal List<ParaNode> MarksIn(int start, int length)
+        {
+            var list = new List<ParaNode>();
+            int i = Math.Max(0, start);
+            for (; i < Nodes.Count && (i < start + length || list.Count == 0); i++) if (Nodes[i] is ParaNode p) list.Add(p);
+            return list;
+        }
+
+        /// <summary>The character formatting new text at pos takes: that of the character before it in the same
+        /// paragraph, else that of the paragraph's mark.</summary>
+        internal RunProps RunAt(int pos)
+        {
+            if (pos > 0 && pos - 1 < Nodes.Count && !(Nodes[pos - 1] is ParaNode)) return Nodes[pos - 1].Run;
+            return MarkAt(pos).Run;
+        }
+
+        internal void InsertNodes(int pos, List<Node> nodes)
+        {
+            pos = Math.Max(0, Math.Min(pos, Nodes.Count - 1));
+            Nodes.InsertRange(pos, nodes);
+            Changed();
+        }
+
+        internal void SortTables() => TableList.Sort((a, b) => IndexOf(a.RowList[0].CellList[0].End).CompareTo(IndexOf(b.RowList[0].CellList[0].End)));
+
+        /// <summary>Inserts text at pos: "\r\n", "\r" or "\n" end a paragraph (the new mark takes the formatting and
+        /// the table cell of the paragraph it splits); "\f" is a page break.</summary>
+        public DocumentRange InsertText(DocumentPosition pos, string text)
+        {
+            int p = Math.Max(0, Math.Min(pos.Pos, Nodes.Count - 1));
+            var run = RunAt(p);
+            var nodes = new List<Node>();
+            text = (text ?? "").Replace("\r\n", "\r").Replace('\n', '\r').Replace('\v', '\r');
+            foreach (char ch in text)
+            {
+                if (ch == '\r')
+                {
+                    var mark = MarkAt(p);
+                    nodes.Add(new ParaNode(mark.Run.Clone(), mark.Para.Clone(), mark.Cell));
+                }
+                else nodes.Add(new Node(ch, run.Clone()));
+            }
+            InsertNodes(p, nodes);
+            return new DocumentRange(this, p, nodes.Count);
+        }
+
+        /// <summary>Inserts text that stays in one paragraph (line breaks become spaces).</summary>
+        public DocumentRange InsertSingleLineText(DocumentPosition pos, string text) =>
+            InsertText(pos, (text ?? "").Replace("\r\n", " ").Replace('\r', ' ').Replace('\n', ' '));
+
+        public DocumentRange AppendText(string text) => InsertText(Range.End, text);
+        public DocumentRange AppendSingleLineText(string text) => InsertSingleLineText(Range.End, text);
+
+        public Paragraph InsertParagraph(DocumentPosition pos)
+        {
+            InsertText(pos, "\r");
+            return new Paragraph(this, (ParaNode)Nodes[pos.Pos]);
+        }
+
+        /// <summary>Ends the last paragraph and starts a new one after it; returns the new (last) paragraph.</summary>
+        public Paragraph AppendParagraph()
+        {
+            InsertText(Range.End, "\r");
+            return new Paragraph(this, (ParaNode)Nodes[Nodes.Count - 1]);
+        }
+
+        /// <summary>Removes the characters of a range (the final paragraph mark stays); table cells whose end mark
+        /// goes are removed with it, and rows and tables left without cells.</summary>
+        public void Delete(DocumentRange range)
+        {
+            int s = Math.Max(0, range.S), e = Math.Min(Nodes.Count - 1, range.S + range.L);
+            if (e <= s) return;
+            var gone = new HashSet<Node>(Nodes.GetRange(s, e - s));
+            Nodes.RemoveRange(s, e - s);
+            foreach (var t in TableList.ToArray())
+            {
+                foreach (var r in t.RowList.ToArray())
+                {
+                    r.CellList.RemoveAll(c => gone.Contains(c.End));
+                    if (r.CellList.Count == 0) t.RowList.Remove(r);
+                }
+                if (t.RowList.Count == 0) TableList.Remove(t);
+            }
+            Changed();
+        }
+
+        /// <summary>The text of a range; a paragraph mark reads as "\r\n".</summary>
+        public string GetText(DocumentRange range)
+        {
+            var sb = new StringBuilder();
+            int end = Math.Min(Nodes.Count, range.S + range.L);
+            for (int i = range.S; i < end; i++)
+            {
+                var n = Nodes[i];
+                if (n is ParaNode) sb.Append("\r\n");
+                else if (n is PictureNode || n is FieldNode) sb.Append(' ');
+                else sb.Append(n.Ch);
+            }
+            return sb.ToString();
+        }
+
+        public string Text => GetText(Range);
+
+        public CharacterProperties BeginUpdateCharacters(DocumentRange range) => new CharacterProperties(this, range.S, range.L);
+        public CharacterProperties BeginUpdateCharacters(int start, int length) => new CharacterProperties(this, start, length);
+        public void EndUpdateCharacters(CharacterProperties properties) => Changed();
+        public ParagraphProperties BeginUpdateParagraphs(DocumentRange range) => new ParagraphProperties(this, range.S, range.L);
+        public void EndUpdateParagraphs(ParagraphProperties properties) => Changed();
+
+        /// <summary>A deep copy (a footer taken over from the section before).</summary>
+        internal SubDocument Copy()
+        {
+            var d = new SubDocument(OwnerDoc);
+            d.Nodes.Clear();
+            d.AppendFrom(this);
+            return d;
+        }
+
+        /// <summary>Appends copies of another sub-document's characters and tables (before this one's final mark
+        /// when it holds anything, else in place of it).</summary>
+        internal void AppendFrom(SubDocument src)
+        {
+            var map = new Dictionary<TableCell, TableCell>();
+            foreach (var t in src.TableList)
+            {
+                var nt = new Table(this) { WidthPt = t.WidthPt, PreferredWidthType = t.PreferredWidthType };
+                foreach (var r in t.RowList)
+                {
+                    var nr = new TableRow(nt);
+                    foreach (var c in r.CellList) { var nc = new TableCell(nr); nc.CopyFormat(c); nr.CellList.Add(nc); map[c] = nc; }
+                    nt.RowList.Add(nr);
+                }
+                TableList.Add(nt);
+            }
+            var copy = new List<Node>();
+            foreach (var n in src.Nodes)
+            {
+                Node m;
+                if (n is ParaNode p)
+                {
+                    var pn = new ParaNode(p.Run.Clone(), p.Para.Clone(), p.Cell != null && map.TryGetValue(p.Cell, out var nc) ? nc : null);
+                    if (pn.Cell != null && p.Cell.End == p) pn.Cell.End = pn;
+                    m = pn;
+                }
+                else if (n is PictureNode pic) m = new PictureNode(pic.Run.Clone(), pic.Png, pic.Size) { Floating = pic.Floating, OffsetX = pic.OffsetX, OffsetY = pic.OffsetY };
+                else if (n is FieldNode f) m = new FieldNode(f.Run.Clone(), f.Code);
+                else m = new Node(n.Ch, n.Run.Clone());
+                copy.Add(m);
+            }
+            if (Nodes.Count <= 1) { Nodes.Clear(); Nodes.AddRange(copy); }
+            else { copy.RemoveAt(copy.Count - 1); Nodes.InsertRange(Nodes.Count - 1, copy); }
+            SortTables();
+        }
+    }
+
+    /// <summary>The main document: its body, sections, styles and measuring unit.</summary>
+    public class Document : SubDocument
+    {
+        internal readonly List<Section> SectionList = new List<Section>();
+        internal event EventHandler ContentChanged;
+
+        internal Document() : base(null)
+        {
+            ParagraphStyles = new ParagraphStyleCollection(this);
+            CharacterStyles = new CharacterStyleCollection();
+            AddDefaultStyles();
+            SectionList.Add(new Section(this));
+        }
+
+        private void AddDefaultStyles()
+        {
+            var normal = ParagraphStyles.CreateNew();
+            normal.Name = "Normal";
+            ParagraphStyles.Add(normal);
+            var dpf = CharacterStyles.CreateNew();
+            dpf.Name = "Default Paragraph Font";
+            CharacterStyles.Add(dpf);
+        }
+
+        /// <summary>The unit in which sizes, margins, widths and offsets are read and written.</summary>
+        public DocumentUnit Unit { get; set; } = DocumentUnit.Document;
+        public SectionCollection Sections => new SectionCollection(this);
+        public ParagraphStyleCollection ParagraphStyles { get; }
+        public CharacterStyleCollection CharacterStyles { get; }
+        public string DefaultFontName { get; set; } = "Calibri";
+        public float DefaultFontSize { get; set; } = 11;
+
+        public void AppendDocumentContent(string fileName) => AppendDocumentContent(fileName, Formats.FormatOf(fileName));
+        public void AppendDocumentContent(string fileName, DocumentFormat format)
+        {
+            var d = new Document();
+            using (var s = File.OpenRead(fileName)) Formats.Load(d, s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)));
+            AppendFrom(d);
+            Changed();
+        }
+
+        public void BeginUpdate(bool dummy) => BeginUpdate();
+
+        internal void RaiseChanged() => ContentChanged?.Invoke(this, EventArgs.Empty);
+
+        /// <summary>Empties the document: one empty paragraph, the default styles, one Letter section.</summary>
+        internal void Reset()
+        {
+            Nodes.Clear();
+            Nodes.Add(new ParaNode(null, null, null));
+            TableList.Clear();
+            ParagraphStyles.Clear();
+            CharacterStyles.Clear();
+            AddDefaultStyles();
+            SectionList.Clear();
+            SectionList.Add(new Section(this));
+        }
+
+        /// <summary>A paragraph's formatting with its style's, in points.</summary>
+        internal XtraRichEdit.ParaFormat ParagraphFormat(ParaNode mark)
+        {
+            var p = mark.Para;
+            var st = p.Style ?? ParagraphStyles["Normal"];
+            return new XtraRichEdit.ParaFormat
+            {
+                Align = p.Alignment ?? st?.EffAlignment ?? ParagraphAlignment.Left,
+                Left = p.LeftIndent ?? st?.EffLeft ?? 0,
+                Right = p.RightIndent ?? st?.EffRight ?? 0,
+                First = p.FirstLineIndent ?? st?.EffFirst ?? 0,
+                Before = p.SpaceBefore ?? st?.EffBefore ?? 0,
+                After = p.SpaceAfter ?? st?.EffAfter ?? 0,
+                LineSpacing = p.LineSpacingMultiplier ?? st?.EffLineSpacing ?? 1
+            };
+        }
+
+        /// <summary>The formatting of the character at index i of a sub-document, with styles and defaults.</summary>
+        internal Eff Effective(SubDocument sub, int i)
+        {
+            i = Math.Max(0, Math.Min(i, sub.Nodes.Count - 1));
+            var n = sub.Nodes[i];
+            var e = new Eff { Font = DefaultFontName, Size = DefaultFontSize, Color = Color.Black, Back = Color.Empty };
+            var mark = n as ParaNode ?? sub.MarkAt(i);
+            (mark.Para.Style ?? ParagraphStyles["Normal"])?.ApplyTo(ref e);
+            n.Run.Style?.ApplyTo(ref e);
+            var r = n.Run;
+            if (r.FontName != null) e.Font = r.FontName;
+            if (r.FontSize != null) e.Size = r.FontSize.Value;
+            if (r.Bold != null) e.Bold = r.Bold.Value;
+            if (r.Italic != null) e.Italic = r.Italic.Value;
+            if (r.Underline != null) e.Underline = r.Underline.Value != UnderlineType.None;
+            if (r.ForeColor != null) e.Color = r.ForeColor.Value;
+            if (r.BackColor != null) e.Back = r.BackColor.Value;
+            return e;
+        }
+    }
+}
+
+namespace DevExpress.XtraRichEdit.API.Layout
+{
+    /// <summary>The range of characters a page area shows.</summary>
+    public class FixedRange
+    {
+        internal FixedRange(int start, int length) { Start = start; Length = length; }
+        public int Start { get; }
+        public int Length { get; }
+    }
+
+    public class LayoutPageArea
+    {
+        internal LayoutPageArea(int start, int length) { Range = new FixedRange(start, length); }
+        public FixedRange Range { get; }
+    }
+
+    public class LayoutPageAreaCollection : List<LayoutPageArea> { }
+
+    /// <summary>One page of the laid-out document.</summary>
+    public class LayoutPage
+    {
+        internal LayoutPage(int index, int start, int length) { Index = index; PageAreas.Add(new LayoutPageArea(start, length)); }
+        public int Index { get; }
+        public LayoutPageAreaCollection PageAreas { get; } = new LayoutPageAreaCollection();
+    }
+}

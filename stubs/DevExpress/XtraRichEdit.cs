@@ -1,0 +1,327 @@
+// Stands in for DevExpress.XtraRichEdit (RichEditControl, RichEditDocumentServer and their options and events).
+// Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text and export as
+// PDF. The control is a RichTextBox that shows the document (tables as tab-separated rows); what the user types there
+// is taken back into the document (as formatted paragraphs) before it is saved, exported or read.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.IO;
+using System.Text;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.XtraRichEdit.API.Layout;
+using DevExpress.XtraRichEdit.API.Native;
+using DevExpress.XtraRichEdit.Import;
+
+namespace DevExpress.XtraRichEdit
+{
+    public enum DocumentFormat { Undefined, PlainText, Rtf, Html, OpenXml, Mht, WordML, OpenDocument, Doc, ePub }
+    public enum RichEditRulerVisibility { Auto, Visible, Hidden }
+    public enum RichEditScrollbarVisibility { Auto, Visible, Hidden }
+    public enum RichEditTableGridLinesVisibility { Auto, Visible, Hidden }
+
+    public class BeforeImportEventArgs : EventArgs
+    {
+        internal BeforeImportEventArgs(DocumentFormat format, DocumentImporterOptions options) { DocumentFormat = format; Options = options; }
+        public DocumentFormat DocumentFormat { get; }
+        public DocumentImporterOptions Options { get; }
+    }
+    public delegate void BeforeImportEventHandler(object sender, BeforeImportEventArgs e);
+
+    public class RulerOptions { internal Action Changed; private RichEditRulerVisibility v; public RichEditRulerVisibility Visibility { get => v; set { v = value; Changed?.Invoke(); } } }
+    public class ScrollbarOptions { internal Action Changed; private RichEditScrollbarVisibility v; public RichEditScrollbarVisibility Visibility { get => v; set { v = value; Changed?.Invoke(); } } }
+    public class TableOptions { internal Action Changed; private RichEditTableGridLinesVisibility v; public RichEditTableGridLinesVisibility GridLines { get => v; set { v = value; Changed?.Invoke(); } } }
+
+    /// <summary>The control's options: rulers (there are none to show), scroll bars and table grid lines.</summary>
+    public class RichEditControlOptions
+    {
+        public RulerOptions HorizontalRuler { get; } = new RulerOptions();
+        public RulerOptions VerticalRuler { get; } = new RulerOptions();
+        public ScrollbarOptions HorizontalScrollbar { get; } = new ScrollbarOptions();
+        public ScrollbarOptions VerticalScrollbar { get; } = new ScrollbarOptions();
+        public TableOptions TableOptions { get; } = new TableOptions();
+    }
+
+    public class RichEditAppearance
+    {
+        public AppearanceObject Text { get; } = new AppearanceObject();
+    }
+
+    /// <summary>The pages of a server's document as laid out for printing.</summary>
+    public class DocumentLayout
+    {
+        private readonly Func<Document> doc;
+        internal DocumentLayout(Func<Document> d) { doc = d; }
+        /// <summary>Page index (from 0), or Nothing past the last page.</summary>
+        public LayoutPage GetPage(int pageIndex)
+        {
+            var pages = DocLayout.Run(doc());
+            if (pageIndex < 0 || pageIndex >= pages.Count) return null;
+            var p = pages[pageIndex];
+            int s = Math.Max(0, p.Start);
+            return new LayoutPage(pageIndex, s, Math.Max(0, p.End - s));
+        }
+        public int GetPageCount() => DocLayout.Run(doc()).Count;
+    }
+
+    /// <summary>A document without a window: build, load, save and export it.</summary>
+    public class RichEditDocumentServer : IDisposable
+    {
+        public RichEditDocumentServer() { DocumentLayout = new DocumentLayout(() => Document); }
+        public Document Document { get; } = new Document();
+        public DocumentLayout DocumentLayout { get; }
+        public string Text { get => Document.Text; set { Document.Reset(); Document.AppendText(value ?? ""); } }
+
+        public event BeforeImportEventHandler BeforeImport;
+
+        public bool LoadDocument(string fileName) => LoadDocument(fileName, Formats.FormatOf(fileName));
+        public bool LoadDocument(string fileName, DocumentFormat format)
+        {
+            using (var s = File.OpenRead(fileName)) Formats.Load(Document, s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)), o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
+            return true;
+        }
+        public bool LoadDocument(Stream stream, DocumentFormat format)
+        {
+            Formats.Load(Document, stream, format, Environment.CurrentDirectory, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
+            return true;
+        }
+        public void SaveDocument(string fileName, DocumentFormat format) { using (var s = File.Create(fileName)) Formats.Save(Document, s, format); }
+        public void SaveDocument(Stream stream, DocumentFormat format) => Formats.Save(Document, stream, format);
+        public void ExportToPdf(string fileName) { using (var s = File.Create(fileName)) PageRenderer.ExportPdf(Document, s); }
+        public void ExportToPdf(Stream stream) => PageRenderer.ExportPdf(Document, stream);
+        public void Print() => PageRenderer.Print(Document, null, "Document");
+        public void CreateNewDocument() => Document.Reset();
+        public void BeginUpdate() => Document.BeginUpdate();
+        public void EndUpdate() => Document.EndUpdate();
+        public void Dispose() { }
+    }
+
+    /// <summary>A rich-text editor: a RichTextBox showing the document; see the file header.</summary>
+    public class RichEditControl : RichTextBox
+    {
+        private readonly Document document = new Document();
+        private int updates;
+        private bool showing, viewEdited, refreshPending;
+        internal int[] ViewMap = new int[0];
+
+        public RichEditControl()
+        {
+            DetectUrls = false;
+            HideSelection = false;
+            AcceptsTab = true;
+            document.ContentChanged += (s, e) => DocumentChanged();
+            Options.TableOptions.Changed = ShowDocument;
+            Options.HorizontalScrollbar.Changed = Options.VerticalScrollbar.Changed = ApplyScrollBars;
+            Appearance.Text.Changed += (s, e) => { if (Appearance.Text.HasFont) Font = Appearance.Text.Font; };
+        }
+
+        /// <summary>The document (what the user typed is taken into it first).</summary>
+        public Document Document { get { TakeEdits(); return document; } }
+        public RichEditControlOptions Options { get; } = new RichEditControlOptions();
+        public RichEditAppearance Appearance { get; } = new RichEditAppearance();
+        public object MenuManager { get; set; }
+
+        public event BeforeImportEventHandler BeforeImport;
+
+        public void BeginUpdate() { updates++; document.BeginUpdate(); }
+        public void EndUpdate()
+        {
+            if (updates == 0) return;
+            updates--;
+            document.EndUpdate();
+            if (updates == 0) ShowDocument();
+        }
+
+        public void LoadDocument(string fileName) => LoadDocument(fileName, Formats.FormatOf(fileName));
+        public void LoadDocument(string fileName, DocumentFormat format)
+        {
+            using (var s = File.OpenRead(fileName)) LoadFrom(s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)));
+        }
+        public void LoadDocument(Stream stream, DocumentFormat format) => LoadFrom(stream, format, Environment.CurrentDirectory);
+
+        private void LoadFrom(Stream s, DocumentFormat format, string folder)
+        {
+            viewEdited = false;
+            Formats.Load(document, s, format, folder, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
+            ShowDocument();
+        }
+
+        public void SaveDocument(string fileName, DocumentFormat format) { TakeEdits(); using (var s = File.Create(fileName)) Formats.Save(document, s, format); }
+        public void SaveDocument(Stream stream, DocumentFormat format) { TakeEdits(); Formats.Save(document, stream, format); }
+        public void ExportToPdf(string fileName) { TakeEdits(); using (var s = File.Create(fileName)) PageRenderer.ExportPdf(document, s); }
+        public void ExportToPdf(Stream stream) { TakeEdits(); PageRenderer.ExportPdf(document, stream); }
+        public void Print() { TakeEdits(); PageRenderer.Print(document, null, FindForm()?.Text); }
+        public void CreateNewDocument() { viewEdited = false; document.Reset(); ShowDocument(); }
+
+        /// <summary>The document's pages as pictures (for a print preview).</summary>
+        internal System.Collections.Generic.List<Bitmap> PagePictures(float dpi) { TakeEdits(); return PageRenderer.Pictures(document, dpi); }
+
+        private void DocumentChanged()
+        {
+            if (showing || updates > 0) return;
+            if (!IsHandleCreated) { viewEdited = false; return; }
+            if (refreshPending) return;
+            refreshPending = true;
+            BeginInvoke((Action)(() => { refreshPending = false; ShowDocument(); }));
+        }
+
+        /// <summary>Shows the document in the box.</summary>
+        internal void ShowDocument()
+        {
+            // Mono's box re-applies its Font to all text when its handle is made, which fails on mixed fonts:
+            // the document is put in once the handle exists (OnHandleCreated).
+            if (updates > 0 || !IsHandleCreated) { viewEdited = false; return; }
+            showing = true;
+            try
+            {
+                var rtf = RtfWriter.Write(document, true, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible, out ViewMap);
+                try { base.Rtf = rtf; }
+                catch (Exception) { base.Text = document.Text.Replace("\r\n", "\n"); }
+                viewEdited = false;
+            }
+            finally { showing = false; }
+        }
+
+        /// <summary>The text shown (before the box is shown: the document's text as the box will show it).</summary>
+        public override string Text
+        {
+            get => IsHandleCreated || viewEdited ? base.Text : RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible);
+            set => base.Text = value;
+        }
+
+        /// <summary>Formatting was changed in the box (which raises no TextChanged): take it in before the next save.</summary>
+        internal void ViewFormatChanged() { if (!showing) viewEdited = true; }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            if (!showing) viewEdited = true;
+            base.OnTextChanged(e);
+        }
+
+        /// <summary>Takes what the user changed in the box into the document (as paragraphs of formatted text;
+        /// the box shows tables as rows of text, so they come back as such).</summary>
+        internal void TakeEdits()
+        {
+            if (!viewEdited || showing) return;
+            viewEdited = false;
+            var d = new Document();
+            try { RtfReader.Read(d, base.Rtf); }
+            catch (Exception) { d.Reset(); d.AppendText(base.Text); }
+            var keep = document.SectionList[0];
+            document.BeginUpdate();
+            document.Delete(document.Range);
+            document.Nodes.Clear();
+            document.TableList.Clear();
+            document.AppendFrom(d);
+            document.SectionList[0] = keep;
+            showing = true;
+            try { document.EndUpdate(); }
+            finally { showing = false; }
+            ShowDocument();
+        }
+
+        /// <summary>The document position of the caret.</summary>
+        internal int CaretPosition()
+        {
+            TakeEdits();
+            int i = SelectionStart;
+            if (ViewMap.Length == 0) return 0;
+            return i < ViewMap.Length ? ViewMap[i] : document.Nodes.Count - 1;
+        }
+
+        private void ApplyScrollBars()
+        {
+            bool h = Options.HorizontalScrollbar.Visibility != RichEditScrollbarVisibility.Hidden;
+            bool v = Options.VerticalScrollbar.Visibility != RichEditScrollbarVisibility.Hidden;
+            ScrollBars = h && v ? RichTextBoxScrollBars.Both : h ? RichTextBoxScrollBars.Horizontal : v ? RichTextBoxScrollBars.Vertical : RichTextBoxScrollBars.None;
+        }
+
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            if (!viewEdited) ShowDocument();
+        }
+    }
+
+    /// <summary>Loading and saving by format.</summary>
+    internal static class Formats
+    {
+        internal static DocumentFormat FormatOf(string fileName)
+        {
+            switch (Path.GetExtension(fileName ?? "").ToLowerInvariant())
+            {
+                case ".docx": return DocumentFormat.OpenXml;
+                case ".htm": case ".html": return DocumentFormat.Html;
+                case ".rtf": return DocumentFormat.Rtf;
+                case ".mht": return DocumentFormat.Mht;
+                default: return DocumentFormat.PlainText;
+            }
+        }
+
+        internal static void Load(Document d, Stream s, DocumentFormat format, string folder, Action<DocumentImporterOptions> beforeImport = null)
+        {
+            DocumentImporterOptions options = format == DocumentFormat.Html ? new HtmlDocumentImporterOptions() : new DocumentImporterOptions();
+            beforeImport?.Invoke(options);
+            var copy = new MemoryStream();
+            s.CopyTo(copy);
+            byte[] bytes = copy.ToArray();
+            d.BeginUpdate();
+            try
+            {
+                d.Reset();
+                switch (format)
+                {
+                    case DocumentFormat.OpenXml: DocxIO.Read(d, new MemoryStream(bytes)); break;
+                    case DocumentFormat.Html: HtmlImporter.Read(d, Decode(bytes, (HtmlDocumentImporterOptions)options), folder); break;
+                    case DocumentFormat.Rtf: RtfReader.Read(d, Encoding.Default.GetString(bytes)); break;
+                    default: d.AppendText(Decode(bytes, options as HtmlDocumentImporterOptions)); break;
+                }
+            }
+            finally { d.EndUpdate(); }
+        }
+
+        private static string Decode(byte[] bytes, HtmlDocumentImporterOptions o)
+        {
+            if (o != null && !o.AutoDetectEncoding && o.Encoding != null) return o.Encoding.GetString(bytes);
+            using (var r = new StreamReader(new MemoryStream(bytes), Encoding.UTF8, true)) return r.ReadToEnd();
+        }
+
+        internal static void Save(Document d, Stream s, DocumentFormat format)
+        {
+            switch (format)
+            {
+                case DocumentFormat.OpenXml: DocxIO.Write(d, s); break;
+                case DocumentFormat.Rtf:
+                    {
+                        var b = Encoding.ASCII.GetBytes(RtfWriter.Write(d, false, false, out _));
+                        s.Write(b, 0, b.Length);
+                        break;
+                    }
+                case DocumentFormat.PlainText:
+                    {
+                        var b = Encoding.UTF8.GetBytes(d.Text);
+                        s.Write(b, 0, b.Length);
+                        break;
+                    }
+                default: throw new NotSupportedException("Saving as " + format + " is not supported.");
+            }
+        }
+    }
+}
+
+namespace DevExpress.XtraRichEdit.Import
+{
+    public class DocumentImporterOptions
+    {
+        public Encoding Encoding { get; set; } = Encoding.UTF8;
+        public bool AutoDetectEncoding { get; set; } = true;
+    }
+
+    /// <summary>Options of the HTML import (the encoding is used; the others are kept).</summary>
+    public class HtmlDocumentImporterOptions : DocumentImporterOptions
+    {
+        public bool IgnoreMediaQueries { get; set; }
+        public bool AsyncImageLoading { get; set; } = true;
+        public int ImageScalingDpi { get; set; } = 96;
+    }
+}
