@@ -81,7 +81,7 @@ Module modFieldUpdate
         End If
 
         'Last, take care of code changes that require creating new tables
-        If CheckForTable("PEStyles") = False Then
+        If CheckForTable("PEStyles", gsChartsTO) = False Then
             ' PEStyles is created and seeded only when it is not found, so a second run does not
             ' insert the two default rows again.
             Call CreateNewPEStylesTable()
@@ -1025,13 +1025,13 @@ Module modFieldUpdate
     End Sub
 
     ''' <summary>
-    ''' Returns True when the INFORMATION_SCHEMA query finds a table with this name in the photos
-    ''' database. Any error is logged without a dialog and returns False, so a failed lookup looks
-    ''' the same as a missing table.
+    ''' Returns True when the INFORMATION_SCHEMA query finds a table with this name in the database
+    ''' sConn names, the photos database when none is given. Any error is logged without a dialog and
+    ''' returns False, so a failed lookup looks the same as a missing table.
     ''' </summary>
-    Private Function CheckForTable(ByVal sTableName As String) As Boolean
+    Private Function CheckForTable(ByVal sTableName As String, Optional ByVal sConn As String = "") As Boolean
         Dim bClientExists As Boolean
-        Dim sConn = sPhotosDB
+        If sConn = "" Then sConn = sPhotosDB
 
         Dim oConn As New SqlCeConnection(sConn)
         Dim oCmd As New SqlCeCommand
