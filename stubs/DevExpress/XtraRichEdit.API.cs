@@ -212,6 +212,14 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal Color Color, Back;
     }
 
+    public class DefaultCharacterProperties
+    {
+        private readonly Document doc;
+        internal DefaultCharacterProperties(Document d) { doc = d; }
+        public string FontName { get => doc.DefaultFontName; set { doc.DefaultFontName = value ?? "Calibri"; doc.Changed(); } }
+        public float? FontSize { get => doc.DefaultFontSize; set { doc.DefaultFontSize = value ?? 11; doc.Changed(); } }
+    }
+
     // ------------------------------------------------------------------ styles
     /// <summary>What paragraph and character styles share: a name, a parent and character formatting.</summary>
     public abstract class StyleBase
@@ -869,6 +877,7 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         internal void Changed()
         {
+            OwnerDoc.Version++;
             if (updates > 0) return;
             if (owner != null) owner.Changed(); else ((Document)this).RaiseChanged();
         }
@@ -941,6 +950,11 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         public DocumentRange AppendText(string text) => InsertText(Range.End, text);
         public DocumentRange AppendSingleLineText(string text) => InsertSingleLineText(Range.End, text);
+
+        public DocumentImage InsertImage(DocumentPosition pos, Image image) => Images.Insert(pos, image);
+        public DocumentImage InsertImage(DocumentPosition pos, DocumentImageSource source) => Images.Insert(pos, source);
+        public DocumentImage AppendImage(Image image) => Images.Append(image);
+        public DocumentImage AppendImage(DocumentImageSource source) => Images.Append(source);
 
         public Paragraph InsertParagraph(DocumentPosition pos)
         {
@@ -1049,6 +1063,8 @@ namespace DevExpress.XtraRichEdit.API.Native
     {
         internal readonly List<Section> SectionList = new List<Section>();
         internal event EventHandler ContentChanged;
+        /// <summary>Counts changes (a layout made at one version holds until the next change).</summary>
+        internal int Version;
 
         internal Document() : base(null)
         {
@@ -1073,8 +1089,11 @@ namespace DevExpress.XtraRichEdit.API.Native
         public SectionCollection Sections => new SectionCollection(this);
         public ParagraphStyleCollection ParagraphStyles { get; }
         public CharacterStyleCollection CharacterStyles { get; }
-        public string DefaultFontName { get; set; } = "Calibri";
-        public float DefaultFontSize { get; set; } = 11;
+        internal string DefaultFontName = "Calibri";
+        internal float DefaultFontSize = 11;
+
+        /// <summary>The font that text without its own or a style's font takes.</summary>
+        public DefaultCharacterProperties DefaultCharacterProperties => new DefaultCharacterProperties(this);
 
         public void AppendDocumentContent(string fileName) => AppendDocumentContent(fileName, Formats.FormatOf(fileName));
         public void AppendDocumentContent(string fileName, DocumentFormat format)
@@ -1100,6 +1119,8 @@ namespace DevExpress.XtraRichEdit.API.Native
             AddDefaultStyles();
             SectionList.Clear();
             SectionList.Add(new Section(this));
+            DefaultFontName = "Calibri";
+            DefaultFontSize = 11;
         }
 
         /// <summary>A paragraph's formatting with its style's, in points.</summary>

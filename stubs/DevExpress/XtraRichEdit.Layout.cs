@@ -554,24 +554,32 @@ namespace DevExpress.XtraRichEdit
         /// <summary>Prints the document on a printer (the default one unless printerName is given).</summary>
         internal static void Print(Document d, string printerName, string title)
         {
-            var pages = DocLayout.Run(d);
-            int k = 0;
-            using (var pd = new PrintDocument { DocumentName = title ?? "Document" })
+            using (var pd = PrintDocumentOf(d, title))
             {
                 if (!string.IsNullOrEmpty(printerName)) pd.PrinterSettings.PrinterName = printerName;
-                var sz = d.SectionList[0].Page.SizePt;
-                pd.DefaultPageSettings.Landscape = d.SectionList[0].Page.Landscape;
-                pd.DefaultPageSettings.PaperSize = new PaperSize("Document", (int)(Math.Min(sz.Width, sz.Height) * 100 / 72), (int)(Math.Max(sz.Width, sz.Height) * 100 / 72));
-                pd.OriginAtMargins = false;
-                pd.PrintPage += (s, e) =>
-                {
-                    e.Graphics.PageUnit = GraphicsUnit.Point;
-                    Draw(e.Graphics, pages[k], k + 1, pages.Count);
-                    k++;
-                    e.HasMorePages = k < pages.Count;
-                };
                 pd.Print();
             }
+        }
+
+        /// <summary>A PrintDocument that prints the document's pages, laid out when printing starts.</summary>
+        internal static PrintDocument PrintDocumentOf(Document d, string title)
+        {
+            List<LaidPage> pages = null;
+            int k = 0;
+            var pd = new PrintDocument { DocumentName = title ?? "Document" };
+            var sz = d.SectionList[0].Page.SizePt;
+            pd.DefaultPageSettings.Landscape = d.SectionList[0].Page.Landscape;
+            pd.DefaultPageSettings.PaperSize = new PaperSize("Document", (int)(Math.Min(sz.Width, sz.Height) * 100 / 72), (int)(Math.Max(sz.Width, sz.Height) * 100 / 72));
+            pd.OriginAtMargins = false;
+            pd.BeginPrint += (s, e) => { pages = DocLayout.Run(d); k = 0; };
+            pd.PrintPage += (s, e) =>
+            {
+                e.Graphics.PageUnit = GraphicsUnit.Point;
+                Draw(e.Graphics, pages[k], k + 1, pages.Count);
+                k++;
+                e.HasMorePages = k < pages.Count;
+            };
+            return pd;
         }
     }
 }

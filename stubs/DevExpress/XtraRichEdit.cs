@@ -53,15 +53,24 @@ namespace DevExpress.XtraRichEdit
         private readonly Func<Document> doc;
         internal DocumentLayout(Func<Document> d) { doc = d; }
         /// <summary>Page index (from 0), or Nothing past the last page.</summary>
+        private System.Collections.Generic.List<LaidPage> laid;
+        private int laidVersion = -1;
+        private System.Collections.Generic.List<LaidPage> Pages()
+        {
+            var d = doc();
+            if (laid == null || laidVersion != d.Version) { laid = DocLayout.Run(d); laidVersion = d.Version; }
+            return laid;
+        }
+
         public LayoutPage GetPage(int pageIndex)
         {
-            var pages = DocLayout.Run(doc());
+            var pages = Pages();
             if (pageIndex < 0 || pageIndex >= pages.Count) return null;
             var p = pages[pageIndex];
             int s = Math.Max(0, p.Start);
             return new LayoutPage(pageIndex, s, Math.Max(0, p.End - s));
         }
-        public int GetPageCount() => DocLayout.Run(doc()).Count;
+        public int GetPageCount() => Pages().Count;
     }
 
     /// <summary>A document without a window: build, load, save and export it.</summary>
@@ -152,6 +161,9 @@ namespace DevExpress.XtraRichEdit
         public void ExportToPdf(Stream stream) { TakeEdits(); PageRenderer.ExportPdf(document, stream); }
         public void Print() { TakeEdits(); PageRenderer.Print(document, null, FindForm()?.Text); }
         public void CreateNewDocument() { viewEdited = false; document.Reset(); ShowDocument(); }
+
+        /// <summary>A PrintDocument that prints the document's pages (for a printing link).</summary>
+        internal System.Drawing.Printing.PrintDocument CreatePrintDocument() { TakeEdits(); return PageRenderer.PrintDocumentOf(document, FindForm()?.Text); }
 
         /// <summary>The document's pages as pictures (for a print preview).</summary>
         internal System.Collections.Generic.List<Bitmap> PagePictures(float dpi) { TakeEdits(); return PageRenderer.Pictures(document, dpi); }
