@@ -112,6 +112,7 @@ namespace DevExpress.XtraRichEdit
         private int updates;
         private bool showing, viewEdited, refreshPending;
         internal int[] ViewMap = new int[0];
+        private string shownRtf;
 
         public RichEditControl()
         {
@@ -187,8 +188,8 @@ namespace DevExpress.XtraRichEdit
             try
             {
                 var rtf = RtfWriter.Write(document, true, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible, out ViewMap);
-                try { base.Rtf = rtf; }
-                catch (Exception) { base.Text = document.Text.Replace("\r\n", "\n"); }
+                try { base.Rtf = rtf; shownRtf = base.Rtf; }
+                catch (Exception) { base.Text = document.Text.Replace("\r\n", "\n"); shownRtf = null; }
                 viewEdited = false;
             }
             finally { showing = false; }
@@ -219,6 +220,15 @@ namespace DevExpress.XtraRichEdit
             var d = new Document();
             try { RtfReader.Read(d, base.Rtf); }
             catch (Exception) { d.Reset(); d.AppendText(base.Text); }
+            if (TakeFormatting(d))
+            {
+                // the box already shows the document: only the map from the box to the document is made again
+                bool grid = Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible;
+                RtfWriter.Write(document, true, grid, out ViewMap);
+                shownRtf = base.Rtf;
+                if (RtfWriter.ViewText(document, grid).TrimEnd('\n') != base.Text.Replace("\r", "").TrimEnd('\n')) ShowDocument();
+                return;
+            }
             var keep = document.SectionList[0];
             document.BeginUpdate();
             document.Delete(document.Range);
@@ -230,6 +240,54 @@ namespace DevExpress.XtraRichEdit
             try { document.EndUpdate(); }
             finally { showing = false; }
             ShowDocument();
+        }
+
+        /// <summary>Takes the user's change into the document in place, keeping tables, pictures and fields: the box's
+        /// text is compared with what it was shown; the one stretch that differs replaces the document's characters
+        /// there (unless it crosses a table cell's end), and formatting changed in the box is taken character by
+        /// character. False when the change cannot be placed so.</summary>
+        private bool TakeFormatting(Document shown)
+        {
+            if (shownRtf == null) return false;
+            var before = new Document();
+            try { RtfReader.Read(before, shownRtf); }
+            catch (Exception) { return false; }
+            string Plain(Document x) { var sb = new StringBuilder(); foreach (var n in x.Nodes) sb.Append(n is ParaNode ? '\n' : n.Ch); return sb.ToString().TrimEnd('\n'); }
+            string now = Plain(shown), was = Plain(before);
+            if (was != RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible).TrimEnd('\n')) return false;
+            int p = 0, s = 0;
+            while (p < was.Length && p < now.Length && was[p] == now[p]) p++;
+            while (s < was.Length - p && s < now.Length - p && was[was.Length - 1 - s] == now[now.Length - 1 - s]) s++;
+            int delTo = was.Length - s;
+            if (delTo > ViewMap.Length || p > ViewMap.Length) return false;
+            int ms = p < ViewMap.Length ? ViewMap[p] : document.Nodes.Count - 1;
+            int me = delTo > p ? ViewMap[delTo - 1] + 1 : ms;
+            for (int k = ms; k < me; k++)
+                if (document.Nodes[k] is ParaNode pn && pn.Cell != null && pn.Cell.End == pn) return false;
+
+            document.BeginUpdate();
+            void Format(int oldIndex, int newIndex)
+            {
+                var to = document.Nodes[ViewMap[oldIndex]];
+                if (shown.Nodes[newIndex] is ParaNode || to is ParaNode || to is PictureNode || to is FieldNode || to.Ch != now[newIndex]) return;
+                Eff a = before.Effective(before, oldIndex), e = shown.Effective(shown, newIndex);
+                var r = to.Run;
+                if (a.Font != e.Font) r.FontName = e.Font;
+                if (a.Size != e.Size) r.FontSize = e.Size;
+                if (a.Bold != e.Bold) r.Bold = e.Bold;
+                if (a.Italic != e.Italic) r.Italic = e.Italic;
+                if (a.Underline != e.Underline) r.Underline = e.Underline ? UnderlineType.Single : UnderlineType.None;
+                if (a.Color != e.Color) r.ForeColor = e.Color;
+            }
+            for (int i = 0; i < p; i++) Format(i, i);
+            for (int k = 1; k <= s; k++) Format(was.Length - k, now.Length - k);
+            if (me > ms) document.Delete(new DocumentRange(document, ms, me - ms));
+            string typed = now.Substring(p, now.Length - s - p);
+            if (typed.Length > 0) document.InsertText(new DocumentPosition(ms), typed);
+            showing = true;
+            try { document.EndUpdate(); }
+            finally { showing = false; }
+            return true;
         }
 
         /// <summary>The document position of the caret.</summary>
