@@ -42,15 +42,6 @@ Module Enums
 
 End Module
 
-''' <summary>
-''' The two unit systems of udtGlobal.iUnits (Imports DorriVan.Units): 0 inches, 1 centimetres.
-''' </summary>
-Module Units
-    Friend Enum BothUnits
-        cUS = 0
-        cMetric = 1
-    End Enum
-End Module
 
 ''' <summary>
 ''' Program flags beyond the editions of EnumProgramFlag (Imports DorriVan.ProgramFlags); cSP, the

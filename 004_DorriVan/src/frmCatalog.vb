@@ -63,9 +63,7 @@ Partial Public Class frmCatalog
     Private sTabSelected As String
 
     ''' <summary>
-    ''' ReadOnly means this field can be set only here or in a constructor of this class. No
-    ''' initializer is given, so it stays Nothing unless a constructor assigns it, and later code
-    ''' cannot change it.
+    ''' The catalog page that GenerateCatalogHTML writes and the catalog tab shows.
     ''' </summary>
-    Private ReadOnly sHTMLCatalog As String
+    Private ReadOnly sHTMLCatalog As String = gsSystemPath & "\Contents\HTML\catalog.htm"
 End Class

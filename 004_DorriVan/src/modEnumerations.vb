@@ -7,6 +7,12 @@ Option Explicit On
 ''' </summary>
 Module modEnumerations
 
+    ''' <summary>The two unit systems of udtGlobal.iUnits: 0 inches, 1 centimetres.</summary>
+    Friend Enum BothUnits
+        cUS = 0
+        cMetric = 1
+    End Enum
+
     ''' <summary>giGarmentType codes (the StyleOptions.GarmentType column: 1, 2, 4, 5, 6, 9); None/Invalid are no type; Collar and Accessory are the save screen's names for the accessory pieces.</summary>
     Friend Enum GarmentType
         FitGarments = 1

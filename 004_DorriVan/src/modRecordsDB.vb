@@ -70,7 +70,7 @@ Module modRecordsDB
             Dim oDa As New SqlCeDataAdapter(sSQL, oCn)
             If oParams IsNot Nothing Then
                 For Each kv In oParams
-                    oDa.SelectCommand.Parameters.AddWithValue("@" & kv.Key, kv.Value)
+                    oDa.SelectCommand.Parameters.AddWithValue("@" & kv.Key, If(kv.Value, DBNull.Value))
                 Next
             End If
             oDa.Fill(dt)
@@ -86,7 +86,7 @@ Module modRecordsDB
             Dim oCmd As New SqlCeCommand(sSQL, oCn)
             If oParams IsNot Nothing Then
                 For Each kv In oParams
-                    oCmd.Parameters.AddWithValue("@" & kv.Key, kv.Value)
+                    oCmd.Parameters.AddWithValue("@" & kv.Key, If(kv.Value, DBNull.Value))
                 Next
             End If
             oCn.Open()

@@ -256,21 +256,11 @@ Module modSettings
     End Sub
 
     ''' <summary>
-    ''' Runs an UPDATE of the row ID = 0 with the named parameters given as name/value pairs.
+    ''' Writes the values into the row ID = 0 of a table of the charts database (columns the table
+    ''' has not got are left out).
     ''' </summary>
     Private Sub UpdateRow(ByVal sTable As String, ByVal oValues As Dictionary(Of String, Object))
-        Dim sSet As New List(Of String)
-        Using oCn As New SqlCeConnection(gsChartsData)
-            Dim oCmd As New SqlCeCommand()
-            oCmd.Connection = oCn
-            For Each kv In oValues
-                sSet.Add(kv.Key & " = @" & kv.Key)
-                oCmd.Parameters.AddWithValue("@" & kv.Key, If(kv.Value, ""))
-            Next
-            oCmd.CommandText = "UPDATE " & sTable & " SET " & String.Join(", ", sSet) & " WHERE ID = 0"
-            oCn.Open()
-            oCmd.ExecuteNonQuery()
-        End Using
+        UpdateRecord(gsChartsData, sTable, oValues, Params("ID", 0))
     End Sub
 
     ''' <summary>

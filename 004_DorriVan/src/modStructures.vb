@@ -778,6 +778,7 @@ Module modStructures
         Friend BClosure As Integer              ' Back closure style: 0 = Dart, 1 = Exposed Zip, 2 = Lapped Zipper, 3 = button
         Friend LClosure As Integer              ' lower closure style 
         Friend FDarts As Integer                ' front dart
+        Friend FBustDartLength As Integer       ' front bust dart length option
         Friend BDarts As Integer                ' back dart
         Friend LDarts As Integer                ' lower dart
         Friend NumFTorsoDarts As Integer        ' number of front torso darts 

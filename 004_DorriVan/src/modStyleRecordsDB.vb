@@ -81,17 +81,30 @@ Module modStyleRecordsDB
     ''' udtStyleText and udtSetting.
     ''' </summary>
     Friend Sub LoadStyleRecord()
+        LoadStyleRows(gsChartsData)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the wild style udtStyle.StyleName of garment type giGarmentType from the wild styles
+    ''' database (the same three tables) and marks it as a wild style.
+    ''' </summary>
+    Friend Sub LoadWildStylesRecord()
+        LoadStyleRows(gsStylesData)
+        udtStyle.WildStyle = True
+    End Sub
+
+    Private Sub LoadStyleRows(ByVal sConnection As String)
         Dim dt As DataTable
         Try
-            dt = SelectRows(gsChartsData, "SELECT * FROM StyleOptions WHERE " & KeyClause(StyleKeys()), StyleKeys())
+            dt = SelectRows(sConnection, "SELECT * FROM StyleOptions WHERE " & KeyClause(StyleKeys()), StyleKeys())
             If dt.Rows.Count = 0 Then Exit Sub
             udtStyle = CType(RecordToStructure(dt.Rows(0), udtStyle, sStyleKeyFields), NewStyle)
-            If Not IsDBNull(dt.Rows(0).Item("Active")) Then udtStyle.StyleActive = CBool(dt.Rows(0).Item("Active"))
+            If dt.Columns.Contains("Active") AndAlso Not IsDBNull(dt.Rows(0).Item("Active")) Then udtStyle.StyleActive = CBool(dt.Rows(0).Item("Active"))
 
-            dt = SelectRows(gsChartsData, "SELECT * FROM StyleText WHERE " & KeyClause(StyleKeys()), StyleKeys())
+            dt = SelectRows(sConnection, "SELECT * FROM StyleText WHERE " & KeyClause(StyleKeys()), StyleKeys())
             If dt.Rows.Count > 0 Then udtStyleText = CType(RecordToStructure(dt.Rows(0), udtStyleText, sStyleKeyFields), NewStyleText)
 
-            dt = SelectRows(gsChartsData, "SELECT * FROM StyleSettings WHERE " & KeyClause(StyleKeys()), StyleKeys())
+            dt = SelectRows(sConnection, "SELECT * FROM StyleSettings WHERE " & KeyClause(StyleKeys()), StyleKeys())
             If dt.Rows.Count > 0 Then udtSetting = CType(RecordToStructure(dt.Rows(0), udtSetting, sStyleKeyFields), NewStyleSetting)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
@@ -112,15 +125,16 @@ Module modStyleRecordsDB
     End Sub
 
     ''' <summary>
-    ''' Fills the save screen's list with the saved styles of the current garment type, in name order.
+    ''' Fills the style list of the screen shown (lstStyles: the save or the style name screen) with the
+    ''' saved styles of the current garment type, in name order.
     ''' </summary>
     Friend Sub LoadStyleNameListBox()
         Try
-            frmSave.lstStyles.Items.Clear()
+            lstStyles.Items.Clear()
             Dim dt As DataTable = SelectRows(gsChartsData, "SELECT StyleName FROM StyleOptions WHERE GarmentType = @GarmentType ORDER BY StyleName",
                                              Params("GarmentType", giGarmentType))
             For Each r As DataRow In dt.Rows
-                frmSave.lstStyles.Items.Add(CStr(r.Item("StyleName")))
+                lstStyles.Items.Add(CStr(r.Item("StyleName")))
             Next
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
