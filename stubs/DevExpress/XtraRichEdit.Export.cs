@@ -21,7 +21,7 @@ namespace DevExpress.XtraRichEdit
 {
     internal static class RtfWriter
     {
-        /// <summary>RTF of a document. forView: for the control's box (tables as tab-separated rows, no pictures or
+        /// <summary>RTF of a document. forView: for the control's box (tables as rows of cells, no pictures or
         /// package), with map giving the document position of each character the box shows.</summary>
         internal static string Write(Document d, bool forView, bool gridLines, out int[] map)
         {
@@ -67,9 +67,10 @@ namespace DevExpress.XtraRichEdit
                         bool lastInRow = p.Cell.Row.LastCell == p.Cell;
                         if (forView)
                         {
-                            body.Append(lastInRow ? "\\par\n" : gridLines ? " | " : "\\tab ");
+                            // cells side by side, three characters apart (Mono's box misplaces text after a tab)
+                            body.Append(lastInRow ? "\\par\n" : gridLines ? " | " : "   ");
                             mp.Add(i);
-                            if (!lastInRow && gridLines) { mp.Add(i); mp.Add(i); }
+                            if (!lastInRow) { mp.Add(i); mp.Add(i); }
                         }
                         else
                         {
@@ -129,13 +130,13 @@ namespace DevExpress.XtraRichEdit
             return sb.ToString();
         }
 
-        /// <summary>The plain text the control's box shows for a document (tables as tab-separated rows).</summary>
+        /// <summary>The plain text the control's box shows for a document (a table row as one line of its cells).</summary>
         internal static string ViewText(Document d, bool gridLines)
         {
             var sb = new StringBuilder();
             foreach (var n in d.Nodes)
             {
-                if (n is ParaNode p) sb.Append(p.Cell != null && p.Cell.End == p && p.Cell.Row.LastCell != p.Cell ? (gridLines ? " | " : "\t") : "\n");
+                if (n is ParaNode p) sb.Append(p.Cell != null && p.Cell.End == p && p.Cell.Row.LastCell != p.Cell ? (gridLines ? " | " : "   ") : "\n");
                 else if (n is FieldNode) sb.Append('#');
                 else if (!(n is PictureNode)) sb.Append(n.Ch);
             }

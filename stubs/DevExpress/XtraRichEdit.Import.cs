@@ -135,10 +135,11 @@ namespace DevExpress.XtraRichEdit
             return root;
         }
 
-        internal static void Read(Document d, string html, string folder)
+        /// <summary>Reads HTML into the document; pictures are sized at dpi pixels to the inch.</summary>
+        internal static void Read(Document d, string html, string folder, int dpi)
         {
             var root = Parse(html ?? "");
-            var w = new Walker { B = new DocBuilder(d), Folder = folder };
+            var w = new Walker { B = new DocBuilder(d), Folder = folder, PointsPerPixel = 72f / (dpi > 0 ? dpi : 96) };
             w.Walk(root, new RunProps(), new ParaProps(), false);
             if (!w.B.AtParagraphStart) w.B.SetParagraph(w.LastPara, null);
             w.B.TrimEnd();
@@ -149,6 +150,7 @@ namespace DevExpress.XtraRichEdit
         {
             internal DocBuilder B;
             internal string Folder;
+            internal float PointsPerPixel = 0.75f;
             internal ParaProps LastPara = new ParaProps();
             private bool pendingSpace;
 
@@ -280,11 +282,11 @@ namespace DevExpress.XtraRichEdit
                 try { img = Image.FromStream(new MemoryStream(File.ReadAllBytes(file))); }
                 catch (ArgumentException) { return; }
                 var n = new PictureNode(run.Clone(), img);
-                n.Size = new SizeF(img.Width * 0.75f, img.Height * 0.75f);
+                n.Size = new SizeF(img.Width * PointsPerPixel, img.Height * PointsPerPixel);
                 if (float.TryParse(e.A("width"), NumberStyles.Float, CultureInfo.InvariantCulture, out float w) && w > 0)
                 {
                     float h = float.TryParse(e.A("height"), NumberStyles.Float, CultureInfo.InvariantCulture, out float hh) && hh > 0 ? hh : w * img.Height / img.Width;
-                    n.Size = new SizeF(w * 0.75f, h * 0.75f);
+                    n.Size = new SizeF(w * PointsPerPixel, h * PointsPerPixel);
                 }
                 B.Add(n);
                 pendingSpace = false;

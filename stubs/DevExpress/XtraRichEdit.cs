@@ -1,7 +1,7 @@
 // Stands in for DevExpress.XtraRichEdit (RichEditControl, RichEditDocumentServer and their options and events).
 // Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text and export as
-// PDF. The control is a RichTextBox that shows the document (tables as tab-separated rows); what the user types there
-// is taken back into the document (as formatted paragraphs) before it is saved, exported or read.
+// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells); what the user types there
+// is taken back into the document before it is saved, exported or read.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -211,8 +211,8 @@ namespace DevExpress.XtraRichEdit
             base.OnTextChanged(e);
         }
 
-        /// <summary>Takes what the user changed in the box into the document (as paragraphs of formatted text;
-        /// the box shows tables as rows of text, so they come back as such).</summary>
+        /// <summary>Takes what the user changed in the box into the document: in place where it can (see
+        /// TakeFormatting), else the document becomes the box's paragraphs of formatted text.</summary>
         internal void TakeEdits()
         {
             if (!viewEdited || showing) return;
@@ -342,7 +342,12 @@ namespace DevExpress.XtraRichEdit
                 switch (format)
                 {
                     case DocumentFormat.OpenXml: DocxIO.Read(d, new MemoryStream(bytes)); break;
-                    case DocumentFormat.Html: HtmlImporter.Read(d, Decode(bytes, (HtmlDocumentImporterOptions)options), folder); break;
+                    case DocumentFormat.Html:
+                        {
+                            var ho = (HtmlDocumentImporterOptions)options;
+                            HtmlImporter.Read(d, Decode(bytes, ho), folder, ho.ImageScalingDpi);
+                            break;
+                        }
                     case DocumentFormat.Rtf: RtfReader.Read(d, Encoding.Default.GetString(bytes)); break;
                     default: d.AppendText(Decode(bytes, options as HtmlDocumentImporterOptions)); break;
                 }
