@@ -140,7 +140,11 @@ namespace DevExpress.XtraRichEdit
         {
             var root = Parse(html ?? "");
             var w = new Walker { B = new DocBuilder(d), Folder = folder, PointsPerPixel = 72f / (dpi > 0 ? dpi : 96) };
-            w.Walk(root, new RunProps(), new ParaProps(), false);
+            w.ReadStyleSheets(root);
+            var run = new RunProps();
+            var para = new ParaProps();
+            w.Rule("body", run, ref para);
+            w.Walk(root, run, para, false);
             if (!w.B.AtParagraphStart) w.B.SetParagraph(w.LastPara, null);
             w.B.TrimEnd();
             w.B.TrimEnd();
@@ -153,6 +157,47 @@ namespace DevExpress.XtraRichEdit
             internal float PointsPerPixel = 0.75f;
             internal ParaProps LastPara = new ParaProps();
             private bool pendingSpace;
+
+            private readonly Dictionary<string, string> rules = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+
+            /// <summary>Collects the rules of the page's style sheets (linked files that exist, and style elements):
+            /// selectors of a tag, a class or a tag with a class.</summary>
+            internal void ReadStyleSheets(El root)
+            {
+                var css = new StringBuilder();
+                void Find(El e)
+                {
+                    if (e.Tag == "style") foreach (var k in e.Kids) if (k.Tag == null) css.Append(k.Text).Append('\n');
+                    if (e.Tag == "link" && (e.A("rel") ?? "").ToLowerInvariant().Contains("stylesheet") && LocalFile(e.A("href")) is string f)
+                        css.Append(File.ReadAllText(f)).Append('\n');
+                    foreach (var k in e.Kids) Find(k);
+                }
+                Find(root);
+                string text = Regex.Replace(css.ToString(), @"/\*.*?\*/", "", RegexOptions.Singleline);
+                foreach (Match m in Regex.Matches(text, @"([^{}]+)\{([^}]*)\}"))
+                    foreach (var sel in m.Groups[1].Value.Split(','))
+                    {
+                        string key = sel.Trim();
+                        if (key.Length == 0 || key.Contains(" ") || key.Contains(":") || key.Contains(">")) continue;
+                        rules[key] = rules.TryGetValue(key, out var old) ? old + ";" + m.Groups[2].Value : m.Groups[2].Value;
+                    }
+            }
+
+            /// <summary>Applies the style-sheet rule of a selector, if there is one.</summary>
+            internal void Rule(string selector, RunProps r, ref ParaProps p)
+            {
+                if (rules.TryGetValue(selector, out var decl)) Style(decl, r, ref p);
+            }
+
+            /// <summary>The local file a page's link or picture points to (relative to the page's folder).</summary>
+            private string LocalFile(string src)
+            {
+                if (string.IsNullOrEmpty(src)) return null;
+                string path = src;
+                if (src.StartsWith("file:", StringComparison.OrdinalIgnoreCase)) { try { path = new Uri(src).LocalPath; } catch (UriFormatException) { } }
+                var tries = new[] { path, Path.Combine(Folder ?? "", path), Path.Combine(Folder ?? "", path.Replace('\\', '/')), path.Replace('\\', '/') };
+                return tries.FirstOrDefault(f => { try { return File.Exists(f); } catch (ArgumentException) { return false; } });
+            }
 
             private void Break(ParaProps para, RunProps run)
             {
@@ -213,6 +258,8 @@ namespace DevExpress.XtraRichEdit
                 }
                 string cls = (e.A("class") ?? "").ToLowerInvariant();
                 if (cls.Contains("bold")) r.Bold = true;
+                Rule(e.Tag, r, ref p);
+                foreach (var c in cls.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries)) { Rule("." + c, r, ref p); Rule(e.Tag + "." + c, r, ref p); }
                 if (Blocks.Contains(e.Tag))
                 {
                     if (cls.Contains("center") || (e.A("align") ?? "").ToLowerInvariant() == "center") { p = p.Clone(); p.Alignment = ParagraphAlignment.Center; }
@@ -239,7 +286,7 @@ namespace DevExpress.XtraRichEdit
                 try { return ColorTranslator.FromHtml(v.Trim()); } catch (Exception) { return null; }
             }
 
-            private static void Style(string css, RunProps r, ref ParaProps p)
+            internal static void Style(string css, RunProps r, ref ParaProps p)
             {
                 if (string.IsNullOrEmpty(css)) return;
                 foreach (var decl in css.Split(';'))
@@ -256,9 +303,12 @@ namespace DevExpress.XtraRichEdit
                         case "font-family": r.FontName = kv[1].Split(',')[0].Trim().Trim('"', '\''); break;
                         case "font-size":
                             {
-                                var m = Regex.Match(v, @"([0-9.]+)\s*(pt|px)?");
+                                var m = Regex.Match(v, @"^([0-9.]+)\s*(pt|px|em|rem|%)?$");
                                 if (m.Success && float.TryParse(m.Groups[1].Value, NumberStyles.Float, CultureInfo.InvariantCulture, out float sz))
-                                    r.FontSize = m.Groups[2].Value == "px" ? sz * 0.75f : sz;
+                                {
+                                    string u = m.Groups[2].Value;
+                                    r.FontSize = u == "px" || u == "" ? sz * 0.75f : u == "em" || u == "rem" ? (r.FontSize ?? 12) * sz : u == "%" ? (r.FontSize ?? 12) * sz / 100f : sz;
+                                }
                                 break;
                             }
                         case "text-align":
@@ -271,12 +321,7 @@ namespace DevExpress.XtraRichEdit
 
             private void Picture(El e, RunProps run)
             {
-                string src = e.A("src");
-                if (string.IsNullOrEmpty(src)) return;
-                string path = src;
-                if (src.StartsWith("file:", StringComparison.OrdinalIgnoreCase)) { try { path = new Uri(src).LocalPath; } catch (UriFormatException) { } }
-                var tries = new[] { path, Path.Combine(Folder ?? "", path), Path.Combine(Folder ?? "", path.Replace('\\', '/')), path.Replace('\\', '/') };
-                string file = tries.FirstOrDefault(f => { try { return File.Exists(f); } catch (ArgumentException) { return false; } });
+                string file = LocalFile(e.A("src"));
                 if (file == null) return;
                 Image img;
                 try { img = Image.FromStream(new MemoryStream(File.ReadAllBytes(file))); }
@@ -326,7 +371,10 @@ namespace DevExpress.XtraRichEdit
                         if (!B.AtParagraphStart) B.SetParagraph(LastPara, null);
                         else if (B.Pos > 0 && B.Doc.Nodes[B.Pos - 1] is ParaNode pm && pm.Cell == cell && B.Pos == B.Doc.IndexOf(cell.End))
                         {
-                            // an empty paragraph left at the end of the cell
+                            // an empty paragraph left at the end of the cell: the last paragraph's mark gives way to the
+                            // cell's own end mark, which takes its formatting
+                            cell.End.Para = pm.Para;
+                            cell.End.Run = pm.Run;
                             B.Doc.Nodes.RemoveAt(B.Pos - 1);
                             B.Pos--;
                         }
