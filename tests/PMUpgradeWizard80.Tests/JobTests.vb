@@ -88,6 +88,8 @@ Public Class JobTests
                               Wizard.Show()
                               Wizard.btnHelp.PerformClick()
                               Assert.True(drv.HelpShown)
+                              ' The help window disposes itself on Close; the main window is usable again.
+                              Assert.True(Wizard.Enabled)
                           End Using
                       End Sub)
         Dim sHtml As String = File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Help.html"))
