@@ -921,6 +921,21 @@ namespace DevExpress.XtraRichEdit.API.Native
             Changed();
         }
 
+        /// <summary>The blocks of the text in order: each paragraph outside tables (its first character and its mark)
+        /// and each table (with the index of its first character).</summary>
+        internal IEnumerable<(int Start, int Mark, Table Table)> Blocks()
+        {
+            int i = 0;
+            while (i < Nodes.Count)
+            {
+                int mark = i;
+                while (!(Nodes[mark] is ParaNode)) mark++;
+                var t = ((ParaNode)Nodes[mark]).Cell?.Table;
+                yield return (i, mark, t);
+                i = t != null ? IndexOf(t.LastRow.LastCell.End) + 1 : mark + 1;
+            }
+        }
+
         internal void SortTables() => TableList.Sort((a, b) => IndexOf(a.RowList[0].CellList[0].End).CompareTo(IndexOf(b.RowList[0].CellList[0].End)));
 
         /// <summary>Inserts text at pos: "\r\n", "\r" or "\n" end a paragraph (the new mark takes the formatting and

@@ -297,23 +297,8 @@ namespace DevExpress.XtraRichEdit
         /// <summary>Writes the paragraphs and tables of a sub-document into a body or footer.</summary>
         private static void Blocks(SubDocument sub, OpenXmlPart part, OpenXmlCompositeElement into, ref int ids)
         {
-            var nodes = sub.Nodes;
-            int i = 0;
-            while (i < nodes.Count)
-            {
-                int mark = i;
-                while (!(nodes[mark] is ParaNode)) mark++;
-                var pn = (ParaNode)nodes[mark];
-                if (pn.Cell != null)
-                {
-                    var t = pn.Cell.Table;
-                    into.Append(TableXml(sub, t, part, ref ids));
-                    i = sub.IndexOf(t.LastRow.LastCell.End) + 1;
-                    continue;
-                }
-                into.Append(ParagraphXml(sub, i, mark, part, ref ids));
-                i = mark + 1;
-            }
+            foreach (var (start, mark, table) in sub.Blocks().ToList())
+                into.Append(table != null ? (OpenXmlElement)TableXml(sub, table, part, ref ids) : ParagraphXml(sub, start, mark, part, ref ids));
         }
 
         private static W.Paragraph ParagraphXml(SubDocument sub, int s, int mark, OpenXmlPart part, ref int ids)

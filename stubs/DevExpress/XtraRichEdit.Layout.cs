@@ -151,21 +151,10 @@ namespace DevExpress.XtraRichEdit
                 bottom = Math.Min(bottom, pageSize.Height - sec.Margins.FooterOffset - fh - 4);
             }
             NewPage();
-            var nodes = doc.Nodes;
-            int i = 0;
-            while (i < nodes.Count)
+            foreach (var (i, mark, table) in doc.Blocks().ToList())
             {
-                int mark = i;
-                while (!(nodes[mark] is ParaNode)) mark++;
-                var pn = (ParaNode)nodes[mark];
-                if (pn.Cell != null)
-                {
-                    var t = pn.Cell.Table;
-                    PlaceTable(doc, t);
-                    i = doc.IndexOf(t.LastRow.LastCell.End) + 1;
-                    continue;
-                }
-                var para = doc.ParagraphFormat(pn);
+                if (table != null) { PlaceTable(doc, table); continue; }
+                var para = doc.ParagraphFormat((ParaNode)doc.Nodes[mark]);
                 y += para.Before;
                 foreach (var line in LayoutLines(doc, i, mark, width - para.Left - para.Right, para))
                 {
@@ -177,7 +166,6 @@ namespace DevExpress.XtraRichEdit
                 }
                 y += para.After;
                 FloatingPictures(doc, i, mark);
-                i = mark + 1;
             }
             foreach (var p in pages) AddFooter(p, footer, sec);
         }
