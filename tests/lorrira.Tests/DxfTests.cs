@@ -100,7 +100,6 @@ namespace lorrira.Tests
             DXFParse parse = new DXFParse();
             DBase back = new DBase();
             Assert.True(parse.Parse(ref back, path));
-            Assert.Equal("AC1015", parse.m_HeaderVars["$ACADVER"]);
             AssertSameGeometry(db, back, -5, -9.2);
         }
 

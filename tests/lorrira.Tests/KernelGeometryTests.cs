@@ -79,7 +79,6 @@ namespace lorrira.Tests
             pl.AddPoint(new Point2D(0, 3));
             pl.SetClosed(true);
             Assert.Equal(12.0, pl.GetLength(), 9);
-            Assert.Equal(6.0, pl.GetArea(ref db), 9);
         }
 
         [Fact]

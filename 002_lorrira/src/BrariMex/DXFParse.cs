@@ -1,5 +1,4 @@
 using System;
-using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
 using lorrira;
@@ -7,8 +6,8 @@ using lorrira;
 namespace BrariMex
 {
     /// <summary>
-    /// Reads a DXF file (R11 or R2000, as the two writers write them) into a DBase: the header
-    /// variables, the layer table, the blocks as symbol definitions and the entities. It reads
+    /// Reads a DXF file (R11 or R2000, as the two writers write them) into a DBase: the layer
+    /// table, the blocks as symbol definitions and the entities. It reads
     /// group code/value pairs and hands each section's pairs, ENDSEC included, to that section's
     /// parser; sections it does not know are skipped.
     /// </summary>
@@ -24,9 +23,6 @@ namespace BrariMex
         /// at a point); null leaves them where they are.
         /// </summary>
         public Matrix m_Transform = null;
-        public Dictionary<string, string> m_HeaderVars = new Dictionary<string, string>();
-        public int m_EntityCount = 0;
-        public int m_DefCount = 0;
 
         public DXFParse()
         {
@@ -103,7 +99,6 @@ namespace BrariMex
         {
             switch (name)
             {
-                case "HEADER": return new HeaderSectionParser();
                 case "TABLES": return new TablesSectionParser();
                 case "BLOCKS": return new BlocksSectionParser();
                 case "ENTITIES": return m_DefsOnly ? null : new EntitiesSectionParser();

@@ -5,29 +5,6 @@ using lorrira;
 namespace BrariMex
 {
     /// <summary>
-    /// HEADER: keeps the first value of each $ variable (e.g. $ACADVER).
-    /// </summary>
-    internal class HeaderSectionParser : ISectionParser
-    {
-        private string m_Var;
-
-        public void ParseGroupCode(DXFParse parse, int groupcode, string value)
-        {
-            if (groupcode == 9)
-            {
-                m_Var = value;
-            }
-            else if (m_Var != null && groupcode != 0)
-            {
-                if (!parse.m_HeaderVars.ContainsKey(m_Var))
-                {
-                    parse.m_HeaderVars[m_Var] = value;
-                }
-            }
-        }
-    }
-
-    /// <summary>
     /// TABLES: a LAYER record whose colour (62) is negative turns that layer off.
     /// </summary>
     internal class TablesSectionParser : ISectionParser
@@ -95,7 +72,6 @@ namespace BrariMex
                     db.m_SymDefs.NewDef(m_Name, new Point2D(m_X, m_Y));
                     db.m_EntitySection = false;
                     db.m_DefSectionName = m_Name;
-                    parse.m_DefCount++;
                 }
             }
             Entity e = m_Reader.Feed(db, groupcode, value);
@@ -137,7 +113,6 @@ namespace BrariMex
                 }
                 db.m_EntitySection = true;
                 db.Add(ref e);
-                parse.m_EntityCount++;
             }
         }
     }

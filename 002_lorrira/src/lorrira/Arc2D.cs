@@ -130,15 +130,6 @@ namespace lorrira
         }
 
         /// <summary>
-        /// Area of the circular sector.
-        /// </summary>
-        public override double GetArea(ref DBase DB)
-        {
-            double r = GetRadius();
-            return Math.Abs(GetSweep()) * r * r / 2;
-        }
-
-        /// <summary>
         /// A mirror (negative determinant) turns the direction around.
         /// </summary>
         public override Entity Clone(Matrix M)

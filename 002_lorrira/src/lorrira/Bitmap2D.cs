@@ -14,12 +14,6 @@ namespace lorrira
         [NonSerialized]
         private Image m_Image;
 
-        public Bitmap2D()
-        {
-            m_Points.Add(new Point2D());
-            m_Points.Add(new Point2D());
-        }
-
         public Bitmap2D(string path, Point2D ll, Point2D ur)
         {
             m_Path = path;
@@ -44,12 +38,6 @@ namespace lorrira
             B.m_Image = m_Image;
             B.AssignBaseProperties(this);
             return B;
-        }
-
-        public override double GetArea(ref DBase DB)
-        {
-            BRect2D r = new BRect2D(m_Points[0], m_Points[1]);
-            return r.Width() * r.Height();
         }
 
         /// <summary>

@@ -9,12 +9,6 @@ namespace lorrira
     [Serializable]
     public class Line2D : Entity
     {
-        public Line2D()
-        {
-            m_Points.Add(new Point2D());
-            m_Points.Add(new Point2D());
-        }
-
         public Line2D(Point2D p0, Point2D p1)
         {
             m_Points.Add(new Point2D(p0));

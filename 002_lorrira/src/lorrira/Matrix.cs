@@ -16,11 +16,6 @@ namespace lorrira
         {
         }
 
-        public Matrix(Matrix M)
-        {
-            m11 = M.m11; m12 = M.m12; m21 = M.m21; m22 = M.m22; dx = M.dx; dy = M.dy;
-        }
-
         public static Matrix operator *(Matrix A, Matrix B)
         {
             Matrix R = new Matrix();

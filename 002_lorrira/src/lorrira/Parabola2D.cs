@@ -11,13 +11,6 @@ namespace lorrira
     [Serializable]
     public class Parabola2D : Entity
     {
-        public Parabola2D()
-        {
-            m_Points.Add(new Point2D());
-            m_Points.Add(new Point2D());
-            m_Points.Add(new Point2D());
-        }
-
         public Parabola2D(Point2D p0, Point2D p1, Point2D p2)
         {
             m_Points.Add(new Point2D(p0));

@@ -61,11 +61,6 @@ namespace lorrira
             return new BRect2D(m_wll, m_wur);
         }
 
-        public double GetScale()
-        {
-            return m_Scale;
-        }
-
         /// <summary>
         /// A world length in pixels (unrounded).
         /// </summary>
@@ -90,11 +85,6 @@ namespace lorrira
         public Point2D ScreenToWorld(Point p)
         {
             return new Point2D(m_wll.x + (p.X - iwll.x) / m_Scale, m_wll.y + (iwll.y - p.Y) / m_Scale);
-        }
-
-        public double ScreenToWorld(int pixels)
-        {
-            return pixels / m_Scale;
         }
 
         /// <summary>

@@ -46,19 +46,9 @@ namespace lorrira
             return new Point2D(a.x + b.x, a.y + b.y);
         }
 
-        public static Point2D operator -(Point2D a, Point2D b)
-        {
-            return new Point2D(a.x - b.x, a.y - b.y);
-        }
-
         public static Point2D operator /(Point2D p, double d)
         {
             return new Point2D(p.x / d, p.y / d);
-        }
-
-        public override string ToString()
-        {
-            return "(" + x + "," + y + ")";
         }
     }
 

@@ -9,11 +9,6 @@ namespace lorrira
     [Serializable]
     public class PointEnt2D : Entity
     {
-        public PointEnt2D()
-        {
-            m_Points.Add(new Point2D());
-        }
-
         public PointEnt2D(Point2D p)
         {
             m_Points.Add(new Point2D(p));

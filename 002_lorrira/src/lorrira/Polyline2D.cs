@@ -73,24 +73,6 @@ namespace lorrira
             return len;
         }
 
-        /// <summary>
-        /// Shoelace area of the outline (absolute value), 0 when open.
-        /// </summary>
-        public override double GetArea(ref DBase DB)
-        {
-            if (!m_Closed)
-            {
-                return 0;
-            }
-            double a = 0;
-            for (int i = 0; i < m_Points.Count; i++)
-            {
-                Point2D p = m_Points[i], q = m_Points[(i + 1) % m_Points.Count];
-                a += p.x * q.y - q.x * p.y;
-            }
-            return Math.Abs(a) / 2;
-        }
-
         public override Point2DArray GeneratePoints(ref DBase DB, double dt)
         {
             return Outline();

@@ -16,11 +16,6 @@ namespace lorrira
         protected double m_Angle = 0.0;
         protected string m_Font = "Arial";
 
-        public Text2D()
-        {
-            m_Points.Add(new Point2D());
-        }
-
         public Text2D(Point2D p, string text, double height, double angle)
         {
             m_Points.Add(new Point2D(p));

@@ -12,7 +12,6 @@ namespace lorrira
     {
         public int m_State = 0;
         public int m_StateCount = 0;
-        public bool m_Done = false;
         public string m_Message = "";
         public EntList m_Rubber = new EntList();
         [NonSerialized]
@@ -64,7 +63,6 @@ namespace lorrira
         /// </summary>
         public void IAmDone(string message)
         {
-            m_Done = true;
             m_Message = message;
             if (m_ToolMgr != null)
             {

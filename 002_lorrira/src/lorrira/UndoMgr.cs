@@ -14,7 +14,6 @@ namespace lorrira
         [Serializable]
         private class UndoGroup
         {
-            public int m_Op;
             public List<Entity> m_Added = new List<Entity>();
             public List<Entity> m_Originals = new List<Entity>();
         }
@@ -32,16 +31,6 @@ namespace lorrira
             m_Next = 0;
         }
 
-        public bool CanUndo()
-        {
-            return m_Next > 0;
-        }
-
-        public bool CanRedo()
-        {
-            return m_Next < m_Groups.Count;
-        }
-
         /// <summary>
         /// Starts a group and drops what could be redone. A group with nothing recorded yet is
         /// reused, so calling this twice in a row makes one undo step.
@@ -54,12 +43,10 @@ namespace lorrira
                 UndoGroup last = m_Groups[m_Next - 1];
                 if (last.m_Added.Count == 0 && last.m_Originals.Count == 0)
                 {
-                    last.m_Op = op;
                     return;
                 }
             }
             UndoGroup g = new UndoGroup();
-            g.m_Op = op;
             m_Groups.Add(g);
             m_Next = m_Groups.Count;
         }
