@@ -67,15 +67,24 @@ namespace DevExpress.XtraRichEdit.API.Native
     /// <summary>A picture: inline, or floating at an offset from the page's top left corner (sizes in points).</summary>
     internal sealed class PictureNode : Node
     {
+        /// <summary>The picture's bytes: JPEG for a JPEG picture, else PNG.</summary>
         internal byte[] Png;
+        internal bool IsJpeg => Png.Length > 2 && Png[0] == 0xFF && Png[1] == 0xD8;
         internal SizeF Size;
         internal bool Floating;
         internal float OffsetX, OffsetY;
         internal PictureNode(RunProps run, Image img) : base('\uFFFC', run)
         {
-            using (var ms = new MemoryStream()) { img.Save(ms, System.Drawing.Imaging.ImageFormat.Png); Png = ms.ToArray(); }
+            var format = img.RawFormat.Guid == System.Drawing.Imaging.ImageFormat.Jpeg.Guid ? System.Drawing.Imaging.ImageFormat.Jpeg : System.Drawing.Imaging.ImageFormat.Png;
+            using (var ms = new MemoryStream()) { img.Save(ms, format); Png = ms.ToArray(); }
+            Size = SizeOf(img);
+        }
+
+        /// <summary>A picture's own size in points (at its resolution, else 96 dots per inch).</summary>
+        internal static SizeF SizeOf(Image img)
+        {
             float dx = img.HorizontalResolution > 1 ? img.HorizontalResolution : 96, dy = img.VerticalResolution > 1 ? img.VerticalResolution : 96;
-            Size = new SizeF(img.Width * 72f / dx, img.Height * 72f / dy);
+            return new SizeF(img.Width * 72f / dx, img.Height * 72f / dy);
         }
         internal PictureNode(RunProps run, byte[] png, SizeF size) : base('\uFFFC', run) { Png = png; Size = size; }
         internal Image ToImage() => Image.FromStream(new MemoryStream(Png));

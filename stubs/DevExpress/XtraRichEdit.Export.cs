@@ -92,7 +92,7 @@ namespace DevExpress.XtraRichEdit
                 if (n is PictureNode pic)
                 {
                     if (!forView)
-                        body.Append("{\\pict\\pngblip\\picwgoal" + (int)(pic.Size.Width * 20) + "\\pichgoal" + (int)(pic.Size.Height * 20) + "\n" + BitConverter.ToString(pic.Png).Replace("-", "") + "}");
+                        body.Append("{\\pict" + (pic.IsJpeg ? "\\jpegblip" : "\\pngblip") + "\\picwgoal" + (int)(pic.Size.Width * 20) + "\\pichgoal" + (int)(pic.Size.Height * 20) + "\n" + BitConverter.ToString(pic.Png).Replace("-", "") + "}");
                 }
                 else if (n is FieldNode f)
                 {
@@ -317,7 +317,7 @@ namespace DevExpress.XtraRichEdit
                 var n = sub.Nodes[i];
                 if (n is PictureNode pic)
                 {
-                    var ip = AddImage(part, pic.Png);
+                    var ip = AddImage(part, pic.Png, pic.IsJpeg);
                     p.Append(new W.Run(RunProps(n.Run), new W.Drawing(DrawingXml(pic, part.GetIdOfPart(ip), ids++))));
                     i++;
                     continue;
@@ -347,9 +347,10 @@ namespace DevExpress.XtraRichEdit
             return p;
         }
 
-        private static ImagePart AddImage(OpenXmlPart part, byte[] png)
+        private static ImagePart AddImage(OpenXmlPart part, byte[] png, bool jpeg)
         {
-            ImagePart ip = part is MainDocumentPart m ? m.AddImagePart(ImagePartType.Png) : ((FooterPart)part).AddImagePart(ImagePartType.Png);
+            var type = jpeg ? ImagePartType.Jpeg : ImagePartType.Png;
+            ImagePart ip = part is MainDocumentPart m ? m.AddImagePart(type) : ((FooterPart)part).AddImagePart(type);
             using (var s = new MemoryStream(png)) ip.FeedData(s);
             return ip;
         }
@@ -442,6 +443,8 @@ namespace DevExpress.XtraRichEdit
         // -------------------------------------------------------------- reading
         internal static void Read(Document d, Stream stream)
         {
+            fieldCode = null;
+            inFieldResult = false;
             var ms = new MemoryStream();
             stream.CopyTo(ms);
             ms.Position = 0;
@@ -614,8 +617,8 @@ namespace DevExpress.XtraRichEdit
             if (end) b.Paragraph(pp, markRun); else b.SetParagraph(pp, markRun);
         }
 
-        private static string fieldCode;
-        private static bool inFieldResult;
+        [ThreadStatic] private static string fieldCode;
+        [ThreadStatic] private static bool inFieldResult;
 
         private static void ReadInline(DocBuilder b, OpenXmlElementList kids, OpenXmlPart part, Dictionary<string, StyleBase> styles, ParaProps pp, RunProps markRun)
         {
@@ -673,7 +676,8 @@ namespace DevExpress.XtraRichEdit
             using (var s = ip.GetStream()) { var m = new MemoryStream(); s.CopyTo(m); bytes = m.ToArray(); }
             Image img;
             try { img = Image.FromStream(new MemoryStream(bytes)); } catch (ArgumentException) { return; }
-            var n = new PictureNode(rp, img);
+            bool pngOrJpeg = bytes.Length > 3 && (bytes[0] == 0x89 && bytes[1] == (byte)'P' || bytes[0] == 0xFF && bytes[1] == 0xD8);
+            var n = pngOrJpeg ? new PictureNode(rp, bytes, PictureNode.SizeOf(img)) : new PictureNode(rp, img);
             var ext = dr.Descendants<Dw.Extent>().FirstOrDefault();
             if (ext?.Cx != null && ext.Cy != null) n.Size = new SizeF(ext.Cx.Value / Emu, ext.Cy.Value / Emu);
             var anchor = dr.Descendants<Dw.Anchor>().FirstOrDefault();

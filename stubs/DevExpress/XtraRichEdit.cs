@@ -122,7 +122,7 @@ namespace DevExpress.XtraRichEdit
             document.ContentChanged += (s, e) => DocumentChanged();
             Options.TableOptions.Changed = ShowDocument;
             Options.HorizontalScrollbar.Changed = Options.VerticalScrollbar.Changed = ApplyScrollBars;
-            Appearance.Text.Changed += (s, e) => { if (Appearance.Text.HasFont) Font = Appearance.Text.Font; };
+            Appearance.Text.Changed += (s, e) => { if (Appearance.Text.HasFont) { Font = Appearance.Text.Font; ShowDocument(); } };
         }
 
         /// <summary>The document (what the user typed is taken into it first).</summary>
