@@ -88,7 +88,7 @@ Module Settings
         ' A line width of zero is raised to 1.
         If udtPrint.LineWidth = 0 Then udtPrint.LineWidth = 1
 
-        Obj.Layer = LayerNum.Text
+        Obj.Layer = 0
 
         Call GetScreenResolution()
 
@@ -107,8 +107,8 @@ Module Settings
 
     End Sub
     ''' <summary>
-    ''' Writes back the paths, open-file state, text options and window state. Units, skin and print
-    ''' options are not written by this statement.
+    ''' Writes back the paths, open-file state, text options, window state, units and the print
+    ''' marks option. Skin and the other print options are not written by this statement.
     ''' </summary>
     Friend Sub UpdateSettings()
         Dim myConnection As New SqlCeConnection(gsChartsData)
@@ -121,7 +121,7 @@ Module Settings
             ' TextAngle and TextHeight are formatted with the invariant culture, so the decimal
             ' separator is always a dot whatever the user's locale. For example, 12.5 is written
             ' as "12.5", not "12,5".
-            mySQL = "UPDATE Settings SET LastSavePath = @LastSavePath, LastOpenPath = @LastOpenPath, OpenYC = '" & udtGlobal.OpenYC & "', IsLayout = '" & udtGlobal.IsLayout & "', OpenStyleName = @OpenStyleName, YCTextColor = " & udtText.TextColor.ToArgb & ", YCTextAngle = " & udtText.TextAngle.ToString(Globalization.CultureInfo.InvariantCulture) & ", YCFontName = @YCFontName, YCTextHeight = " & udtText.TextHeight.ToString(Globalization.CultureInfo.InvariantCulture) & ", YCWindowState = " & udtGlobal.WindowState & "WHERE ID = " & 0
+            mySQL = "UPDATE Settings SET LastSavePath = @LastSavePath, LastOpenPath = @LastOpenPath, OpenYC = '" & udtGlobal.OpenYC & "', IsLayout = '" & udtGlobal.IsLayout & "', OpenStyleName = @OpenStyleName, YCTextColor = " & udtText.TextColor.ToArgb & ", YCTextAngle = " & udtText.TextAngle.ToString(Globalization.CultureInfo.InvariantCulture) & ", YCFontName = @YCFontName, YCTextHeight = " & udtText.TextHeight.ToString(Globalization.CultureInfo.InvariantCulture) & ", YCWindowState = " & udtGlobal.WindowState & ", Units = @Units, PrintMarks = @PrintMarks WHERE ID = " & 0
             myCommand.CommandText = mySQL
             ' A Nothing string is stored as "". On the next load, an empty path is replaced by the
             ' default folder.
@@ -129,6 +129,8 @@ Module Settings
             myCommand.Parameters.AddWithValue("@LastOpenPath", If(udtGlobal.LastOpenPath, ""))
             myCommand.Parameters.AddWithValue("@OpenStyleName", If(udtGlobal.OpenStyleName, ""))
             myCommand.Parameters.AddWithValue("@YCFontName", If(udtText.FontName, ""))
+            myCommand.Parameters.AddWithValue("@Units", udtGlobal.iUnits)
+            myCommand.Parameters.AddWithValue("@PrintMarks", udtPrint.PrintMarks)
             myCommand.ExecuteNonQuery()
         Catch ex As Exception
             Dim sProcName As String
@@ -265,7 +267,7 @@ Module Settings
             myConnection.Open()
             ' Only the row with ID 0 is updated. If that row is missing, nothing is saved and no
             ' error is raised.
-            mySQL = "UPDATE Config SET WindowState = " & udtGlobal.WindowState & ", formDockerX = " & udtGlobal.formDockerPt.X & ", formDockerY = " & udtGlobal.formDockerPt.Y & ", formTextX = " & udtGlobal.formTextPt.X & ", formTextY = " & udtGlobal.formTextPt.Y & "WHERE ID = " & 0
+            mySQL = "UPDATE Config SET WindowState = " & udtGlobal.WindowState & ", formDockerX = " & udtGlobal.formDockerPt.X & ", formDockerY = " & udtGlobal.formDockerPt.Y & ", formTextX = " & udtGlobal.formTextPt.X & ", formTextY = " & udtGlobal.formTextPt.Y & " WHERE ID = " & 0
             myCommand.CommandText = mySQL
             myCommand.ExecuteNonQuery()
         Catch ex As Exception

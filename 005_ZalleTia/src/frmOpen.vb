@@ -156,9 +156,9 @@ Public Class frmOpen
             folderInfo = driveList.Nodes.Add(TheDrives(i))
             folderInfo.Tag = TheDrives(i)
             SetTVIcon(folderInfo)
-            ' C:\ is selected by default. Selecting it raises AfterSelect, which fills its
-            ' subfolders and the file list.
-            If LCase(folderInfo.Tag) = "c:\" Then
+            ' C:\ (the root "/" where there are no drive letters) is selected by default. Selecting
+            ' it raises AfterSelect, which fills its subfolders and the file list.
+            If LCase(folderInfo.Tag) = "c:\" OrElse folderInfo.Tag = "/" Then
                 tvOpenFiles.SelectedNode = folderInfo
                 tvOpenFiles.SelectedNode.EnsureVisible()
                 tvOpenFiles.SelectedNode.Expand()
@@ -244,6 +244,7 @@ Public Class frmOpen
                 sFileName = sPathName & "\" & lvwFiles.SelectedItems(0).Text
                 sTempOpenPath = sPathName
                 sDeleteFileName = sFileName
+                bRecentFile = False
                 sExt = GetFileExtension(sFileName).ToLower()
                 bSuccess = CAD1.LoadLAS(sFileName)
                 CAD1.ZoomAllTool()
@@ -548,6 +549,7 @@ Public Class frmOpen
                 Hide()
                 sBackUpFileName = GetFileNameWithoutExtension(sFileName)
                 sFileExt = GetFileExtension(sFileName).ToLower()
+                sPathName = Path.GetDirectoryName(sFileName)
                 udtGlobal.LastOpenPath = sPathName
                 UpdateSettings()
             Else
@@ -613,7 +615,7 @@ Public Class frmOpen
                     frmYardage.sbDrawingName.Caption = "Drawing Name: " & gsDrawingName
                     gsBackUpName = sFileName
                     GetRecentFiles()
-                    WriteRecentFiles(gsDrawingName)
+                    WriteRecentFiles(sFileName)
                 Case 2084
                     If Not gActiveCAD.IsDrawingEmpty Then
                         bSuccess = gActiveCAD.SelectAll()

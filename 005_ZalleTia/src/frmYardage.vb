@@ -123,6 +123,8 @@ Public Class frmYardage
     ''' </summary>
     Private Sub frmYardage_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
+        ' Application.Exit below raises FormClosing again; once the close is decided it passes.
+        If gbProgramClosing Then Exit Sub
         Try
             ' Reset both flags so an earlier cancelled close does not carry over into this one.
             gbCancelExit = False

@@ -254,6 +254,22 @@ Module modCommands
                     gActiveCAD.RedrawTool()
                     glCurrUserTool = 0
 
+                Case 1069
+                    '* Edit Menu - Color Select: select every object with the color of the
+                    ' first selected one
+                    Dim lEHandle As Long, lRed As Integer, lGreen As Integer, lBlue As Integer
+                    bReturnValue = gActiveCAD.First(lEHandle)
+                    bReturnValue = gActiveCAD.FirstSelected(lEHandle)
+                    If bReturnValue Then
+                        gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
+                        bReturnValue = gActiveCAD.SetSelectionFilterByRGB(-1, -1, lRed, lGreen, lBlue, -1, -1)
+                        gActiveCAD.SetSelectionFilterActive(True)
+                        gActiveCAD.SelectAll()
+                        gActiveCAD.RedrawTool()
+                        gActiveCAD.SetSelectionFilterActive(False)
+                    End If
+                    glCurrUserTool = 0
+
                     '*LAYER DISPLAY MENU
                 Case 1082
                     ' Layer 41 matches lyStripes but is written as a literal here. It is unlocked

@@ -170,7 +170,7 @@ Module modFileTools
                     gActiveCAD.SetPrintScale(udtPrint.PrintScale)
                     gActiveCAD.SetPrintAllToBlack(udtPrint.AllToBlack)
                     gActiveCAD.SetPrintLineWidth(udtPrint.LineWidth)
-                    gActiveCAD.SetPrintHelpFile(gsSystemPath & "\Help\PMPrintHelp.htm")
+                    gActiveCAD.SetPrintHelpFile(gsPrintHelpHTML)
                     gActiveCAD.SetRestorePrintFolder(gsSystemPath & "\Contents\Reprints\YC\")
 
                     gActiveCAD.SetPrintSetup(True)
@@ -285,11 +285,13 @@ Module modFileTools
             ' Evaluation mode exits without asking to save.
             If Not gbRetailMode Then
                 Application.Exit()
+                Exit Sub
             End If
 
             ' An empty or unchanged drawing exits without a prompt.
             If gActiveCAD.IsDrawingEmpty Or gbDrawingHasChanged = False Then
                 Application.Exit()
+                Exit Sub
             End If
 
             sMsg = "Save drawing before closing?"
@@ -447,9 +449,8 @@ Module modFileTools
             bReturn = gActiveCAD.SaveLAS(sPathName & sFileName & "." & sExt)
 
             'get thumbnail image stored at PM_DESIGNER\Layouts\images SF#
-            sPathName = gsSystemPath & "\Layouts\Images\"
             ' The thumbnail is a .png with the same base name, written to Layouts\Images.
-            gActiveCAD.SaveBitmap(sPathName & sFileName & ".png", minX, minY)
+            gActiveCAD.SaveBitmap(gsSystemPath & "\Layouts\Images\" & sFileName & ".png", minX, minY)
 
             ' The undo index restarts at 0 after saving, as in OpenDrawing.
             giUndoLevel = 0

@@ -28,7 +28,7 @@ Module modMenuItems
         ' Without this, the <b>, <color> and <br> tags would show as literal text.
         superTooltip.AllowHtmlText = DefaultBoolean.True
 
-        toolTipItem.Font = New Drawing.Font(sFont, iSize, FontStyle.Regular)
+        toolTipItem.Font = New System.Drawing.Font(sFont, iSize, FontStyle.Regular)
 
         ' An item with no shortcut gives empty brackets, e.g. "Calculate ()". That is why many of
         ' the lookup keys end in "()".

@@ -224,7 +224,7 @@ CheckStripesInputExit:
 
         Try
 
-            With frmStripes
+            With frmSelectStripe
                 .lstStripes.Items.Clear()
 
                 sSQL = "SELECT * FROM Stripes"

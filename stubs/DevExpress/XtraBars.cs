@@ -122,7 +122,7 @@ namespace DevExpress.XtraBars
         protected virtual void OnItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
 
         /// <summary>A click on one of the item's ToolStripItems.</summary>
-        internal virtual void PerformClick()
+        public virtual void PerformClick()
         {
             if (enabled) OnItemClick(new ItemClickEventArgs(this));
         }
@@ -231,7 +231,7 @@ namespace DevExpress.XtraBars
 
         public BarButtonStyle ButtonStyle { get => buttonStyle; set { buttonStyle = value; Refresh(); } }
 
-        internal override void PerformClick()
+        public override void PerformClick()
         {
             if (!Enabled) return;
             if (buttonStyle == BarButtonStyle.Check || buttonStyle == BarButtonStyle.CheckDropDown) { down = !down; Refresh(); }
@@ -290,7 +290,7 @@ namespace DevExpress.XtraBars
 
         public event ItemClickEventHandler CheckedChanged;
 
-        internal override void PerformClick()
+        public override void PerformClick()
         {
             if (!Enabled) return;
             Checked = !Checked;

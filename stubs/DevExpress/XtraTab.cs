@@ -164,13 +164,16 @@ namespace DevExpress.XtraTab
         }
 
         /// <summary>Shows a page's image in its header through the control's image list.</summary>
+        private readonly System.Collections.Generic.List<Image> headerImageList = new System.Collections.Generic.List<Image>();
+
         internal void ShowImage(XtraTabPage page)
         {
             var img = page.ImageOptions.Image;
             if (img == null) { page.ImageIndex = -1; return; }
             if (headerImages == null) { headerImages = new ImageList { ColorDepth = ColorDepth.Depth32Bit }; ImageList = headerImages; }
-            int i = headerImages.Images.IndexOf(img);
-            if (i < 0) { headerImages.Images.Add(img); i = headerImages.Images.Count - 1; }
+            // ImageList.ImageCollection.IndexOf(Image) is not supported on Mono: the images added are kept here too.
+            int i = headerImageList.IndexOf(img);
+            if (i < 0) { headerImages.Images.Add(img); headerImageList.Add(img); i = headerImages.Images.Count - 1; }
             page.ImageIndex = i;
         }
 

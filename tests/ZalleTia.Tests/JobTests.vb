@@ -1,0 +1,387 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' One test a job, each through the program's own default forms and modules as a user meets them,
+''' from the start-up that My.MyApplication runs.
+''' </summary>
+Public Class JobTests
+
+    ' Start: no licence row, so the window opens in evaluation mode, and Open is refused there.
+    <Fact>
+    Public Sub Start_WithoutLicence_ShowsTheMainWindowInEvaluationMode()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Assert.True(Main.Visible)
+                              Assert.False(gbRetailMode)
+                              Assert.EndsWith(" - Evaluation", Main.Text)
+                              Main.btnOpen.PerformClick()
+                              Assert.Equal({"This program is running in evaluation mode.  A sample file has been provided."}, drv.Messages)
+                              Assert.False(Application.OpenForms.OfType(Of ZalleTia.frmOpen)().Any())
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Start: 003/004 ask for a style through Settings (OpenYC, OpenStyleName, LastSavePath); the
+    ' licensed program opens it at start and clears the request.
+    <Fact>
+    Public Sub Start_StyleRequested_OpensItAndClearsTheRequest()
+        Reset()
+        Dim sFolder As String = Path.Combine(SystemPath, "Patterns")
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, 10, 20, 8)
+                              cad.SaveLAS(Path.Combine(sFolder, "Blouse.las"))
+                          End Using
+                          Sql(ChartsDB, "UPDATE Settings SET OpenYC = 1, OpenStyleName = 'Blouse', LastSavePath = '" & sFolder & "';")
+                          LoadSettings()
+                          gbRetailMode = True
+                          Using drv As New FormDriver
+                              Main.Show()
+                              Assert.Equal({14}, Entities(Main.CAD1).Select(Function(x) x.Kind))
+                              Assert.Equal("Drawing Name: Blouse.las", Main.sbDrawingName.Caption)
+                              Assert.Empty(drv.Messages)
+                          End Using
+                      End Sub)
+        Assert.Equal("False|False", Sql(ChartsDB, "SELECT OpenYC, IsLayout FROM Settings;"))
+    End Sub
+
+    ' New: after Yes the drawing and the layout are cleared.
+    <Fact>
+    Public Sub New_Confirmed_ClearsTheDrawingAndTheLayout()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              gbLayoutSet = True
+                              Main.btnNew.PerformClick()
+                              Assert.Equal({Global.ZalleTia.My.Resources.str1000}, drv.Messages)
+                              Assert.True(Main.CAD1.IsDrawingEmpty)
+                              Assert.False(gbLayoutSet)
+                              Assert.Equal("", gsDrawingName)
+                              Assert.Equal("Drawing Name: Drawing 1", Main.sbDrawingName.Caption)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Open: a recent file is previewed in the open window and opened into the drawing; the recent
+    ' list keeps its full path.
+    <Fact>
+    Public Sub Open_RecentFile_PreviewsAndOpensIt()
+        Reset()
+        Dim sFile As String = Path.Combine(SystemPath, "Patterns", "Skirt.las")
+        Dim iPreview As Integer = -1
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, 10, 20, 8)
+                              AddPiece(cad, 30, 10, 10, 8)
+                              cad.SaveLAS(sFile)
+                          End Using
+                          Sql(ChartsDB, "UPDATE YCRecentFiles SET Recent1 = '" & sFile & "';")
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              drv.OnForm(Of ZalleTia.frmOpen)(Sub(f)
+                                                                  f.lstRecentFiles.SelectedIndex = 0
+                                                                  iPreview = Entities(f.CAD1).Count
+                                                                  f.btnOpen.PerformClick()
+                                                              End Sub)
+                              Main.btnOpen.PerformClick()
+                              Assert.Equal(2, iPreview)
+                              Assert.Equal(2, Entities(Main.CAD1).Count)
+                              Assert.Equal("Skirt", gsDrawingName)
+                          End Using
+                      End Sub)
+        Assert.Equal(sFile, Sql(ChartsDB, "SELECT Recent1 FROM YCRecentFiles;"))
+        Assert.Equal(Path.Combine(SystemPath, "Patterns"), Sql(ChartsDB, "SELECT LastOpenPath FROM Settings;"))
+    End Sub
+
+    ' Merge: the file picked is added beside the drawing.
+    <Fact>
+    Public Sub Merge_File_AddsItBesideTheDrawing()
+        Reset()
+        Dim sFile As String = Path.Combine(SystemPath, "Patterns", "Collar.las")
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, 10, 10, 5)
+                              cad.SaveLAS(sFile)
+                          End Using
+                          Sql(ChartsDB, "UPDATE YCRecentFiles SET Recent1 = '" & sFile & "';")
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              Dim sCaption As String = ""
+                              drv.OnForm(Of ZalleTia.frmOpen)(Sub(f)
+                                                                  sCaption = f.btnOpen.Caption
+                                                                  f.lstRecentFiles.SelectedIndex = 0
+                                                                  f.btnOpen.PerformClick()
+                                                              End Sub)
+                              Main.btnMerge.PerformClick()
+                              Assert.Equal("Merge", sCaption)
+                              Assert.Equal(2, Entities(Main.CAD1).Count)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Save As: the layout is written as Layouts\<name>.lyt with its thumbnail, and the name is kept.
+    <Fact>
+    Public Sub SaveAs_Name_WritesTheLayoutAndItsThumbnail()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              drv.OnForm(Of ZalleTia.frmSaveLayout)(Sub(f)
+                                                                        f.txtLayoutName.Text = "Dress"
+                                                                        f.btnSave.PerformClick()
+                                                                    End Sub)
+                              Main.btnSaveAs.PerformClick()
+                              Assert.Equal("Drawing Name: Dress", Main.sbDrawingName.Caption)
+                          End Using
+                      End Sub)
+        Assert.True(File.Exists(Path.Combine(SystemPath, "Layouts", "Dress.lyt")))
+        Assert.True(File.Exists(Path.Combine(SystemPath, "Layouts", "Images", "Dress.png")))
+        Assert.Equal(SystemPath & "\Layouts\Dress", Sql(ChartsDB, "SELECT YCLastSavedFile1 FROM Config;"))
+    End Sub
+
+    ' Save: a layout opened from its .lyt file is written back over it.
+    <Fact>
+    Public Sub Save_OpenedLayout_OverwritesItsFile()
+        Reset()
+        Dim sFile As String = Path.Combine(SystemPath, "Layouts", "Coat.lyt")
+        File.WriteAllText(sFile, "")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              gsDrawingName = "Coat.lyt"
+                              udtGlobal.CurrPath = SystemPath & "\Layouts\"
+                              Main.btnSave.PerformClick()
+                              Assert.Empty(drv.Messages)
+                          End Using
+                          Using cad As New CADEngine.NET.CADControl
+                              Assert.True(cad.LoadLAS(sFile))
+                              Assert.Single(Entities(cad))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Exit: a changed drawing asks once whether to save; No closes the program.
+    <Fact>
+    Public Sub Exit_ChangedDrawing_AsksOnceAndCloses()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              gbDrawingHasChanged = True
+                              drv.Answers.Enqueue(MsgNo)
+                              Main.btnExit.PerformClick()
+                              Application.DoEvents()
+                              Assert.Equal({"Save drawing before closing?"}, drv.Messages)
+                              Assert.False(Main.Visible)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Layout setup: Apply draws the fabric rectangle (layer 48) and turns on the layout tools.
+    <Fact>
+    Public Sub Setup_Apply_DrawsTheFabricRectangleAndEnablesTheTools()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 20, 20, 8)
+                              SetUpLayout(drv, 60, 72, True)
+                              Assert.Empty(drv.Messages)
+                              Assert.True(gbLayoutSet)
+                              Assert.Equal(60, udtLayout.FWidth)
+                              Assert.True(Main.CAD1.GetLayerHasData(48))
+                              Assert.True(Main.btnCalculate.Enabled AndAlso Main.btnText.Enabled AndAlso Main.btnRotate.Enabled)
+                              Assert.Equal("Spread Type: Folded", Main.lblSpreadType.Caption)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Calculate: the fabric length becomes the right edge of the pieces placed on the fabric.
+    <Fact>
+    Public Sub Calculate_PlacedPieces_ShowsTheCurrentLength()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 2, -2, 52, 20)
+                              AddPiece(Main.CAD1, 0, 40, 10, 10)
+                              SetUpLayout(drv, 60, 100)
+                              Main.btnCalculate.PerformClick()
+                              Assert.Equal(54, udtLayout.FLength)
+                              Assert.Equal("Current Length: 54 in / 1.5 yds", Main.lblCurrLengthIns.Caption)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Stripe/plaid setup: a stripe typed in is previewed on the setup's own drawing and saved.
+    <Fact>
+    Public Sub Stripes_Save_KeepsTheRecordAndLeavesTheLayoutAlone()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 20, 20, 8)
+                              Dim iPreview As Integer
+                              drv.OnForm(Of ZalleTia.frmStripes)(Sub(f)
+                                                                     f.txtStripeName.Text = "Gingham"
+                                                                     f.txtRepeatWidth.Text = "4"
+                                                                     f.txtRepeatLength.Text = "4"
+                                                                     f.txtNumVStripes.Text = "1"
+                                                                     f.txtNumHStripes.Text = "1"
+                                                                     f.txtWidth0.Text = "1"
+                                                                     f.cboWidth0.Color = Color.Red
+                                                                     f.txtLength0.Text = "2"
+                                                                     f.cboLength0.Color = Color.Blue
+                                                                     f.btnSave.PerformClick()
+                                                                     iPreview = Entities(f.CAD1).Count
+                                                                     f.btnDone.PerformClick()
+                                                                 End Sub)
+                              Main.btnStripes.PerformClick()
+                              Assert.Equal({"Save stripe/plaid record?", "Stripe/plaid record has been saved."}, drv.Messages)
+                              Assert.Equal(2, iPreview)
+                              Assert.Single(Entities(Main.CAD1))
+                              Assert.Same(Main.CAD1, gActiveCAD)
+                          End Using
+                      End Sub)
+        Assert.Equal("4.0|1|1|1.0|" & Color.Red.ToArgb() & "|2.0|" & Color.Blue.ToArgb(),
+                     Sql(ChartsDB, "SELECT RepeatWidth, NumVertStripes, NumHorzStripes, Width0, WidthColor0, Length0, LengthColor0 FROM Stripes WHERE StripeName = 'Gingham';"))
+    End Sub
+
+    ' Show stripe/plaid: the pattern picked is drawn over the fabric on layer 41; again hides it.
+    <Fact>
+    Public Sub ShowStripes_PatternPicked_DrawsItOnTheLayout()
+        Reset()
+        Sql(ChartsDB, "INSERT INTO Stripes (StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Plaid', 10, 10, 1, 1, 5, -65536, 5, -16776961);")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 20, 20, 8)
+                              SetUpLayout(drv, 40, 50)
+                              drv.OnForm(Of ZalleTia.frmSelectStripe)(Sub(f)
+                                                                          f.lstStripes.SelectedIndex = 0
+                                                                          f.btnOK.PerformClick()
+                                                                      End Sub)
+                              Main.btnShowStripes.PerformClick()
+                              Assert.True(Main.CAD1.GetLayerHasData(41))
+                              Assert.Equal(9, Entities(Main.CAD1).Where(Function(x) x.Layer = 41).Count())
+                              Main.btnShowStripes.PerformClick()
+                              Assert.False(Main.CAD1.GetLayerHasData(41))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Group and ungroup: the selected lines become one piece, and back after Yes.
+    <Fact>
+    Public Sub GroupThenUngroup_SelectedLines_MakesOnePieceAndBack()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Main.CAD1.AddLine(0, 0, 10, 0)
+                              Main.CAD1.AddLine(10, 0, 10, -5)
+                              Main.CAD1.SelectAll()
+                              Main.btnGroup.PerformClick()
+                              Assert.Equal({14}, Entities(Main.CAD1).Select(Function(x) x.Kind))
+                              Main.CAD1.SelectAll()
+                              Main.btnUngroup.PerformClick()
+                              Assert.Equal({"This command cannot be undone. Ungroup selected pattern(s)?"}, drv.Messages)
+                              Assert.Equal({1, 1}, Entities(Main.CAD1).Select(Function(x) x.Kind))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Copy, flip and rotate act on the selected pieces once a layout is set.
+    <Fact>
+    Public Sub CopyFlipRotate_SelectedPiece_TransformsIt()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, -2, 20, 8)
+                              SetUpLayout(drv, 60, 72)
+                              Dim hPiece As Integer = Entities(Main.CAD1).First(Function(x) x.Kind = 14).Handle
+                              Main.CAD1.SetSelected(hPiece, True)
+                              Main.btnFlipH.PerformClick()
+                              Dim sx, sy As Double
+                              Main.CAD1.GetSymScale(hPiece, sx, sy)
+                              Assert.Equal(-1, sx)
+                              Main.btnRotate.PerformClick()
+                              Assert.Equal(Math.PI / 4, Main.CAD1.GetSymAngle(hPiece), 6)
+                              Main.btnCopy.PerformClick()
+                              Assert.Equal(2, Entities(Main.CAD1).Where(Function(x) x.Kind = 14).Count())
+                              Assert.Empty(drv.Messages)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Select all, select multiple, colour select, delete and undo on the drawing.
+    <Fact>
+    Public Sub SelectDeleteUndo_OnTheDrawing_WorkAsTheirButtonsSay()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Main.CAD1.SetColor(-1, Color.Red)
+                              Main.CAD1.AddLine(0, 0, 10, 0)
+                              Main.CAD1.AddLine(0, 5, 10, 5)
+                              Main.CAD1.SetColor(-1, Color.Blue)
+                              Main.CAD1.AddLine(0, 10, 10, 10)
+                              Main.btnSelectAll.PerformClick()
+                              Assert.Equal(3, Main.CAD1.GetSelectionCount())
+                              ' Colour select: from one red line to both red lines
+                              Main.CAD1.DeSelectAll()
+                              Main.CAD1.SetSelected(Entities(Main.CAD1)(0).Handle, True)
+                              Main.btnColorSelect.PerformClick()
+                              Assert.Equal(2, Main.CAD1.GetSelectionCount())
+                              ' Select multiple: a second pick adds to the selection
+                              Main.CAD1.DeSelectAll()
+                              Main.btnSelectMult.Checked = True
+                              Main.CAD1.SelectObject(5, 0)
+                              Main.CAD1.SelectObject(5, 10)
+                              Assert.Equal(2, Main.CAD1.GetSelectionCount())
+                              Main.btnDel.PerformClick()
+                              Assert.Single(Entities(Main.CAD1))
+                              Main.btnUndo.PerformClick()
+                              Assert.Equal(3, Entities(Main.CAD1).Count)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Text: after the prompt, a click places the text typed in the text window.
+    <Fact>
+    Public Sub Text_ClickAndType_PlacesTheText()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, -2, 20, 8)
+                              SetUpLayout(drv, 60, 72)
+                              Main.btnText.PerformClick()
+                              Assert.Equal({"Click to place the text insertion point"}, drv.Messages)
+                              drv.OnForm(Of ZalleTia.frmTextEditor)(Sub(f)
+                                                                        f.txtText.Text = "Cut 2"
+                                                                        f.txtHeight.Text = "2"
+                                                                        f.btnOK.PerformClick()
+                                                                    End Sub)
+                              CADMouseDown(5, -30)
+                              Dim hText As Integer = Entities(Main.CAD1).Last(Function(x) x.Kind = 7).Handle
+                              Assert.Equal("Cut 2", Main.CAD1.GetTextString(hText))
+                              Assert.Equal(2, udtText.TextHeight)
+                          End Using
+                      End Sub)
+    End Sub
+
+End Class
