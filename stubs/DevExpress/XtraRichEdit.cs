@@ -110,7 +110,7 @@ namespace DevExpress.XtraRichEdit
     {
         private readonly Document document = new Document();
         private int updates;
-        private bool showing, viewEdited, refreshPending;
+        private bool showing, viewEdited, refreshPending, textAssigned;
         internal int[] ViewMap = new int[0];
         private string shownRtf;
 
@@ -161,7 +161,7 @@ namespace DevExpress.XtraRichEdit
         public void ExportToPdf(string fileName) { TakeEdits(); using (var s = File.Create(fileName)) PageRenderer.ExportPdf(document, s); }
         public void ExportToPdf(Stream stream) { TakeEdits(); PageRenderer.ExportPdf(document, stream); }
         public void Print() { TakeEdits(); PageRenderer.Print(document, null, FindForm()?.Text); }
-        public void CreateNewDocument() { viewEdited = false; document.Reset(); ShowDocument(); }
+        public void CreateNewDocument() { viewEdited = false; textAssigned = false; document.Reset(); ShowDocument(); }
 
         /// <summary>A PrintDocument that prints the document's pages (for a printing link).</summary>
         internal System.Drawing.Printing.PrintDocument CreatePrintDocument() { TakeEdits(); return PageRenderer.PrintDocumentOf(document, FindForm()?.Text); }
@@ -172,7 +172,7 @@ namespace DevExpress.XtraRichEdit
         private void DocumentChanged()
         {
             if (showing || updates > 0) return;
-            if (!IsHandleCreated) { viewEdited = false; return; }
+            if (!IsHandleCreated) { viewEdited = false; textAssigned = false; return; }
             if (refreshPending) return;
             refreshPending = true;
             BeginInvoke((Action)(() => { refreshPending = false; ShowDocument(); }));
@@ -183,12 +183,12 @@ namespace DevExpress.XtraRichEdit
         {
             // Mono's box re-applies its Font to all text when its handle is made, which fails on mixed fonts:
             // the document is put in once the handle exists (OnHandleCreated).
-            if (updates > 0 || !IsHandleCreated) { viewEdited = false; return; }
+            if (updates > 0 || !IsHandleCreated) { viewEdited = false; textAssigned = false; return; }
             showing = true;
             try
             {
                 var rtf = RtfWriter.Write(document, true, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible, out ViewMap);
-                try { base.Rtf = rtf; shownRtf = base.Rtf; }
+                try { base.Rtf = rtf; shownRtf = base.Rtf; textAssigned = false; }
                 catch (Exception) { base.Text = document.Text.Replace("\r\n", "\n"); shownRtf = null; }
                 viewEdited = false;
             }
@@ -198,8 +198,8 @@ namespace DevExpress.XtraRichEdit
         /// <summary>The text shown (before the box is shown: the document's text as the box will show it).</summary>
         public override string Text
         {
-            get => IsHandleCreated || viewEdited ? base.Text : RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible);
-            set => base.Text = value;
+            get => IsHandleCreated || textAssigned ? base.Text : RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible);
+            set { base.Text = value; textAssigned = true; viewEdited = !showing; }
         }
 
         /// <summary>Formatting was changed in the box (which raises no TextChanged): take it in before the next save.</summary>
@@ -309,7 +309,8 @@ namespace DevExpress.XtraRichEdit
         protected override void OnHandleCreated(EventArgs e)
         {
             base.OnHandleCreated(e);
-            if (!viewEdited) ShowDocument();
+            // the box shows the document unless text was put in it before it had a handle
+            if (!textAssigned) ShowDocument();
         }
     }
 
