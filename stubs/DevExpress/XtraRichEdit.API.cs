@@ -72,6 +72,10 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal bool IsJpeg => Png.Length > 2 && Png[0] == 0xFF && Png[1] == 0xD8;
         internal SizeF Size;
         internal bool Floating;
+        /// <summary>A floating picture given an offset is placed on the page there; one without stays where it is
+        /// anchored, taking its room in the text.</summary>
+        internal bool Positioned;
+        internal bool PlacedOnPage => Floating && Positioned;
         internal float OffsetX, OffsetY;
         internal PictureNode(RunProps run, Image img) : base('\uFFFC', run)
         {
@@ -409,8 +413,8 @@ namespace DevExpress.XtraRichEdit.API.Native
         private readonly SubDocument doc;
         internal readonly PictureNode Node;
         internal Shape(SubDocument d, PictureNode n) { doc = d; Node = n; }
-        public float OffsetX { get => doc.FromPt(Node.OffsetX); set { Node.OffsetX = doc.ToPt(value); doc.Changed(); } }
-        public float OffsetY { get => doc.FromPt(Node.OffsetY); set { Node.OffsetY = doc.ToPt(value); doc.Changed(); } }
+        public float OffsetX { get => doc.FromPt(Node.OffsetX); set { Node.OffsetX = doc.ToPt(value); Node.Positioned = true; doc.Changed(); } }
+        public float OffsetY { get => doc.FromPt(Node.OffsetY); set { Node.OffsetY = doc.ToPt(value); Node.Positioned = true; doc.Changed(); } }
         public PointF Offset { get => new PointF(OffsetX, OffsetY); set { OffsetX = value.X; OffsetY = value.Y; } }
         public SizeF Size
         {
@@ -1071,7 +1075,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     if (pn.Cell != null && p.Cell.End == p) pn.Cell.End = pn;
                     m = pn;
                 }
-                else if (n is PictureNode pic) m = new PictureNode(pic.Run.Clone(), pic.Png, pic.Size) { Floating = pic.Floating, OffsetX = pic.OffsetX, OffsetY = pic.OffsetY };
+                else if (n is PictureNode pic) m = new PictureNode(pic.Run.Clone(), pic.Png, pic.Size) { Floating = pic.Floating, Positioned = pic.Positioned, OffsetX = pic.OffsetX, OffsetY = pic.OffsetY };
                 else if (n is FieldNode f) m = new FieldNode(f.Run.Clone(), f.Code);
                 else m = new Node(n.Ch, n.Run.Clone());
                 copy.Add(m);

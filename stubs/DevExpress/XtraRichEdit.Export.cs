@@ -364,14 +364,14 @@ namespace DevExpress.XtraRichEdit
         private static string DrawingXml(PictureNode pic, string rid, int id)
         {
             long cx = (long)(pic.Size.Width * Emu), cy = (long)(pic.Size.Height * Emu);
-            string graphic = "<wp:extent cx=\"" + cx + "\" cy=\"" + cy + "\"/>" + (pic.Floating ? "<wp:wrapNone/>" : "") +
+            string graphic = "<wp:extent cx=\"" + cx + "\" cy=\"" + cy + "\"/>" + (pic.PlacedOnPage ? "<wp:wrapNone/>" : "") +
                 "<wp:docPr id=\"" + id + "\" name=\"Picture " + id + "\"/>" +
                 "<a:graphic xmlns:a=\"" + NsA + "\"><a:graphicData uri=\"" + NsPic + "\"><pic:pic xmlns:pic=\"" + NsPic + "\">" +
                 "<pic:nvPicPr><pic:cNvPr id=\"" + id + "\" name=\"Picture " + id + "\"/><pic:cNvPicPr/></pic:nvPicPr>" +
                 "<pic:blipFill><a:blip r:embed=\"" + rid + "\" xmlns:r=\"" + NsR + "\"/><a:stretch><a:fillRect/></a:stretch></pic:blipFill>" +
                 "<pic:spPr><a:xfrm><a:off x=\"0\" y=\"0\"/><a:ext cx=\"" + cx + "\" cy=\"" + cy + "\"/></a:xfrm><a:prstGeom prst=\"rect\"><a:avLst/></a:prstGeom></pic:spPr>" +
                 "</pic:pic></a:graphicData></a:graphic>";
-            string inner = pic.Floating
+            string inner = pic.PlacedOnPage
                 ? "<wp:anchor distT=\"0\" distB=\"0\" distL=\"0\" distR=\"0\" simplePos=\"0\" relativeHeight=\"1\" behindDoc=\"1\" locked=\"0\" layoutInCell=\"1\" allowOverlap=\"1\" xmlns:wp=\"" + NsWp + "\">" +
                   "<wp:simplePos x=\"0\" y=\"0\"/><wp:positionH relativeFrom=\"page\"><wp:posOffset>" + (long)(pic.OffsetX * Emu) + "</wp:posOffset></wp:positionH>" +
                   "<wp:positionV relativeFrom=\"page\"><wp:posOffset>" + (long)(pic.OffsetY * Emu) + "</wp:posOffset></wp:positionV>" + graphic + "</wp:anchor>"
@@ -684,6 +684,7 @@ namespace DevExpress.XtraRichEdit
             if (anchor != null)
             {
                 n.Floating = true;
+                n.Positioned = true;
                 float Off(OpenXmlElement pos) => pos?.Descendants<Dw.PositionOffset>().FirstOrDefault() is var po && po != null && long.TryParse(po.Text, out long v) ? v / Emu : 0;
                 n.OffsetX = Off(anchor.GetFirstChild<Dw.HorizontalPosition>());
                 n.OffsetY = Off(anchor.GetFirstChild<Dw.VerticalPosition>());

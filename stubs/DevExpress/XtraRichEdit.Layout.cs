@@ -208,7 +208,7 @@ namespace DevExpress.XtraRichEdit
         private void FloatingPictures(SubDocument sub, int s, int e)
         {
             for (int k = s; k < e; k++)
-                if (sub.Nodes[k] is PictureNode pic && pic.Floating)
+                if (sub.Nodes[k] is PictureNode pic && pic.PlacedOnPage)
                     page.Items.Add(new ImageItem { X = pic.OffsetX, Y = pic.OffsetY, W = pic.Size.Width, H = pic.Size.Height, Png = pic.Png });
         }
 
@@ -238,7 +238,7 @@ namespace DevExpress.XtraRichEdit
                 if (n is PictureNode pic)
                 {
                     i++;
-                    if (pic.Floating) continue;
+                    if (pic.PlacedOnPage) continue;
                     float pw = pic.Size.Width, ph = pic.Size.Height;
                     if (pw > w) { ph *= w / pw; pw = w; }
                     if (x + pw > w && line.Items.Count > 0) Finish(i - 1, false);
@@ -326,7 +326,7 @@ namespace DevExpress.XtraRichEdit
             float h = LayoutBlock(footer, 0, footer.Nodes.Count, width, items);
             float fy = p.Size.Height - sec.Margins.FooterOffset - h;
             Shift(items, left, fy, p.Items);
-            foreach (var pic in footer.Nodes.OfType<PictureNode>().Where(n => n.Floating))
+            foreach (var pic in footer.Nodes.OfType<PictureNode>().Where(n => n.PlacedOnPage))
                 p.Items.Add(new ImageItem { X = pic.OffsetX, Y = pic.OffsetY, W = pic.Size.Width, H = pic.Size.Height, Png = pic.Png });
         }
 
