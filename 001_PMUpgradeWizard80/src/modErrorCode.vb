@@ -6,12 +6,7 @@ Module modErrorCode
     ''' goes only to the dialog, and the closing row of asterisks goes only to the log.
     ''' </summary>
     Friend Sub GeneralError(ByVal routineName As String, ByVal theError As Exception)
-        Dim msg As String = "PatternMaster " & udtGlobal.ProgramShortName & " Upgrade Wizard" & vbCrLf
-        msg = msg & gsWinVer & vbCrLf
-        msg = msg & "Current Culture: " & gsCurrCulture & vbCrLf
-        msg = msg & "Date: " & DateString & " Time: " & TimeString & vbCrLf & vbCrLf
-        msg = msg & "Error " & Err.Number & ": " & routineName & vbCrLf
-        msg = msg & "Error: " & theError.Message & vbCrLf
+        Dim msg As String = ErrorHeader("Error ", routineName, theError)
         If theError.InnerException IsNot Nothing Then msg = msg & "Error - Inner: " & theError.InnerException.Message & vbCrLf
         msg = msg & "Source: " & theError.Source & vbCrLf
 
@@ -27,16 +22,25 @@ Module modErrorCode
     ''' "ND" marks these entries in the log.
     ''' </summary>
     Friend Sub GeneralErrorNoDialog(ByVal routineName As String, ByVal theError As Exception)
-        Dim msg As String = "PatternMaster " & udtGlobal.ProgramShortName & " Upgrade Wizard" & vbCrLf
-        msg = msg & gsWinVer & vbCrLf
-        msg = msg & "Current Culture: " & gsCurrCulture & vbCrLf
-        msg = msg & "Date: " & DateString & " Time: " & TimeString & vbCrLf & vbCrLf
-        msg = msg & "ND Error " & Err.Number & ": " & routineName & vbCrLf
-        msg = msg & "Error: " & theError.Message & vbCrLf
+        Dim msg As String = ErrorHeader("ND Error ", routineName, theError)
         msg = msg & "Source: " & theError.Source & vbCrLf
 
         ErrorLog(msg & vbCrLf & "*****************************************")
     End Sub
+
+    ''' <summary>
+    ''' The lines both reports start with: the program, the system, the time, the routine and the
+    ''' message. Err.Number is filled from the exception being handled.
+    ''' </summary>
+    Private Function ErrorHeader(ByVal sKind As String, ByVal routineName As String, ByVal theError As Exception) As String
+        Dim msg As String = "PatternMaster " & udtGlobal.ProgramShortName & " Upgrade Wizard" & vbCrLf
+        msg = msg & gsWinVer & vbCrLf
+        msg = msg & "Current Culture: " & gsCurrCulture & vbCrLf
+        msg = msg & "Date: " & DateString & " Time: " & TimeString & vbCrLf & vbCrLf
+        msg = msg & sKind & Err.Number & ": " & routineName & vbCrLf
+        msg = msg & "Error: " & theError.Message & vbCrLf
+        Return msg
+    End Function
 
     ''' <summary>
     ''' Appends one report to gsSystemPath\error.txt; the file only grows.

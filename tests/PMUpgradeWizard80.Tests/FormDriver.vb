@@ -20,6 +20,13 @@ Friend NotInheritable Class FormDriver
         oTimer.Start()
     End Sub
 
+    ''' <summary>Shows the wizard and picks the folder through Browse.</summary>
+    Friend Sub OpenAndBrowse(ByVal sFolder As String)
+        Wizard.Show()
+        BrowsePaths.Enqueue(sFolder)
+        Wizard.btnBrowse.PerformClick()
+    End Sub
+
     Private Sub oTimer_Tick(sender As Object, e As EventArgs) Handles oTimer.Tick
         Dim oForms As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not oBusy.Contains(f)).ToList()
         ' The message box comes first: it sits over the window that opened it.

@@ -27,9 +27,7 @@ Public Class JobTests
         Dim sOld As String = MakeOldFolder("BraleVex7", 7)
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
-                              Wizard.Show()
-                              drv.BrowsePaths.Enqueue(sOld)
-                              Wizard.btnBrowse.PerformClick()
+                              drv.OpenAndBrowse(sOld)
                               Assert.Equal(1, drv.Messages.Count)
                               Assert.Equal(sOld, Wizard.txtFolder.Text)
                               Assert.Equal(sOld, gsPathFROM)
@@ -47,9 +45,7 @@ Public Class JobTests
         Dim sOld As String = MakeOldFolder("BraleVex7", 7)
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
-                              Wizard.Show()
-                              drv.BrowsePaths.Enqueue(sOld)
-                              Wizard.btnBrowse.PerformClick()
+                              drv.OpenAndBrowse(sOld)
                               drv.Answers.Enqueue(MsgYes)
                               Wizard.btnUpgrade.PerformClick()
                               Assert.Equal(3, drv.Messages.Count)

@@ -46,19 +46,29 @@ Public Class RuleTests
                       End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Upgrade_FromV6_DropsTheProgramKeysAndSplitsOffThePhotos()
-        Reset()
-        Dim sOld As String = MakeOldFolder("BraleVex6", 6)
+    ''' <summary>
+    ''' Takes the folder as Browse does (VerifyPath, then gsPathFROM) and runs the upgrade; returns the
+    ''' messages shown.
+    ''' </summary>
+    Private Shared Function UpgradeFrom(ByVal sOld As String) As List(Of String)
+        Dim oMessages As New List(Of String)
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
                               Dim bValid As Boolean = False
                               VerifyPath(sOld, bValid)
                               gsPathFROM = sOld
                               BeginUpgrade()
-                              Assert.Equal({"Upgrade from PatternMaster 6 to PatternMaster v8 has been completed."}, drv.Messages.Select(Function(m) m.Split({vbNewLine}, StringSplitOptions.None)(0)))
+                              oMessages.AddRange(drv.Messages)
                           End Using
                       End Sub)
+        Return oMessages
+    End Function
+
+    <Fact>
+    Public Sub Upgrade_FromV6_DropsTheProgramKeysAndSplitsOffThePhotos()
+        Reset()
+        Dim sOld As String = MakeOldFolder("BraleVex6", 6)
+        Assert.Equal({"Upgrade from PatternMaster 6 to PatternMaster v8 has been completed."}, UpgradeFrom(sOld).Select(Function(m) m.Split({vbNewLine}, StringSplitOptions.None)(0)))
 
         For Each sTable In {"Charts", "StyleOptions", "StyleText", "StyleSettings", "StyleSettings2"}
             Assert.DoesNotContain("Program", Columns(ChartsDB, sTable))
@@ -78,20 +88,29 @@ Public Class RuleTests
         Reset("PMB")
         Dim sOld As String = MakeOldFolder("PMBoutique7", 7, "PMB",
             "CREATE TABLE PEStyles (Name NVARCHAR(100), LineType INT, Width INT, Color FLOAT); INSERT INTO PEStyles VALUES ('Mine', 1, 2, 3);")
-        RunOnUiThread(Sub()
-                          Using drv As New FormDriver
-                              Dim bValid As Boolean = False
-                              VerifyPath(sOld, bValid)
-                              gsPathFROM = sOld
-                              BeginUpgrade()
-                              Assert.Single(drv.Messages)
-                          End Using
-                      End Sub)
+        Assert.Single(UpgradeFrom(sOld))
 
         For Each sTable In {"StyleOptions", "StyleText", "StyleSettings", "StyleSettings2"}
             Assert.Equal("Blouse|21" & vbLf & "Skirt|3", Sql(ChartsDB, "SELECT StyleName, GarmentType FROM " & sTable & " ORDER BY StyleName;"))
         Next
         Assert.Equal("Mine|1|2|3.0", Sql(ChartsDB, "SELECT Name, LineType, Width, Color FROM PEStyles;"))
+    End Sub
+
+    <Fact>
+    Public Sub Upgrade_WithoutBackUpFolder_StopsBeforeTheDatabasesWithAnErrorReport()
+        Reset()
+        Directory.Delete(Path.Combine(SystemPath, "BackUp"))
+        Dim sOld As String = MakeOldFolder("BraleVex7", 7)
+
+        Dim oMessages As List(Of String) = UpgradeFrom(sOld)
+
+        ' The backup is not guarded, so the error ends the whole upgrade: no completion message, the
+        ' current database untouched, the report logged in error.txt.
+        Assert.Single(oMessages)
+        Assert.Matches("Error \d+: BeginUpgrade", oMessages(0))
+        Assert.Equal("0", Sql(ChartsDB, "SELECT COUNT(*) FROM Charts;"))
+        Assert.Matches("Error \d+: BeginUpgrade", File.ReadAllText(Path.Combine(SystemPath, "error.txt")))
+        Assert.False(Directory.Exists(Path.Combine(SystemPath, "Patterns")))
     End Sub
 
 End Class
