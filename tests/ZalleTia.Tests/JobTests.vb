@@ -384,4 +384,199 @@ Public Class JobTests
                       End Sub)
     End Sub
 
+    ' Print: after its questions the layout is printed from a copy, which the print window keeps
+    ' for reprints; the print help page is written where the print window looks for it.
+    <Fact>
+    Public Sub Print_Layout_PrintsACopyAndKeepsItForReprint()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              AddPiece(Main.CAD1, 0, -2, 20, 8)
+                              SetUpLayout(drv, 60, 72)
+                              gsDrawingName = "Skirt.las"
+                              drv.Answers.Enqueue(MsgNo)
+                              drv.Answers.Enqueue(MsgNo)
+                              drv.Answers.Enqueue(MsgYes)
+                              Main.btnPrint.PerformClick()
+                              Assert.Equal(3, drv.Messages.Count)
+                              Assert.Contains("PrintForm", drv.Shown)
+                              Assert.True(Main.CAD1.GetLayerHasData(48))
+                          End Using
+                      End Sub)
+        Assert.True(File.Exists(Path.Combine(SystemPath, "Contents", "HTML", "PMPrintHelp.htm")))
+        Assert.True(File.Exists(Path.Combine(SystemPath, "Contents", "Reprints", "YC", "Skirt.las")))
+        Assert.False(File.Exists(Path.Combine(SystemPath, "Contents", "Skirt.las")))
+    End Sub
+
+    ' Reprint: a print kept in Contents\Reprints\YC is picked and printed again.
+    <Fact>
+    Public Sub Reprint_KeptPrint_PrintsItAgain()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, 10, 20, 8)
+                              cad.SaveLAS(Path.Combine(SystemPath, "Contents", "Reprints", "YC", "Vest.las"))
+                          End Using
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              Dim sPicked As String = ""
+                              drv.OnForm(Of ZalleTia.frmReprint)(Sub(f)
+                                                                     f.lstFiles.SelectedIndex = 0
+                                                                     sPicked = f.lstFiles.Text
+                                                                     f.btnPrint.PerformClick()
+                                                                 End Sub)
+                              drv.Answers.Enqueue(MsgNo)
+                              Main.btnReprint.PerformClick()
+                              Assert.Equal("Vest.las", sPicked)
+                              Assert.Equal({"frmReprint", "frmDialog", "PrintForm"}, drv.Shown)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Registration marks: the button turns them on, says so, and the choice is kept at exit.
+    <Fact>
+    Public Sub PrintMarks_Toggle_TurnsThemOnAndKeepsIt()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              Main.btnPrintMarks.PerformClick()
+                              Assert.Equal({"Printing registration marks has been turned on"}, drv.Messages)
+                              Assert.Equal("Print Registration Marks - ON", Main.btnPrintMarks.Caption)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        LoadSettings()
+        Assert.True(udtPrint.PrintMarks)
+    End Sub
+
+    ' View/save layout details: the figures of the current layout and the fabric go into the
+    ' style's layout record.
+    <Fact>
+    Public Sub LayoutDetails_Save_StoresTheLayoutFigures()
+        Reset()
+        Sql(ChartsDB, "INSERT INTO StyleOptions VALUES ('Blouse', 2, 'True'); INSERT INTO Layouts (StyleName, GarmentType, LayoutName) VALUES ('Blouse', 2, 'Blouse1');")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, -2, 20, 8)
+                              SetUpLayout(drv, 45, 90)
+                              Dim sWidth As String = ""
+                              drv.OnForm(Of ZalleTia.frmLayoutDetails)(Sub(f)
+                                                                           f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
+                                                                           f.txtFabrics.Text = "Cotton lawn"
+                                                                           f.btnSave.PerformClick()
+                                                                           sWidth = f.lblWidth.Text
+                                                                           f.btnDone.PerformClick()
+                                                                       End Sub)
+                              Main.btnView.PerformClick()
+                              Assert.Equal("45", sWidth)
+                              Assert.Equal({"Save yardage details for BLOUSE?", "Yardage details for BLOUSE have been saved."}, drv.Messages)
+                          End Using
+                      End Sub)
+        Assert.Equal("45.0|90.0|0|Flat|Cotton lawn", Sql(ChartsDB, "SELECT Width, Length, iSpreadType, sSpreadType, Fabric FROM Layouts WHERE LayoutName = 'Blouse1';"))
+    End Sub
+
+    ' Layout information: the selected piece is listed in the information window.
+    <Fact>
+    Public Sub LayoutInformation_SelectedPiece_IsListed()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              Main.CAD1.SelectAll()
+                              Dim sInfo As String = ""
+                              drv.OnForm(Of ZalleTia.frmObjectInfo)(Sub(f)
+                                                                        sInfo = f.txtObjectInfo.Text
+                                                                        f.cmdClose.PerformClick()
+                                                                    End Sub)
+                              Main.btnObjectInfo.PerformClick()
+                              Assert.Contains("Symbol", sInfo)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Help: a topic picked in the index is written as the help page and shown.
+    <Fact>
+    Public Sub Help_TopicPicked_WritesItsPage()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Main.btnHelp.PerformClick()
+                              Dim oHelp = Application.OpenForms.OfType(Of ZalleTia.frmHelp)().Single()
+                              Dim oNode As TreeNode = oHelp.tvIndex.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Layout Setup")
+                              oHelp.tvIndex.SelectedNode = oNode
+                              Assert.Contains("Enter the fabric width in either decimal inches or centimeters.", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "PMHelp.htm")))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Units: the unit button switches the layout figures to centimetres (to the nearest eighth).
+    <Fact>
+    Public Sub Units_Toggle_ShowsTheLayoutInCentimetres()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, -2, 36, 8)
+                              SetUpLayout(drv, 60, 72)
+                              Main.btnCalculate.PerformClick()
+                              Main.btnUnits.PerformClick()
+                              Assert.Equal("Units: CM", Main.btnUnits.Caption)
+                              Assert.Equal("Current Length: 91.5 cm / 0.875 m", Main.lblCurrLengthIns.Caption)
+                              Assert.Equal("Current Width: 152.375 cm", Main.lblCurrWidth.Caption)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Zoom: Zoom All fits the view to the drawing.
+    <Fact>
+    Public Sub ZoomAll_FitsTheDrawing()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 100, 300, 20, 8)
+                              Main.btnZoomAll.PerformClick()
+                              Dim x1, y1, x2, y2 As Double
+                              Main.CAD1.GetCurrentZoom(x1, y1, x2, y2)
+                              Assert.InRange(100.0, x1, x2)
+                              Assert.InRange(296.0, y1, y2)
+                              Assert.True(x2 - x1 < 100)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' CAD keys and commands: a two-letter command typed on the drawing runs through NewCommand,
+    ' Delete erases the selection, Escape clears the tool.
+    <Fact>
+    Public Sub CadKeys_TypedCommandDeleteEscape_RunThroughTheProgram()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Main.CAD1.AddLine(0, 0, 10, 0)
+                              Main.CAD1.AddLine(0, 5, 10, 5)
+                              Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                              Dim onKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                              For Each c As Char In "sa"
+                                  onKeyPress.Invoke(Main.CAD1, {New KeyPressEventArgs(c)})
+                              Next
+                              Assert.Equal(2, Main.CAD1.GetSelectionCount())
+                              Assert.Equal(2210, glPrevUserTool)
+                              onKeyDown.Invoke(Main.CAD1, {New KeyEventArgs(Keys.Delete)})
+                              Assert.True(Main.CAD1.IsDrawingEmpty)
+                              glCurrUserTool = 2241
+                              onKeyDown.Invoke(Main.CAD1, {New KeyEventArgs(Keys.Escape)})
+                              Assert.Equal(0, glCurrUserTool)
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class

@@ -41,6 +41,7 @@ Friend Module TestInstall
         gbLayoutSet = False
         gbShowStripePlaid = False
         gbDrawingHasChanged = False
+        gbProgramClosing = False
         giUndoLevel = 0
         glCurrUserTool = 0
         intMsgReturn = 0
