@@ -3,6 +3,7 @@
 ''' <summary>
 ''' One test a job, each through the wizard's own default forms as a user meets them.
 ''' </summary>
+<Collection("Wizard")>
 Public Class JobTests
 
     ' U1: on load the wizard looks for the previous install; without one it asks for the location
@@ -100,6 +101,7 @@ End Class
 ''' U5, Done, ends the whole process, so it runs in a child process: this test assembly started as
 ''' a program (DoneRunner), which starts the wizard from its entry point and presses Done.
 ''' </summary>
+<Collection("Wizard")>
 Public Class DoneJobTest
 
     <Fact>

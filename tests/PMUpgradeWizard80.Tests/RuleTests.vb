@@ -2,6 +2,7 @@
 ''' The rules the jobs rest on: the version read from the folder's path text, what a v6 source
 ''' changes beyond a v7 one, the folders Browse refuses, and the edition-bound steps of the upgrade.
 ''' </summary>
+<Collection("Wizard")>
 Public Class RuleTests
 
     <Fact>

@@ -157,3 +157,19 @@ Friend Module TestInstall
     End Sub
 
 End Module
+
+''' <summary>
+''' All the tests share the run's temp folder, which goes when the last of them is done.
+''' </summary>
+<CollectionDefinition("Wizard")>
+Public Class WizardCollection
+    Implements ICollectionFixture(Of TempFolderCleanup)
+End Class
+
+Public NotInheritable Class TempFolderCleanup
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(Root) Then Directory.Delete(Root, True)
+    End Sub
+End Class
