@@ -21,14 +21,13 @@ namespace DevExpress.XtraRichEdit
 {
     internal static class RtfWriter
     {
-        /// <summary>RTF of a document. forView: for the control's box (tables as rows of cells, no pictures or
-        /// package), with map giving the document position of each character the box shows.</summary>
-        internal static string Write(Document d, bool forView, bool gridLines, out int[] map)
+        /// <summary>RTF of a document. forView: for the control's box (as ViewText gives its text: a table row as a
+        /// line of its cells, no pictures, no package).</summary>
+        internal static string Write(Document d, bool forView, bool gridLines)
         {
             var fonts = new List<string> { d.DefaultFontName };
             var colors = new List<Color> { Color.Black };
             var body = new StringBuilder();
-            var mp = new List<int>();
             int Font(string f) { int i = fonts.IndexOf(f); if (i < 0) { fonts.Add(f); i = fonts.Count - 1; } return i; }
             int Col(Color c) { int i = colors.FindIndex(x => x.ToArgb() == c.ToArgb()); if (i < 0) { colors.Add(c); i = colors.Count - 1; } return i + 1; }
             var nodes = d.Nodes;
@@ -69,8 +68,6 @@ namespace DevExpress.XtraRichEdit
                         {
                             // cells side by side, three characters apart (Mono's box misplaces text after a tab)
                             body.Append(lastInRow ? "\\par\n" : gridLines ? " | " : "   ");
-                            mp.Add(i);
-                            if (!lastInRow) { mp.Add(i); mp.Add(i); }
                         }
                         else
                         {
@@ -83,7 +80,7 @@ namespace DevExpress.XtraRichEdit
                             }
                         }
                     }
-                    else { body.Append("\\par\n"); mp.Add(i); }
+                    else if (!forView || i < nodes.Count - 1) body.Append("\\par\n");
                     continue;
                 }
                 var e = d.Effective(d, i);
@@ -96,12 +93,12 @@ namespace DevExpress.XtraRichEdit
                 }
                 else if (n is FieldNode f)
                 {
-                    if (forView) { body.Append("#"); mp.Add(i); }
+                    if (forView) body.Append("#");
                     else body.Append("{\\field{\\*\\fldinst " + Escape(f.Code) + "}{\\fldrslt 1}}");
                 }
-                else if (n.Ch == '\f') { body.Append("\\page "); if (forView) mp.Add(i); }
-                else if (n.Ch == '\t') { body.Append("\\tab "); mp.Add(i); }
-                else { body.Append(Escape(n.Ch.ToString())); mp.Add(i); }
+                else if (n.Ch == '\f') body.Append(forView ? "\\par " : "\\page ");
+                else if (n.Ch == '\t') body.Append("\\tab ");
+                else body.Append(Escape(n.Ch.ToString()));
             }
             Close();
             var sb = new StringBuilder("{\\rtf1\\ansi\\ansicpg1252\\deff0{\\fonttbl");
@@ -126,21 +123,29 @@ namespace DevExpress.XtraRichEdit
                 }
             }
             sb.Append("}");
-            map = mp.ToArray();
             return sb.ToString();
         }
 
         /// <summary>The plain text the control's box shows for a document (a table row as one line of its cells).</summary>
-        internal static string ViewText(Document d, bool gridLines)
+        internal static string ViewText(Document d, bool gridLines, out int[] map)
         {
             var sb = new StringBuilder();
-            foreach (var n in d.Nodes)
+            var mp = new List<int>();
+            var nodes = d.Nodes;
+            for (int i = 0; i < nodes.Count - 1; i++)
             {
-                if (n is ParaNode p) sb.Append(p.Cell != null && p.Cell.End == p && p.Cell.Row.LastCell != p.Cell ? (gridLines ? " | " : "   ") : "\n");
-                else if (n is FieldNode) sb.Append('#');
-                else if (!(n is PictureNode)) sb.Append(n.Ch);
+                var n = nodes[i];
+                string t;
+                if (n is ParaNode p) t = p.Cell != null && p.Cell.End == p && p.Cell.Row.LastCell != p.Cell ? (gridLines ? " | " : "   ") : "\n";
+                else if (n is FieldNode) t = "#";
+                else if (n is PictureNode) t = "";
+                else if (n.Ch == '\f') t = "\n";
+                else t = n.Ch.ToString();
+                sb.Append(t);
+                for (int k = 0; k < t.Length; k++) mp.Add(i);
             }
-            return sb.ToString(0, Math.Max(0, sb.Length - 1));
+            map = mp.ToArray();
+            return sb.ToString();
         }
 
         private static string RowDef(TableRow r)

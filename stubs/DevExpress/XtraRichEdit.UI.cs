@@ -31,12 +31,18 @@ namespace DevExpress.XtraRichEdit.UI
             base.OnItemClick(e);
         }
 
-        /// <summary>Changes the style of the selected text (or of what is typed next).</summary>
+        /// <summary>Turns bold, italic or underline on or off for the selected text (as the first selected character
+        /// has it: on when it is off).</summary>
         internal static void ToggleStyle(RichEditControl c, FontStyle style)
         {
             var f = c.SelectionFont ?? c.Font;
-            c.SelectionFont = new Font(f, f.Style ^ style);
-            c.ViewFormatChanged();
+            bool on = (f.Style & style) == 0;
+            c.ApplyToSelection(r =>
+            {
+                if (style == FontStyle.Bold) r.Bold = on;
+                else if (style == FontStyle.Italic) r.Italic = on;
+                else r.Underline = on ? UnderlineType.Single : UnderlineType.None;
+            }, () => c.SelectionFont = new Font(f, on ? f.Style | style : f.Style & ~style));
         }
 
         /// <summary>Applies a change to every section of the control's document.</summary>
@@ -104,7 +110,7 @@ namespace DevExpress.XtraRichEdit.UI
         internal override void Execute(RichEditControl c)
         {
             using (var dlg = new ColorDialog { Color = c.SelectionColor })
-                if (dlg.ShowDialog(c.FindForm()) == DialogResult.OK) { c.SelectionColor = dlg.Color; c.ViewFormatChanged(); }
+                if (dlg.ShowDialog(c.FindForm()) == DialogResult.OK) c.ApplyToSelection(r => r.ForeColor = dlg.Color, () => c.SelectionColor = dlg.Color);
         }
     }
 
@@ -116,9 +122,12 @@ namespace DevExpress.XtraRichEdit.UI
             using (var dlg = new FontDialog { Font = c.SelectionFont ?? c.Font, ShowColor = true, Color = c.SelectionColor })
             {
                 if (dlg.ShowDialog(c.FindForm()) != DialogResult.OK) return;
-                c.SelectionFont = dlg.Font;
-                c.SelectionColor = dlg.Color;
-                c.ViewFormatChanged();
+                var f = dlg.Font;
+                c.ApplyToSelection(r =>
+                {
+                    r.FontName = f.Name; r.FontSize = f.SizeInPoints; r.Bold = f.Bold; r.Italic = f.Italic;
+                    r.Underline = f.Underline ? UnderlineType.Single : UnderlineType.None; r.ForeColor = dlg.Color;
+                }, () => { c.SelectionFont = f; c.SelectionColor = dlg.Color; });
             }
         }
     }
@@ -182,8 +191,7 @@ namespace DevExpress.XtraRichEdit.UI
             string name = value.ToString().Trim();
             if (name.Length == 0 || !FontFamily.Families.Any(f => string.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase))) return;
             var f0 = c.SelectionFont ?? c.Font;
-            c.SelectionFont = new Font(name, f0.Size, f0.Style);
-            c.ViewFormatChanged();
+            c.ApplyToSelection(r => r.FontName = name, () => c.SelectionFont = new Font(name, f0.Size, f0.Style));
         }
     }
 
@@ -193,8 +201,7 @@ namespace DevExpress.XtraRichEdit.UI
         {
             if (!float.TryParse(value.ToString(), NumberStyles.Float, CultureInfo.CurrentCulture, out float size) || size < 1 || size > 1638) return;
             var f0 = c.SelectionFont ?? c.Font;
-            c.SelectionFont = new Font(f0.FontFamily, size, f0.Style);
-            c.ViewFormatChanged();
+            c.ApplyToSelection(r => r.FontSize = size, () => c.SelectionFont = new Font(f0.FontFamily, size, f0.Style));
         }
     }
 

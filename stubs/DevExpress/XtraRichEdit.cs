@@ -1,7 +1,7 @@
 // Stands in for DevExpress.XtraRichEdit (RichEditControl, RichEditDocumentServer and their options and events).
 // Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text and export as
-// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells); what the user types there
-// is taken back into the document before it is saved, exported or read.
+// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells, pictures left out);
+// text typed there goes into the document as it is typed, and the bar's formatting commands change both.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -110,9 +110,12 @@ namespace DevExpress.XtraRichEdit
     {
         private readonly Document document = new Document();
         private int updates;
-        private bool showing, viewEdited, refreshPending, textAssigned;
+        private bool showing, refreshPending, textAssigned;
+        // viewText: the box's text as last taken in; ViewMap: the document position of each of its characters;
+        // mapOk: the box showed the document as ViewText gives it (else edits are taken by rebuilding from the box)
+        private string viewText = "";
+        private bool mapOk = true, rebuildNeeded;
         internal int[] ViewMap = new int[0];
-        private string shownRtf;
 
         public RichEditControl()
         {
@@ -125,7 +128,7 @@ namespace DevExpress.XtraRichEdit
             Appearance.Text.Changed += (s, e) => { if (Appearance.Text.HasFont) { Font = Appearance.Text.Font; ShowDocument(); } };
         }
 
-        /// <summary>The document (what the user typed is taken into it first).</summary>
+        /// <summary>The document (with what the user typed in the box).</summary>
         public Document Document { get { TakeEdits(); return document; } }
         public RichEditControlOptions Options { get; } = new RichEditControlOptions();
         public RichEditAppearance Appearance { get; } = new RichEditAppearance();
@@ -151,7 +154,7 @@ namespace DevExpress.XtraRichEdit
 
         private void LoadFrom(Stream s, DocumentFormat format, string folder)
         {
-            viewEdited = false;
+            rebuildNeeded = false;
             Formats.Load(document, s, format, folder, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
             ShowDocument();
         }
@@ -161,7 +164,7 @@ namespace DevExpress.XtraRichEdit
         public void ExportToPdf(string fileName) { TakeEdits(); using (var s = File.Create(fileName)) PageRenderer.ExportPdf(document, s); }
         public void ExportToPdf(Stream stream) { TakeEdits(); PageRenderer.ExportPdf(document, stream); }
         public void Print() { TakeEdits(); PageRenderer.Print(document, null, FindForm()?.Text); }
-        public void CreateNewDocument() { viewEdited = false; textAssigned = false; document.Reset(); ShowDocument(); }
+        public void CreateNewDocument() { rebuildNeeded = false; textAssigned = false; document.Reset(); ShowDocument(); }
 
         /// <summary>A PrintDocument that prints the document's pages (for a printing link).</summary>
         internal System.Drawing.Printing.PrintDocument CreatePrintDocument() { TakeEdits(); return PageRenderer.PrintDocumentOf(document, FindForm()?.Text); }
@@ -169,13 +172,24 @@ namespace DevExpress.XtraRichEdit
         /// <summary>The document's pages as pictures (for a print preview).</summary>
         internal System.Collections.Generic.List<Bitmap> PagePictures(float dpi) { TakeEdits(); return PageRenderer.Pictures(document, dpi); }
 
+        private bool GridLines => Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible;
+        private string BoxText() => base.Text.Replace("\r", "");
+
         private void DocumentChanged()
         {
             if (showing || updates > 0) return;
-            if (!IsHandleCreated) { viewEdited = false; textAssigned = false; return; }
+            if (!IsHandleCreated) { rebuildNeeded = false; textAssigned = false; return; }
             if (refreshPending) return;
             refreshPending = true;
-            BeginInvoke((Action)(() => { refreshPending = false; ShowDocument(); }));
+            BeginInvoke((Action)FlushView);
+        }
+
+        /// <summary>Shows a document changed since it was last shown (the change is shown once, after a run of changes).</summary>
+        private void FlushView()
+        {
+            if (!refreshPending) return;
+            refreshPending = false;
+            ShowDocument();
         }
 
         /// <summary>Shows the document in the box.</summary>
@@ -183,14 +197,16 @@ namespace DevExpress.XtraRichEdit
         {
             // Mono's box re-applies its Font to all text when its handle is made, which fails on mixed fonts:
             // the document is put in once the handle exists (OnHandleCreated).
-            if (updates > 0 || !IsHandleCreated) { viewEdited = false; textAssigned = false; return; }
+            if (updates > 0 || !IsHandleCreated) { rebuildNeeded = false; textAssigned = false; return; }
             showing = true;
             try
             {
-                var rtf = RtfWriter.Write(document, true, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible, out ViewMap);
-                try { base.Rtf = rtf; shownRtf = base.Rtf; textAssigned = false; }
-                catch (Exception) { base.Text = document.Text.Replace("\r\n", "\n"); shownRtf = null; }
-                viewEdited = false;
+                string expected = RtfWriter.ViewText(document, GridLines, out ViewMap);
+                try { base.Rtf = RtfWriter.Write(document, true, GridLines); textAssigned = false; }
+                catch (Exception) { base.Text = expected; }
+                viewText = BoxText();
+                mapOk = viewText == expected;
+                rebuildNeeded = false;
             }
             finally { showing = false; }
         }
@@ -198,37 +214,88 @@ namespace DevExpress.XtraRichEdit
         /// <summary>The text shown (before the box is shown: the document's text as the box will show it).</summary>
         public override string Text
         {
-            get => IsHandleCreated || textAssigned ? base.Text : RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible);
-            set { base.Text = value; textAssigned = true; viewEdited = !showing; }
+            get
+            {
+                FlushView();
+                return IsHandleCreated || textAssigned ? base.Text : RtfWriter.ViewText(document, GridLines, out _);
+            }
+            set { base.Text = value; textAssigned = true; }
         }
-
-        /// <summary>Formatting was changed in the box (which raises no TextChanged): take it in before the next save.</summary>
-        internal void ViewFormatChanged() { if (!showing) viewEdited = true; }
 
         protected override void OnTextChanged(EventArgs e)
         {
-            if (!showing) viewEdited = true;
+            if (!showing) TakeTyping();
             base.OnTextChanged(e);
         }
 
-        /// <summary>Takes what the user changed in the box into the document: in place where it can (see
-        /// TakeFormatting), else the document becomes the box's paragraphs of formatted text.</summary>
+        /// <summary>Takes a change of the box's text into the document at once: the stretch that differs from the
+        /// text before replaces the document's characters there; table cells stay (a change across cells is shown
+        /// again as the document now holds it).</summary>
+        private void TakeTyping()
+        {
+            string now = BoxText(), was = viewText;
+            viewText = now;
+            if (!mapOk) { rebuildNeeded = true; return; }
+            if (now == was) return;
+            int p = 0, s = 0;
+            while (p < was.Length && p < now.Length && was[p] == now[p]) p++;
+            while (s < was.Length - p && s < now.Length - p && was[was.Length - 1 - s] == now[now.Length - 1 - s]) s++;
+            var removed = new System.Collections.Generic.List<Node>();
+            bool kept = false;
+            for (int k = p; k < was.Length - s && k < ViewMap.Length; k++)
+            {
+                var n = document.Nodes[ViewMap[k]];
+                if (n is ParaNode pn && pn.Cell != null && pn.Cell.End == pn) { kept = true; continue; }
+                if (!removed.Contains(n)) removed.Add(n);
+            }
+            int after = was.Length - s;
+            Node anchor = after < ViewMap.Length ? document.Nodes[ViewMap[after]] : document.Nodes[document.Nodes.Count - 1];
+            string typed = now.Substring(p, now.Length - s - p);
+            document.BeginUpdate();
+            foreach (var n in removed) document.Nodes.Remove(n);
+            if (typed.Length > 0) document.InsertText(new DocumentPosition(document.IndexOf(anchor)), typed);
+            showing = true;
+            try { document.EndUpdate(); }
+            finally { showing = false; }
+            string expected = RtfWriter.ViewText(document, GridLines, out ViewMap);
+            if (kept || expected != now)
+            {
+                int caret = p + typed.Length;
+                ShowDocument();
+                SelectionStart = Math.Min(caret, TextLength);
+            }
+        }
+
+        /// <summary>Changes the character formatting of the selected text, in the document and in the box.</summary>
+        internal void ApplyToSelection(Action<RunProps> change, Action box)
+        {
+            FlushView();
+            int start = SelectionStart, end = start + SelectionLength;
+            if (mapOk && !rebuildNeeded)
+            {
+                for (int k = start; k < end && k < ViewMap.Length; k++)
+                {
+                    var n = document.Nodes[ViewMap[k]];
+                    if (!(n is ParaNode)) change(n.Run);
+                }
+                document.Version++;
+            }
+            showing = !rebuildNeeded;
+            try { box(); }
+            finally { showing = false; }
+        }
+
+        /// <summary>Where the box could not be followed, the document becomes the box's paragraphs of formatted text
+        /// (read from its RTF).</summary>
         internal void TakeEdits()
         {
-            if (!viewEdited || showing) return;
-            viewEdited = false;
+            // a document changed by code and not shown yet wins over the box
+            if (refreshPending) { FlushView(); return; }
+            if (!rebuildNeeded || showing) return;
+            rebuildNeeded = false;
             var d = new Document();
             try { RtfReader.Read(d, base.Rtf); }
             catch (Exception) { d.Reset(); d.AppendText(base.Text); }
-            if (TakeFormatting(d))
-            {
-                // the box already shows the document: only the map from the box to the document is made again
-                bool grid = Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible;
-                RtfWriter.Write(document, true, grid, out ViewMap);
-                shownRtf = base.Rtf;
-                if (RtfWriter.ViewText(document, grid).TrimEnd('\n') != base.Text.Replace("\r", "").TrimEnd('\n')) ShowDocument();
-                return;
-            }
             var keep = document.SectionList[0];
             document.BeginUpdate();
             document.Delete(document.Range);
@@ -242,60 +309,11 @@ namespace DevExpress.XtraRichEdit
             ShowDocument();
         }
 
-        /// <summary>Takes the user's change into the document in place, keeping tables, pictures and fields: the box's
-        /// text is compared with what it was shown; the one stretch that differs replaces the document's characters
-        /// there (unless it crosses a table cell's end), and formatting changed in the box is taken character by
-        /// character. False when the change cannot be placed so.</summary>
-        private bool TakeFormatting(Document shown)
-        {
-            if (shownRtf == null) return false;
-            var before = new Document();
-            try { RtfReader.Read(before, shownRtf); }
-            catch (Exception) { return false; }
-            string Plain(Document x) { var sb = new StringBuilder(); foreach (var n in x.Nodes) sb.Append(n is ParaNode ? '\n' : n.Ch); return sb.ToString().TrimEnd('\n'); }
-            string now = Plain(shown), was = Plain(before);
-            if (was != RtfWriter.ViewText(document, Options.TableOptions.GridLines == RichEditTableGridLinesVisibility.Visible).TrimEnd('\n')) return false;
-            int p = 0, s = 0;
-            while (p < was.Length && p < now.Length && was[p] == now[p]) p++;
-            while (s < was.Length - p && s < now.Length - p && was[was.Length - 1 - s] == now[now.Length - 1 - s]) s++;
-            int delTo = was.Length - s;
-            if (delTo > ViewMap.Length || p > ViewMap.Length) return false;
-            int ms = p < ViewMap.Length ? ViewMap[p] : document.Nodes.Count - 1;
-            int me = delTo > p ? ViewMap[delTo - 1] + 1 : ms;
-            for (int k = ms; k < me; k++)
-                if (document.Nodes[k] is ParaNode pn && pn.Cell != null && pn.Cell.End == pn) return false;
-
-            document.BeginUpdate();
-            void Format(int oldIndex, int newIndex)
-            {
-                var to = document.Nodes[ViewMap[oldIndex]];
-                if (shown.Nodes[newIndex] is ParaNode || to is ParaNode || to is PictureNode || to is FieldNode || to.Ch != now[newIndex]) return;
-                Eff a = before.Effective(before, oldIndex), e = shown.Effective(shown, newIndex);
-                var r = to.Run;
-                if (a.Font != e.Font) r.FontName = e.Font;
-                if (a.Size != e.Size) r.FontSize = e.Size;
-                if (a.Bold != e.Bold) r.Bold = e.Bold;
-                if (a.Italic != e.Italic) r.Italic = e.Italic;
-                if (a.Underline != e.Underline) r.Underline = e.Underline ? UnderlineType.Single : UnderlineType.None;
-                if (a.Color != e.Color) r.ForeColor = e.Color;
-            }
-            for (int i = 0; i < p; i++) Format(i, i);
-            for (int k = 1; k <= s; k++) Format(was.Length - k, now.Length - k);
-            if (me > ms) document.Delete(new DocumentRange(document, ms, me - ms));
-            string typed = now.Substring(p, now.Length - s - p);
-            if (typed.Length > 0) document.InsertText(new DocumentPosition(ms), typed);
-            showing = true;
-            try { document.EndUpdate(); }
-            finally { showing = false; }
-            return true;
-        }
-
         /// <summary>The document position of the caret.</summary>
         internal int CaretPosition()
         {
             TakeEdits();
             int i = SelectionStart;
-            if (ViewMap.Length == 0) return 0;
             return i < ViewMap.Length ? ViewMap[i] : document.Nodes.Count - 1;
         }
 
@@ -311,6 +329,7 @@ namespace DevExpress.XtraRichEdit
             base.OnHandleCreated(e);
             // the box shows the document unless text was put in it before it had a handle
             if (!textAssigned) ShowDocument();
+            else { viewText = BoxText(); mapOk = viewText == RtfWriter.ViewText(document, GridLines, out ViewMap); }
         }
     }
 
@@ -369,7 +388,7 @@ namespace DevExpress.XtraRichEdit
                 case DocumentFormat.OpenXml: DocxIO.Write(d, s); break;
                 case DocumentFormat.Rtf:
                     {
-                        var b = Encoding.ASCII.GetBytes(RtfWriter.Write(d, false, false, out _));
+                        var b = Encoding.ASCII.GetBytes(RtfWriter.Write(d, false, false));
                         s.Write(b, 0, b.Length);
                         break;
                     }
