@@ -22,7 +22,7 @@ namespace DevExpress.XtraRichEdit
     internal static class RtfWriter
     {
         /// <summary>RTF of a document. forView: for the control's box (as ViewText gives its text: a table row as a
-        /// line of its cells, no pictures, no package).</summary>
+        /// line of its cells, a mark for a picture, no package).</summary>
         internal static string Write(Document d, bool forView, bool gridLines)
         {
             var fonts = new List<string> { d.DefaultFontName };
@@ -88,7 +88,8 @@ namespace DevExpress.XtraRichEdit
                 if (fmt != openFmt) { Close(); body.Append("{" + fmt + " "); openFmt = fmt; }
                 if (n is PictureNode pic)
                 {
-                    if (!forView)
+                    if (forView) body.Append(ViewOf(pic));
+                    else
                         body.Append("{\\pict" + (pic.IsJpeg ? "\\jpegblip" : "\\pngblip") + "\\picwgoal" + (int)(pic.Size.Width * 20) + "\\pichgoal" + (int)(pic.Size.Height * 20) + "\n" + BitConverter.ToString(pic.Png).Replace("-", "") + "}");
                 }
                 else if (n is FieldNode f)
@@ -126,7 +127,11 @@ namespace DevExpress.XtraRichEdit
             return sb.ToString();
         }
 
-        /// <summary>The plain text the control's box shows for a document (a table row as one line of its cells).</summary>
+        /// <summary>What the box shows for a picture (it cannot show pictures): a mark where one stands in the text.</summary>
+        private static string ViewOf(PictureNode pic) => pic.PlacedOnPage ? "" : "[Picture]";
+
+        /// <summary>The plain text the control's box shows for a document (a table row as one line of its cells), with
+        /// the document position of each of its characters.</summary>
         internal static string ViewText(Document d, bool gridLines, out int[] map)
         {
             var sb = new StringBuilder();
@@ -138,7 +143,7 @@ namespace DevExpress.XtraRichEdit
                 string t;
                 if (n is ParaNode p) t = p.Cell != null && p.Cell.End == p && p.Cell.Row.LastCell != p.Cell ? (gridLines ? " | " : "   ") : "\n";
                 else if (n is FieldNode) t = "#";
-                else if (n is PictureNode) t = "";
+                else if (n is PictureNode pic) t = ViewOf(pic);
                 else if (n.Ch == '\f') t = "\n";
                 else t = n.Ch.ToString();
                 sb.Append(t);

@@ -1,6 +1,6 @@
 // Stands in for DevExpress.XtraRichEdit (RichEditControl, RichEditDocumentServer and their options and events).
 // Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text and export as
-// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells, pictures left out);
+// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells, a mark for a picture);
 // text typed there goes into the document as it is typed, and the bar's formatting commands change both.
 using System;
 using System.ComponentModel;
