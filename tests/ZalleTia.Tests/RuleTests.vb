@@ -1,0 +1,179 @@
+''' <summary>
+''' The rules the jobs rest on: the licence gates, what is kept in the charts database, the checks
+''' before layout setup and stripes, and the questions the program asks.
+''' </summary>
+Public Class RuleTests
+
+    ' Evaluation mode blocks Merge, Save, Save As and Print with a message and opens nothing.
+    <Fact>
+    Public Sub EvaluationMode_FileCommands_AreRefused()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              Main.btnMerge.PerformClick()
+                              Main.btnSave.PerformClick()
+                              Main.btnSaveAs.PerformClick()
+                              Main.btnPrint.PerformClick()
+                              Assert.Equal({"frmDialog", "frmDialog", "frmDialog", "frmDialog"}, drv.Shown)
+                              Assert.Equal("This program is running in evaluation mode.  This feature has been disabled.", drv.Messages(3))
+                          End Using
+                      End Sub)
+        Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Layouts")))
+    End Sub
+
+    ' Evaluation mode closes on Exit without asking to save.
+    <Fact>
+    Public Sub EvaluationMode_Exit_ClosesWithoutAsking()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              gbDrawingHasChanged = True
+                              Main.btnExit.PerformClick()
+                              Application.DoEvents()
+                              Assert.Empty(drv.Messages)
+                              Assert.False(Main.Visible)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The settings and window positions are written back to their rows (ID 0).
+    <Fact>
+    Public Sub UpdateSettings_WritesTheSettingsAndConfigRows()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              udtGlobal.OpenYC = True
+                              udtGlobal.OpenStyleName = "Vest"
+                              udtGlobal.iUnits = 1
+                              udtText.TextHeight = 1.5
+                              UpdateSettings()
+                              udtGlobal.formTextPt = New Point(321, 123)
+                              UpdateConfigSettings()
+                              Assert.Empty(drv.Messages)
+                          End Using
+                      End Sub)
+        Assert.Equal("True|Vest|1|1.5", Sql(ChartsDB, "SELECT OpenYC, OpenStyleName, Units, YCTextHeight FROM Settings WHERE ID = 0;"))
+        Assert.Equal("321|123", Sql(ChartsDB, "SELECT formTextX, formTextY FROM Config WHERE ID = 0;"))
+    End Sub
+
+    ' Layout setup needs a drawing whose pieces are all grouped.
+    <Theory>
+    <InlineData(False, "Please open a file before proceeding to layout setup")>
+    <InlineData(True, "This file contains patterns that have not been grouped. Please group pattern pieces before proceeding.  See Group Patterns in the help file.")>
+    Public Sub Setup_EmptyOrUngroupedDrawing_IsRefused(ByVal bLines As Boolean, ByVal sMessage As String)
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              If bLines Then Main.CAD1.AddLine(0, 0, 10, 0)
+                              Main.btnSetup.PerformClick()
+                              Assert.Equal({sMessage}, drv.Messages)
+                              Assert.DoesNotContain("frmSetup", drv.Shown)
+                              Assert.False(gbLayoutSet)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Layout setup refuses a goal length of 0 and keeps the window open.
+    <Fact>
+    Public Sub Setup_NoGoalLength_IsRefused()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              AddPiece(Main.CAD1, 0, 10, 20, 8)
+                              drv.OnForm(Of ZalleTia.frmSetup)(Sub(f)
+                                                                   f.txtFabricWidth.Text = "60"
+                                                                   f.txtGoalLength.Text = "0"
+                                                                   f.btnApply.PerformClick()
+                                                                   f.btnCancel.PerformClick()
+                                                               End Sub)
+                              Main.btnSetup.PerformClick()
+                              Assert.Equal({"A goal length greater than 0 must be entered."}, drv.Messages)
+                              Assert.False(gbLayoutSet)
+                              Assert.False(Main.CAD1.GetLayerHasData(48))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' A stripe colour left white is refused before anything is saved.
+    <Fact>
+    Public Sub Stripes_WhiteColour_IsRefused()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              drv.OnForm(Of ZalleTia.frmStripes)(Sub(f)
+                                                                     f.txtStripeName.Text = "Snow"
+                                                                     f.txtRepeatWidth.Text = "4"
+                                                                     f.txtRepeatLength.Text = "4"
+                                                                     f.txtNumVStripes.Text = "1"
+                                                                     f.txtNumHStripes.Text = "0"
+                                                                     f.txtWidth0.Text = "1"
+                                                                     f.btnSave.PerformClick()
+                                                                     f.btnDone.PerformClick()
+                                                                 End Sub)
+                              Main.btnStripes.PerformClick()
+                              Assert.Equal({"Please complete color selections for vertical stripes.  White cannot be selected as a color."}, drv.Messages)
+                          End Using
+                      End Sub)
+        Assert.Equal("0", Sql(ChartsDB, "SELECT COUNT(*) FROM Stripes;"))
+    End Sub
+
+    ' The recent list of the open window shows only the recent files that still exist.
+    <Fact>
+    Public Sub RecentFiles_MissingFile_IsNotListed()
+        Reset()
+        Dim sFile As String = Path.Combine(SystemPath, "Patterns", "Jacket.las")
+        File.WriteAllText(sFile, "")
+        Sql(ChartsDB, "UPDATE YCRecentFiles SET Recent1 = '" & Path.Combine(SystemPath, "Patterns", "Gone.las") & "', Recent2 = '" & sFile & "';")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              Dim oItems As New List(Of String)
+                              drv.OnForm(Of ZalleTia.frmOpen)(Sub(f)
+                                                                  oItems.AddRange(f.lstRecentFiles.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
+                                                                  f.btnCancel.PerformClick()
+                                                              End Sub)
+                              Main.btnOpen.PerformClick()
+                              Assert.Equal({sFile}, oItems)
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Opening a saved layout (walls on layer 48) asks to edit it; Yes removes the rectangle.
+    <Fact>
+    Public Sub OpenSavedLayout_EditYes_RemovesTheFabricRectangle()
+        Reset()
+        Dim sFile As String = Path.Combine(SystemPath, "Layouts", "Tunic.lyt")
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, -2, 20, 8)
+                              cad.SetLayer(-1, 48)
+                              cad.AddLine(0, 0, 40, 0)
+                              cad.SaveLAS(sFile)
+                          End Using
+                          Sql(ChartsDB, "UPDATE YCRecentFiles SET Recent1 = '" & sFile & "';")
+                          Using drv As New FormDriver
+                              StartProgram()
+                              gbRetailMode = True
+                              drv.OnForm(Of ZalleTia.frmOpen)(Sub(f)
+                                                                  f.lstRecentFiles.SelectedIndex = 0
+                                                                  f.btnOpen.PerformClick()
+                                                              End Sub)
+                              Main.btnOpen.PerformClick()
+                              Assert.Equal({"You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"}, drv.Messages)
+                              Assert.False(Main.CAD1.GetLayerHasData(48))
+                              Assert.False(gbLayoutSet)
+                              Assert.Equal("Drawing 1", gsDrawingName)
+                          End Using
+                      End Sub)
+    End Sub
+
+End Class
