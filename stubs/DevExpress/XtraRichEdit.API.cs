@@ -386,25 +386,35 @@ namespace DevExpress.XtraRichEdit.API.Native
         public string Code => Node.Code;
     }
 
-    public class FieldCollection : IEnumerable<Field>
+    /// <summary>The fields, shapes or pictures of a sub-document, in the order they stand in it.</summary>
+    public abstract class InlineObjectCollection<T> : IEnumerable<T>
     {
-        private readonly SubDocument doc;
-        internal FieldCollection(SubDocument d) { doc = d; }
-        private List<Field> All => doc.Nodes.OfType<FieldNode>().Select(n => new Field(doc, n)).ToList();
-        public int Count => All.Count;
-        public Field this[int index] => All[index];
-        /// <summary>Inserts a field with this code (PAGE, NUMPAGES …) at pos.</summary>
-        public Field Create(DocumentPosition pos, string code)
-        {
-            var n = new FieldNode(doc.RunAt(pos.Pos).Clone(), code);
-            doc.InsertNodes(pos.Pos, new List<Node> { n });
-            return new Field(doc, n);
-        }
-        public Field Create(DocumentRange range) => Create(range.Start, doc.GetText(range));
-        /// <summary>Field results are worked out where the document is laid out (page numbers per page).</summary>
-        public void Update() => doc.Changed();
-        public IEnumerator<Field> GetEnumerator() => All.GetEnumerator();
+        internal readonly SubDocument Doc;
+        internal InlineObjectCollection(SubDocument d) { Doc = d; }
+        internal abstract List<T> Items();
+        public int Count => Items().Count;
+        public T this[int index] => Items()[index];
+        public IEnumerator<T> GetEnumerator() => Items().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+
+        /// <summary>Puts a new object's character at pos, formatted as the text there.</summary>
+        internal TNode Put<TNode>(DocumentPosition pos, Func<RunProps, TNode> make) where TNode : Node
+        {
+            var n = make(Doc.RunAt(pos.Pos).Clone());
+            Doc.InsertNodes(pos.Pos, new List<Node> { n });
+            return n;
+        }
+    }
+
+    public class FieldCollection : InlineObjectCollection<Field>
+    {
+        internal FieldCollection(SubDocument d) : base(d) { }
+        internal override List<Field> Items() => Doc.Nodes.OfType<FieldNode>().Select(n => new Field(Doc, n)).ToList();
+        /// <summary>Inserts a field with this code (PAGE, NUMPAGES …) at pos.</summary>
+        public Field Create(DocumentPosition pos, string code) => new Field(Doc, Put(pos, r => new FieldNode(r, code)));
+        public Field Create(DocumentRange range) => Create(range.Start, Doc.GetText(range));
+        /// <summary>Field results are worked out where the document is laid out (page numbers per page).</summary>
+        public void Update() => Doc.Changed();
     }
 
     /// <summary>A picture of a document; OffsetX/Y place a floating picture from the page's top left corner.</summary>
@@ -426,23 +436,13 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
     }
 
-    public class ShapeCollection : IEnumerable<Shape>
+    public class ShapeCollection : InlineObjectCollection<Shape>
     {
-        private readonly SubDocument doc;
-        internal ShapeCollection(SubDocument d) { doc = d; }
-        private List<Shape> All => doc.Nodes.OfType<PictureNode>().Where(n => n.Floating).Select(n => new Shape(doc, n)).ToList();
-        public int Count => All.Count;
-        public Shape this[int index] => All[index];
+        internal ShapeCollection(SubDocument d) : base(d) { }
+        internal override List<Shape> Items() => Doc.Nodes.OfType<PictureNode>().Where(n => n.Floating).Select(n => new Shape(Doc, n)).ToList();
         /// <summary>Inserts a floating picture anchored at pos.</summary>
-        public Shape InsertPicture(DocumentPosition pos, Image image)
-        {
-            var n = new PictureNode(doc.RunAt(pos.Pos).Clone(), image) { Floating = true };
-            doc.InsertNodes(pos.Pos, new List<Node> { n });
-            return new Shape(doc, n);
-        }
+        public Shape InsertPicture(DocumentPosition pos, Image image) => new Shape(Doc, Put(pos, r => new PictureNode(r, image) { Floating = true }));
         public Shape InsertPicture(DocumentPosition pos, DocumentImageSource source) => InsertPicture(pos, source.Image);
-        public IEnumerator<Shape> GetEnumerator() => All.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
     /// <summary>Where a picture comes from: an Image, a file or a stream.</summary>
@@ -472,24 +472,14 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
     }
 
-    public class DocumentImageCollection : IEnumerable<DocumentImage>
+    public class DocumentImageCollection : InlineObjectCollection<DocumentImage>
     {
-        private readonly SubDocument doc;
-        internal DocumentImageCollection(SubDocument d) { doc = d; }
-        private List<DocumentImage> All => doc.Nodes.OfType<PictureNode>().Where(n => !n.Floating).Select(n => new DocumentImage(doc, n)).ToList();
-        public int Count => All.Count;
-        public DocumentImage this[int index] => All[index];
-        public DocumentImage Insert(DocumentPosition pos, Image image)
-        {
-            var n = new PictureNode(doc.RunAt(pos.Pos).Clone(), image);
-            doc.InsertNodes(pos.Pos, new List<Node> { n });
-            return new DocumentImage(doc, n);
-        }
+        internal DocumentImageCollection(SubDocument d) : base(d) { }
+        internal override List<DocumentImage> Items() => Doc.Nodes.OfType<PictureNode>().Where(n => !n.Floating).Select(n => new DocumentImage(Doc, n)).ToList();
+        public DocumentImage Insert(DocumentPosition pos, Image image) => new DocumentImage(Doc, Put(pos, r => new PictureNode(r, image)));
         public DocumentImage Insert(DocumentPosition pos, DocumentImageSource source) => Insert(pos, source.Image);
-        public DocumentImage Append(Image image) => Insert(doc.Range.End, image);
-        public DocumentImage Append(DocumentImageSource source) => Insert(doc.Range.End, source.Image);
-        public IEnumerator<DocumentImage> GetEnumerator() => All.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+        public DocumentImage Append(Image image) => Insert(Doc.Range.End, image);
+        public DocumentImage Append(DocumentImageSource source) => Insert(Doc.Range.End, source.Image);
     }
 
     // ------------------------------------------------------------------ tables
