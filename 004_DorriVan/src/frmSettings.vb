@@ -3,7 +3,7 @@ Partial Public Class frmSettings
 
 #Region "Form Load"
 
-    Private Sub frmSettings_Load(sender As Object, e As EventArgs)
+    Private Sub frmSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             ' While set, every CheckedChanged and SelectedIndexChanged handler exits early, so

@@ -1,0 +1,174 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' One test a job, each through the program's own default forms and modules as a user meets them,
+''' after the start-up that My.MyApplication runs.
+''' </summary>
+Public Class JobTests
+
+    ' J1: the main window opens with the saved state and size and, on quit, saves its state and the
+    ' settings and backs up the charts database.
+    <Fact>
+    Public Sub MainWindow_OpensAtSavedSize_AndQuitSavesItsState()
+        Dim iState As Integer = -1
+        Reset("UPDATE Config SET WindowState = 0, formMainX = 30, formMainY = 40, formMainWidth = 1400, formMainHeight = 900 WHERE ID = 0;")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Application.DoEvents()
+                              Assert.Equal(If(udtDisplay.Width < 1200, udtDisplay.Width - 100, 1400), Main.Width)
+                              Assert.Equal(udtGlobal.ProgramTitle, Main.Text)
+                              Main.WindowState = FormWindowState.Maximized
+                              iState = CInt(Main.WindowState)
+                              udtGlobal.OpenStyleName = "Blouse"
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal(iState.ToString, Sql(ChartsDB, "SELECT WindowState FROM Config WHERE ID = 0;"))
+        Assert.Equal("Blouse", Sql(ChartsDB, "SELECT OpenStyleName FROM Settings WHERE ID = 0;"))
+        Assert.True(File.Exists(Path.Combine(SystemPath, "BackUp", "PMT8Charts.sdf")))
+    End Sub
+
+    ' J1: the admin code reveals the developer buttons; x2 and x4 show the measured length doubled
+    ' and quadrupled.
+    <Fact>
+    Public Sub MainWindow_AdminMode_ShowsMeasuredLengthButtons()
+        Reset()
+        RunOnUiThread(Sub()
+                          Main.Show()
+                          gbReleaseMode = False
+                          Click(Main.sbAdmin)
+                          Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, Main.btnX2.Visibility)
+                          gdObjLength = 3.25
+                          Click(Main.btnX2)
+                          Assert.Equal("6.5", Main.sbShowMeas.Caption)
+                          Click(Main.btnX4)
+                          Assert.Equal("13", Main.sbShowMeas.Caption)
+                          Main.Close()
+                      End Sub)
+    End Sub
+
+    ' J6: a folder picked in the tree lists its files, a file picked is previewed, and Delete
+    ' removes it after the user confirms.
+    <Fact>
+    Public Sub OpenFiles_ListsPreviewsAndDeletesAFile()
+        Reset()
+        Dim sFolder As String = Path.Combine(SystemPath, "Patterns")
+        Dim sFile As String = Path.Combine(sFolder, "Square.las")
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              cad.AddLine(0, 0, 4, 0)
+                              cad.AddLine(4, 0, 4, 4)
+                              cad.SaveLAS(sFile)
+                          End Using
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Dim frm As New DorriVan.frmOpen
+                              frm.Show()
+                              Dim node As TreeNode = frm.tvOpenFiles.Nodes.Add("Patterns")
+                              node.Tag = sFolder
+                              frm.tvOpenFiles.SelectedNode = node
+                              Assert.Equal({"Square.las"}, frm.lvwFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                              frm.lvwFiles.Items(0).Selected = True
+                              Raise(frm.lvwFiles, "OnClick", EventArgs.Empty)
+                              Assert.False(frm.CAD1.IsDrawingEmpty())
+                              Click(frm.btnDelete)
+                              Assert.Single(drv.Messages)
+                              frm.Close()
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.False(File.Exists(sFile))
+    End Sub
+
+    ' J12: each help page is written for its topic: an index entry, a setting of the dictionary,
+    ' an article and a glossary term.
+    <Fact>
+    Public Sub Help_WritesThePageOfEachTopic()
+        Reset()
+        GenerateHelpHTML("Back Up Files")
+        Assert.Contains("BackUp folder", File.ReadAllText(gsHelpHTML))
+        GenerateSettingsHTML("Seam Allowance")
+        Assert.Contains("allowance added around each pattern piece", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Settings.htm")))
+        CreateArticle("Understanding Ease", False)
+        Assert.Contains("Understanding Ease", File.ReadAllText(gsArticleHTML))
+        GenerateGlossaryHTML("armscye", False)
+        Assert.Contains("Armscye", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Glossary.htm")))
+    End Sub
+
+    ' J13: with no connection the support ticket is written to TechSupport.txt with the fields the
+    ' user filled in.
+    <Fact>
+    Public Sub TechSupport_WithoutConnection_WritesTheTicket()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Dim frm As New DorriVan.frmTechSupport
+                              frm.Show()
+                              gbInternetConnection = False
+                              frm.txtName.Text = "Ann Smith"
+                              frm.txtEmail.Text = "ann@example.com"
+                              frm.txtTelephone.Text = "555-0100"
+                              frm.txtComments.Text = "The sleeve is too long."
+                              Click(frm.btnEmail)
+                              frm.Close()
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Dim sTicket As String = File.ReadAllText(Path.Combine(SystemPath, "TechSupport.txt"))
+        Assert.Contains("Ann Smith", sTicket)
+        Assert.Contains("The sleeve is too long.", sTicket)
+    End Sub
+
+    ' J14: the settings screen shows the saved settings; a changed option is saved and read back
+    ' after a restart.
+    <Fact>
+    Public Sub Settings_ShowsSavesAndReadsBackAfterRestart()
+        Reset("UPDATE Settings SET Units = 1, FontName = 'Arial' WHERE ID = 0;")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Dim frm As New DorriVan.frmSettings
+                              frm.Show()
+                              Assert.True(frm.optUnits1.Checked)
+                              Assert.Equal("Arial", frm.cboFont.Text)
+                              frm.optUnits0.Checked = True
+                              Raise(frm.optUnits0, "OnClick", EventArgs.Empty)
+                              Click(frm.btnSave)
+                              frm.Close()
+                              Main.Close()
+                          End Using
+                      End Sub)
+        udtGlobal.iUnits = 1
+        LoadSettings()
+        Assert.Equal(0, udtGlobal.iUnits)
+        Assert.Equal("Inches", udtGlobal.sUnits)
+    End Sub
+
+    ' J15: the about box shows the program and version, a message box returns the user's answer
+    ' and an error is logged to messages.txt without a dialog.
+    <Fact>
+    Public Sub AboutMessageBoxAndErrorLog()
+        Reset()
+        RunOnUiThread(Sub()
+                          Main.Show()
+                          Using frm As New DorriVan.frmAbout
+                              frm.Show()
+                              Assert.Equal("Version: 8.0.1.3", frm.lblVersion.Text)
+                          End Using
+                          Using drv As New DialogAnswerer
+                              drv.Answers.Enqueue(False)
+                              Assert.Equal(MsgNo, CustomBox("Save the chart?", MsgBoxYesNo))
+                              Assert.Equal(MsgYes, CustomBox("Save the chart?", MsgBoxYesNo))
+                              Assert.Equal({"Save the chart?", "Save the chart?"}, drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        GeneralErrorNoDialog("TestRoutine", New InvalidOperationException("disk full"))
+        Dim sLog As String = File.ReadAllText(Path.Combine(SystemPath, "messages.txt"))
+        Assert.Contains("TestRoutine", sLog)
+        Assert.Contains("disk full", sLog)
+    End Sub
+
+End Class
