@@ -133,16 +133,16 @@ Module modFileTools
 
             If gActiveCAD.IsDrawingEmpty = False Then
                 sMsg = "Print yardage requirements on layout?"
-                ' The question is always asked, even when layer 48 already has data.
+                ' The question is always asked, even when the yardage text (layer 15) is already there.
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
-                ' Text is added only when layer 48 is empty, so answering 2 again does not add a
-                ' second copy. Answering 1 while layer 48 has data calls EraseText instead.
-                If frmYardage.CAD1.GetLayerHasData(48) = False Then
+                ' Text is added only when layer 15 is empty, so answering 2 again does not add a
+                ' second copy. Answering 1 while layer 15 has data calls EraseText instead.
+                If frmYardage.CAD1.GetLayerHasData(15) = False Then
                     If iResponse = 2 Then
                         CurrentLength()
                         AddYardageText()
                     End If
-                ElseIf frmYardage.CAD1.GetLayerHasData(48) = True And iResponse = 1 Then
+                ElseIf frmYardage.CAD1.GetLayerHasData(15) = True And iResponse = 1 Then
                     EraseText()
                 End If
 

@@ -379,7 +379,7 @@ nextent:
 
                 Case 1
                     sMsg = "Fabric Length: "
-                    TempLength = udtLayout.FLength * 2.5
+                    TempLength = udtLayout.FLength * 2.54
                     TextString = sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sUnits
                     sMsg = "Fabric Length: "
                     TempLength = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01)

@@ -384,8 +384,9 @@ Public Class JobTests
                       End Sub)
     End Sub
 
-    ' Print: after its questions the layout is printed from a copy, which the print window keeps
-    ' for reprints; the print help page is written where the print window looks for it.
+    ' Print: after its questions (yardage text added, rectangle kept) the layout is printed from a
+    ' copy, which the print window keeps for reprints; the print help page is written where the
+    ' print window looks for it.
     <Fact>
     Public Sub Print_Layout_PrintsACopyAndKeepsItForReprint()
         Reset()
@@ -397,12 +398,14 @@ Public Class JobTests
                               SetUpLayout(drv, 60, 72)
                               gsDrawingName = "Skirt.las"
                               drv.Answers.Enqueue(MsgNo)
-                              drv.Answers.Enqueue(MsgNo)
+                              drv.Answers.Enqueue(MsgYes)
                               drv.Answers.Enqueue(MsgYes)
                               Main.btnPrint.PerformClick()
-                              Assert.Equal(3, drv.Messages.Count)
+                              Assert.Equal({"Registration marks and page numbering are turned off.  Turn registration marks and page numbering on before printing?",
+                                            "Print yardage requirements on layout?", "Print fabric rectangle on layout?"}, drv.Messages)
                               Assert.Contains("PrintForm", drv.Shown)
                               Assert.True(Main.CAD1.GetLayerHasData(48))
+                              Assert.True(Main.CAD1.GetLayerHasData(15))
                           End Using
                       End Sub)
         Assert.True(File.Exists(Path.Combine(SystemPath, "Contents", "HTML", "PMPrintHelp.htm")))
