@@ -176,4 +176,30 @@ Public Class RuleTests
                       End Sub)
     End Sub
 
+    ' A saved layout asked for at start (IsLayout) comes from Layouts\; keeping it keeps the
+    ' fabric rectangle and the layout set.
+    <Fact>
+    Public Sub Start_SavedLayoutRequested_KeepsTheLayout()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              AddPiece(cad, 0, -2, 20, 8)
+                              cad.SetLayer(-1, 48)
+                              cad.AddLine(0, 0, 40, 0)
+                              cad.SaveLAS(Path.Combine(SystemPath, "Layouts", "Tunic.lyt"))
+                          End Using
+                          Sql(ChartsDB, "UPDATE Settings SET OpenYC = 1, IsLayout = 1, OpenStyleName = 'Tunic';")
+                          LoadSettings()
+                          gbRetailMode = True
+                          Using drv As New FormDriver
+                              drv.Answers.Enqueue(MsgNo)
+                              Main.Show()
+                              Application.DoEvents()
+                              Assert.Equal(1, drv.Messages.Count)
+                              Assert.True(gbLayoutSet)
+                              Assert.True(Main.CAD1.GetLayerHasData(48))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
