@@ -59,7 +59,7 @@ Module modDrawPeplums
             AddArcBP(SideHem, dpP0, dpP1)
             DrawCF(CfWaist, dpP1)
         Else
-            DrawHemline(SideHem, CfHem)
+            AddLineBP(SideHem, CfHem)
             DrawCF(CfWaist, CfHem)
         End If
         gdFHemline = FHip
@@ -82,7 +82,7 @@ Module modDrawPeplums
         CbHem.X = -gdBodyWidth : CbHem.Y = FinLength
         AddLineBP(CbWaist, BSideWaist)
         AddLineBP(BSideWaist, SideHem)
-        DrawHemline(SideHem, CbHem)
+        AddLineBP(SideHem, CbHem)
         DrawCB(CbWaist, CbHem)
         gdBHemline = BHip
         DrawPeplumLabel(133, colLBack, -(gdBodyWidth - BHip / 2), BSideWaist.Y, FinLength, "Peplum Back", gdBackXOffset)
