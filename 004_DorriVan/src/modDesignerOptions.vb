@@ -108,7 +108,7 @@ Module modDesignerOptions
         If sField = String.Empty Then Exit Sub
         Dim f As FieldInfo = GetType(NewStyleCount).GetField(sField, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
         If f Is Nothing Then Exit Sub
-        Dim o As Object = udtCount
+        Dim o As ValueType = udtCount
         f.SetValue(o, bValue)
         udtCount = CType(o, NewStyleCount)
     End Sub
@@ -214,7 +214,7 @@ Module modDesignerOptions
             If steps(i).Caption = gsCurrentNav Then iStart = i + 1 : Exit For
         Next
         For i As Integer = iStart To steps.Length - 1
-            If GetCount(steps(i).CountField) OrElse (steps(i).CountField = String.Empty AndAlso GetOptionCount(steps(i).Column)) Then
+            If IsOffered(steps(i)) Then
                 gsPreviousNav = steps(i).Caption
                 If giNavFlag >= 0 AndAlso giNavFlag <= giNavigation.GetUpperBound(0) Then giNavigation(giNavFlag) = gsPreviousNav
                 If Not HasLaterStep(steps, i) Then navNext.Enabled = False
@@ -226,9 +226,19 @@ Module modDesignerOptions
         navNext.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' A step is offered when its count flag is set; a step without a flag (the peplum) only for the
+    ''' styles named after it, when the database has choices for it.
+    ''' </summary>
+    Private Function IsOffered(ByVal s As DesignerStep) As Boolean
+        If s.CountField <> String.Empty Then Return GetCount(s.CountField)
+        Dim sWord As String = s.Caption.Split(" "c)(0)
+        Return If(udtStyleText.UStyle, "").IndexOf(sWord, StringComparison.OrdinalIgnoreCase) >= 0 AndAlso GetOptionCount(s.Column)
+    End Function
+
     Private Function HasLaterStep(ByVal steps() As DesignerStep, ByVal i As Integer) As Boolean
         For j As Integer = i + 1 To steps.Length - 1
-            If GetCount(steps(j).CountField) Then Return True
+            If IsOffered(steps(j)) Then Return True
         Next
         Return False
     End Function
@@ -344,13 +354,13 @@ Module modDesignerOptions
         Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
         Dim f As FieldInfo = GetType(NewStyle).GetField(sField, flags)
         If f IsNot Nothing Then
-            Dim o As Object = udtStyle
+            Dim o As ValueType = udtStyle
             f.SetValue(o, Convert.ChangeType(iCode, f.FieldType))
             udtStyle = CType(o, NewStyle)
         End If
         Dim t As FieldInfo = GetType(NewStyleText).GetField(sField, flags)
         If t IsNot Nothing AndAlso t.FieldType Is GetType(String) Then
-            Dim o As Object = udtStyleText
+            Dim o As ValueType = udtStyleText
             t.SetValue(o, sCaption)
             udtStyleText = CType(o, NewStyleText)
         End If

@@ -44,21 +44,23 @@ Module modRecordsDB
     ''' leave the field as it is) and returns the filled structure.
     ''' </summary>
     Friend Function RecordToStructure(ByVal r As DataRow, ByVal udt As Object, ByVal sSkip() As String) As Object
-        For Each f As FieldInfo In StoredFields(udt.GetType(), sSkip)
+        ' Held as ValueType: an Object variable would hand SetValue a copy of the boxed structure.
+        Dim boxed As ValueType = CType(udt, ValueType)
+        For Each f As FieldInfo In StoredFields(boxed.GetType(), sSkip)
             If Not r.Table.Columns.Contains(f.Name) Then Continue For
             Dim v As Object = r.Item(f.Name)
             If IsDBNull(v) Then Continue For
             If f.FieldType Is GetType(Color) Then
-                f.SetValue(udt, Color.FromArgb(CInt(v)))
+                f.SetValue(boxed, Color.FromArgb(CInt(v)))
             ElseIf f.FieldType Is GetType(Boolean) AndAlso TypeOf v Is String Then
                 Dim b As Boolean
                 If Not Boolean.TryParse(CStr(v), b) Then b = Val(v) <> 0
-                f.SetValue(udt, b)
+                f.SetValue(boxed, b)
             Else
-                f.SetValue(udt, Convert.ChangeType(v, f.FieldType, Globalization.CultureInfo.InvariantCulture))
+                f.SetValue(boxed, Convert.ChangeType(v, f.FieldType, Globalization.CultureInfo.InvariantCulture))
             End If
         Next
-        Return udt
+        Return boxed
     End Function
 
     ''' <summary>
