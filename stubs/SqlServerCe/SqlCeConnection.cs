@@ -29,12 +29,18 @@ namespace System.Data.SqlServerCe
 
         public void Dispose() { Inner.Dispose(); }
 
-        /// <summary>The Data Source of a connection string, with '\' turned into this system's separator.</summary>
+        /// <summary>The Data Source of a connection string, with '\' turned into this system's separator; where no file has
+        /// that name, the one whose name differs only in letter case (SQL CE's files lie on a case-blind file system).</summary>
         internal static string FilePath(string connectionString)
         {
             var builder = new DbConnectionStringBuilder { ConnectionString = connectionString ?? "" };
             object source;
-            return builder.TryGetValue("Data Source", out source) ? Convert.ToString(source).Replace('\\', Path.DirectorySeparatorChar) : "";
+            string path = builder.TryGetValue("Data Source", out source) ? Convert.ToString(source).Replace('\\', Path.DirectorySeparatorChar) : "";
+            string folder = path == "" || File.Exists(path) ? null : Path.GetDirectoryName(Path.GetFullPath(path));
+            if (folder == null || !Directory.Exists(folder)) return path;
+            foreach (string file in Directory.GetFiles(folder))
+                if (string.Equals(Path.GetFileName(file), Path.GetFileName(path), StringComparison.OrdinalIgnoreCase)) return file;
+            return path;
         }
     }
 }
