@@ -1,0 +1,91 @@
+Imports System.Reflection
+
+''' <summary>
+''' The jumpsuits screen: style lists, option pages and the three drawings (CAD1 the patterns, CAD2/CAD3 the
+''' front and back sketches). ShowForm binds its controls into the shared globals
+''' (LoadJumpsuitControlArrays) before showing it; the toolbar buttons run GarmentToolbars by their tags.
+''' </summary>
+Public Class frmJumpsuits
+
+    Private Sub frmJumpsuits_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            SetFormControls(Me)
+        Catch ex As Exception
+            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
+    Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) _
+        Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, _
+        tbGuideSheet.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbHelp.ItemClick, _
+        tbFullScreen.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, _
+        tbEase.ItemClick, tbDecimal.ItemClick, tbSloper.ItemClick
+
+        ' Each tag is the button's name ("tbHome", "tbSave" ...), as GarmentToolbars expects.
+        GarmentToolbars(e.Item.Tag)
+    End Sub
+
+    Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
+        ' A-Z sorts the main style list; unticked it keeps the order the styles were loaded in.
+        lstMainStyles.SortOrder = If(chkSort.Checked, SortOrder.Ascending, SortOrder.None)
+    End Sub
+
+    Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
+        Handles cmbPleatWidth.EditValueChanged, cmbFlare.EditValueChanged, _
+        cmbCrotchWidth.EditValueChanged, cmbCuffWidth.EditValueChanged, _
+        cmbFlounceWidth.EditValueChanged, cmbFNeckDepth.EditValueChanged, _
+        cmbBNeckDepth.EditValueChanged, cmbNeckPoint.EditValueChanged, _
+        cmbNeckWidth.EditValueChanged, cmbNeckSplit.EditValueChanged, _
+        cmbButton.EditValueChanged, cmbCasingWidth.EditValueChanged, _
+        cmbShoulderDartPos.EditValueChanged, cmbBShoulderDartLen.EditValueChanged, _
+        cmbFLDartLength.EditValueChanged, cmbBLDartLength.EditValueChanged, _
+        cmbFUDartLength.EditValueChanged, cmbBUDartLength.EditValueChanged, _
+        cmbFTorsoDartPosition.EditValueChanged, cmbBTorsoDartPosition.EditValueChanged, _
+        cmbSideArmPoint.EditValueChanged, cmbShoulderLength.EditValueChanged, _
+        cmbShoulderPoint.EditValueChanged, cmbShoulderHeight.EditValueChanged, _
+        cmbArmhole.EditValueChanged, cmbDartWidth.EditValueChanged, _
+        cmbFYokeDepth.EditValueChanged, cmbBYokeDepth.EditValueChanged, _
+        cmbHipDepth.EditValueChanged, cmbHipShape.EditValueChanged, _
+        cmbKneeDepth.EditValueChanged, cmbKneeWidth.EditValueChanged, _
+        cmbHemCir.EditValueChanged, cmbPantHemMove.EditValueChanged, _
+        cmbLPocketHeight.EditValueChanged, cmbPktDepth.EditValueChanged, _
+        cmbPktOpen.EditValueChanged, cmbPktBag.EditValueChanged, _
+        cmbSleeveHemCir.EditValueChanged, cmbSleeveCuffWidth.EditValueChanged, _
+        cmbSleeveCuffLength.EditValueChanged, cmbSleeveCapHeight.EditValueChanged, _
+        cmbSleeveLength.EditValueChanged, cmbSleeveHemWidth.EditValueChanged, _
+        cmbSleeveFlare.EditValueChanged, cmbSleeveElbowCir.EditValueChanged, _
+        cmbSleeveElbowDepth.EditValueChanged, cmbSleevePleatWidth.EditValueChanged, _
+        cmbCollar.EditValueChanged, cmbCollarBandWidth.EditValueChanged, _
+        cmbCollarBandHeight.EditValueChanged, cmbCollarPoints.EditValueChanged, _
+        cmbCollarSpread.EditValueChanged, cmbNotchWidth.EditValueChanged, _
+        cmbNotchDepth.EditValueChanged, cmbNotchPoint.EditValueChanged, _
+        cmbLapelAngle.EditValueChanged, cmbLapelWidth.EditValueChanged, _
+        cmbPeakDepth.EditValueChanged, cmbNotchAngle.EditValueChanged, _
+        cmbFCrotchExt.EditValueChanged, cmbBCrotchExt.EditValueChanged, _
+        cmbChestEase.EditValueChanged, cmbWaistEase.EditValueChanged, _
+        cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
+        cmbFacings.EditValueChanged, cmbHem.EditValueChanged
+
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
+    End Sub
+
+    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
+        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
+        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
+        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
+        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged, _
+        seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
+        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
+
+        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
+    End Sub
+
+    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
+        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click, _
+        btnFPantReset.Click, btnBPantReset.Click
+
+        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+    End Sub
+
+End Class
