@@ -144,6 +144,8 @@ Module modHelpIndex
                 UpgradingArticle(sBodyText)
             Case "Error Messages"
                 ErrorsArticle(sBodyText)
+            Case Nothing, String.Empty
+                InsertHelpRow("Choose a topic in the Contents or the Index to read its help.", sBodyText)
             Case Else
                 InsertHelpH1(sHelpItem, sBodyText)
                 If dictIndex.TryGetValue(sHelpItem, sText) Then

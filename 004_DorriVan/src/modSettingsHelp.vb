@@ -149,7 +149,7 @@ Module modSettingsHelp
             PlaceLogoImageHTML(sBodyText)
             InsertTableHeadingHTML("Style Settings", gsBlueDivider, "3", sBodyText)
             InsertHelpH1(sDictItem, sBodyText)
-            If dictSettings.TryGetValue(sDictItem, sText) Then
+            If sDictItem IsNot Nothing AndAlso dictSettings.TryGetValue(sDictItem, sText) Then
                 InsertHelpRow(sText, sBodyText)
                 InsertHelpNoteHTML("Settings are shown in " & udtGlobal.sUnits & " and are kept for the garment type.", sBodyText)
             Else
