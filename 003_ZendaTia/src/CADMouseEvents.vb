@@ -1380,7 +1380,7 @@ Module CADMouseEvents
                     ' glToolID. A different id leaves the docker and the current tool as they are.
                     If CmdID = glToolID Then
                         Select Case glCurrUserTool
-                            Case 1056, 1067, 1073, 2032, 2150, 2162, 2164, 2182, 2193, 2214, _
+                            Case 1056, 1067, 1073, 1091, 2032, 2150, 2162, 2164, 2182, 2193, 2214, _
                                 2228, 4004
                                 frmDockerOB.Dispose()
                             Case 2050, 2130, 2136, 2138, 2260

@@ -256,8 +256,8 @@ Module Settings
 
     ''' <summary>
     ''' Writes the current preferences into the Settings row with ID = 0. With no such row, the
-    ''' UPDATE changes nothing and raises no error. Units, Skin, UnGroup, ShowSuperTips, LastUpdate
-    ''' and the print columns read by LoadSettings are not written here.
+    ''' UPDATE changes nothing and raises no error. Skin, UnGroup, ShowSuperTips, LastUpdate
+    ''' and the print columns other than PrintMarks read by LoadSettings are not written here.
     ''' </summary>
     Friend Sub UpdateSettings()
 
@@ -288,6 +288,8 @@ Module Settings
                                  ", PETextHeight = @PETextHeight" &
                                  ", PEWindowState = @PEWindowState" &
                                  ", ResetPEToolbar = @ResetPEToolbar" &
+                                 ", Units = @Units" &
+                                 ", PrintMarks = @PrintMarks" &
                                  " WHERE ID = 0"
             newCommand.CommandText = sSQL
             AddTextParameter(newCommand, "@LastSavePath", udtGlobal.LastSavePath)
@@ -306,6 +308,8 @@ Module Settings
             newCommand.Parameters.AddWithValue("@PETextHeight", udtText.TextHeight)
             newCommand.Parameters.AddWithValue("@PEWindowState", udtGlobal.WindowState)
             AddTextParameter(newCommand, "@ResetPEToolbar", CStr(udtGlobal.ResetPEToolbar))
+            newCommand.Parameters.AddWithValue("@Units", udtGlobal.iUnits)
+            AddTextParameter(newCommand, "@PrintMarks", CStr(udtPrint.PrintMarks))
             newCommand.ExecuteNonQuery()
 
         Catch ex As Exception

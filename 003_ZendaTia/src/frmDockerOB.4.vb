@@ -293,6 +293,16 @@ Partial Public Class frmDockerOB
         TempStyle = Constants.LineStyleArray(iIndex)
     End Sub
 
+    ''' <summary>
+    ''' Apply of Object Settings: the picked width and line type become the defaults, then
+    ''' PropertiesEvent applies them with the colour, as Enter does.
+    ''' </summary>
+    Private Sub btnOPApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOPApply.Click
+        If TempWidth >= 0 Then udtObj.Width = TempWidth
+        If TempStyle >= 0 Then udtObj.Style = TempStyle
+        PropertiesEvent()
+    End Sub
+
     Private Sub btnOPReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOPReset.Click
         sMsg = "This command cannot be undone.  Reset object defaults?"
         iResponse = CustomBox(sMsg, 2)
@@ -316,7 +326,7 @@ Partial Public Class frmDockerOB
                 ' so index 0 sets width 1 and index 4 sets width 5.
                 gActiveCAD.SetLineWidth(-1, udtObj.Width + 1)
                 gActiveCAD.SetLineType(-1, udtObj.Style)
-                sbcboType.EditValue = sType
+                sbcboStyles.EditValue = sType
                 sbColorEdit.EditValue = udtObj.Color
                 sbcboWidth.EditValue = udtObj.Width
                 ' GetLineStyle indexes ricboStyle, which must hold the same ordering as the style

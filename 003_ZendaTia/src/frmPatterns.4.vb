@@ -163,7 +163,7 @@ Partial Class frmPatterns
                 Case FormWindowState.Minimized
                     If frmCalc.Created = True Then frmCalc.Dispose()
                     Select Case glCurrUserTool
-                        Case 1056, 1067, 1073, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228, 4004
+                        Case 1056, 1067, 1073, 1091, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228, 4004
                             If frmDockerOB.Created = True Then frmDockerOB.Dispose()
                         Case 2050, 2130, 2136, 2138, 2260
                             If frmDockerMS.Created = True Then frmDockerMS.Dispose()
@@ -696,7 +696,7 @@ Partial Class frmPatterns
                 ' The docker position is stored before the docker is disposed, so it can be shown
                 ' at the same place next time. These id lists must match those in
                 ' frmDrawing_Resize.
-                Case 1056, 1067, 1073, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228, 4004
+                Case 1056, 1067, 1073, 1091, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228, 4004
                     If frmDockerOB.Visible = True Then
                         udtGlobal.formDockerPt.X = frmDockerOB.Location.X
                         udtGlobal.formDockerPt.Y = frmDockerOB.Location.Y

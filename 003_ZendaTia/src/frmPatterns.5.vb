@@ -67,8 +67,8 @@ Partial Friend Class frmPatterns
     Private Sub sbcboWidth_EditValueChanged(sender As Object, e As EventArgs) Handles sbcboWidth.EditValueChanged
         If bIsLoading = True Then Exit Sub
 
-        ' The combo value is one less than the stored width, so a value of 2 gives a width of 3.
-        udtObj.Width = CInt(sbcboWidth.EditValue) + 1
+        ' The combo value is the 0 to 4 width index, as udtObj.Width holds it.
+        udtObj.Width = CInt(sbcboWidth.EditValue)
         CAD1.SetLineWidth(-1, udtObj.Width)
     End Sub
 
@@ -398,6 +398,22 @@ Partial Friend Class frmPatterns
     Private Sub btnComma_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnComma.ItemClick
         sKey = ","
         ProcessNumberKeys(sKey)
+    End Sub
+
+    ''' <summary>
+    ''' The touch bar's Enter, Repeat and Escape buttons do what the CAD control's Enter, Space and
+    ''' Escape keys do.
+    ''' </summary>
+    Private Sub btnEnter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnter.ItemClick
+        CAD1_EnterKey()
+    End Sub
+
+    Private Sub btnSpace_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSpace.ItemClick
+        CAD1_SpaceBar()
+    End Sub
+
+    Private Sub btnEscape_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEscape.ItemClick
+        CAD1_EscapeKey()
     End Sub
 
 End Class

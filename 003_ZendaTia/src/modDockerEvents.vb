@@ -791,12 +791,12 @@ CustomBox1:
             gActiveCAD.SetLineType(-1, udtObj.Style)
             'Change the toolbar
             frmPatterns.sbColorEdit.EditValue = udtObj.Color
-            ' The width combo value is one less than the width, so width 3 shows as 2.
-            frmPatterns.sbcboWidth.EditValue = udtObj.Width - 1
+            ' The width combo value is the 0 to 4 width index, as udtObj.Width holds it.
+            frmPatterns.sbcboWidth.EditValue = udtObj.Width
             frmPatterns.sbcboLineType.EditValue = ricboStyle.Items(GetLineStyle())
-            ' This disposes the default form instance. The next reference to frmDocker gets a new
+            ' This disposes the default form instance. The next reference to frmDockerOB gets a new
             ' form.
-            frmDocker.Dispose()
+            frmDockerOB.Dispose()
             glCurrUserTool = 0
 
         Catch excep As Exception

@@ -38,6 +38,7 @@ Module modReminders
 
         frmReminder.imgIcon.Image = frmReminder.imgList.Images.Item(bStyle)
         frmReminder.lblInfo.Text = sInfo
+        intMsgReturn = 0
 
         frmReminder.ShowDialog()
         ' Read after the modal dialog closes.

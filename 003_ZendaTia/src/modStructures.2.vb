@@ -1,9 +1,8 @@
-Friend Module modStructures
+Partial Friend Module modStructures
     ''' <summary>
     ''' Until assigned, each Color field holds the default Color, which is Color.Empty and is not
     ''' the same as Color.Black.
     ''' </summary>
-    Friend GridColor As Color
     Friend colBoundary As Color
     Friend colSewLine As Color
     Friend colInternalLine As Color

@@ -8,28 +8,17 @@ Imports DevExpress.Utils.Internal
 Imports DevExpress.XtraEditors
 Imports System.Drawing.Drawing2D
 
-Module modStructures
+Partial Module modStructures
 
     ''' <summary>
     ''' These start zeroed until set: colours Empty, Layer 0, fonts Nothing. udtT and udtText are
     ''' separate copies, and AddTextBP reads udtText.
     ''' </summary>
-    Friend udtObj As ObjSettings
     Friend udtC As CurveSettings
     Friend udtT As TextSettings
     Friend udtDim As DimensionSettings
-    Friend udtText As TextSettings
     Friend udtXsection As XSectionSettings
     Friend udtCurve As CurveSettings
-
-    ''' <summary>
-    ''' Value type, so passing it ByVal copies it. Wrappers take it ByRef where the control must
-    ''' write X and Y back.
-    ''' </summary>
-    Public Structure Point2d
-        Dim X As Double
-        Dim Y As Double
-    End Structure
 
     Friend Structure ObjSettings
         Dim ObjColor As Color           'Defines the Default line color

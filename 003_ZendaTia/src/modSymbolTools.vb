@@ -58,14 +58,14 @@ Module modSymbolTools
     End Sub
 
     ''' <summary>
-    ''' Fills lstSymbolFiles with the bare names of valid files in the Symbols folder under
-    ''' gsSystemPath.
+    ''' Fills lstSymbolFiles with the names of the .sym files in the Patterns\Symbols folder under
+    ''' gsSystemPath, where placing and deleting look for them.
     ''' </summary>
     Friend Sub GetSymbolFiles()
 
         Dim sFileName As String
         Dim sList() As String
-        Dim sSymPath As String = gsSystemPath & "\Symbols"
+        Dim sSymPath As String = gsSystemPath & "\Patterns\Symbols"
         Try
             ' GetFiles lists only the top level of the Symbols folder. If the folder is missing it
             ' throws before Clear, so the list box keeps its previous items and the error is
@@ -79,8 +79,8 @@ Module modSymbolTools
             For Each sFileName In sList
                 Dim FI As New System.IO.FileInfo(sFileName)
                 Dim FO As String = FI.Name
-                'the whole file name is checked here and the filter is applied to the list box
-                If IsFileExtensionValid(FI.Name) = True Then
+                'only symbol files are listed
+                If FI.Extension.ToLower = ".sym" Then
                     frmDockerOB.lstSymbolFiles.Items.Add(FO)
                     sFileName = Nothing
                 End If

@@ -428,6 +428,8 @@ Module modUtilities
         End Select
 
         frmDialog.lblInfo.Text = sInfo
+        ' A box closed with its X button answers 0 rather than the previous answer.
+        intMsgReturn = 0
 
         ' ShowDialog throws on a form that is already visible, so it is hidden first.
         If frmDialog.Visible = True Then

@@ -1,0 +1,277 @@
+Imports System.IO
+Imports ZendaTia
+
+''' <summary>
+''' One test a job, each run from the editor's start (TestApp) through its menus' command ids,
+''' its CAD click handler and its tool windows, on drawings made here.
+''' </summary>
+Public Class JobTests
+
+    ''' <summary>
+    ''' The program's default form instances; they belong to the UI thread, so read this inside Ui.Run.
+    ''' </summary>
+    Private ReadOnly Property F As Global.ZendaTia.My.MyProject.MyForms
+        Get
+            Return Global.ZendaTia.My.Forms
+        End Get
+    End Property
+
+    Public Sub New()
+        TestApp.Reset()
+    End Sub
+
+    <Fact>
+    Public Sub Start_OpensTheEditorInEvaluationMode()
+        Ui.Run(Sub()
+                   Assert.True(F.frmPatterns.Visible)
+                   Assert.Same(F.frmPatterns.CAD1, gActiveCAD)
+                   Assert.False(gbRetailMode)
+                   Assert.EndsWith(" - Evaluation", F.frmPatterns.Text)
+                   Assert.Equal("Metropolis", udtGlobal.SkinName)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub New_ClearsAChangedDrawingWhenConfirmed()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gbDrawingHasChanged = True
+                   Ui.AnswerNextDialog("btn1")
+                   F.frmPatterns.btnNew.PerformClick()
+                   Assert.Empty(Entities(0))
+                   Assert.Equal("Drawing 1", gsDrawingName)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Save_WritesTheDrawingWhenLicensed()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   udtGlobal.CurrPath = sDir & "\Patterns\"
+                   gsDrawingName = "Skirt.las"
+                   F.frmPatterns.btnSave.PerformClick()
+                   Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "Skirt.las")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Open_LoadsThePickedDrawingWhenLicensed()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 3, 4)
+                   gActiveCAD.SaveLAS(sDir & "\Patterns\Collar.las")
+                   gActiveCAD.ClearDrawing()
+                   udtGlobal.LastOpenPath = sDir & "\Patterns"
+                   Ui.WhenShown("frmOpen", Sub(f)
+                                               Dim lst As ListBox = CType(f.Controls("lstFiles"), ListBox)
+                                               lst.SelectedItem = "Collar.las"
+                                               CType(f.Controls("btnOpen"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                           End Sub)
+                   F.frmPatterns.btnOpen.PerformClick()
+                   Assert.Equal("Collar.las", gsDrawingName)
+                   Dim lines = Entities(1)
+                   Assert.Single(lines)
+                   Assert.Equal(5.0, LineLength(lines(0)), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Segment_SplitsTheSelectedLine()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 8, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnSegment.PerformClick()
+                   Assert.True(F.frmDocker.fraSG.Visible)
+                   F.frmDocker.txtSG.Text = "4"
+                   F.frmDocker.cmdSGApply.PerformClick()
+                   Dim lines = Entities(1)
+                   Assert.Equal(4, lines.Count)
+                   Assert.All(lines, Sub(h) Assert.Equal(2.0, LineLength(h), 6))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SquareLine_DrawsAPerpendicularOfTheTypedLength()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 10, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnSquareLine.PerformClick()
+                   CADMouseDown(5, 0)
+                   Assert.True(F.frmDocker.fraSQ.Visible)
+                   F.frmDocker.txtSQ.Text = "3"
+                   F.frmDocker.cmdSQApply.PerformClick()
+                   Dim lines = Entities(1)
+                   Assert.Equal(2, lines.Count)
+                   Dim x0, y0, x1, y1 As Double
+                   gActiveCAD.GetPoint(lines(1), 0, x0, y0)
+                   gActiveCAD.GetPoint(lines(1), 1, x1, y1)
+                   Assert.Equal(5.0, x1, 6)
+                   Assert.Equal(3.0, Math.Abs(y1), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RotateByAngle_TurnsTheSelectionAboutTheClickedPoint()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 4, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnRotateAngle.PerformClick()
+                   CADMouseDown(0, 0)
+                   Assert.True(F.frmDocker.fraRA.Visible)
+                   F.frmDocker.cmdRA1.PerformClick()
+                   Dim x1, y1 As Double
+                   gActiveCAD.GetPoint(Entities(1)(0), 1, x1, y1)
+                   Assert.Equal(0.0, x1, 6)
+                   Assert.Equal(4.0, Math.Abs(y1), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Scale_GrowsTheSelectionByThePercentage()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 10, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnScale.PerformClick()
+                   Assert.True(F.frmDocker.fraSZ.Visible)
+                   F.frmDocker.txtSZ0.Text = "10"
+                   F.frmDocker.txtSZ1.Text = "10"
+                   F.frmDocker.cmdSZ2.PerformClick()
+                   Assert.Equal(11.0, LineLength(Entities(1)(0)), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LocatePoints_PutsAPointAtTheTypedDistance()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 10, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnLocatePt.PerformClick()
+                   CADMouseDown(0, 0)
+                   Assert.True(F.frmDocker.fraLP.Visible)
+                   F.frmDocker.txtLP0.Text = "2.5"
+                   F.frmDocker.cmdLP0Apply.PerformClick()
+                   Dim x, y As Double
+                   gActiveCAD.GetPoint(Entities(2).Single(), 0, x, y)
+                   Assert.Equal(2.5, x, 6)
+                   Assert.Equal(0.0, y, 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Grid_DrawsOnTheGridLayer()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnSetGrid.PerformClick()
+                   Assert.True(F.frmDocker.fraGR.Visible)
+                   F.frmDocker.txtGR0.Text = "1"
+                   F.frmDocker.txtGR1.Text = "1"
+                   F.frmDocker.txtGR2.Text = "2"
+                   F.frmDocker.txtGR3.Text = "3"
+                   F.frmDocker.cmdGRApply.PerformClick()
+                   Assert.True(gActiveCAD.GetLayerHasData(18))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Undo_ReturnsTheDrawingBeforeTheLastCommand()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 8, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnSegment.PerformClick()
+                   F.frmDocker.txtSG.Text = "2"
+                   F.frmDocker.cmdSGApply.PerformClick()
+                   Assert.Equal(2, Entities(1).Count)
+                   F.frmPatterns.btnUndo.PerformClick()
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ObjectSettings_ApplySetsWidthAndStatusBar()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnObjectSettings.PerformClick()
+                   Assert.True(F.frmDockerOB.fraOP.Visible)
+                   F.frmDockerOB.btnWidth2.Checked = True
+                   F.frmDockerOB.btnOPApply.PerformClick()
+                   Assert.Equal(2, udtObj.Width)
+                   Assert.Equal(2, CInt(F.frmPatterns.sbcboWidth.EditValue))
+                   Assert.False(F.frmDockerOB.Created)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UserStyles_SaveAddsTheStyleToBothLists()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnStyles.PerformClick()
+                   Assert.True(F.frmDockerOB.fraStyleTool.Visible)
+                   F.frmDockerOB.txtSTName.Text = "Seam Line"
+                   F.frmDockerOB.btnSTApply.PerformClick()
+                   udtStyle.Name = "Seam Line"
+                   Assert.True(CheckForPEStyleRecord())
+                   Assert.Contains("Seam Line", F.frmPatterns.ricboUserStyles.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DecimalChart_ShowsSixteenths()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnDecimalChart.PerformClick()
+                   Assert.True(F.frmDockerMS.fraDC.Visible)
+                   Assert.Contains("1/16 in", F.frmDockerMS.lblDC.Text)
+                   Assert.Contains("0.0625", F.frmDockerMS.lblDC.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Calculator_WorksOutTheExpression()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnCalculator.PerformClick()
+                   F.frmCalc.txtCalc.Text = "2*3.5+1"
+                   F.frmCalc.btnEquals.PerformClick()
+                   Assert.Equal("8", F.frmCalc.lblResult.Text)
+                   F.frmCalc.btnClose.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Text_AddsTheTypedTextAtTheClickedPoint()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnText.PerformClick()
+                   CADMouseDown(2, 3)
+                   Assert.True(F.frmTextEditor.Visible)
+                   F.frmTextEditor.txtText.Text = "Front"
+                   F.frmTextEditor.btnOK.PerformClick()
+                   Dim h As Integer = Entities(7).Single()
+                   Assert.Equal("Front", gActiveCAD.GetTextString(h))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EraseInvalid_RemovesTinyLines()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 0.05, 0)
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   Ui.AnswerNextDialog("btn0")
+                   F.frmPatterns.btnEraseInvalid.PerformClick()
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpArticle_WritesThePage()
+        Ui.Run(Sub()
+                   CreateArticle("Custom Paper Sizes", False)
+                   Dim sPage As String = File.ReadAllText(Path.Combine(sDir, "Contents", "HTML", "article.htm"))
+                   Assert.Contains("Custom Paper Sizes", sPage)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TimedDialog_ClosesByItself()
+        Ui.Run(Sub()
+                   TimedDialog("User style has been saved.", 200)
+                   Assert.False(F.frmTimedDialog.Visible)
+               End Sub)
+    End Sub
+
+End Class
