@@ -274,4 +274,101 @@ Public Class JobTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Print_IsRefusedInEvaluationMode()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   Ui.AnswerNextDialog("btn0")
+                   F.frmPatterns.btnPrint.PerformClick()
+                   Assert.False(File.Exists(Path.Combine(sDir, "Contents", "HTML", "PMPrintHelp.htm")))
+                   Assert.Equal(0, glCurrUserTool)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlaceSymbol_DrawsACircleSymbolAtTheClick()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnPlaceSymbol.PerformClick()
+                   Dim dock = F.frmDockerOB
+                   Assert.True(dock.fraPS.Visible)
+                   dock.cboYP.Text = "Circle"
+                   dock.txtYPDiam.Text = "1"
+                   dock.txtYPCopies.Text = "1"
+                   Click(dock.optYPDirection0)
+                   dock.cmdYPApply.PerformClick()
+                   CADMouseDown(3, 3)
+                   Assert.NotEmpty(Entities(0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeObjectSettings_RecoloursTheSelection()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnChange.PerformClick()
+                   Dim dock = F.frmDockerOB
+                   Assert.True(dock.fraCH.Visible)
+                   dock.chkCHColor.Checked = True
+                   dock.cboCHColorEdit.Color = Color.Red
+                   dock.btnCHApply.PerformClick()
+                   Dim r, g, b As Integer
+                   gActiveCAD.GetColorRGB(Entities(1)(0), r, g, b)
+                   Assert.Equal({255, 0, 0}, {r, g, b})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FlipHorizontal_MirrorsTheSelection()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 4, 2)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnFlipH.PerformClick()
+                   Dim x0, y0 As Double
+                   gActiveCAD.GetPoint(Entities(1)(0), 0, x0, y0)
+                   ' Mirrored about the horizontal line through the middle of the selection (y = 1).
+                   Assert.Equal(0.0, x0, 6)
+                   Assert.Equal(2.0, y0, 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalculateAndScale_ScalesToTheNewLength()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 10, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnCalcScale.PerformClick()
+                   F.frmCalcScale.txtCurrent.Text = "10"
+                   F.frmCalcScale.txtWanted.Text = "12"
+                   F.frmCalcScale.btnScale.PerformClick()
+                   Assert.Equal(12.0, LineLength(Entities(1)(0)), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TouchEscape_ClosesTheDocker()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnSetGrid.PerformClick()
+                   Assert.True(F.frmDocker.Visible)
+                   F.frmPatterns.btnEscape.PerformClick()
+                   Assert.False(F.frmDocker.Created)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpIndex_WritesTheTopicPage()
+        Ui.Run(Sub()
+                   GeneratePEHelpHTML("Align (AL)")
+                   Dim sPage As String = File.ReadAllText(Path.Combine(sDir, "Contents", "HTML", "PMHelp.htm"))
+                   Assert.Contains("Align", sPage)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's Click as a mouse click does (CheckEdit has no PerformClick).
+    ''' </summary>
+    Private Sub Click(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
 End Class
