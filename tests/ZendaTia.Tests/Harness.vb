@@ -95,7 +95,7 @@ Friend NotInheritable Class Ui
                 If sButton = "X" Then
                     f.Close()
                 Else
-                    CType(f.Controls(sButton), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                    CType(f.Controls(sButton), IButtonControl).PerformClick()
                 End If
                 Exit For
             End If
@@ -149,9 +149,9 @@ Friend Module TestApp
         Ui.Run(Sub()
                    Ui.AnswerNextDialog(Nothing)
                    Ui.WhenShown(Nothing, Nothing)
-                   If Global.ZendaTia.My.Forms.frmDocker.Created Then Global.ZendaTia.My.Forms.frmDocker.Dispose()
-                   If Global.ZendaTia.My.Forms.frmDockerOB.Created Then Global.ZendaTia.My.Forms.frmDockerOB.Dispose()
-                   If Global.ZendaTia.My.Forms.frmDockerMS.Created Then Global.ZendaTia.My.Forms.frmDockerMS.Dispose()
+                   If F.frmDocker.Created Then F.frmDocker.Dispose()
+                   If F.frmDockerOB.Created Then F.frmDockerOB.Dispose()
+                   If F.frmDockerMS.Created Then F.frmDockerMS.Dispose()
                    gbRetailMode = False
                    gbShowDocker = False
                    glCurrUserTool = 0
@@ -183,4 +183,20 @@ Friend Module TestApp
         gActiveCAD.GetPoint(h, 1, x1, y1)
         Return Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2)
     End Function
+
+    ''' <summary>
+    ''' The program's default form instances; they belong to the UI thread, so read this inside Ui.Run.
+    ''' </summary>
+    Friend ReadOnly Property F As Global.ZendaTia.My.MyProject.MyForms
+        Get
+            Return Global.ZendaTia.My.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Raises a control's Click as a mouse click does (CheckEdit has no PerformClick).
+    ''' </summary>
+    Friend Sub Click(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+    End Sub
 End Module

@@ -7,15 +7,6 @@ Imports ZendaTia
 ''' </summary>
 Public Class JobTests
 
-    ''' <summary>
-    ''' The program's default form instances; they belong to the UI thread, so read this inside Ui.Run.
-    ''' </summary>
-    Private ReadOnly Property F As Global.ZendaTia.My.MyProject.MyForms
-        Get
-            Return Global.ZendaTia.My.Forms
-        End Get
-    End Property
-
     Public Sub New()
         TestApp.Reset()
     End Sub
@@ -364,11 +355,5 @@ Public Class JobTests
                End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Raises a control's Click as a mouse click does (CheckEdit has no PerformClick).
-    ''' </summary>
-    Private Sub Click(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
-    End Sub
 
 End Class

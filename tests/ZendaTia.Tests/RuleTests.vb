@@ -11,12 +11,6 @@ Public Class RuleTests
         TestApp.Reset()
     End Sub
 
-    Private ReadOnly Property F As Global.ZendaTia.My.MyProject.MyForms
-        Get
-            Return Global.ZendaTia.My.Forms
-        End Get
-    End Property
-
     Private Shared Function Pt(ByVal x As Double, ByVal y As Double) As Point2d
         Dim p As Point2d
         p.X = x
