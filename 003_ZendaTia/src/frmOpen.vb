@@ -19,6 +19,12 @@ Friend Class frmOpen
                 btnOpen.Text = "Open"
             End If
             lblPath.Text = udtGlobal.LastOpenPath
+            ' The recent list holds full paths, as WriteRecentFiles keeps them.
+            Settings.GetRecentFiles()
+            lstRecent.Items.Clear()
+            For Each sRecent As String In gsRecentFiles
+                If sRecent <> String.Empty AndAlso File.Exists(sRecent) Then lstRecent.Items.Add(sRecent)
+            Next
             lstFiles.Items.Clear()
             If Directory.Exists(udtGlobal.LastOpenPath) Then
                 For Each sFile As String In Directory.GetFiles(udtGlobal.LastOpenPath)
@@ -42,6 +48,21 @@ Friend Class frmOpen
         OpenFile()
     End Sub
 
+    Private Sub lstRecent_DoubleClick(sender As Object, e As EventArgs) Handles lstRecent.DoubleClick
+        OpenFile()
+    End Sub
+
+    ''' <summary>
+    ''' Picking in one list clears the other, so Open takes the last pick.
+    ''' </summary>
+    Private Sub lstFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstFiles.SelectedIndexChanged
+        If lstFiles.SelectedIndex >= 0 Then lstRecent.ClearSelected()
+    End Sub
+
+    Private Sub lstRecent_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstRecent.SelectedIndexChanged
+        If lstRecent.SelectedIndex >= 0 Then lstFiles.ClearSelected()
+    End Sub
+
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         glCurrUserTool = 0
         Me.Dispose()
@@ -51,14 +72,22 @@ Friend Class frmOpen
         Dim bSuccess As Boolean
         Dim dpMin As Point2d, dpMax As Point2d
         Try
-            If lstFiles.SelectedItem Is Nothing Then
+            Dim sPathName As String
+            Dim sFileName As String
+            If lstRecent.SelectedItem IsNot Nothing Then
+                Dim sRecent As String = lstRecent.SelectedItem.ToString
+                ' The stored paths are built with "\"; the name follows the last separator.
+                sPathName = Strings.Left(sRecent, Math.Max(InStrRev(sRecent, "\"), InStrRev(sRecent, "/")))
+                sFileName = Mid(sRecent, sPathName.Length + 1)
+            ElseIf lstFiles.SelectedItem IsNot Nothing Then
+                sPathName = udtGlobal.LastOpenPath
+                If sPathName.EndsWith("\") = False Then sPathName &= "\"
+                sFileName = lstFiles.SelectedItem.ToString
+            Else
                 sMsg = "Please select a file."
                 CustomBox(sMsg, 1)
                 Exit Sub
             End If
-            Dim sPathName As String = udtGlobal.LastOpenPath
-            If sPathName.EndsWith("\") = False Then sPathName &= "\"
-            Dim sFileName As String = lstFiles.SelectedItem.ToString
             Dim sFullName As String = sPathName & sFileName
 
             Select Case glCurrUserTool
@@ -83,6 +112,7 @@ Friend Class frmOpen
                     gsDrawingName = sFileName
                     frmPatterns.sbDrawingName.Caption = "Drawing Name: " & sFileName
                     Settings.UpdateSettings()
+                    Settings.WriteRecentFiles(sFullName)
             End Select
 
             ' The undo chain restarts from the drawing as it is now.

@@ -68,6 +68,31 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub RecentFiles_ReopenTheLastOpenedDrawing()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 6, 8)
+                   gActiveCAD.SaveLAS(sDir & "\Patterns\Yoke.las")
+                   udtGlobal.LastOpenPath = sDir & "\Patterns"
+                   Ui.WhenShown("frmOpen", Sub(f)
+                                               CType(f.Controls("lstFiles"), ListBox).SelectedItem = "Yoke.las"
+                                               CType(f.Controls("btnOpen"), IButtonControl).PerformClick()
+                                           End Sub)
+                   F.frmPatterns.btnOpen.PerformClick()
+                   gActiveCAD.ClearDrawing()
+                   udtGlobal.LastOpenPath = sDir & "\Examples"
+                   Ui.WhenShown("frmOpen", Sub(f)
+                                               Dim lst As ListBox = CType(f.Controls("lstRecent"), ListBox)
+                                               lst.SelectedIndex = lst.Items.Count - 1
+                                               CType(f.Controls("btnOpen"), IButtonControl).PerformClick()
+                                           End Sub)
+                   F.frmPatterns.btnOpen.PerformClick()
+                   Assert.Equal("Yoke.las", gsDrawingName)
+                   Assert.Equal(10.0, LineLength(Entities(1).Single()), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Segment_SplitsTheSelectedLine()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 8, 0)
