@@ -203,6 +203,52 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SlashAndSpread_MovesThePickedObjects()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(5, 0, 5, 10)
+                   gActiveCAD.AddLine(20, 0, 24, 0)
+                   F.frmPatterns.btnSlashSpread.PerformClick()
+                   CADMouseDown(5, 5)
+                   Assert.True(F.frmDocker.fraSE.Visible)
+                   F.frmDocker.cmdSE0.PerformClick()
+                   F.frmDocker.cmdSEApply.PerformClick()
+                   Assert.True(F.frmDocker.fraSS.Visible)
+                   F.frmDocker.txtSS.Text = "2"
+                   F.frmDocker.optSS1.Checked = True
+                   F.frmDocker.cmdSSApply.PerformClick()
+                   Dim x0, y0 As Double
+                   gActiveCAD.GetPoint(Entities(1).Last(), 0, x0, y0)
+                   Assert.Equal(22.0, x0, 6)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DartTransfer_TurnsTheSelectionByTheDartAngle()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 0, 10)
+                   gActiveCAD.AddLine(20, 0, 24, 0)
+                   F.frmPatterns.btnDartTransfer.PerformClick()
+                   CADMouseDown(0, 5)
+                   CADMouseDown(0, 0)
+                   CADMouseDown(10, 0)
+                   CADMouseDown(0, 10)
+                   Assert.True(F.frmDocker.fraSE.Visible)
+                   F.frmDocker.cmdSE0.PerformClick()
+                   F.frmDocker.cmdSEApply.PerformClick()
+                   Assert.True(F.frmDocker.fraDT.Visible)
+                   F.frmDocker.txtDT.Text = "100"
+                   F.frmDocker.optDT0.Checked = True
+                   F.frmDocker.cmdDTApply.PerformClick()
+                   ' The far line turns a quarter turn about the dart point (0, 0).
+                   Assert.Contains(Entities(1), Function(h)
+                                                    Dim x0, y0 As Double
+                                                    gActiveCAD.GetPoint(h, 0, x0, y0)
+                                                    Return Math.Abs(x0) < 0.000001 AndAlso Math.Abs(Math.Abs(y0) - 20) < 0.000001
+                                                End Function)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ObjectSettings_ApplySetsWidthAndStatusBar()
         Ui.Run(Sub()
                    F.frmPatterns.btnObjectSettings.PerformClick()
