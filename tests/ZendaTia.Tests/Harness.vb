@@ -139,6 +139,12 @@ Friend Module TestApp
                    License.StartProgram()
                End Sub)
         bStarted = True
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            Try
+                                                                Directory.Delete(sDir, True)
+                                                            Catch ex As Exception
+                                                            End Try
+                                                        End Sub
     End Sub
 
     ''' <summary>

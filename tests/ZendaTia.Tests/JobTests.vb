@@ -23,6 +23,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Start_OpensTheStyleHandedOverWhenLicensed()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 3, 4)
+                   gActiveCAD.SaveLAS(sDir & "\Patterns\Blouse.las")
+                   udtGlobal.OpenPE = True
+                   udtGlobal.OpenStyleName = "Blouse"
+                   udtGlobal.LastSavePath = sDir & "\Patterns"
+                   ' A new main form, loaded as the program loads it at its start.
+                   F.frmPatterns.Dispose()
+                   F.frmPatterns.Show()
+                   udtGlobal.OpenPE = False
+                   Assert.Same(F.frmPatterns.CAD1, gActiveCAD)
+                   Assert.Equal(5.0, LineLength(Entities(1).Single()), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub New_ClearsAChangedDrawingWhenConfirmed()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 5, 0)
