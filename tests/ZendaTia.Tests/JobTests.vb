@@ -267,6 +267,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ObjectInformation_ListsTheSelectedLine()
+        Dim sInfo As String = Nothing
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 3, 4)
+                   gActiveCAD.SelectAll()
+                   Ui.WhenShown("frmObjectInfo", Sub(f)
+                                                     sInfo = f.Controls.Find("txtObjectInfo", True)(0).Text
+                                                     f.Close()
+                                                 End Sub)
+                   F.frmPatterns.btnObjectInfo.PerformClick()
+               End Sub)
+        Assert.Contains("# 1", sInfo)
+        Assert.Contains("5", sInfo)
+    End Sub
+
+    <Fact>
     Public Sub ObjectSettings_ApplySetsWidthAndStatusBar()
         Ui.Run(Sub()
                    F.frmPatterns.btnObjectSettings.PerformClick()
