@@ -28,14 +28,7 @@ Friend Class frmDocker
                     txtSK.Text = gdDimLength.ToString
                     If udtText.DimTextHeight <> 0 Then txtSKTextHeight.Text = RoundNum(udtText.DimTextHeight * udtGlobal.dUnits).ToString
                 Case 1048 'Change text
-                    cboTEChangeFont.Properties.Items.Clear()
-                    For Each ff As FontFamily In FontFamily.Families
-                        cboTEChangeFont.Properties.Items.Add(ff.Name)
-                    Next
-                    cboTEChangeHeight.Properties.Items.Clear()
-                    For Each sHeight As String In {".125", ".25", ".375", ".5", ".75", "1", "1.5", "2"}
-                        cboTEChangeHeight.Properties.Items.Add(sHeight)
-                    Next
+                    LoadTextLists(cboTEChangeFont, cboTEChangeHeight)
                     ' White means "keep each text's colour" to TextChangeEvent.
                     cboTEColorEdit.Color = Color.White
                 Case 1062 'Fill symbol

@@ -16,14 +16,7 @@ Friend Class frmTextEditor
                 StartPosition = FormStartPosition.Manual
                 Location = udtGlobal.formTextPt
             End If
-            cboFont.Properties.Items.Clear()
-            For Each ff As FontFamily In FontFamily.Families
-                cboFont.Properties.Items.Add(ff.Name)
-            Next
-            cboHeight.Properties.Items.Clear()
-            For Each sHeight As String In {".125", ".25", ".375", ".5", ".75", "1", "1.5", "2"}
-                cboHeight.Properties.Items.Add(sHeight)
-            Next
+            LoadTextLists(cboFont, cboHeight)
             If glCurrUserTool = 1048 And glEHandle0 <> 0 Then
                 txtText.Text = gActiveCAD.GetTextString(glEHandle0)
                 cboFont.Text = gActiveCAD.GetTextFont(glEHandle0)

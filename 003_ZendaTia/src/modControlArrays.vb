@@ -46,6 +46,21 @@ Friend Module modControlArrays
     End Sub
 
     ''' <summary>
+    ''' Fills a font list with the installed fonts and a height list with the usual text heights
+    ''' (the text editor and the Change Text frame).
+    ''' </summary>
+    Friend Sub LoadTextLists(ByVal cboFont As DevExpress.XtraEditors.ComboBoxEdit, ByVal cboHeight As DevExpress.XtraEditors.ComboBoxEdit)
+        cboFont.Properties.Items.Clear()
+        For Each ff As FontFamily In FontFamily.Families
+            cboFont.Properties.Items.Add(ff.Name)
+        Next
+        cboHeight.Properties.Items.Clear()
+        For Each sHeight As String In {".125", ".25", ".375", ".5", ".75", "1", "1.5", "2"}
+            cboHeight.Properties.Items.Add(sHeight)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Gives every command of the main form's bars a tip headed by its caption and typed command,
     ''' e.g. "Line (LI)", with its menu hint below when it has one.
     ''' </summary>
