@@ -9,7 +9,7 @@ Partial Public Class frmCatalog
 
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmCatalog_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmCatalog_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Try
             ' Handlers that check bIsLoading return early while controls are being filled, so
@@ -79,7 +79,7 @@ Partial Public Class frmCatalog
 
     End Sub
 
-    Private Sub frmOpenStyle_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmOpenStyle_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         ' Refit the front and back previews to the new form size.
         CAD2.DelayZoomAllTool(100)

@@ -313,6 +313,7 @@ Public Class frmSave
     End Sub
 
     Private Sub chkFlip_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFlip.CheckedChanged
+        bFlipPatterns = chkFlip.Checked
         If bIsLoading = False Then
             ' Runs on both check and uncheck.
             FlipVerticalForPrint()
