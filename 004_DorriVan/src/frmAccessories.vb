@@ -37,7 +37,7 @@ Public Class frmAccessories
         cmbCircum.EditValueChanged, cmbOpenHeight.EditValueChanged, _
         cmbOpenWidth.EditValueChanged
 
-        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
 
 End Class

@@ -384,6 +384,7 @@ Partial Class frmDefaults
         Me.cmbCfExtension.Location = New System.Drawing.Point(160, 52)
         Me.cmbCfExtension.Name = "cmbCfExtension"
         Me.cmbCfExtension.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCfExtension.Tag = "cmbCfExtension"
         Me.grpBody1.Controls.Add(Me.cmbCfExtension)
         Me.lblCbExtension.Location = New System.Drawing.Point(8, 81)
         Me.lblCbExtension.Name = "lblCbExtension"
@@ -392,6 +393,7 @@ Partial Class frmDefaults
         Me.cmbCbExtension.Location = New System.Drawing.Point(160, 78)
         Me.cmbCbExtension.Name = "cmbCbExtension"
         Me.cmbCbExtension.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCbExtension.Tag = "cmbCbExtension"
         Me.grpBody1.Controls.Add(Me.cmbCbExtension)
         Me.lblWaistband.Location = New System.Drawing.Point(8, 107)
         Me.lblWaistband.Name = "lblWaistband"
@@ -400,6 +402,7 @@ Partial Class frmDefaults
         Me.cmbWaistband.Location = New System.Drawing.Point(160, 104)
         Me.cmbWaistband.Name = "cmbWaistband"
         Me.cmbWaistband.Size = New System.Drawing.Size(110, 20)
+        Me.cmbWaistband.Tag = "cmbWaistband"
         Me.grpBody1.Controls.Add(Me.cmbWaistband)
         Me.lblChestEase.Location = New System.Drawing.Point(8, 133)
         Me.lblChestEase.Name = "lblChestEase"
@@ -408,6 +411,7 @@ Partial Class frmDefaults
         Me.cmbChestEase.Location = New System.Drawing.Point(160, 130)
         Me.cmbChestEase.Name = "cmbChestEase"
         Me.cmbChestEase.Size = New System.Drawing.Size(110, 20)
+        Me.cmbChestEase.Tag = "cmbChestEase"
         Me.grpBody1.Controls.Add(Me.cmbChestEase)
         Me.lblWaistEase.Location = New System.Drawing.Point(8, 159)
         Me.lblWaistEase.Name = "lblWaistEase"
@@ -416,6 +420,7 @@ Partial Class frmDefaults
         Me.cmbWaistEase.Location = New System.Drawing.Point(160, 156)
         Me.cmbWaistEase.Name = "cmbWaistEase"
         Me.cmbWaistEase.Size = New System.Drawing.Size(110, 20)
+        Me.cmbWaistEase.Tag = "cmbWaistEase"
         Me.grpBody1.Controls.Add(Me.cmbWaistEase)
         Me.lblHipEase.Location = New System.Drawing.Point(8, 185)
         Me.lblHipEase.Name = "lblHipEase"
@@ -424,6 +429,7 @@ Partial Class frmDefaults
         Me.cmbHipEase.Location = New System.Drawing.Point(160, 182)
         Me.cmbHipEase.Name = "cmbHipEase"
         Me.cmbHipEase.Size = New System.Drawing.Size(110, 20)
+        Me.cmbHipEase.Tag = "cmbHipEase"
         Me.grpBody1.Controls.Add(Me.cmbHipEase)
         Me.chkZeroEase.Location = New System.Drawing.Point(8, 208)
         Me.chkZeroEase.Name = "chkZeroEase"
@@ -437,6 +443,7 @@ Partial Class frmDefaults
         Me.cmbSideArmPoint.Location = New System.Drawing.Point(160, 234)
         Me.cmbSideArmPoint.Name = "cmbSideArmPoint"
         Me.cmbSideArmPoint.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSideArmPoint.Tag = "cmbSideArmPoint"
         Me.grpBody1.Controls.Add(Me.cmbSideArmPoint)
         Me.lblArmhole.Location = New System.Drawing.Point(8, 263)
         Me.lblArmhole.Name = "lblArmhole"
@@ -445,6 +452,7 @@ Partial Class frmDefaults
         Me.cmbArmhole.Location = New System.Drawing.Point(160, 260)
         Me.cmbArmhole.Name = "cmbArmhole"
         Me.cmbArmhole.Size = New System.Drawing.Size(110, 20)
+        Me.cmbArmhole.Tag = "cmbArmhole"
         Me.grpBody1.Controls.Add(Me.cmbArmhole)
         Me.lblTummyAdj.Location = New System.Drawing.Point(8, 289)
         Me.lblTummyAdj.Name = "lblTummyAdj"
@@ -453,6 +461,7 @@ Partial Class frmDefaults
         Me.cmbTummyAdj.Location = New System.Drawing.Point(160, 286)
         Me.cmbTummyAdj.Name = "cmbTummyAdj"
         Me.cmbTummyAdj.Size = New System.Drawing.Size(110, 20)
+        Me.cmbTummyAdj.Tag = "cmbTummyAdj"
         Me.grpBody1.Controls.Add(Me.cmbTummyAdj)
         Me.lblShoulderHeight.Location = New System.Drawing.Point(8, 315)
         Me.lblShoulderHeight.Name = "lblShoulderHeight"
@@ -461,6 +470,7 @@ Partial Class frmDefaults
         Me.cmbShoulderHeight.Location = New System.Drawing.Point(160, 312)
         Me.cmbShoulderHeight.Name = "cmbShoulderHeight"
         Me.cmbShoulderHeight.Size = New System.Drawing.Size(110, 20)
+        Me.cmbShoulderHeight.Tag = "cmbShoulderHeight"
         Me.grpBody1.Controls.Add(Me.cmbShoulderHeight)
         Me.grpBody1.Name = "grpBody1"
         Me.grpBody1.Size = New System.Drawing.Size(284, 344)
@@ -473,6 +483,7 @@ Partial Class frmDefaults
         Me.cmbShoulderLength.Location = New System.Drawing.Point(160, 26)
         Me.cmbShoulderLength.Name = "cmbShoulderLength"
         Me.cmbShoulderLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbShoulderLength.Tag = "cmbShoulderLength"
         Me.grpBody2.Controls.Add(Me.cmbShoulderLength)
         Me.lblShoulderPoint.Location = New System.Drawing.Point(8, 55)
         Me.lblShoulderPoint.Name = "lblShoulderPoint"
@@ -481,6 +492,7 @@ Partial Class frmDefaults
         Me.cmbShoulderPoint.Location = New System.Drawing.Point(160, 52)
         Me.cmbShoulderPoint.Name = "cmbShoulderPoint"
         Me.cmbShoulderPoint.Size = New System.Drawing.Size(110, 20)
+        Me.cmbShoulderPoint.Tag = "cmbShoulderPoint"
         Me.grpBody2.Controls.Add(Me.cmbShoulderPoint)
         Me.lblSsMove.Location = New System.Drawing.Point(8, 81)
         Me.lblSsMove.Name = "lblSsMove"
@@ -489,6 +501,7 @@ Partial Class frmDefaults
         Me.cmbSsMove.Location = New System.Drawing.Point(160, 78)
         Me.cmbSsMove.Name = "cmbSsMove"
         Me.cmbSsMove.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSsMove.Tag = "cmbSsMove"
         Me.grpBody2.Controls.Add(Me.cmbSsMove)
         Me.lblCfDrop.Location = New System.Drawing.Point(8, 107)
         Me.lblCfDrop.Name = "lblCfDrop"
@@ -497,6 +510,7 @@ Partial Class frmDefaults
         Me.cmbCfDrop.Location = New System.Drawing.Point(160, 104)
         Me.cmbCfDrop.Name = "cmbCfDrop"
         Me.cmbCfDrop.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCfDrop.Tag = "cmbCfDrop"
         Me.grpBody2.Controls.Add(Me.cmbCfDrop)
         Me.lblCbDrop.Location = New System.Drawing.Point(8, 133)
         Me.lblCbDrop.Name = "lblCbDrop"
@@ -505,6 +519,7 @@ Partial Class frmDefaults
         Me.cmbCbDrop.Location = New System.Drawing.Point(160, 130)
         Me.cmbCbDrop.Name = "cmbCbDrop"
         Me.cmbCbDrop.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCbDrop.Tag = "cmbCbDrop"
         Me.grpBody2.Controls.Add(Me.cmbCbDrop)
         Me.lblSsDrop.Location = New System.Drawing.Point(8, 159)
         Me.lblSsDrop.Name = "lblSsDrop"
@@ -513,6 +528,7 @@ Partial Class frmDefaults
         Me.cmbSsDrop.Location = New System.Drawing.Point(160, 156)
         Me.cmbSsDrop.Name = "cmbSsDrop"
         Me.cmbSsDrop.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSsDrop.Tag = "cmbSsDrop"
         Me.grpBody2.Controls.Add(Me.cmbSsDrop)
         Me.lblLowWaist.Location = New System.Drawing.Point(8, 185)
         Me.lblLowWaist.Name = "lblLowWaist"
@@ -521,6 +537,7 @@ Partial Class frmDefaults
         Me.cmbLowWaist.Location = New System.Drawing.Point(160, 182)
         Me.cmbLowWaist.Name = "cmbLowWaist"
         Me.cmbLowWaist.Size = New System.Drawing.Size(110, 20)
+        Me.cmbLowWaist.Tag = "cmbLowWaist"
         Me.grpBody2.Controls.Add(Me.cmbLowWaist)
         Me.lblHipDepth.Location = New System.Drawing.Point(8, 211)
         Me.lblHipDepth.Name = "lblHipDepth"
@@ -529,6 +546,7 @@ Partial Class frmDefaults
         Me.cmbHipDepth.Location = New System.Drawing.Point(160, 208)
         Me.cmbHipDepth.Name = "cmbHipDepth"
         Me.cmbHipDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbHipDepth.Tag = "cmbHipDepth"
         Me.grpBody2.Controls.Add(Me.cmbHipDepth)
         Me.lblHipShape.Location = New System.Drawing.Point(8, 237)
         Me.lblHipShape.Name = "lblHipShape"
@@ -537,6 +555,7 @@ Partial Class frmDefaults
         Me.cmbHipShape.Location = New System.Drawing.Point(160, 234)
         Me.cmbHipShape.Name = "cmbHipShape"
         Me.cmbHipShape.Size = New System.Drawing.Size(110, 20)
+        Me.cmbHipShape.Tag = "cmbHipShape"
         Me.grpBody2.Controls.Add(Me.cmbHipShape)
         Me.lblShellLength.Location = New System.Drawing.Point(8, 263)
         Me.lblShellLength.Name = "lblShellLength"
@@ -567,6 +586,7 @@ Partial Class frmDefaults
         Me.cmbFLDartLength.Location = New System.Drawing.Point(160, 26)
         Me.cmbFLDartLength.Name = "cmbFLDartLength"
         Me.cmbFLDartLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFLDartLength.Tag = "cmbFLDartLength"
         Me.grpDarts1.Controls.Add(Me.cmbFLDartLength)
         Me.lblBLDartLength.Location = New System.Drawing.Point(8, 55)
         Me.lblBLDartLength.Name = "lblBLDartLength"
@@ -575,6 +595,7 @@ Partial Class frmDefaults
         Me.cmbBLDartLength.Location = New System.Drawing.Point(160, 52)
         Me.cmbBLDartLength.Name = "cmbBLDartLength"
         Me.cmbBLDartLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBLDartLength.Tag = "cmbBLDartLength"
         Me.grpDarts1.Controls.Add(Me.cmbBLDartLength)
         Me.lblFUDartLength.Location = New System.Drawing.Point(8, 81)
         Me.lblFUDartLength.Name = "lblFUDartLength"
@@ -583,6 +604,7 @@ Partial Class frmDefaults
         Me.cmbFUDartLength.Location = New System.Drawing.Point(160, 78)
         Me.cmbFUDartLength.Name = "cmbFUDartLength"
         Me.cmbFUDartLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFUDartLength.Tag = "cmbFUDartLength"
         Me.grpDarts1.Controls.Add(Me.cmbFUDartLength)
         Me.lblBUDartLength.Location = New System.Drawing.Point(8, 107)
         Me.lblBUDartLength.Name = "lblBUDartLength"
@@ -591,6 +613,7 @@ Partial Class frmDefaults
         Me.cmbBUDartLength.Location = New System.Drawing.Point(160, 104)
         Me.cmbBUDartLength.Name = "cmbBUDartLength"
         Me.cmbBUDartLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBUDartLength.Tag = "cmbBUDartLength"
         Me.grpDarts1.Controls.Add(Me.cmbBUDartLength)
         Me.lblBShoulderDartLen.Location = New System.Drawing.Point(8, 133)
         Me.lblBShoulderDartLen.Name = "lblBShoulderDartLen"
@@ -599,6 +622,7 @@ Partial Class frmDefaults
         Me.cmbBShoulderDartLen.Location = New System.Drawing.Point(160, 130)
         Me.cmbBShoulderDartLen.Name = "cmbBShoulderDartLen"
         Me.cmbBShoulderDartLen.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBShoulderDartLen.Tag = "cmbBShoulderDartLen"
         Me.grpDarts1.Controls.Add(Me.cmbBShoulderDartLen)
         Me.lblDartWidth.Location = New System.Drawing.Point(8, 159)
         Me.lblDartWidth.Name = "lblDartWidth"
@@ -607,6 +631,7 @@ Partial Class frmDefaults
         Me.cmbDartWidth.Location = New System.Drawing.Point(160, 156)
         Me.cmbDartWidth.Name = "cmbDartWidth"
         Me.cmbDartWidth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbDartWidth.Tag = "cmbDartWidth"
         Me.grpDarts1.Controls.Add(Me.cmbDartWidth)
         Me.lblFTorsoDartPosition.Location = New System.Drawing.Point(8, 185)
         Me.lblFTorsoDartPosition.Name = "lblFTorsoDartPosition"
@@ -615,6 +640,7 @@ Partial Class frmDefaults
         Me.cmbFTorsoDartPosition.Location = New System.Drawing.Point(160, 182)
         Me.cmbFTorsoDartPosition.Name = "cmbFTorsoDartPosition"
         Me.cmbFTorsoDartPosition.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFTorsoDartPosition.Tag = "cmbFTorsoDartPosition"
         Me.grpDarts1.Controls.Add(Me.cmbFTorsoDartPosition)
         Me.lblBTorsoDartPosition.Location = New System.Drawing.Point(8, 211)
         Me.lblBTorsoDartPosition.Name = "lblBTorsoDartPosition"
@@ -623,6 +649,7 @@ Partial Class frmDefaults
         Me.cmbBTorsoDartPosition.Location = New System.Drawing.Point(160, 208)
         Me.cmbBTorsoDartPosition.Name = "cmbBTorsoDartPosition"
         Me.cmbBTorsoDartPosition.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBTorsoDartPosition.Tag = "cmbBTorsoDartPosition"
         Me.grpDarts1.Controls.Add(Me.cmbBTorsoDartPosition)
         Me.lblFDartPosition.Location = New System.Drawing.Point(8, 237)
         Me.lblFDartPosition.Name = "lblFDartPosition"
@@ -631,6 +658,7 @@ Partial Class frmDefaults
         Me.cmbFDartPosition.Location = New System.Drawing.Point(160, 234)
         Me.cmbFDartPosition.Name = "cmbFDartPosition"
         Me.cmbFDartPosition.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFDartPosition.Tag = "cmbFDartPosition"
         Me.grpDarts1.Controls.Add(Me.cmbFDartPosition)
         Me.lblBDartPosition.Location = New System.Drawing.Point(8, 263)
         Me.lblBDartPosition.Name = "lblBDartPosition"
@@ -639,6 +667,7 @@ Partial Class frmDefaults
         Me.cmbBDartPosition.Location = New System.Drawing.Point(160, 260)
         Me.cmbBDartPosition.Name = "cmbBDartPosition"
         Me.cmbBDartPosition.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBDartPosition.Tag = "cmbBDartPosition"
         Me.grpDarts1.Controls.Add(Me.cmbBDartPosition)
         Me.grpDarts1.Name = "grpDarts1"
         Me.grpDarts1.Size = New System.Drawing.Size(284, 292)
@@ -802,6 +831,7 @@ Partial Class frmDefaults
         Me.cmbFacings.Location = New System.Drawing.Point(160, 26)
         Me.cmbFacings.Name = "cmbFacings"
         Me.cmbFacings.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFacings.Tag = "cmbFacings"
         Me.grpNeckline1.Controls.Add(Me.cmbFacings)
         Me.lblCollar.Location = New System.Drawing.Point(8, 55)
         Me.lblCollar.Name = "lblCollar"
@@ -810,6 +840,7 @@ Partial Class frmDefaults
         Me.cmbCollar.Location = New System.Drawing.Point(160, 52)
         Me.cmbCollar.Name = "cmbCollar"
         Me.cmbCollar.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCollar.Tag = "cmbCollar"
         Me.grpNeckline1.Controls.Add(Me.cmbCollar)
         Me.lblFNeckDepth.Location = New System.Drawing.Point(8, 81)
         Me.lblFNeckDepth.Name = "lblFNeckDepth"
@@ -818,6 +849,7 @@ Partial Class frmDefaults
         Me.cmbFNeckDepth.Location = New System.Drawing.Point(160, 78)
         Me.cmbFNeckDepth.Name = "cmbFNeckDepth"
         Me.cmbFNeckDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFNeckDepth.Tag = "cmbFNeckDepth"
         Me.grpNeckline1.Controls.Add(Me.cmbFNeckDepth)
         Me.lblBNeckDepth.Location = New System.Drawing.Point(8, 107)
         Me.lblBNeckDepth.Name = "lblBNeckDepth"
@@ -826,6 +858,7 @@ Partial Class frmDefaults
         Me.cmbBNeckDepth.Location = New System.Drawing.Point(160, 104)
         Me.cmbBNeckDepth.Name = "cmbBNeckDepth"
         Me.cmbBNeckDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBNeckDepth.Tag = "cmbBNeckDepth"
         Me.grpNeckline1.Controls.Add(Me.cmbBNeckDepth)
         Me.lblNeckPoint.Location = New System.Drawing.Point(8, 133)
         Me.lblNeckPoint.Name = "lblNeckPoint"
@@ -834,6 +867,7 @@ Partial Class frmDefaults
         Me.cmbNeckPoint.Location = New System.Drawing.Point(160, 130)
         Me.cmbNeckPoint.Name = "cmbNeckPoint"
         Me.cmbNeckPoint.Size = New System.Drawing.Size(110, 20)
+        Me.cmbNeckPoint.Tag = "cmbNeckPoint"
         Me.grpNeckline1.Controls.Add(Me.cmbNeckPoint)
         Me.lblNeckWidth.Location = New System.Drawing.Point(8, 159)
         Me.lblNeckWidth.Name = "lblNeckWidth"
@@ -842,6 +876,7 @@ Partial Class frmDefaults
         Me.cmbNeckWidth.Location = New System.Drawing.Point(160, 156)
         Me.cmbNeckWidth.Name = "cmbNeckWidth"
         Me.cmbNeckWidth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbNeckWidth.Tag = "cmbNeckWidth"
         Me.grpNeckline1.Controls.Add(Me.cmbNeckWidth)
         Me.lblNeckSplit.Location = New System.Drawing.Point(8, 185)
         Me.lblNeckSplit.Name = "lblNeckSplit"
@@ -850,6 +885,7 @@ Partial Class frmDefaults
         Me.cmbNeckSplit.Location = New System.Drawing.Point(160, 182)
         Me.cmbNeckSplit.Name = "cmbNeckSplit"
         Me.cmbNeckSplit.Size = New System.Drawing.Size(110, 20)
+        Me.cmbNeckSplit.Tag = "cmbNeckSplit"
         Me.grpNeckline1.Controls.Add(Me.cmbNeckSplit)
         Me.grpNeckline1.Name = "grpNeckline1"
         Me.grpNeckline1.Size = New System.Drawing.Size(284, 214)
@@ -867,6 +903,7 @@ Partial Class frmDefaults
         Me.cmbSleeveHemWidth.Location = New System.Drawing.Point(160, 26)
         Me.cmbSleeveHemWidth.Name = "cmbSleeveHemWidth"
         Me.cmbSleeveHemWidth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveHemWidth.Tag = "cmbSleeveHemCir"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveHemWidth)
         Me.lblSleeveCuffWidth.Location = New System.Drawing.Point(8, 55)
         Me.lblSleeveCuffWidth.Name = "lblSleeveCuffWidth"
@@ -875,6 +912,7 @@ Partial Class frmDefaults
         Me.cmbSleeveCuffWidth.Location = New System.Drawing.Point(160, 52)
         Me.cmbSleeveCuffWidth.Name = "cmbSleeveCuffWidth"
         Me.cmbSleeveCuffWidth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveCuffWidth.Tag = "cmbSleeveCuffWidth"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveCuffWidth)
         Me.lblSleeveCuffLength.Location = New System.Drawing.Point(8, 81)
         Me.lblSleeveCuffLength.Name = "lblSleeveCuffLength"
@@ -883,6 +921,7 @@ Partial Class frmDefaults
         Me.cmbSleeveCuffLength.Location = New System.Drawing.Point(160, 78)
         Me.cmbSleeveCuffLength.Name = "cmbSleeveCuffLength"
         Me.cmbSleeveCuffLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveCuffLength.Tag = "cmbSleeveCuffLength"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveCuffLength)
         Me.lblSleeveCapHeight.Location = New System.Drawing.Point(8, 107)
         Me.lblSleeveCapHeight.Name = "lblSleeveCapHeight"
@@ -891,6 +930,7 @@ Partial Class frmDefaults
         Me.cmbSleeveCapHeight.Location = New System.Drawing.Point(160, 104)
         Me.cmbSleeveCapHeight.Name = "cmbSleeveCapHeight"
         Me.cmbSleeveCapHeight.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveCapHeight.Tag = "cmbSleeveCapHeight"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveCapHeight)
         Me.lblSleeveElbowCirc.Location = New System.Drawing.Point(8, 133)
         Me.lblSleeveElbowCirc.Name = "lblSleeveElbowCirc"
@@ -899,6 +939,7 @@ Partial Class frmDefaults
         Me.cmbSleeveElbowCirc.Location = New System.Drawing.Point(160, 130)
         Me.cmbSleeveElbowCirc.Name = "cmbSleeveElbowCirc"
         Me.cmbSleeveElbowCirc.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveElbowCirc.Tag = "cmbSleeveElbowCir"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveElbowCirc)
         Me.lblSleeveElbowDepth.Location = New System.Drawing.Point(8, 159)
         Me.lblSleeveElbowDepth.Name = "lblSleeveElbowDepth"
@@ -907,6 +948,7 @@ Partial Class frmDefaults
         Me.cmbSleeveElbowDepth.Location = New System.Drawing.Point(160, 156)
         Me.cmbSleeveElbowDepth.Name = "cmbSleeveElbowDepth"
         Me.cmbSleeveElbowDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSleeveElbowDepth.Tag = "cmbSleeveElbowDepth"
         Me.grpSleeves1.Controls.Add(Me.cmbSleeveElbowDepth)
         Me.lblSleeveShort.Location = New System.Drawing.Point(8, 185)
         Me.lblSleeveShort.Name = "lblSleeveShort"
@@ -999,6 +1041,7 @@ Partial Class frmDefaults
         Me.cmbShellSleeveLength.Location = New System.Drawing.Point(160, 130)
         Me.cmbShellSleeveLength.Name = "cmbShellSleeveLength"
         Me.cmbShellSleeveLength.Size = New System.Drawing.Size(110, 20)
+        Me.cmbShellSleeveLength.Tag = "cmbSleeveLength"
         Me.grpSleeves2.Controls.Add(Me.cmbShellSleeveLength)
         Me.lblShellSleeveHemCir.Location = New System.Drawing.Point(8, 159)
         Me.lblShellSleeveHemCir.Name = "lblShellSleeveHemCir"
@@ -1007,6 +1050,7 @@ Partial Class frmDefaults
         Me.cmbShellSleeveHemCir.Location = New System.Drawing.Point(160, 156)
         Me.cmbShellSleeveHemCir.Name = "cmbShellSleeveHemCir"
         Me.cmbShellSleeveHemCir.Size = New System.Drawing.Size(110, 20)
+        Me.cmbShellSleeveHemCir.Tag = "cmbSleeveHemCir"
         Me.grpSleeves2.Controls.Add(Me.cmbShellSleeveHemCir)
         Me.grpSleeves2.Name = "grpSleeves2"
         Me.grpSleeves2.Size = New System.Drawing.Size(284, 188)
@@ -1056,6 +1100,7 @@ Partial Class frmDefaults
         Me.cmbPktBag.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktBag.Name = "cmbPktBag"
         Me.cmbPktBag.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktBag.Tag = "cmbPktBag"
         Me.grpPockets1.Controls.Add(Me.cmbPktBag)
         Me.lblPktDepth.Location = New System.Drawing.Point(8, 55)
         Me.lblPktDepth.Name = "lblPktDepth"
@@ -1064,6 +1109,7 @@ Partial Class frmDefaults
         Me.cmbPktDepth.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktDepth.Name = "cmbPktDepth"
         Me.cmbPktDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktDepth.Tag = "cmbPktDepth"
         Me.grpPockets1.Controls.Add(Me.cmbPktDepth)
         Me.lblPktOpen.Location = New System.Drawing.Point(8, 81)
         Me.lblPktOpen.Name = "lblPktOpen"
@@ -1072,6 +1118,7 @@ Partial Class frmDefaults
         Me.cmbPktOpen.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktOpen.Name = "cmbPktOpen"
         Me.cmbPktOpen.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktOpen.Tag = "cmbPktOpen"
         Me.grpPockets1.Controls.Add(Me.cmbPktOpen)
         Me.grpPockets1.Name = "grpPockets1"
         Me.grpPockets1.Size = New System.Drawing.Size(284, 110)
@@ -1089,6 +1136,7 @@ Partial Class frmDefaults
         Me.cmbKneeDepth.Location = New System.Drawing.Point(160, 26)
         Me.cmbKneeDepth.Name = "cmbKneeDepth"
         Me.cmbKneeDepth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbKneeDepth.Tag = "cmbKneeDepth"
         Me.grpPants1.Controls.Add(Me.cmbKneeDepth)
         Me.lblKneeWidth.Location = New System.Drawing.Point(8, 55)
         Me.lblKneeWidth.Name = "lblKneeWidth"
@@ -1097,6 +1145,7 @@ Partial Class frmDefaults
         Me.cmbKneeWidth.Location = New System.Drawing.Point(160, 52)
         Me.cmbKneeWidth.Name = "cmbKneeWidth"
         Me.cmbKneeWidth.Size = New System.Drawing.Size(110, 20)
+        Me.cmbKneeWidth.Tag = "cmbKneeWidth"
         Me.grpPants1.Controls.Add(Me.cmbKneeWidth)
         Me.lblPantFlare.Location = New System.Drawing.Point(8, 81)
         Me.lblPantFlare.Name = "lblPantFlare"
@@ -1105,6 +1154,7 @@ Partial Class frmDefaults
         Me.cmbPantFlare.Location = New System.Drawing.Point(160, 78)
         Me.cmbPantFlare.Name = "cmbPantFlare"
         Me.cmbPantFlare.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPantFlare.Tag = "cmbFlare"
         Me.grpPants1.Controls.Add(Me.cmbPantFlare)
         Me.lblPantShorts.Location = New System.Drawing.Point(8, 107)
         Me.lblPantShorts.Name = "lblPantShorts"
@@ -1177,6 +1227,7 @@ Partial Class frmDefaults
         Me.cmbCrotchEase.Location = New System.Drawing.Point(160, 312)
         Me.cmbCrotchEase.Name = "cmbCrotchEase"
         Me.cmbCrotchEase.Size = New System.Drawing.Size(110, 20)
+        Me.cmbCrotchEase.Tag = "cmbCrotchEase"
         Me.grpPants1.Controls.Add(Me.cmbCrotchEase)
         Me.grpPants1.Name = "grpPants1"
         Me.grpPants1.Size = New System.Drawing.Size(284, 344)
@@ -1189,6 +1240,7 @@ Partial Class frmDefaults
         Me.cmbPantHemMove.Location = New System.Drawing.Point(160, 26)
         Me.cmbPantHemMove.Name = "cmbPantHemMove"
         Me.cmbPantHemMove.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPantHemMove.Tag = "cmbPantHemMove"
         Me.grpPants2.Controls.Add(Me.cmbPantHemMove)
         Me.lblFCrotchExt.Location = New System.Drawing.Point(8, 55)
         Me.lblFCrotchExt.Name = "lblFCrotchExt"
@@ -1197,6 +1249,7 @@ Partial Class frmDefaults
         Me.cmbFCrotchExt.Location = New System.Drawing.Point(160, 52)
         Me.cmbFCrotchExt.Name = "cmbFCrotchExt"
         Me.cmbFCrotchExt.Size = New System.Drawing.Size(110, 20)
+        Me.cmbFCrotchExt.Tag = "cmbFCrotchExt"
         Me.grpPants2.Controls.Add(Me.cmbFCrotchExt)
         Me.lblBCrotchExt.Location = New System.Drawing.Point(8, 81)
         Me.lblBCrotchExt.Name = "lblBCrotchExt"
@@ -1205,6 +1258,7 @@ Partial Class frmDefaults
         Me.cmbBCrotchExt.Location = New System.Drawing.Point(160, 78)
         Me.cmbBCrotchExt.Name = "cmbBCrotchExt"
         Me.cmbBCrotchExt.Size = New System.Drawing.Size(110, 20)
+        Me.cmbBCrotchExt.Tag = "cmbBCrotchExt"
         Me.grpPants2.Controls.Add(Me.cmbBCrotchExt)
         Me.lblShellKneeDepth.Location = New System.Drawing.Point(8, 107)
         Me.lblShellKneeDepth.Name = "lblShellKneeDepth"
@@ -1318,6 +1372,7 @@ Partial Class frmDefaults
         Me.cmbHem.Location = New System.Drawing.Point(160, 26)
         Me.cmbHem.Name = "cmbHem"
         Me.cmbHem.Size = New System.Drawing.Size(110, 20)
+        Me.cmbHem.Tag = "cmbHemWidth"
         Me.grpDetails1.Controls.Add(Me.cmbHem)
         Me.grpDetails1.Name = "grpDetails1"
         Me.grpDetails1.Size = New System.Drawing.Size(284, 58)

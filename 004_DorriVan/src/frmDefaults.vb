@@ -11,6 +11,8 @@ Public Class frmDefaults
         Try
             LoadDefaultsControlArrays()
             SetFormControls(Me)
+            ' The defaults summary (DefaultsSummaries) in rtfDefaults.
+            DisplaySummaries(2)
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
@@ -43,6 +45,35 @@ Public Class frmDefaults
         PrintRTFDocument(True, ctrlPrintLink)
     End Sub
 
+    ''' <summary>
+    ''' Saves the defaults of the garment type as the user's records (Temp 0): the fit defaults (udtDefault,
+    ''' table FitDefaults) and the design defaults (udtSetting, table Defaults), the records that
+    ''' LoadFitDefaultsRecord and LoadDesignDefaultsRecord read and ResetDefaults deletes.
+    ''' </summary>
+    Private Sub btnSave_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSave.ItemClick
+        Try
+            SaveDefaultsRecord("FitDefaults", RecordValues(udtDefault, Nothing), CheckforFitDefaultsRecord())
+            SaveDefaultsRecord("Defaults", RecordValues(udtSetting, Nothing), CheckforDesignDefaultsRecord())
+            DisplaySummaries(2)
+            TimedDialog("The defaults have been saved.", 3000)
+        Catch ex As Exception
+            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
+    Private Sub SaveDefaultsRecord(ByVal sTable As String, ByVal oValues As Dictionary(Of String, Object), ByVal bExists As Boolean)
+        Dim oKeys As Dictionary(Of String, Object) = Params("GarmentType", giGarmentType, "Temp", 0)
+        For Each kv In oKeys
+            oValues(kv.Key) = kv.Value
+        Next
+        If bExists Then
+            UpdateRecord(gsChartsData, sTable, oValues, oKeys)
+        Else
+            InsertRecord(gsChartsData, sTable, oValues)
+        End If
+    End Sub
+
     Private Sub btnHelp_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnHelp.ItemClick
         GarmentToolbars("tbHelp")
     End Sub
@@ -67,6 +98,43 @@ Public Class frmDefaults
             Case "seFPantUpDown" : udtDefault.FCrotchHeight = dValue
             Case "seFPantLeftRight" : udtDefault.FCrotchWidth = dValue
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' The design defaults are the style settings (LoadDesignDefaultsRecord reads them into udtSetting);
+    ''' nothing is drawn on this screen.
+    ''' </summary>
+    Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
+        Handles cmbHem.EditValueChanged, cmbFacings.EditValueChanged, _
+        cmbCfExtension.EditValueChanged, cmbCbExtension.EditValueChanged, _
+        cmbKneeDepth.EditValueChanged, cmbKneeWidth.EditValueChanged, _
+        cmbWaistband.EditValueChanged, cmbPantFlare.EditValueChanged, _
+        cmbSleeveHemWidth.EditValueChanged, cmbSleeveCuffWidth.EditValueChanged, _
+        cmbSleeveCuffLength.EditValueChanged, cmbSleeveCapHeight.EditValueChanged, _
+        cmbSleeveElbowCirc.EditValueChanged, cmbSleeveElbowDepth.EditValueChanged, _
+        cmbCollar.EditValueChanged, cmbPktBag.EditValueChanged, _
+        cmbPktDepth.EditValueChanged, cmbPktOpen.EditValueChanged, _
+        cmbChestEase.EditValueChanged, cmbWaistEase.EditValueChanged, _
+        cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
+        cmbFNeckDepth.EditValueChanged, cmbBNeckDepth.EditValueChanged, _
+        cmbNeckPoint.EditValueChanged, cmbNeckWidth.EditValueChanged, _
+        cmbNeckSplit.EditValueChanged, cmbSideArmPoint.EditValueChanged, _
+        cmbArmhole.EditValueChanged, cmbTummyAdj.EditValueChanged, _
+        cmbShoulderHeight.EditValueChanged, cmbShoulderLength.EditValueChanged, _
+        cmbShoulderPoint.EditValueChanged, cmbShellSleeveLength.EditValueChanged, _
+        cmbShellSleeveHemCir.EditValueChanged, cmbFLDartLength.EditValueChanged, _
+        cmbBLDartLength.EditValueChanged, cmbFUDartLength.EditValueChanged, _
+        cmbBUDartLength.EditValueChanged, cmbBShoulderDartLen.EditValueChanged, _
+        cmbDartWidth.EditValueChanged, cmbFTorsoDartPosition.EditValueChanged, _
+        cmbBTorsoDartPosition.EditValueChanged, cmbFDartPosition.EditValueChanged, _
+        cmbBDartPosition.EditValueChanged, cmbSsMove.EditValueChanged, _
+        cmbPantHemMove.EditValueChanged, cmbCfDrop.EditValueChanged, _
+        cmbCbDrop.EditValueChanged, cmbSsDrop.EditValueChanged, _
+        cmbFCrotchExt.EditValueChanged, cmbBCrotchExt.EditValueChanged, _
+        cmbLowWaist.EditValueChanged, cmbHipDepth.EditValueChanged, _
+        cmbHipShape.EditValueChanged
+
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), False)
     End Sub
 
 End Class

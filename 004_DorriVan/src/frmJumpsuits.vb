@@ -31,6 +31,24 @@ Public Class frmJumpsuits
         lstMainStyles.SortOrder = If(chkSort.Checked, SortOrder.Ascending, SortOrder.None)
     End Sub
 
+    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
+        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
+        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
+        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
+        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged, _
+        seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
+        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
+
+        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
+    End Sub
+
+    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
+        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click, _
+        btnFPantReset.Click, btnBPantReset.Click
+
+        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+    End Sub
+
     Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
         Handles cmbPleatWidth.EditValueChanged, cmbFlare.EditValueChanged, _
         cmbCrotchWidth.EditValueChanged, cmbCuffWidth.EditValueChanged, _
@@ -67,25 +85,7 @@ Public Class frmJumpsuits
         cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
         cmbFacings.EditValueChanged, cmbHem.EditValueChanged
 
-        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
-    End Sub
-
-    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
-        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
-        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
-        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
-        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged, _
-        seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
-        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
-
-        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
-    End Sub
-
-    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
-        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click, _
-        btnFPantReset.Click, btnBPantReset.Click
-
-        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
 
 End Class

@@ -31,6 +31,19 @@ Public Class frmPants
         lstMainStyles.SortOrder = If(chkSort.Checked, SortOrder.Ascending, SortOrder.None)
     End Sub
 
+    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
+        Handles seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
+        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
+
+        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
+    End Sub
+
+    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
+        Handles btnFPantReset.Click, btnBPantReset.Click
+
+        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+    End Sub
+
     Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
         Handles cmbCrotchWidth.EditValueChanged, cmbFLDartLength.EditValueChanged, _
         cmbBLDartLength.EditValueChanged, cmbPleatWidth.EditValueChanged, _
@@ -50,20 +63,7 @@ Public Class frmPants
         cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
         cmbFacings.EditValueChanged, cmbHem.EditValueChanged
 
-        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
-    End Sub
-
-    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
-        Handles seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
-        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
-
-        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
-    End Sub
-
-    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
-        Handles btnFPantReset.Click, btnBPantReset.Click
-
-        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
 
 End Class

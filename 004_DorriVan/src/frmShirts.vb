@@ -31,6 +31,21 @@ Public Class frmShirts
         lstMainStyles.SortOrder = If(chkSort.Checked, SortOrder.Ascending, SortOrder.None)
     End Sub
 
+    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
+        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
+        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
+        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
+        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged
+
+        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
+    End Sub
+
+    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
+        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click
+
+        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+    End Sub
+
     Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
         Handles cmbRuffleWidth.EditValueChanged, cmbPleatWidth.EditValueChanged, _
         cmbFHemDepth.EditValueChanged, cmbFNeckDepth.EditValueChanged, _
@@ -64,22 +79,7 @@ Public Class frmShirts
         cmbHipEase.EditValueChanged, cmbFacings.EditValueChanged, _
         cmbHem.EditValueChanged
 
-        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
-    End Sub
-
-    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
-        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
-        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
-        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
-        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged
-
-        frmSlopers.ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
-    End Sub
-
-    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
-        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click
-
-        frmSlopers.ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+        frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
 
 End Class

@@ -31,6 +31,24 @@ Public Class frmSlopers
         lstMainStyles.SortOrder = If(chkSort.Checked, SortOrder.Ascending, SortOrder.None)
     End Sub
 
+    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
+        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
+        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
+        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
+        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged, _
+        seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
+        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
+
+        ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
+    End Sub
+
+    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
+        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click, _
+        btnFPantReset.Click, btnBPantReset.Click
+
+        ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+    End Sub
+
     Private Sub SettingCombos_EditValueChanged(sender As Object, e As EventArgs) _
         Handles cmbFNeckDepth.EditValueChanged, cmbBNeckDepth.EditValueChanged, _
         cmbNeckPoint.EditValueChanged, cmbNeckWidth.EditValueChanged, _
@@ -52,25 +70,7 @@ Public Class frmSlopers
         cmbFLDartLength.EditValueChanged, cmbBUDartLength.EditValueChanged, _
         cmbBLDartLength.EditValueChanged
 
-        SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit))
-    End Sub
-
-    Private Sub ShapeSpinners_ValueChanged(sender As Object, e As EventArgs) _
-        Handles seBNeckUpDown.ValueChanged, seBNeckLeftRight.ValueChanged, _
-        seFNeckUpDown.ValueChanged, seFNeckLeftRight.ValueChanged, _
-        seBArmUpDown.ValueChanged, seBArmLeftRight.ValueChanged, _
-        seFArmUpDown.ValueChanged, seFArmLeftRight.ValueChanged, _
-        seBPantUpDown.ValueChanged, seBPantLeftRight.ValueChanged, _
-        seFPantUpDown.ValueChanged, seFPantLeftRight.ValueChanged
-
-        ShapeSpinnerChanged(DirectCast(sender, DevExpress.XtraEditors.SpinEdit))
-    End Sub
-
-    Private Sub ResetButtons_Click(sender As Object, e As EventArgs) _
-        Handles btnFNeckReset.Click, btnBNeckReset.Click, btnFArmReset.Click, btnBArmReset.Click, _
-        btnFPantReset.Click, btnBPantReset.Click
-
-        ResetShapeSpinners(Me, DirectCast(sender, Control).Name)
+        SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
 
 #Region "Shared by the garment screens"
@@ -85,9 +85,10 @@ Public Class frmSlopers
     ''' A setting picked or typed in a garment screen's combo is stored and the style drafted again. The combo
     ''' is named in Tag by the shared combo it is bound to (modControlArrays). The Load*ComboBoxes routines show
     ''' each setting times udtGlobal.dUnits, so the value is divided by it; angles are shown as they are.
-    ''' Values those routines set while the combo has no focus are not applied again.
+    ''' Values those routines set while the combo has no focus are not applied again. The defaults screen
+    ''' stores without drafting (bRedraft False).
     ''' </summary>
-    Friend Shared Sub SettingComboChanged(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit)
+    Friend Shared Sub SettingComboChanged(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit, ByVal bRedraft As Boolean)
         Dim dValue As Double
         If bApplying OrElse Not cmb.Focused OrElse Not Double.TryParse(cmb.Text, dValue) Then Exit Sub
         bApplying = True
@@ -188,7 +189,7 @@ Public Class frmSlopers
                 Case "cmbWaistEase" : udtSetting.WaistEase = dInches
                 Case "cmbWaistband" : udtSetting.WaistbandWidth = dInches
             End Select
-            UpdateStyle()
+            If bRedraft Then UpdateStyle()
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
