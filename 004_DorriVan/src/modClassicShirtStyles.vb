@@ -98,7 +98,7 @@ Module modClassicShirtStyles
             ShoulderPt.Y = gdpFShldPt.Y
 
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
-            ArmscyeTop.X = FShoulderPt.X + 0.25 - udtSetting.FChestWidth
+            ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
 
             ' Halfway between Depth and Cf, shifted by FChestLevel. Example: Cf 18, Depth 11 gives
             ' 3.5 + 11 = 14.5.

@@ -337,9 +337,9 @@ Module modDesignerDB
         Dim imgListImage As Image
         Dim sDesc As String = ""
 
-        ' Image.FromFile keeps the file locked until the image is disposed.
+        ' Read through a stream: GDI+ under Mono cannot open a path written with '\'.
         If File.Exists(sFilePath & sImageName & ".png") Then
-            imgListImage = Image.FromFile(sFilePath & sImageName & ".png")
+            imgListImage = Image.FromStream(New MemoryStream(File.ReadAllBytes(sFilePath & sImageName & ".png")))
 
             GalleryItem = New DevExpress.XtraBars.Ribbon.GalleryItem(imgListImage, sImageTitle, sDesc)
             GalleryItem.Tag = iTag
@@ -577,7 +577,7 @@ Module modDesignerDB
         iItemIdx = GetGalleryItemIndex(GalleryGrp, iItemTag)
 
         If File.Exists(sFilePath & sImageName) Then
-            imgListImage = Image.FromFile(sFilePath & sImageName)
+            imgListImage = Image.FromStream(New MemoryStream(File.ReadAllBytes(sFilePath & sImageName)))
 
             If System.IO.File.Exists(sFilePath & sImageName) Then
                 With GalleryGrp.Items(iItemIdx)

@@ -267,6 +267,12 @@ Module modDesignerOptions
         Try
             Select Case sStyleGroup
                 Case "Style"
+                    ' On opening the style comes as its code alone; its name is the caption of the
+                    ' style picture LoadMainStyles checked for that code.
+                    If sItemCaption = String.Empty AndAlso galleryStyle.Gallery.Groups.Count > 0 Then
+                        Dim grp As DevExpress.XtraBars.Ribbon.GalleryItemGroup = galleryStyle.Gallery.Groups(0)
+                        If grp.Items.Count > 0 Then sItemCaption = grp.Items(GetGalleryItemIndex(grp, iItemTag)).Caption
+                    End If
                     If giGarmentType = mGarmentType.Pants Then
                         udtStyle.LStyle = iItemTag : udtStyleText.LStyle = sItemCaption
                     Else
