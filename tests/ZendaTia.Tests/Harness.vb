@@ -68,7 +68,7 @@ Friend NotInheritable Class Ui
     End Sub
 
     ''' <summary>
-    ''' The next time a form of this name is visible, a runs on it (for the program's own modal
+    ''' The next time a form of this name (or type name) is visible, a runs on it (for modal
     ''' windows such as frmOpen).
     ''' </summary>
     Friend Shared Sub WhenShown(ByVal sFormName As String, ByVal a As Action(Of Form))
@@ -79,10 +79,10 @@ Friend NotInheritable Class Ui
     Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
         If sWhenForm IsNot Nothing Then
             For Each f As Form In Application.OpenForms
-                If f.Visible AndAlso f.Name = sWhenForm Then
+                If f.Visible AndAlso (f.Name = sWhenForm OrElse f.GetType().Name = sWhenForm) Then
                     Dim a As Action(Of Form) = aWhenShown
                     sWhenForm = Nothing
-                    a(f)
+                    ctlUi.BeginInvoke(a, f)   ' outside the tick, so a modal window the action opens gets answered too
                     Exit Sub
                 End If
             Next

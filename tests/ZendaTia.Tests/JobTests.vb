@@ -111,6 +111,45 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Print_WritesItsHelpAndKeepsACopyForReprintWhenLicensed()
+        Dim bPrintShown As Boolean
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gsDrawingName = "Cuff.las"
+                   Ui.AnswerNextDialog("btn1")
+                   Ui.WhenShown("PrintForm", Sub(f)
+                                                 bPrintShown = True
+                                                 f.Close()
+                                             End Sub)
+                   F.frmPatterns.btnPrint.PerformClick()
+               End Sub)
+        Assert.True(bPrintShown)
+        Assert.True(File.Exists(Path.Combine(sDir, "Contents", "HTML", "PMPrintHelp.htm")))
+        Assert.True(File.Exists(Path.Combine(sDir, "Contents", "Reprints", "PE", "Cuff.las")))
+    End Sub
+
+    <Fact>
+    Public Sub Reprint_PrintsThePickedCopyAgainWhenLicensed()
+        Dim bPrintShown As Boolean
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SaveLAS(sDir & "\Contents\Reprints\PE\Sleeve.las")
+                   Ui.WhenShown("frmReprint", Sub(f)
+                                                  CType(f.Controls("lstFiles"), ListBox).SelectedItem = "Sleeve.las"
+                                                  Ui.WhenShown("PrintForm", Sub(p)
+                                                                                bPrintShown = True
+                                                                                p.Close()
+                                                                            End Sub)
+                                                  CType(f.Controls("btnReprint"), IButtonControl).PerformClick()
+                                              End Sub)
+                   F.frmPatterns.btnReprint.PerformClick()
+               End Sub)
+        Assert.True(bPrintShown)
+    End Sub
+
+    <Fact>
     Public Sub Segment_SplitsTheSelectedLine()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 8, 0)
