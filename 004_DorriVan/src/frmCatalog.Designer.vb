@@ -150,6 +150,7 @@ Partial Class frmCatalog
         Me.rtfYardage = New DevExpress.XtraRichEdit.RichEditControl()
         CType(Me.barTools, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.navbarGarments, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tabAll, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'barTools
@@ -722,6 +723,7 @@ Partial Class frmCatalog
         Me.Name = "frmCatalog"
         Me.Text = "Catalog"
         CType(Me.navbarGarments, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.tabAll, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.barTools, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

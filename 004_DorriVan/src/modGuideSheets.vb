@@ -485,7 +485,7 @@ Module modGuideSheets
             If IO.File.Exists(sImageName) Then
                 ' The bitmap is opened only to read its pixel size for the width and height
                 ' attributes.
-                Dim oBitmap As New Bitmap(sImageName)
+                Dim oBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
                 sBodyText = sBodyText & "<tr>" & vbNewLine
                 sBodyText = sBodyText & "<td align=""center"" colspan=""1"">" & vbNewLine
@@ -512,7 +512,7 @@ Module modGuideSheets
                 End Select
 
                 If IO.File.Exists(sImageName) Then
-                    Dim oBitmap As New Bitmap(sImageName)
+                    Dim oBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
                     sBodyText = sBodyText & "<td align=""center"" colspan=""1"">" & vbNewLine
                     sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & oBitmap.Width / dDiv & """ height=""" & oBitmap.Height / dDiv & """ /></div>" & vbNewLine
@@ -537,7 +537,7 @@ Module modGuideSheets
         If gbPrintImages Then
             ' A missing file writes nothing, not even an empty row.
             If IO.File.Exists(sImageName) Then
-                Dim oBitmap As New Bitmap(sImageName)
+                Dim oBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
                 'Calculate image width
                 If oBitmap.Width > iMaxWidth Then
@@ -574,8 +574,8 @@ Module modGuideSheets
         If gbPrintImages Then
             ' If any one file is missing, neither image is written.
             If IO.File.Exists(sImageName1) And IO.File.Exists(sImageName2) Then
-                Dim oBitmap1 As New Bitmap(sImageName1)
-                Dim oBitmap2 As New Bitmap(sImageName2)
+                Dim oBitmap1 As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName1)))
+                Dim oBitmap2 As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName2)))
 
                 ' Both images share one divisor so they keep their relative size. It is only
                 ' computed when the widths add up to more than 680. Each image wider than 340 sets
@@ -623,9 +623,9 @@ Module modGuideSheets
 
         If gbPrintImages Then
             If IO.File.Exists(sImageName1) And IO.File.Exists(sImageName2) And IO.File.Exists(sImageName3) Then
-                Dim oBitmap1 As New Bitmap(sImageName1)
-                Dim oBitmap2 As New Bitmap(sImageName2)
-                Dim oBitmap3 As New Bitmap(sImageName3)
+                Dim oBitmap1 As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName1)))
+                Dim oBitmap2 As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName2)))
+                Dim oBitmap3 As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName3)))
 
                 ' Same rule over three columns, with 230 px per image and a 680 total; the last
                 ' image over 230 sets the divisor. Sizes are written without CInt, so a divisor

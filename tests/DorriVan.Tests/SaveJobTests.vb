@@ -76,4 +76,70 @@ Public Class SaveJobTests
         Assert.Contains("Summer_Shirt.las", Sql(ChartsDB, "SELECT Recent1 FROM YCRecentFiles WHERE ID = 0;"))
     End Sub
 
+    ' J8: the guide sheet of the drafted shirt; in evaluation mode the sample sheet is shown; licensed,
+    ' the sheet lists the shirt's pieces and its sewing steps in order, the print preview tab holds
+    ' it as a document, and it is saved (developer button).
+    <Fact>
+    Public Sub GuideSheet_ShowsTheStylesSteps_PreviewAndSave()
+        Reset()
+        Dim sPreview As String = Nothing
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DraftShirt()
+                              Click(Forms.frmShirts.tbGuideSheet)
+                              Application.DoEvents()
+                              Assert.Contains("sample guide sheet", drv.Messages.LastOrDefault())
+                              Click(Forms.frmGuideSheet.btnDone)
+                              gbRetailMode = True
+                              gbReleaseMode = False
+                              Click(Forms.frmShirts.tbGuideSheet)
+                              Application.DoEvents()
+                              Dim gs = Forms.frmGuideSheet
+                              gs.tabGS.SelectedTabPage = gs.tabGS.TabPages(1)
+                              Application.DoEvents()
+                              sPreview = gs.rtfEdit.Text
+                              Click(gs.btnSave)
+                              Click(gs.btnDone)
+                              Assert.True(Forms.frmShirts.Visible)
+                          End Using
+                      End Sub)
+        Dim sSheet As String = File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "GuideSheet.htm"))
+        Dim iCut As Integer = sSheet.IndexOf("Patterns to Cut")
+        Dim iShoulders As Integer = sSheet.IndexOf("Shoulder Seams")
+        Dim iNeckline As Integer = sSheet.IndexOf("Sew Neckline and Facing")
+        Assert.True(iCut > 0 AndAlso iShoulders > iCut AndAlso iNeckline > iShoulders, "pieces, then shoulders, then neckline")
+        Assert.Contains("Shoulder Seams", sPreview)
+        Assert.True(File.Exists(Path.Combine(SystemPath, "Contents", "TempGuide.docx")))
+    End Sub
+
+    ' J11: the catalog lists the saved style; opened on it from the save, it shows the style's summary
+    ' and sketches and each tab; the catalog page lists it; Open Patterns brings it back on its
+    ' garment screen.
+    <Fact>
+    Public Sub Catalog_ShowsSavedStyleTabs_AndOpensItsPatterns()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DraftShirt()
+                              SaveShirt(drv, "Summer Shirt", False)
+                              Forms.frmSaveNext.btnOpenStyle.PerformClick()
+                              Application.DoEvents()
+                              Dim cat = Forms.frmCatalog
+                              Assert.True(cat.Visible)
+                              Assert.Equal("Summer_Shirt", cat.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).SelectMany(Function(g) g.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).Single().Caption)
+                              Assert.Contains("Summary", cat.rtfSummary.Text)
+                              For i As Integer = 0 To cat.tabAll.TabPages.Count - 1
+                                  cat.tabAll.SelectedTabPage = cat.tabAll.TabPages(i)
+                                  Application.DoEvents()
+                              Next
+                              Assert.Contains("Sew", cat.rtfGS.Text)
+                              Assert.Contains("Summer Shirt", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "catalog.htm")))
+                              Click(cat.btnPatterns)
+                              Application.DoEvents()
+                              Assert.True(Forms.frmShirts.Visible)
+                              Assert.Equal("Summer_Shirt", udtStyle.StyleName)
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
