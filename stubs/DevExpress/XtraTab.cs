@@ -87,6 +87,7 @@ namespace DevExpress.XtraTab
         private XtraTabPage previous;
         private ImageList headerImages;
         private bool reshowing;
+        private bool initializing;
 
         public XtraTabControl()
         {
@@ -118,7 +119,7 @@ namespace DevExpress.XtraTab
         private void CheckSelection()
         {
             var page = SelectedTabPage;
-            if (reshowing || page == previous) return;
+            if (reshowing || initializing || page == previous) return;
             var prev = previous;
             previous = page;
             SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, page));
@@ -177,8 +178,10 @@ namespace DevExpress.XtraTab
             page.ImageIndex = i;
         }
 
-        public void BeginInit() => SuspendLayout();
-        public void EndInit() => ResumeLayout();
+        /// <summary>Between BeginInit and EndInit (the form's InitializeComponent) no SelectedPageChanged is raised:
+        /// the page selected at EndInit is taken as the one already reported.</summary>
+        public void BeginInit() { initializing = true; SuspendLayout(); }
+        public void EndInit() { ResumeLayout(); initializing = false; previous = SelectedTabPage; }
 
         protected override void Dispose(bool disposing)
         {
