@@ -127,6 +127,48 @@ namespace lorrira.Tests
             Assert.False(cad.IsAnythingSelected());
         }
 
+        /// <summary>
+        /// A 10 x 6 piece whose centre front (x = 0) is in the marking colour: the selected cut
+        /// lines form an open chain, and its allowance stops square at the centre front.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_OfAnOpenChain_StopsAtItsEnds()
+        {
+            CADControl cad = NewCad();
+            cad.SetLayer(-1, 100);
+            cad.SetColor(-1, Color.Blue);
+            cad.AddLine(0, 0, 10, 0);
+            cad.AddLine(10, 6, 10, 0);
+            cad.AddLine(10, 6, 0, 6);
+            cad.SetColor(-1, Color.FromArgb(3, 3, 3));
+            cad.AddLine(0, 6, 0, 0);
+            cad.SetSeamAllowanceColor(Color.Red);
+            cad.SetSeamAllowanceLayer(100);
+            cad.SetSelectionFilter(-1, 100, Color.Blue, -1, -1);
+            cad.SetSelectionFilterActive(true);
+            Assert.True(cad.SelectAll());
+
+            // With area: one closed band from the chain's end, round the offset, back along the chain.
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
+            int h = LastHandle(cad);
+            Assert.Equal(19, cad.GetKind(h));                  // polyline
+            var pts = new List<string>();
+            double x = 0, y = 0;
+            for (int i = 0; cad.GetPoint(h, i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
+            Assert.Equal(new[] { "0,0", "0,-1", "11,-1", "11,7", "0,7", "0,6", "10,6", "10,0" }, pts);
+
+            // As lines, square corners: the offset path and the two end lines, not closed.
+            Assert.True(cad.SelectAll());
+            Assert.True(cad.CreateSeamAllowanceFromSelected(1, false));
+            Assert.Equal(h + 7, LastHandle(cad));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            for (int l = h + 1; l <= h + 7; l++)
+            {
+                Assert.True(cad.GetEntityExtents(l, ref x0, ref y0, ref x1, ref y1));
+                Assert.True(x0 > -1e-9);                   // nothing crosses the centre front
+            }
+        }
+
         [Fact]
         public void SymbolFromDxfFile_IsInsertedScaledTurnedAndExploded()
         {

@@ -147,15 +147,23 @@ namespace CADEngine.NET
         }
 
         /// <summary>
-        /// Seam allowance: the outline of the selected lines and arcs (chained into a closed
-        /// path) offset outwards by d, drawn as lines on the seam allowance layer and colour.
+        /// Seam allowance: the outline of the selected lines and arcs (chained end to end)
+        /// offset outwards by d, drawn as lines on the seam allowance layer and colour.
         /// With mitre the corners are mitred, otherwise they are cut square at distance d.
+        /// An open chain (a piece whose fold or hem is not selected) is offset along the chain
+        /// only; each open end stops square and is joined back to the chain's end point.
         /// </summary>
         public bool CreateSeamAllowanceFromSelected(double d, bool mitre)
         {
-            List<Point2D> outline = SeamOutline(d, mitre);
+            List<Point2D> chain;
+            List<Point2D> outline = SeamOutline(d, mitre, out chain);
             if (outline == null) return false;
-            AddSeamLines(outline);
+            if (chain != null)
+            {
+                outline.Insert(0, chain[0]);
+                outline.Add(chain[chain.Count - 1]);
+            }
+            AddSeamLines(outline, chain == null);
             return true;
         }
 
@@ -165,8 +173,16 @@ namespace CADEngine.NET
         /// </summary>
         public bool CreateSeamAllowanceWithAreaFromSelected(double d, bool mitre)
         {
-            List<Point2D> outline = SeamOutline(d, mitre);
+            List<Point2D> chain;
+            List<Point2D> outline = SeamOutline(d, mitre, out chain);
             if (outline == null) return false;
+            if (chain != null)
+            {
+                // Open chain: the band from one chain end along the offset to the other end,
+                // back along the chain itself.
+                outline.Insert(0, chain[0]);
+                for (int i = chain.Count - 1; i > 0; i--) outline.Add(chain[i]);
+            }
             Polyline2D pl = new Polyline2D();
             foreach (Point2D p in outline) pl.AddPoint(p);
             pl.SetClosed(true);
@@ -178,13 +194,13 @@ namespace CADEngine.NET
             return true;
         }
 
-        private void AddSeamLines(List<Point2D> outline)
+        private void AddSeamLines(List<Point2D> outline, bool closed)
         {
             int saveLayer = m_NewLayer;
             Color saveColor = m_NewColor;
             m_NewLayer = m_SeamLayer;
             m_NewColor = m_SeamColor;
-            for (int i = 0; i < outline.Count; i++)
+            for (int i = 0; i < (closed ? outline.Count : outline.Count - 1); i++)
             {
                 Point2D a = outline[i], b = outline[(i + 1) % outline.Count];
                 AddLine(a.x, a.y, b.x, b.y);
@@ -194,8 +210,14 @@ namespace CADEngine.NET
             OnDrawingModified();
         }
 
-        private List<Point2D> SeamOutline(double d, bool mitre)
+        /// <summary>
+        /// The offset outline of the selected lines and arcs. For an open chain, `chain` is the
+        /// chain's points (oriented so the offset lies outside the chain and its chord) and the
+        /// outline runs from the first end's offset to the last end's; for a closed one it is null.
+        /// </summary>
+        private List<Point2D> SeamOutline(double d, bool mitre, out List<Point2D> chain)
         {
+            chain = null;
             EntList sel = new EntList();
             foreach (Entity e in SelectedEntities())
                 if (e is Line2D || e is Arc2D) sel.Add(e);
@@ -205,7 +227,18 @@ namespace CADEngine.NET
             EntList noSort, sorted;
             double gap;
             Point2D minPt;
-            if (!m_DB.SortEntList(ref sel, sel[0].GetFirstPoint(), false, ref layers, false, out noSort, out sorted, out gap, out minPt)
+            // An open chain is sorted from one of its free ends, so the whole of it links up.
+            Point2D start = sel[0].GetFirstPoint();
+            double eps = m_DB.m_EntitySortEpsilon;
+            foreach (Entity e in sel)
+                foreach (Point2D p in new[] { e.GetFirstPoint(), e.GetLastPoint() })
+                {
+                    int touching = 0;
+                    foreach (Entity o in sel)
+                        if (o.GetFirstPoint().Distance(p) < eps || o.GetLastPoint().Distance(p) < eps) touching++;
+                    if (touching == 1) start = p;
+                }
+            if (!m_DB.SortEntList(ref sel, start, false, ref layers, false, out noSort, out sorted, out gap, out minPt)
                 || sorted == null || sorted.Count == 0)
                 sorted = sel;
             // The path as points (arcs sampled), counter-clockwise.
@@ -217,14 +250,23 @@ namespace CADEngine.NET
                 foreach (Point2D p in pts)
                     if (path.Count == 0 || path[path.Count - 1].Distance(p) > 1e-9) path.Add(p);
             }
-            if (path.Count > 1 && path[0].Distance(path[path.Count - 1]) < 1e-6) path.RemoveAt(path.Count - 1);
-            if (path.Count < 3) return null;
+            bool open = path.Count > 1 && path[0].Distance(path[path.Count - 1]) >= eps;
+            if (!open && path.Count > 1) path.RemoveAt(path.Count - 1);
+            if (path.Count < (open ? 2 : 3)) return null;
+            // CCW for the closed outline, or for the chain closed by its chord when open.
             if (GeomUtils.IsClockwise(path)) path.Reverse();
             // Offset each edge to the right of the travel direction (outside of a CCW outline).
             int n = path.Count;
             List<Point2D> result = new List<Point2D>();
             for (int i = 0; i < n; i++)
             {
+                if (open && (i == 0 || i == n - 1))
+                {
+                    // An open end stops on the normal through the chain's end point.
+                    Point2D ne = i == 0 ? RightNormal(path[0], path[1]) : RightNormal(path[n - 2], path[n - 1]);
+                    result.Add(new Point2D(path[i].x + ne.x * d, path[i].y + ne.y * d));
+                    continue;
+                }
                 Point2D p0 = path[(i + n - 1) % n], p1 = path[i], p2 = path[(i + 1) % n];
                 Point2D n0 = RightNormal(p0, p1), n1 = RightNormal(p1, p2);
                 Point2D a0 = new Point2D(p0.x + n0.x * d, p0.y + n0.y * d), a1 = new Point2D(p1.x + n0.x * d, p1.y + n0.y * d);
@@ -234,6 +276,7 @@ namespace CADEngine.NET
                 if (mitre || x.Distance(p1) <= d * 1.0001) result.Add(x);
                 else { result.Add(a1); result.Add(b0); }
             }
+            if (open) chain = path;
             return result;
         }
 
