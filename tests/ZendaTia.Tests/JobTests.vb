@@ -86,6 +86,25 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Merge_AddsThePickedDrawingBesideTheCurrentOneWhenLicensed()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 3, 4)
+                   gActiveCAD.SaveDXF(sDir & "\Patterns\Pocket.dxf")
+                   gActiveCAD.ClearDrawing()
+                   gActiveCAD.AddLine(0, 0, 1, 0)
+                   udtGlobal.LastOpenPath = sDir & "\Patterns"
+                   Ui.WhenShown("frmOpen", Sub(f)
+                                               CType(f.Controls("lstFiles"), ListBox).SelectedItem = "Pocket.dxf"
+                                               CType(f.Controls("btnOpen"), IButtonControl).PerformClick()
+                                           End Sub)
+                   F.frmPatterns.btnMerge.PerformClick()
+                   Assert.Equal(2, Entities(1).Count)
+                   Assert.Contains(Entities(1), Function(h) Math.Abs(LineLength(h) - 5) < 0.000001)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RecentFiles_ReopenTheLastOpenedDrawing()
         Ui.Run(Sub()
                    gbRetailMode = True
