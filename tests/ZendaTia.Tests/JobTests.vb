@@ -65,6 +65,25 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SaveAs_WritesUnderTheTypedNameWhenLicensed()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   udtGlobal.LastSavePath = sDir & "\Patterns"
+                   ' The system's save dialog: type a name in its file-name box and press Save.
+                   Ui.WhenShown("DialogForm", Sub(f)
+                                                  Dim boxes = f.Controls.OfType(Of ComboBox)().Where(Function(c) c.Text = "").ToList()
+                                                  boxes.Last().Text = "Coat's pattern"
+                                                  f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                              End Sub)
+                   F.frmPatterns.btnSaveAs.PerformClick()
+                   ' Spaces and apostrophes in the name become underscores.
+                   Assert.Equal("Coat_s_pattern.las", gsDrawingName)
+                   Assert.True(File.Exists(Path.Combine(sDir, "Patterns", "Coat_s_pattern.las")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Open_LoadsThePickedDrawingWhenLicensed()
         Ui.Run(Sub()
                    gbRetailMode = True
