@@ -188,6 +188,31 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Exit_CancelledKeepsTheChangedDrawingOpen()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gbDrawingHasChanged = True
+                   Ui.AnswerNextDialog("btn3")
+                   F.frmPatterns.btnExit.PerformClick()
+                   Assert.True(gbCancelExit)
+                   Assert.True(F.frmPatterns.Visible)
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TapeMeasure_ShowsInchesAndCentimetres()
+        Ui.Run(Sub()
+                   F.frmPatterns.btnTapeMeasure.PerformClick()
+                   F.frmTapeMeas.txtValue.Text = "10"
+                   Assert.Equal("10.000 in", F.frmTapeMeas.lblInches.Text)
+                   Assert.Equal("25.40 cm", F.frmTapeMeas.lblCentimetres.Text)
+                   F.frmTapeMeas.btnClose.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Segment_SplitsTheSelectedLine()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 8, 0)
@@ -430,12 +455,15 @@ Public Class JobTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub HelpArticle_WritesThePage()
+    <Theory>
+    <InlineData("Custom Paper Sizes", "Custom Paper Sizes")>
+    <InlineData("Offset", "Offset")>
+    <InlineData("Introduction", "Introduction")>
+    Public Sub HelpArticle_WritesThePage(ByVal sArticle As String, ByVal sHeading As String)
         Ui.Run(Sub()
-                   CreateArticle("Custom Paper Sizes", False)
+                   CreateArticle(sArticle, False)
                    Dim sPage As String = File.ReadAllText(Path.Combine(sDir, "Contents", "HTML", "article.htm"))
-                   Assert.Contains("Custom Paper Sizes", sPage)
+                   Assert.Contains(sHeading, sPage)
                End Sub)
     End Sub
 
