@@ -477,6 +477,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Print_IsRefusedInEvaluationMode()
+        File.Delete(Path.Combine(sDir, "Contents", "HTML", "PMPrintHelp.htm"))
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 5, 0)
                    Ui.AnswerNextDialog("btn0")
