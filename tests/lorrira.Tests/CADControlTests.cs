@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.IO;
+using System.Linq;
 using CADEngine.NET;
 using Xunit;
 
@@ -167,6 +168,20 @@ namespace lorrira.Tests
                 Assert.True(cad.GetEntityExtents(l, ref x0, ref y0, ref x1, ref y1));
                 Assert.True(x0 > -1e-9);                   // nothing crosses the centre front
             }
+        }
+
+        /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
+        [Fact]
+        public void ZoomAll_KeepsTheDrawingClearOfTheScrollBars()
+        {
+            CADControl cad = NewCad();
+            cad.ShowScrollBars(true);
+            cad.AddLine(0, 0, 40, 30);
+            cad.ZoomAllTool();
+            PointF ll = cad.WorldToScreen(0, 0), ur = cad.WorldToScreen(40, 30);
+            Assert.True(ll.Y < cad.Controls.OfType<System.Windows.Forms.HScrollBar>().Single().Top);
+            Assert.True(ur.X < cad.Controls.OfType<System.Windows.Forms.VScrollBar>().Single().Left);
+            Assert.True(ll.X > 0 && ur.Y > 0);
         }
 
         [Fact]

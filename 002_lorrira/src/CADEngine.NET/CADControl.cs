@@ -30,6 +30,7 @@ namespace CADEngine.NET
         private bool m_AutoFocus = true;
         private HScrollBar m_HScroll;
         private VScrollBar m_VScroll;
+        private bool m_ScrollBarsShown;
 
         // Command line and keyboard.
         private string m_CommandLine = "";
@@ -49,16 +50,31 @@ namespace CADEngine.NET
 
         #region View transform
 
+        /// <summary>The client area less the scroll bars when shown: the part the drawing is seen in.</summary>
+        private Size ViewSize
+        {
+            get
+            {
+                Size s = ClientSize;
+                if (m_HScroll != null && m_ScrollBarsShown)
+                {
+                    s.Height -= m_HScroll.Height;
+                    s.Width -= m_VScroll.Width;
+                }
+                return s;
+            }
+        }
+
         internal PointF WorldToScreen(double x, double y)
         {
-            return new PointF((float)((x - m_ViewCx) * m_ViewScale + ClientSize.Width / 2.0),
-                              (float)(ClientSize.Height / 2.0 - (y - m_ViewCy) * m_ViewScale));
+            return new PointF((float)((x - m_ViewCx) * m_ViewScale + ViewSize.Width / 2.0),
+                              (float)(ViewSize.Height / 2.0 - (y - m_ViewCy) * m_ViewScale));
         }
 
         internal Point2D ScreenToWorld(int sx, int sy)
         {
-            return new Point2D((sx - ClientSize.Width / 2.0) / m_ViewScale + m_ViewCx,
-                               (ClientSize.Height / 2.0 - sy) / m_ViewScale + m_ViewCy);
+            return new Point2D((sx - ViewSize.Width / 2.0) / m_ViewScale + m_ViewCx,
+                               (ViewSize.Height / 2.0 - sy) / m_ViewScale + m_ViewCy);
         }
 
         private void PushZoom()
@@ -73,7 +89,7 @@ namespace CADEngine.NET
             double w = Math.Abs(x1 - x0), h = Math.Abs(y1 - y0);
             m_ViewCx = (x0 + x1) / 2.0;
             m_ViewCy = (y0 + y1) / 2.0;
-            int cw = Math.Max(ClientSize.Width, 1), ch = Math.Max(ClientSize.Height, 1);
+            int cw = Math.Max(ViewSize.Width, 1), ch = Math.Max(ViewSize.Height, 1);
             if (w < 1e-9 && h < 1e-9) { Invalidate(); return; }
             double sx = w < 1e-9 ? double.MaxValue : cw / w;
             double sy = h < 1e-9 ? double.MaxValue : ch / h;
@@ -91,8 +107,8 @@ namespace CADEngine.NET
         /// <summary>The world window now shown: lower-left and upper-right corners.</summary>
         public void GetCurrentZoom(ref double x0, ref double y0, ref double x1, ref double y1)
         {
-            Point2D ll = ScreenToWorld(0, ClientSize.Height);
-            Point2D ur = ScreenToWorld(ClientSize.Width, 0);
+            Point2D ll = ScreenToWorld(0, ViewSize.Height);
+            Point2D ur = ScreenToWorld(ViewSize.Width, 0);
             x0 = ll.x; y0 = ll.y; x1 = ur.x; y1 = ur.y;
         }
 
@@ -163,6 +179,7 @@ namespace CADEngine.NET
                 Controls.Add(m_HScroll);
                 Controls.Add(m_VScroll);
             }
+            m_ScrollBarsShown = show;
             if (m_HScroll != null)
             {
                 m_HScroll.Visible = show;
@@ -175,7 +192,7 @@ namespace CADEngine.NET
         {
             int delta = e.NewValue - e.OldValue;
             if (delta == 0) return;
-            double span = (horz ? ClientSize.Width : ClientSize.Height) / m_ViewScale;
+            double span = (horz ? ViewSize.Width : ViewSize.Height) / m_ViewScale;
             if (horz) m_ViewCx += delta * span / 10.0;
             else m_ViewCy -= delta * span / 10.0;
             Invalidate();
