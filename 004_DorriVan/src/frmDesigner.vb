@@ -58,6 +58,8 @@ Public Class frmDesigner
                 '**********************************
                 LoadFitDefaultsRecord(udtDefault.GarmentType)
                 LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                ' The ease and stretch factor of the loaded defaults, as the garment screens take them.
+                GetStretchReduction()
 
                 'INSTANTIATE THE NAVIGATION ARRAY
                 ReDim giNavigation(0 To 40)

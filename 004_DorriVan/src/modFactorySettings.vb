@@ -9,7 +9,7 @@ Module modFactorySettings
 
     ''' <summary>
     ''' Resets udtSetting to the factory design values: seam, hem and facing allowances, eases,
-    ''' collar, lapel, sleeve, cuff, waistband, pocket, pleat and trim sizes.
+    ''' collar, lapel, sleeve, cuff, waistband, pocket, pleat and trim sizes; the body-fit values from the fit defaults.
     ''' </summary>
     Friend Sub LoadFactoryDesignDefaultSettings()
 
@@ -85,6 +85,22 @@ Module modFactorySettings
             .PktHeight6 = 2 : .PktWidth6 = 5
             .PktHeight7 = 6 : .PktWidth7 = 6
             .PktHeight8 = 6 : .PktWidth8 = 6
+            'fit: the style starts from the fit defaults (udtDefault, loaded before these)
+            .ArmDropSetting = udtDefault.ArmDrop
+            .BChestLevel = udtDefault.BChestLevel : .BChestWidth = udtDefault.BChestWidth : .BCrotchExt = udtDefault.BCrotchExt
+            .BCrotchHeight = udtDefault.BCrotchHeight : .BCrotchWidth = udtDefault.BCrotchWidth : .BDartPosition = udtDefault.BDartPosition
+            .BNeckDepth = udtDefault.BNeckDepth : .BShoulderDartLength = udtDefault.BShoulderDartLength : .BTorsoDartPosition = udtDefault.BTorsoDartPosition
+            .CbDrop = udtDefault.CbDrop : .CfDrop = udtDefault.CfDrop : .DartWidth = udtDefault.DartWidth
+            .FChestLevel = udtDefault.FChestLevel : .FChestWidth = udtDefault.FChestWidth : .FCrotchExt = udtDefault.FCrotchExt
+            .FCrotchHeight = udtDefault.FCrotchHeight : .FCrotchWidth = udtDefault.FCrotchWidth : .FDartPosition = udtDefault.FDartPosition
+            .FNeckDepth = udtDefault.FNeckDepth : .FNeckHeight = udtDefault.FNeckHeight : .FNeckWidth = udtDefault.FNeckWidth
+            .FTorsoDartPosition = udtDefault.FTorsoDartPosition : .HipDepth = udtDefault.HipDepth : .HipShape = udtDefault.HipShape
+            .KneeDepth = udtDefault.KneeDepth : .LBDartLength = udtDefault.LBDartLength : .LFDartLength = udtDefault.LFDartLength
+            .LowWaist = udtDefault.LowWaist : .NeckPoint = udtDefault.NeckPoint : .NeckSplit = udtDefault.NeckSplit
+            .NeckWidth = udtDefault.NeckWidth : .PantHemMove = udtDefault.PantHemMove : .ShoulderHeight = udtDefault.ShoulderHeight
+            .ShoulderLength = udtDefault.ShoulderLength : .ShoulderPoint = udtDefault.ShoulderPoint : .SideArmPoint = udtDefault.SideArmPoint
+            .SsDrop = udtDefault.SsDrop : .SSMove = udtDefault.SSMove : .TummyAdj = udtDefault.TummyAdj
+            .UBDartLength = udtDefault.UBDartLength : .UFDartLength = udtDefault.UFDartLength
         End With
 
     End Sub
