@@ -385,6 +385,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SelectByType_SelectsOnlyTheTickedKind()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.AddCircle(10, 10, 11, 10)
+                   F.frmPatterns.btnObjectSelect.PerformClick()
+                   Dim dock = F.frmDockerOB
+                   Assert.True(dock.fraBF.Visible)
+                   dock.chkBF0.Checked = True
+                   dock.btnBFApply.PerformClick()
+                   Assert.Equal(1, gActiveCAD.GetSelectionCount())
+                   Dim h As Integer = -1
+                   gActiveCAD.FirstSelected(h)
+                   Assert.Equal(1, gActiveCAD.GetKind(h))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ObjectSettings_ApplySetsWidthAndStatusBar()
         Ui.Run(Sub()
                    F.frmPatterns.btnObjectSettings.PerformClick()
@@ -441,6 +458,20 @@ Public Class JobTests
                    F.frmTextEditor.btnOK.PerformClick()
                    Dim h As Integer = Entities(7).Single()
                    Assert.Equal("Front", gActiveCAD.GetTextString(h))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeText_SetsTheHeightOfEverySelectedText()
+        Ui.Run(Sub()
+                   gActiveCAD.AddText(0, 0, "Front")
+                   gActiveCAD.AddText(0, 3, "Back")
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnText.PerformClick()
+                   Assert.True(F.frmDocker.fraTEChange.Visible)
+                   F.frmDocker.cboTEChangeHeight.Text = "1"
+                   F.frmDocker.cmdTEApply.PerformClick()
+                   Assert.All(Entities(7), Sub(h) Assert.Equal(1.0, gActiveCAD.GetTextHeight(h), 6))
                End Sub)
     End Sub
 
