@@ -264,6 +264,26 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub RotateByUnits_MovesThePickedPointByTheTypedDistance()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnRotateUnits.PerformClick()
+                   CADMouseDown(0, 0)
+                   CADMouseDown(5, 0)
+                   Assert.True(F.frmDocker.fraRU.Visible)
+                   F.frmDocker.txtRU.Text = "5"
+                   F.frmDocker.optRU0.Checked = True
+                   F.frmDocker.cmdRUApply.PerformClick()
+                   ' The end point moves 5 in a straight line on its circle of radius 5.
+                   Dim x1, y1 As Double
+                   gActiveCAD.GetPoint(Entities(1)(0), 1, x1, y1)
+                   Assert.Equal(5.0, Math.Sqrt((x1 - 5) ^ 2 + y1 ^ 2), 6)
+                   Assert.Equal(5.0, Math.Sqrt(x1 ^ 2 + y1 ^ 2), 6)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Scale_GrowsTheSelectionByThePercentage()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 10, 0)

@@ -36,14 +36,6 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub RotationAngle_MovesThePickedPointByTheChord()
-        gdpP0 = Pt(0, 0)
-        gdpP1 = Pt(5, 0)
-        ' A chord as long as the radius is a sixth of a turn.
-        Assert.Equal(Math.PI / 3, CalcRotationAngle(5), 9)
-    End Sub
-
-    <Fact>
     Public Sub MessageBox_ClosedWithItsXAnswersNothing()
         Ui.Run(Sub()
                    Ui.AnswerNextDialog("btn1")
