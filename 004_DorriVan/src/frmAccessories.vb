@@ -13,6 +13,8 @@ Public Class frmAccessories
             gsHelpFlag = Me.Name
             ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
             ' its sketches into CAD2/CAD3, as each option change drafts it again.
+            ' A style opened here without the designer starts at the screen's main pieces.
+            If giComponentFlag = 0 Then giComponentFlag = modEnumerations.Components.Torso
             LoadDrawingSymbolFiles()
             GetStretchReduction()
             UpdateStyle()
