@@ -178,7 +178,7 @@ Partial Class frmCatalog
         Me.Bar1.OptionsBar.UseWholeRow = True
         Me.Bar1.Text = "Tools"
         '
-        'toolbar items: the style buttons start disabled until a style is picked
+        'toolbar items: the style buttons start disabled until a style is picked (Reprint reprints any kept layout)
         '
         Me.lblScreen.Caption = "Catalog"
         Me.lblScreen.Id = 0
@@ -219,7 +219,6 @@ Partial Class frmCatalog
         Me.btnPrintYardage.Id = 9
         Me.btnPrintYardage.Name = "btnPrintYardage"
         Me.btnReprint.Caption = "Reprint Patterns"
-        Me.btnReprint.Enabled = False
         Me.btnReprint.Id = 10
         Me.btnReprint.Name = "btnReprint"
         Me.btnEmail.Caption = "E-mail"

@@ -19,6 +19,9 @@ Public Class SaveJobTests
             Directory.CreateDirectory(Path.Combine(SystemPath, sFolder))
         Next
         gsSummaryRTF = gsSystemPath & "\Contents\Summary\summary.docx"
+        gsDimensionsRTF = gsSystemPath & "\Contents\Summary\dimensions.docx"
+        gsPrintHelpHTML = gsSystemPath & "\Contents\HTML\PMPrintHelp.htm"
+        gsReprintsPath = gsSystemPath & "\Contents\Reprints\SE\"
         With udtMeas
             .ChestCir = 36 : .BWidth = 15 : .NeckCir = 15 : .WaistCir = 30 : .HipCir = 40 : .CrotchLength = 28
             .Height = 66 : .Cb = 17 : .Bicep = 11 : .ShWrist = 23 : .BustPoint = 8 : .BustDepth = 9 : .UnderBust = 32
@@ -110,6 +113,66 @@ Public Class SaveJobTests
         Assert.True(iCut > 0 AndAlso iShoulders > iCut AndAlso iNeckline > iShoulders, "pieces, then shoulders, then neckline")
         Assert.Contains("Shoulder Seams", sPreview)
         Assert.True(File.Exists(Path.Combine(SystemPath, "Contents", "TempGuide.docx")))
+    End Sub
+
+    ''' <summary>
+    ''' The user at the CAD control's print window: Print is pressed, and the note that the pages went to
+    ''' files (no printer is installed) is closed.
+    ''' </summary>
+    Private Shared Function PrintWindowAnswerer() As Windows.Forms.Timer
+        Dim tmr As New Windows.Forms.Timer With {.Interval = 100}
+        Dim clicked As New HashSet(Of Form)
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form).Where(Function(w) w.Visible).ToList()
+                                     If f.GetType().Name = "PrintForm" AndAlso clicked.Add(f) Then
+                                         Dim btn As Button = f.Controls.OfType(Of FlowLayoutPanel).SelectMany(Function(p) p.Controls.OfType(Of Button)).First(Function(b) b.Text = "Print")
+                                         ' Clicked after the tick: the note it opens is modal and is closed by a later tick.
+                                         f.BeginInvoke(New Action(AddressOf btn.PerformClick))
+                                     ElseIf f.GetType().Name.StartsWith("MessageBox") Then
+                                         f.Close()
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ' J9: the style is named and printed at full size: in evaluation mode nothing prints; licensed, the
+    ' pages go to the file printer and the layout is kept for reprints; the catalog's Reprint prints
+    ' the kept layout again.
+    <Fact>
+    Public Sub PrintAndReprint_WritePagesAndKeepTheLayout()
+        Reset()
+        Dim sContents As String = Path.Combine(SystemPath, "Contents")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer, tmr As Windows.Forms.Timer = PrintWindowAnswerer()
+                              DraftShirt()
+                              Click(Forms.frmShirts.tbPrint)
+                              Application.DoEvents()
+                              Forms.frmStyleName.txtStyleName.Text = "PrintShirt"
+                              Forms.frmStyleName.btnOk.PerformClick()
+                              Application.DoEvents()
+                              Assert.True(Forms.frmPrint.Visible)
+                              Forms.frmPrint.btnPrintPatterns.PerformClick()
+                              Assert.Empty(Directory.GetFiles(sContents, "PrintShirt*"))
+                              gbRetailMode = True
+                              Forms.frmPrint.btnPrintPatterns.PerformClick()
+                              Application.DoEvents()
+                              Forms.frmPrint.btnDone.PerformClick()
+                              gsFormFlag = "frmCatalog"
+                              ShowForm()
+                              Application.DoEvents()
+                              Click(Forms.frmCatalog.btnReprint)
+                              Application.DoEvents()
+                              Forms.frmReprint.lstFiles.SelectedIndex = 0
+                              Forms.frmReprint.btnReprint.PerformClick()
+                              Application.DoEvents()
+                          End Using
+                      End Sub)
+        Assert.True(File.Exists(Path.Combine(sContents, "PrintShirt_page1.png")))
+        Assert.False(File.Exists(Path.Combine(sContents, "PrintShirt.las")))
+        Assert.True(File.Exists(Path.Combine(sContents, "Reprints", "SE", "PrintShirt.las")))
+        Assert.True(File.Exists(Path.Combine(sContents, "Reprints", "SE", "PrintShirt_page1.png")))
     End Sub
 
     ' J11: the catalog lists the saved style; opened on it from the save, it shows the style's summary
