@@ -312,6 +312,11 @@ Module modDesignerForm
                 SetPantStylesVisible("Style")
             Case mGarmentType.Sloper
                 LoadFitGarmentOptionCounts()
+                ' A fitting pattern starts from the plain top (jewel neck, shoulder dart) or pants.
+                Select Case udtStyleText.UStyle
+                    Case "Fitting Pants", "Fitting Skirt" : SetInitialPantsOptions()
+                    Case Else : SetInitialTopsOptions()
+                End Select
         End Select
 
     End Sub
