@@ -485,7 +485,7 @@ namespace DevExpress.XtraRichEdit
             return t.Text;
         }
 
-        /// <summary>Draws one page onto a Graphics whose unit is the point.</summary>
+        /// <summary>Draws one page onto a Graphics whose world unit is the point.</summary>
         internal static void Draw(Graphics g, LaidPage p, int number, int count)
         {
             foreach (var it in p.Items)
@@ -510,9 +510,20 @@ namespace DevExpress.XtraRichEdit
                         string s = TextOf(t, number, count);
                         if (s.Trim().Length == 0) break;
                         var style = (t.Fmt.Bold ? FontStyle.Bold : 0) | (t.Fmt.Italic ? FontStyle.Italic : 0) | (t.Fmt.Underline ? FontStyle.Underline : 0);
-                        using (var f = new Font(t.Fmt.Font ?? "Calibri", Math.Max(1, t.Fmt.Size), style, GraphicsUnit.Point))
+                        using (var f = new Font(t.Fmt.Font ?? "Calibri", Math.Max(1, t.Fmt.Size), style, GraphicsUnit.World))
                         using (var b = new SolidBrush(t.Fmt.Color))
-                            g.DrawString(s, f, b, t.X, t.Y, StringFormat.GenericTypographic);
+                        {
+                            // the machine's font for this name may be wider or narrower than the one the page was laid
+                            // out with: the word is fitted to its laid-out width
+                            string word = s.TrimEnd(' ');
+                            float drawn = g.MeasureString(word, f, PointF.Empty, StringFormat.GenericTypographic).Width;
+                            float wanted = Fonts.Width(word, t.Fmt);
+                            var state = g.Save();
+                            g.TranslateTransform(t.X, t.Y);
+                            if (drawn > 0 && wanted > 0) g.ScaleTransform(wanted / drawn, 1);
+                            g.DrawString(word, f, b, 0, 0, StringFormat.GenericTypographic);
+                            g.Restore(state);
+                        }
                         break;
                 }
             }
@@ -530,8 +541,8 @@ namespace DevExpress.XtraRichEdit
                 using (var g = Graphics.FromImage(bmp))
                 {
                     g.Clear(Color.White);
-                    g.PageUnit = GraphicsUnit.Point;
-                    g.ScaleTransform(dpi / g.DpiX, dpi / g.DpiY);
+                    g.PageUnit = GraphicsUnit.Pixel;
+                    g.ScaleTransform(dpi / 72f, dpi / 72f);
                     Draw(g, p, i + 1, pages.Count);
                 }
                 list.Add(bmp);
