@@ -89,6 +89,9 @@ Module modDrawGarments
                 End Select
         End Select
 
+        ' Godets are a hem treatment cut as a piece of their own.
+        If udtStyleText.HemlineTreatment = "Godets" Then TriangleGodet()
+
     End Sub
 
     ''' <summary>
