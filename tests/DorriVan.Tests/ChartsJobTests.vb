@@ -15,9 +15,11 @@ Public Class ChartsJobTests
     End Property
 
     ''' <summary>
-    ''' The main window and its home screen, then the Measurement Charts button.
+    ''' The main window and its home screen, then the Measurement Charts button (the help page's
+    ''' path follows the install folder, as at the program's start).
     ''' </summary>
     Friend Shared Sub OpenChartScreen()
+        gsMeasHelpHTML = gsSystemPath & "\Contents\HTML\PMMeasHelp.htm"
         Main.Show()
         gsFormFlag = "frmWelcome"
         ShowForm()

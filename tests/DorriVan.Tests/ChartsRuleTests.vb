@@ -1,0 +1,201 @@
+''' <summary>
+''' The rules the chart, notes and report editor jobs rest on: the evaluation gates, the checks on
+''' what is typed, saving over a chart, new, done, units, label defaults, clearing notes and photos.
+''' </summary>
+Public Class ChartsRuleTests
+
+    ' Evaluation mode: saving, deleting and printing charts are refused with a message and nothing
+    ' is written; the report editor saves nothing either.
+    <Fact>
+    Public Sub EvaluationMode_BlocksSavingDeletingAndPrinting()
+        Reset(ChartsJobTests.AnnLee)
+        Dim oMessages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              ChartsJobTests.TypeChart("Cy", "Dunn")
+                              Click(ChartsJobTests.Measure.btnSave)
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(ChartsJobTests.Measure.btnDelete)
+                              Click(ChartsJobTests.Measure.btnPrint)
+                              gsFormFlag = "frmReport"
+                              ShowForm()
+                              Click(Global.DorriVan.My.MyProject.Forms.frmReport.btnSaveDOCX)
+                              oMessages.AddRange(drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal(4, oMessages.Where(Function(s) s.Contains("evaluation mode")).Count)
+        Assert.Equal("Lee,Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM (SELECT LastName FROM Charts ORDER BY LastName);"))
+        Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Charts")))
+        Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Contents", "Summary")))
+    End Sub
+
+    ' J2b, J2c: entering a box writes its help page; leaving it with an unlikely value warns, a
+    ' likely one does not; names keep only letters, digits, spaces and underscores.
+    <Fact>
+    Public Sub TypedValues_HelpPerBox_RangeWarning_CleanNames()
+        Reset()
+        Dim oMessages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              Dim frm As DorriVan.frmMeasure = ChartsJobTests.Measure
+                              File.Delete(gsMeasHelpHTML)
+                              Raise(frm.txtChest, "OnEnter", EventArgs.Empty)
+                              Assert.True(File.Exists(gsMeasHelpHTML))
+                              frm.txtChest.Text = "12"
+                              Raise(frm.txtChest, "OnLeave", EventArgs.Empty)
+                              frm.txtChest.Text = "36"
+                              Raise(frm.txtChest, "OnLeave", EventArgs.Empty)
+                              frm.txtFirstName.Text = "O'Neil-2"
+                              Raise(frm.txtFirstName, "OnLeave", EventArgs.Empty)
+                              frm.txtLastName.Text = "Du Pré!"
+                              Raise(frm.txtLastName, "OnLeave", EventArgs.Empty)
+                              Assert.Equal("ONeil2 Du Pré", frm.txtFirstName.Text & " " & frm.txtLastName.Text)
+                              oMessages.AddRange(drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal({"The measurement entered is likely incorrect.  Please check and re-enter."}, oMessages)
+    End Sub
+
+    ' J2f: a chart without a last name or with a box left empty is not saved; saving an opened
+    ' chart writes over its row instead of adding one.
+    <Fact>
+    Public Sub SaveChart_NeedsNamesAndEveryBox_AndUpdatesAnOpenedChart()
+        Reset(ChartsJobTests.AnnLee)
+        Dim oMessages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              gbRetailMode = True
+                              udtReminders.AddNotes = False : udtReminders.TakeMeas = False
+                              ChartsJobTests.TypeChart("Cy", "")
+                              Click(ChartsJobTests.Measure.btnSave)
+                              ChartsJobTests.TypeChart("Cy", "Dunn")
+                              txtMeasure(10).Text = ""
+                              Click(ChartsJobTests.Measure.btnSave)
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(ChartsJobTests.Measure.btnOpen)
+                              ChartsJobTests.Measure.txtChest.Text = "37"
+                              Click(ChartsJobTests.Measure.btnSave)
+                              oMessages.AddRange(drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal("Please enter last name.", oMessages(0))
+        Assert.Equal("A measurement must be entered in every text box.", oMessages(1))
+        Assert.Equal("Lee 37.0,Ray 40.0", Sql(ChartsDB, "SELECT group_concat(LastName || ' ' || ChestCir) FROM (SELECT * FROM Charts ORDER BY LastName);"))
+    End Sub
+
+    ' J2d, J2p: New clears an opened chart; Done refuses to leave without a saved or opened chart
+    ' in retail mode, and goes home once one is open.
+    <Fact>
+    Public Sub NewClearsTheChart_DoneNeedsAChart()
+        Reset(ChartsJobTests.AnnLee)
+        Dim oMessages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              gbRetailMode = True
+                              Dim frm As DorriVan.frmMeasure = ChartsJobTests.Measure
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(frm.btnOpen)
+                              Click(frm.btnNew)
+                              Assert.Equal("", frm.txtFirstName.Text & frm.txtChest.Text)
+                              gbChartLoadedFlag = False
+                              Click(frm.btnDone)
+                              Assert.False(frm.IsDisposed)
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(frm.btnOpen)
+                              Click(frm.btnDone)
+                              Assert.True(frm.IsDisposed)
+                              Assert.True(Global.DorriVan.My.MyProject.Forms.frmWelcome.Visible)
+                              oMessages.AddRange(drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal({"Please create and save a new chart or load an existing chart."}, oMessages)
+    End Sub
+
+    ' J2o: the developer buttons convert the typed values between inches and centimetres (weight
+    ' between pounds and whole kilograms).
+    <Fact>
+    Public Sub DeveloperButtons_ConvertInchesAndCentimetres()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              gbReleaseMode = False
+                              ChartsJobTests.OpenChartScreen()
+                              ChartsJobTests.TypeChart("Cy", "Dunn")
+                              Raise(ChartsJobTests.Measure.btnInCM, "OnClick", EventArgs.Empty)
+                              Assert.Equal("91.5", txtMeasure(1).Text)
+                              Assert.Equal("59", txtMeasure(10).Text)
+                              Raise(ChartsJobTests.Measure.btnCmIn, "OnClick", EventArgs.Empty)
+                              Assert.Equal("36", txtMeasure(1).Text)
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' J2n: ticking Save Labels keeps the custom measurement captions as the defaults.
+    <Fact>
+    Public Sub SaveLabels_KeepsTheCaptionsAsDefaults()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              ChartsJobTests.Measure.lblMeas1.Text = "Shoulder to elbow"
+                              ChartsJobTests.Measure.chkSaveLabels.Checked = True
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal("Shoulder to elbow", Sql(ChartsDB, "SELECT DMeasText1 FROM Config WHERE ID = 0;"))
+    End Sub
+
+    ' J3c: Clear empties the notes of the chart after the user confirms, in the dialog and in the
+    ' chart record.
+    <Fact>
+    Public Sub ClearNotes_EmptiesTheChartsNotes()
+        Reset(ChartsJobTests.AnnLee & "UPDATE Charts SET CustomNotes = 1, Note1 = 'Posture', NoteText1 = 'Sway back' WHERE LastName = 'Lee';")
+        Dim sNote As String = Nothing
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(ChartsJobTests.Measure.btnOpen)
+                              Using closer As New FormCloser(Of DorriVan.frmNotes)(Sub(f)
+                                                                                       sNote = f.txtNote1.Text
+                                                                                       Click(f.btnClear)
+                                                                                   End Sub)
+                                  Click(ChartsJobTests.Measure.btnNotes)
+                              End Using
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal("Sway back", sNote)
+        Assert.Equal("|", Sql(ChartsDB, "SELECT ifnull(NoteText1, '') || '|' || ifnull(Notes, '') FROM Charts WHERE LastName = 'Lee';"))
+    End Sub
+
+    ' J2l: clearing a photo after confirming deletes its file from Charts\Photos.
+    <Fact>
+    Public Sub ClearPhoto_DeletesItsFile()
+        Reset(ChartsJobTests.AnnLee & "UPDATE Charts SET Photo1 = 'Lee_Ann_Photo1.png' WHERE LastName = 'Lee';")
+        Dim sPhoto As String = Path.Combine(SystemPath, "Charts", "Photos", "Lee_Ann_Photo1.png")
+        Using bmp As New Bitmap(4, 4)
+            bmp.Save(sPhoto)
+        End Using
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              ChartsJobTests.SelectChart("Lee Ann")
+                              Click(ChartsJobTests.Measure.btnOpen)
+                              Raise(ChartsJobTests.Measure.btnClear0, "OnClick", EventArgs.Empty)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.False(File.Exists(sPhoto))
+    End Sub
+
+End Class
