@@ -512,9 +512,10 @@ Module modMeasuresForm
             End If
 
             ' If the PDF is missing, the email dialog still opens without rebuilding it. If it
-            ' exists, it is reloaded, styled, given a pagination footer and overwritten in place.
+            ' exists, the chart's .docx of the same name is reloaded, styled, given a pagination
+            ' footer and exported over the PDF.
             If (IO.File.Exists(sfile)) Then
-                RTFLoadDocument(rtfSummary, sfile)                      'create and open measurement chart as a rich edit form
+                RTFLoadDocument(rtfSummary, IO.Path.ChangeExtension(sfile, ".docx"))    'create and open measurement chart as a rich edit form
                 SetRTFPageStyle(rtfSummary)                             'set measurement chart page style
                 RTFAddPaginationFooter(rtfSummary, gsFirstName & " " & gsChartLastName, True)           'enter the pagination footer content
                 rtfSummary.ExportToPdf(sfile)                           'save the measurement chart as PDF

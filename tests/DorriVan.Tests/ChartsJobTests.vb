@@ -219,7 +219,7 @@ Public Class ChartsJobTests
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
-    ' J2k: E-mail rebuilds the chart's PDF and opens the e-mail dialog with it attached; sending
+    ' J2k: E-mail rebuilds the chart's PDF from its document and opens the e-mail dialog with it attached; sending
     ' says that no mail can leave this computer.
     <Fact>
     Public Sub EmailChart_AttachesThePdfAndSendsNothing()
@@ -240,6 +240,7 @@ Public Class ChartsJobTests
                                                                                    End Sub)
                                   Click(Measure.btnSend)
                               End Using
+                              Assert.Contains("Body Measurements", Measure.rtfSummary.Text)
                               Assert.Contains("cannot be sent", drv.Messages.Last())
                               Main.Close()
                           End Using
