@@ -2,6 +2,7 @@ Option Explicit On
 
 Imports System.Data.SqlServerCe
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' The program's connection strings and its settings: LoadSettings reads the Settings and Config
@@ -46,6 +47,66 @@ Module modSettings
             .Layouts = gsSystemPath & "\Layouts\Images\"
             .Temp = gsSystemPath & "\Contents\Images\"
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Where each setting is kept: "Column=Field" where the column of the Settings or Config row has
+    ''' a name of its own, else the field's name, which is also the column's.
+    ''' </summary>
+    Private ReadOnly sGlobalFields() As String = {"Units=iUnits", "Skin=SkinName", "Language", "UnGroup=UngroupOnOpenFlag", "Rotate=RotateFlag",
+        "ShowSuperTips", "LastSavePath", "LastOpenPath", "OpenStyleName", "OpenPE", "OpenYC", "IsLayout", "Upgraded", "PrintSquare",
+        "InterfaceStyle", "ShowSloper", "ShowAllCharts", "ShowAllStyles", "OpenFitDefaults=OpenFitDefaultsFlag", "OptionalData=OptionalDataFlag",
+        "LastSavedGarmentType", "BackUpPath", "OpenExpand", "SaveExpand", "HomeNavExpand", "LabelDefaults", "MeasLabelDefaults", "TouchMode",
+        "UpdateCollections", "NumCollections", "UserName=Name", "Telephone", "Email"}
+    Private ReadOnly sPrintFields() As String = {"AllToBlack", "PrintMarks", "PrintMarkStyle", "LineWidth", "PrintScale"}
+    Private ReadOnly sTextFields() As String = {"FontName", "TextHeight", "PrintText"}
+    Private ReadOnly sNotesFields() As String = {"CustomNotes", "NoteText1", "NoteText2", "NoteText3", "NoteText4", "NoteText5", "NoteText6",
+        "NoteText7", "NoteText8", "NoteText9", "NoteText10"}
+    Private ReadOnly sWindowFields() As String = {"WindowState", "LaunchInstance"}
+    Private ReadOnly sReminderFields() As String = {"SaveFiles", "ReviewSummary", "PrintNoSeams", "ReviewGuideSheet", "AddNotes", "PrintMarks",
+        "CheckUpdate", "PrintPDF", "SetFitDefaults", "TakeMeas", "NewCollections", "Reminder1=RemOn1", "Reminder2=RemOn2", "Reminder3=RemOn3",
+        "Reminder4=RemOn4", "Reminder5=RemOn5", "RemShow1", "RemShow2", "RemShow3", "RemShow4", "RemShow5", "RemText1", "RemText2", "RemText3",
+        "RemText4", "RemText5"}
+    Private ReadOnly sOptionalChartFields() As String = {"DMeasText1", "DMeasText2", "DMeasText3", "DMeasText4", "DMeasText5", "DMeasText6",
+        "DMeasText7", "DMeasText8", "DMeasText9", "DMeasText10"}
+
+    ''' <summary>
+    ''' The field of udt an entry of those lists names.
+    ''' </summary>
+    Private Function SettingField(ByVal udt As ValueType, ByVal sEntry As String) As FieldInfo
+        Return udt.GetType().GetField(sEntry.Substring(sEntry.IndexOf("="c) + 1), BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+    End Function
+
+    ''' <summary>
+    ''' The column an entry of those lists names.
+    ''' </summary>
+    Private Function SettingColumn(ByVal sEntry As String) As String
+        Return sEntry.Split("="c)(0)
+    End Function
+
+    ''' <summary>
+    ''' Copies the listed columns of r into the fields of udt (see ReadValue and ReadBoolean) and
+    ''' returns the filled structure.
+    ''' </summary>
+    Private Function ReadFields(ByVal r As DataRow, ByVal udt As ValueType, ByVal sFields() As String) As ValueType
+        For Each sEntry As String In sFields
+            Dim f As FieldInfo = SettingField(udt, sEntry)
+            If f.FieldType Is GetType(Boolean) Then
+                f.SetValue(udt, ReadBoolean(r, SettingColumn(sEntry), CBool(f.GetValue(udt))))
+            Else
+                f.SetValue(udt, Convert.ChangeType(ReadValue(r, SettingColumn(sEntry), f.GetValue(udt)), f.FieldType))
+            End If
+        Next
+        Return udt
+    End Function
+
+    ''' <summary>
+    ''' Puts the listed fields of udt into oValues under their columns.
+    ''' </summary>
+    Private Sub WriteFields(ByVal udt As ValueType, ByVal sFields() As String, ByVal oValues As Dictionary(Of String, Object))
+        For Each sEntry As String In sFields
+            oValues(SettingColumn(sEntry)) = SettingField(udt, sEntry).GetValue(udt)
+        Next
     End Sub
 
     ''' <summary>
@@ -107,118 +168,23 @@ Module modSettings
             If gsChartsData <> String.Empty Then
                 r = FirstRow("Settings")
                 If r IsNot Nothing Then
-                    With udtGlobal
-                        .iUnits = CInt(ReadValue(r, "Units", .iUnits))
-                        .SkinName = CStr(ReadValue(r, "Skin", .SkinName))
-                        .Language = CStr(ReadValue(r, "Language", .Language))
-                        .UngroupOnOpenFlag = ReadBoolean(r, "UnGroup", .UngroupOnOpenFlag)
-                        .RotateFlag = ReadBoolean(r, "Rotate", .RotateFlag)
-                        .ShowSuperTips = ReadBoolean(r, "ShowSuperTips", .ShowSuperTips)
-                        .LastSavePath = CStr(ReadValue(r, "LastSavePath", .LastSavePath))
-                        .LastOpenPath = CStr(ReadValue(r, "LastOpenPath", .LastOpenPath))
-                        .OpenStyleName = CStr(ReadValue(r, "OpenStyleName", .OpenStyleName))
-                        .OpenPE = ReadBoolean(r, "OpenPE", .OpenPE)
-                        .OpenYC = ReadBoolean(r, "OpenYC", .OpenYC)
-                        .IsLayout = ReadBoolean(r, "IsLayout", .IsLayout)
-                        .Upgraded = ReadBoolean(r, "Upgraded", .Upgraded)
-                        .PrintSquare = ReadBoolean(r, "PrintSquare", .PrintSquare)
-                        .InterfaceStyle = CInt(ReadValue(r, "InterfaceStyle", .InterfaceStyle))
-                        .ShowSloper = ReadBoolean(r, "ShowSloper", .ShowSloper)
-                        .ShowAllCharts = ReadBoolean(r, "ShowAllCharts", .ShowAllCharts)
-                        .ShowAllStyles = ReadBoolean(r, "ShowAllStyles", .ShowAllStyles)
-                        .OpenFitDefaultsFlag = ReadBoolean(r, "OpenFitDefaults", .OpenFitDefaultsFlag)
-                        .OptionalDataFlag = ReadBoolean(r, "OptionalData", .OptionalDataFlag)
-                        .LastSavedGarmentType = CInt(ReadValue(r, "LastSavedGarmentType", .LastSavedGarmentType))
-                        .BackUpPath = CStr(ReadValue(r, "BackUpPath", .BackUpPath))
-                        .OpenExpand = ReadBoolean(r, "OpenExpand", .OpenExpand)
-                        .SaveExpand = ReadBoolean(r, "SaveExpand", .SaveExpand)
-                        .HomeNavExpand = ReadBoolean(r, "HomeNavExpand", .HomeNavExpand)
-                        .LabelDefaults = ReadBoolean(r, "LabelDefaults", .LabelDefaults)
-                        .MeasLabelDefaults = ReadBoolean(r, "MeasLabelDefaults", .MeasLabelDefaults)
-                        .TouchMode = ReadBoolean(r, "TouchMode", .TouchMode)
-                        .UpdateCollections = ReadBoolean(r, "UpdateCollections", .UpdateCollections)
-                        .NumCollections = CInt(ReadValue(r, "NumCollections", .NumCollections))
-                        .Name = CStr(ReadValue(r, "UserName", .Name))
-                        .Telephone = CStr(ReadValue(r, "Telephone", .Telephone))
-                        .Email = CStr(ReadValue(r, "Email", .Email))
-                    End With
-                    With udtPrint
-                        .AllToBlack = ReadBoolean(r, "AllToBlack", .AllToBlack)
-                        .PrintMarks = ReadBoolean(r, "PrintMarks", .PrintMarks)
-                        .PrintMarkStyle = CShort(ReadValue(r, "PrintMarkStyle", .PrintMarkStyle))
-                        .LineWidth = CInt(ReadValue(r, "LineWidth", .LineWidth))
-                        .PrintScale = CInt(ReadValue(r, "PrintScale", .PrintScale))
-                    End With
-                    With udtText
-                        .FontName = CStr(ReadValue(r, "FontName", .FontName))
-                        .TextHeight = CDbl(ReadValue(r, "TextHeight", .TextHeight))
-                        .PrintText = ReadBoolean(r, "PrintText", .PrintText)
-                    End With
-                    With udtNotes
-                        .CustomNotes = ReadBoolean(r, "CustomNotes", .CustomNotes)
-                        .NoteText1 = CStr(ReadValue(r, "NoteText1", .NoteText1))
-                        .NoteText2 = CStr(ReadValue(r, "NoteText2", .NoteText2))
-                        .NoteText3 = CStr(ReadValue(r, "NoteText3", .NoteText3))
-                        .NoteText4 = CStr(ReadValue(r, "NoteText4", .NoteText4))
-                        .NoteText5 = CStr(ReadValue(r, "NoteText5", .NoteText5))
-                        .NoteText6 = CStr(ReadValue(r, "NoteText6", .NoteText6))
-                        .NoteText7 = CStr(ReadValue(r, "NoteText7", .NoteText7))
-                        .NoteText8 = CStr(ReadValue(r, "NoteText8", .NoteText8))
-                        .NoteText9 = CStr(ReadValue(r, "NoteText9", .NoteText9))
-                        .NoteText10 = CStr(ReadValue(r, "NoteText10", .NoteText10))
-                    End With
+                    udtGlobal = CType(ReadFields(r, udtGlobal, sGlobalFields), NewGlobalSetting)
+                    udtPrint = CType(ReadFields(r, udtPrint, sPrintFields), NewPrintSettings)
+                    udtText = CType(ReadFields(r, udtText, sTextFields), NewTextSetting)
+                    udtNotes = CType(ReadFields(r, udtNotes, sNotesFields), NewNotes)
                 End If
 
                 r = FirstRow("Config")
                 If r IsNot Nothing Then
+                    udtGlobal = CType(ReadFields(r, udtGlobal, sWindowFields), NewGlobalSetting)
                     With udtGlobal
-                        .WindowState = CInt(ReadValue(r, "WindowState", .WindowState))
-                        .LaunchInstance = ReadBoolean(r, "LaunchInstance", .LaunchInstance)
                         .formMainPt = New Point(CInt(ReadValue(r, "formMainX", .formMainPt.X)), CInt(ReadValue(r, "formMainY", .formMainPt.Y)))
                         .formMainSize = New Size(CInt(ReadValue(r, "formMainWidth", .formMainSize.Width)), CInt(ReadValue(r, "formMainHeight", .formMainSize.Height)))
                         .formHelpPt = New Point(CInt(ReadValue(r, "formHelpX", .formHelpPt.X)), CInt(ReadValue(r, "formHelpY", .formHelpPt.Y)))
                         .formHelpSize = New Size(CInt(ReadValue(r, "formHelpWidth", .formHelpSize.Width)), CInt(ReadValue(r, "formHelpHeight", .formHelpSize.Height)))
                     End With
-                    With udtReminders
-                        .SaveFiles = ReadBoolean(r, "SaveFiles", .SaveFiles)
-                        .ReviewSummary = ReadBoolean(r, "ReviewSummary", .ReviewSummary)
-                        .PrintNoSeams = ReadBoolean(r, "PrintNoSeams", .PrintNoSeams)
-                        .ReviewGuideSheet = ReadBoolean(r, "ReviewGuideSheet", .ReviewGuideSheet)
-                        .AddNotes = ReadBoolean(r, "AddNotes", .AddNotes)
-                        .PrintMarks = ReadBoolean(r, "PrintMarks", .PrintMarks)
-                        .CheckUpdate = ReadBoolean(r, "CheckUpdate", .CheckUpdate)
-                        .PrintPDF = ReadBoolean(r, "PrintPDF", .PrintPDF)
-                        .SetFitDefaults = ReadBoolean(r, "SetFitDefaults", .SetFitDefaults)
-                        .TakeMeas = ReadBoolean(r, "TakeMeas", .TakeMeas)
-                        .NewCollections = ReadBoolean(r, "NewCollections", .NewCollections)
-                        .RemOn1 = ReadBoolean(r, "Reminder1", .RemOn1)
-                        .RemOn2 = ReadBoolean(r, "Reminder2", .RemOn2)
-                        .RemOn3 = ReadBoolean(r, "Reminder3", .RemOn3)
-                        .RemOn4 = ReadBoolean(r, "Reminder4", .RemOn4)
-                        .RemOn5 = ReadBoolean(r, "Reminder5", .RemOn5)
-                        .RemShow1 = CInt(ReadValue(r, "RemShow1", .RemShow1))
-                        .RemShow2 = CInt(ReadValue(r, "RemShow2", .RemShow2))
-                        .RemShow3 = CInt(ReadValue(r, "RemShow3", .RemShow3))
-                        .RemShow4 = CInt(ReadValue(r, "RemShow4", .RemShow4))
-                        .RemShow5 = CInt(ReadValue(r, "RemShow5", .RemShow5))
-                        .RemText1 = CStr(ReadValue(r, "RemText1", .RemText1))
-                        .RemText2 = CStr(ReadValue(r, "RemText2", .RemText2))
-                        .RemText3 = CStr(ReadValue(r, "RemText3", .RemText3))
-                        .RemText4 = CStr(ReadValue(r, "RemText4", .RemText4))
-                        .RemText5 = CStr(ReadValue(r, "RemText5", .RemText5))
-                    End With
-                    With udtOptionalChart
-                        .DMeasText1 = CStr(ReadValue(r, "DMeasText1", .DMeasText1))
-                        .DMeasText2 = CStr(ReadValue(r, "DMeasText2", .DMeasText2))
-                        .DMeasText3 = CStr(ReadValue(r, "DMeasText3", .DMeasText3))
-                        .DMeasText4 = CStr(ReadValue(r, "DMeasText4", .DMeasText4))
-                        .DMeasText5 = CStr(ReadValue(r, "DMeasText5", .DMeasText5))
-                        .DMeasText6 = CStr(ReadValue(r, "DMeasText6", .DMeasText6))
-                        .DMeasText7 = CStr(ReadValue(r, "DMeasText7", .DMeasText7))
-                        .DMeasText8 = CStr(ReadValue(r, "DMeasText8", .DMeasText8))
-                        .DMeasText9 = CStr(ReadValue(r, "DMeasText9", .DMeasText9))
-                        .DMeasText10 = CStr(ReadValue(r, "DMeasText10", .DMeasText10))
-                    End With
+                    udtReminders = CType(ReadFields(r, udtReminders, sReminderFields), NewReminders)
+                    udtOptionalChart = CType(ReadFields(r, udtOptionalChart, sOptionalChartFields), NewOptionalChart)
                 End If
             End If
         Catch ex As Exception
@@ -271,66 +237,10 @@ Module modSettings
 
         Try
             SetUnits()
-            With udtGlobal
-                oValues("Units") = .iUnits
-                oValues("Skin") = .SkinName
-                oValues("Language") = .Language
-                oValues("UnGroup") = .UngroupOnOpenFlag
-                oValues("Rotate") = .RotateFlag
-                oValues("ShowSuperTips") = .ShowSuperTips
-                oValues("LastSavePath") = .LastSavePath
-                oValues("LastOpenPath") = .LastOpenPath
-                oValues("OpenStyleName") = .OpenStyleName
-                oValues("OpenPE") = .OpenPE
-                oValues("OpenYC") = .OpenYC
-                oValues("IsLayout") = .IsLayout
-                oValues("Upgraded") = .Upgraded
-                oValues("PrintSquare") = .PrintSquare
-                oValues("InterfaceStyle") = .InterfaceStyle
-                oValues("ShowSloper") = .ShowSloper
-                oValues("ShowAllCharts") = .ShowAllCharts
-                oValues("ShowAllStyles") = .ShowAllStyles
-                oValues("OpenFitDefaults") = .OpenFitDefaultsFlag
-                oValues("OptionalData") = .OptionalDataFlag
-                oValues("LastSavedGarmentType") = .LastSavedGarmentType
-                oValues("BackUpPath") = .BackUpPath
-                oValues("OpenExpand") = .OpenExpand
-                oValues("SaveExpand") = .SaveExpand
-                oValues("HomeNavExpand") = .HomeNavExpand
-                oValues("LabelDefaults") = .LabelDefaults
-                oValues("MeasLabelDefaults") = .MeasLabelDefaults
-                oValues("TouchMode") = .TouchMode
-                oValues("UpdateCollections") = .UpdateCollections
-                oValues("NumCollections") = .NumCollections
-                oValues("UserName") = .Name
-                oValues("Telephone") = .Telephone
-                oValues("Email") = .Email
-            End With
-            With udtPrint
-                oValues("AllToBlack") = .AllToBlack
-                oValues("PrintMarks") = .PrintMarks
-                oValues("PrintMarkStyle") = .PrintMarkStyle
-                oValues("LineWidth") = .LineWidth
-                oValues("PrintScale") = .PrintScale
-            End With
-            With udtText
-                oValues("FontName") = .FontName
-                oValues("TextHeight") = .TextHeight
-                oValues("PrintText") = .PrintText
-            End With
-            With udtNotes
-                oValues("CustomNotes") = .CustomNotes
-                oValues("NoteText1") = .NoteText1
-                oValues("NoteText2") = .NoteText2
-                oValues("NoteText3") = .NoteText3
-                oValues("NoteText4") = .NoteText4
-                oValues("NoteText5") = .NoteText5
-                oValues("NoteText6") = .NoteText6
-                oValues("NoteText7") = .NoteText7
-                oValues("NoteText8") = .NoteText8
-                oValues("NoteText9") = .NoteText9
-                oValues("NoteText10") = .NoteText10
-            End With
+            WriteFields(udtGlobal, sGlobalFields, oValues)
+            WriteFields(udtPrint, sPrintFields, oValues)
+            WriteFields(udtText, sTextFields, oValues)
+            WriteFields(udtNotes, sNotesFields, oValues)
             UpdateRow("Settings", oValues)
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -346,9 +256,8 @@ Module modSettings
         Dim oValues As New Dictionary(Of String, Object)
 
         Try
+            WriteFields(udtGlobal, sWindowFields, oValues)
             With udtGlobal
-                oValues("WindowState") = .WindowState
-                oValues("LaunchInstance") = .LaunchInstance
                 oValues("formMainX") = .formMainPt.X
                 oValues("formMainY") = .formMainPt.Y
                 oValues("formMainWidth") = .formMainSize.Width
@@ -358,46 +267,8 @@ Module modSettings
                 oValues("formHelpWidth") = .formHelpSize.Width
                 oValues("formHelpHeight") = .formHelpSize.Height
             End With
-            With udtReminders
-                oValues("SaveFiles") = .SaveFiles
-                oValues("ReviewSummary") = .ReviewSummary
-                oValues("PrintNoSeams") = .PrintNoSeams
-                oValues("ReviewGuideSheet") = .ReviewGuideSheet
-                oValues("AddNotes") = .AddNotes
-                oValues("PrintMarks") = .PrintMarks
-                oValues("CheckUpdate") = .CheckUpdate
-                oValues("PrintPDF") = .PrintPDF
-                oValues("SetFitDefaults") = .SetFitDefaults
-                oValues("TakeMeas") = .TakeMeas
-                oValues("NewCollections") = .NewCollections
-                oValues("Reminder1") = .RemOn1
-                oValues("Reminder2") = .RemOn2
-                oValues("Reminder3") = .RemOn3
-                oValues("Reminder4") = .RemOn4
-                oValues("Reminder5") = .RemOn5
-                oValues("RemShow1") = .RemShow1
-                oValues("RemShow2") = .RemShow2
-                oValues("RemShow3") = .RemShow3
-                oValues("RemShow4") = .RemShow4
-                oValues("RemShow5") = .RemShow5
-                oValues("RemText1") = .RemText1
-                oValues("RemText2") = .RemText2
-                oValues("RemText3") = .RemText3
-                oValues("RemText4") = .RemText4
-                oValues("RemText5") = .RemText5
-            End With
-            With udtOptionalChart
-                oValues("DMeasText1") = .DMeasText1
-                oValues("DMeasText2") = .DMeasText2
-                oValues("DMeasText3") = .DMeasText3
-                oValues("DMeasText4") = .DMeasText4
-                oValues("DMeasText5") = .DMeasText5
-                oValues("DMeasText6") = .DMeasText6
-                oValues("DMeasText7") = .DMeasText7
-                oValues("DMeasText8") = .DMeasText8
-                oValues("DMeasText9") = .DMeasText9
-                oValues("DMeasText10") = .DMeasText10
-            End With
+            WriteFields(udtReminders, sReminderFields, oValues)
+            WriteFields(udtOptionalChart, sOptionalChartFields, oValues)
             UpdateRow("Config", oValues)
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
