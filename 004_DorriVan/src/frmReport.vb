@@ -82,7 +82,7 @@ Partial Public Class frmReport
                 rtfEdit.ExportToPdf(gsReportName & ".pdf")
                 sMsg = "The document has been saved as a PDF file to " & gsReportName & vbCrLf & vbCrLf
                 sMsg1 = "Open Report in Acrobat Reader?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg & sMsg1, 2)
                 ' A response of 2 from the prompt opens the PDF with the default viewer.
                 If iResponse = 2 Then
                     Start(gsReportName & ".pdf")

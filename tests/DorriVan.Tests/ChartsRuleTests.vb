@@ -198,4 +198,37 @@ Public Class ChartsRuleTests
         Assert.False(File.Exists(sPhoto))
     End Sub
 
+    ' J10b: saving as PDF only asks whether to open it (No keeps it closed); Grid Lines shows the
+    ' table grid lines and hides them again.
+    <Fact>
+    Public Sub ReportEditor_PdfAsksToOpenIt_GridLinesToggle()
+        Reset()
+        Dim sReport As String = Path.Combine(SystemPath, "Summaries", "Report")
+        Dim oMessages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+                              srv.Document.AppendText("Fitting notes")
+                              srv.SaveDocument(sReport & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+                          End Using
+                          Using drv As New DialogAnswerer
+                              drv.Answers.Enqueue(False)
+                              Main.Show()
+                              gbRetailMode = True
+                              gsReportName = sReport
+                              gsFormFlag = "frmReport"
+                              ShowForm()
+                              Dim frm As DorriVan.frmReport = Global.DorriVan.My.MyProject.Forms.frmReport
+                              Click(frm.btnSavePDF)
+                              Click(frm.btnGridLines)
+                              Assert.Equal(DevExpress.XtraRichEdit.RichEditTableGridLinesVisibility.Visible, frm.rtfEdit.Options.TableOptions.GridLines)
+                              Click(frm.btnGridLines)
+                              Assert.Equal(DevExpress.XtraRichEdit.RichEditTableGridLinesVisibility.Hidden, frm.rtfEdit.Options.TableOptions.GridLines)
+                              oMessages.AddRange(drv.Messages)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.EndsWith("Open Report in Acrobat Reader?", Assert.Single(oMessages))
+        Assert.True(File.Exists(sReport & ".pdf"))
+    End Sub
+
 End Class
