@@ -27,7 +27,7 @@ Public Class frmClients
             If Directory.Exists(sPhotoPath) Then
                 For Each sFile As String In Directory.GetFiles(sPhotoPath, gsLastName & "_" & gsFirstName & "_Photo1.*")
                     ' The picture is copied so that the file is not kept locked.
-                    Using img As Image = Image.FromFile(sFile)
+                    Using img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sFile)))
                         picPhoto.Image = New Bitmap(img)
                     End Using
                     Exit For

@@ -27,6 +27,8 @@ Public Class SaveJobTests
             .Height = 66 : .Cb = 17 : .Bicep = 11 : .ShWrist = 23 : .BustPoint = 8 : .BustDepth = 9 : .UnderBust = 32
         End With
         gsFirstName = "Ann" : gsLastName = "Smith"
+        ' The slopers' derived measurements, as opening a chart works them out.
+        SetInitialMeasurements()
         udtReminders.SetFitDefaults = False
         udtGlobal.InterfaceStyle = 0
         gsFormFlag = "frmShirts"
