@@ -24,7 +24,8 @@ Module modWordImages
                                              ByVal nMaxWidth As Single, ByVal iMaxHeight As Integer, ByVal iAlign As Integer)
         Try
             If Not File.Exists(sImageName) Then Exit Sub
-            Using img As Image = Image.FromFile(sImageName)
+            ' Read through a stream: the name is built with '\', which File maps under Mono and Image.FromFile does not.
+            Using img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sImageName)))
                 Dim dScale As Double = Math.Min(1.0, Math.Min(nMaxWidth * iDpi / img.Width, iMaxHeight / img.Height))
                 Using scaled As New Bitmap(img, Math.Max(1, CInt(img.Width * dScale)), Math.Max(1, CInt(img.Height * dScale)))
                     Dim posStart As Integer = doc.Range.End.ToInt()

@@ -231,4 +231,29 @@ Public Class ChartsRuleTests
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
+    ' J2l, J11: a chart document built for the catalog carries the chart's measurement photos.
+    <Fact>
+    Public Sub ChartDocument_ForTheCatalog_HoldsThePhotos()
+        Reset(ChartsJobTests.AnnLee)
+        Dim sDocx As String = Path.Combine(SystemPath, "Contents", "Summary", "Chart.docx")
+        Using bmp As New Bitmap(300, 200)
+            bmp.Save(Path.Combine(SystemPath, "Charts", "Photos", "Lee_Ann_Photo2.png"))
+        End Using
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              gsFirstName = "Ann"
+                              gsLastName = "Lee"
+                              LoadMeasurementChart()
+                              gsFormFlag = "frmCatalog"
+                              PrintMeasurementsRTF(sDocx, False, False)
+                              Assert.Empty(drv.Messages)
+                          End Using
+                      End Sub)
+        Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            srv.LoadDocument(sDocx, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+            Assert.Contains("Measurement Photo 2", srv.Text)
+            Assert.Equal(1, srv.Document.Images.Count)
+        End Using
+    End Sub
+
 End Class
