@@ -14,7 +14,7 @@ Public Class SaveJobTests
     ''' A fresh install with the folders of saved styles, a measurement chart of the user's own, and a
     ''' shirt drafted from the designer onto its garment screen.
     ''' </summary>
-    Private Shared Sub DraftShirt()
+    Friend Shared Sub DraftShirt()
         For Each sFolder In {"Patterns/Shirts/Images", "Summaries/Shirts/Images", "Summaries/Shirts/Photos", "Layouts/Photos", "Contents/Reprints/SE"}
             Directory.CreateDirectory(Path.Combine(SystemPath, sFolder))
         Next
@@ -205,6 +205,78 @@ Public Class SaveJobTests
                               Assert.Equal("Summer_Shirt", udtStyle.StyleName)
                           End Using
                       End Sub)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The rules the save, print and catalog jobs rest on.
+''' </summary>
+Public Class SaveRuleTests
+
+    Private Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
+        Get
+            Return Global.DorriVan.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' A style needs a name; a name already saved is replaced only after the user agrees, and stays
+    ' one record.
+    <Fact>
+    Public Sub SaveStyle_NeedsAName_AndReplacesAnExistingOneAfterAsking()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              SaveJobTests.DraftShirt()
+                              gbRetailMode = True
+                              Click(Forms.frmShirts.tbSave)
+                              Click(Forms.frmSave.btnSave)
+                              Assert.Equal("Please enter a style name.", drv.Messages.Last())
+                              Forms.frmSave.txtStyleName.Text = "Summer Shirt"
+                              Click(Forms.frmSave.btnSave)
+                              Forms.frmSaveNext.btnHome.PerformClick()
+                              SaveJobTests.DraftShirt()
+                              Click(Forms.frmShirts.tbSave)
+                              Forms.frmSave.lstStyles.SelectedIndex = 0
+                              Forms.frmSave.txtShortDesc.Text = "Linen"
+                              drv.Answers.Enqueue(False)
+                              Click(Forms.frmSave.btnSave)
+                              Assert.Contains("already exists", drv.Messages.Last())
+                              Assert.True(Forms.frmSave.Visible)
+                              Click(Forms.frmSave.btnSave)
+                              Assert.True(Forms.frmSaveNext.Visible)
+                          End Using
+                      End Sub)
+        Assert.Equal("Summer_Shirt|Linen", Sql(ChartsDB, "SELECT StyleName, ShortDesc FROM StyleOptions;"))
+    End Sub
+
+    ' Reprinting is refused in evaluation mode, and when no layout has been kept.
+    <Fact>
+    Public Sub Reprint_RefusedInEvaluation_AndWithoutKeptLayouts()
+        Reset()
+        gsReprintsPath = gsSystemPath & "\Contents\Reprints\SE\"
+        Directory.CreateDirectory(Path.Combine(SystemPath, "Contents", "Reprints", "SE"))
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              CatalogRePrintBtn()
+                              Assert.Contains("evaluation mode", drv.Messages.Last())
+                              gbRetailMode = True
+                              CatalogRePrintBtn()
+                              Assert.Equal("There are no saved print layouts to reprint.", drv.Messages.Last())
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The yardage calculator's recent files: a saved pattern goes first, and saving it again moves it
+    ' back to the top without a second entry.
+    <Fact>
+    Public Sub YardageRecentFiles_LastSavedFirst_WithoutRepeats()
+        Reset()
+        WriteYCRecentFiles("A.las")
+        WriteYCRecentFiles("B.las")
+        WriteYCRecentFiles("A.las")
+        Assert.Equal("A.las|B.las|", Sql(ChartsDB, "SELECT Recent1, Recent2, Recent3 FROM YCRecentFiles WHERE ID = 0;"))
     End Sub
 
 End Class

@@ -1,0 +1,50 @@
+''' <summary>
+''' The rules the guide sheet job rests on: which sewing steps a style gets, in which order.
+''' </summary>
+Public Class GuideSheetRuleTests
+
+    Private Shared Function Steps() As String()
+        Return Enumerable.Range(1, giArrayCounter).Select(Function(i) gsStepList(i)).ToArray()
+    End Function
+
+    ' A top is sewn shoulders, neckline, sleeves, then side seams; a band collar (style 9) is sewn in
+    ' place of the neckline step; a leotard style of the same garment types takes the leotard steps.
+    <Fact>
+    Public Sub TopsCollarsAndLeotards_TakeTheirOwnSteps()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Shirts
+        udtStyle = New NewStyle With {.SleeveStyle = 1}
+        udtStyleText = New NewStyleText With {.UStyle = "Classic"}
+        udtSetting = New NewStyleSetting With {.SeamAll = 0.5}
+        FillGSPMTArrays(sBody)
+        Dim sTopSteps() As String = Steps()
+        Assert.True(Array.IndexOf(sTopSteps, "Sew Shoulder Seams") < Array.IndexOf(sTopSteps, "Sew Neckline"), String.Join(", ", sTopSteps))
+        Assert.True(Array.IndexOf(sTopSteps, "Sew Neckline") < Array.IndexOf(sTopSteps, "Sew Sideseams"), String.Join(", ", sTopSteps))
+        Assert.True(Array.IndexOf(sTopSteps, "Sew Sleeves") < Array.IndexOf(sTopSteps, "Sew Sideseams"), String.Join(", ", sTopSteps))
+
+        udtStyle.CollarStyle = 9
+        FillGSPMTArrays(sBody)
+        Assert.Contains("Sew Collar", Steps())
+        Assert.DoesNotContain("Sew Neckline", Steps())
+
+        giGarmentType = GarmentType.Jumpsuits
+        udtStyleText.UStyle = "Leotard"
+        FillGSPMTArrays(sBody)
+        Assert.Equal("Sew Leotard Center Seams", Steps().First())
+        Assert.Equal("Sew Elastic Legs", Steps().Last())
+    End Sub
+
+    ' An accessory is sewn by its own instructions; one the program has none for gets the note to sew
+    ' the listed pieces.
+    <Fact>
+    Public Sub AccessoryWithoutInstructions_GetsTheNote()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Accessories
+        udtStyleText = New NewStyleText With {.UStyle = "No Such Accessory"}
+        FillGSPMTArrays(sBody)
+        Assert.Contains("Cut the pieces listed above", sBody)
+    End Sub
+
+End Class
