@@ -548,6 +548,10 @@ Module modMeasuresForm
             End If
         End If
 
+        ' Leaving the measure screen reloads the measurement collections (as UnloadForms
+        ' describes), while gsFormFlag still names this screen.
+        SetInitialMeasurements()
+
         ' An empty flag or this form itself is sent to the welcome screen, so ShowForm does not
         ' reopen the measures form before it is disposed.
         If gsFormFlag = String.Empty Or gsFormFlag = "frmMeasure" Then

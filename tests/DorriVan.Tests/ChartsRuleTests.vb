@@ -90,7 +90,7 @@ Public Class ChartsRuleTests
     End Sub
 
     ' J2d, J2p: New clears an opened chart; Done refuses to leave without a saved or opened chart
-    ' in retail mode, and goes home once one is open.
+    ' in retail mode, and once one is open works out the drafting measurements and goes home.
     <Fact>
     Public Sub NewClearsTheChart_DoneNeedsAChart()
         Reset(ChartsJobTests.AnnLee)
@@ -111,6 +111,7 @@ Public Class ChartsRuleTests
                               Click(frm.btnOpen)
                               Click(frm.btnDone)
                               Assert.True(frm.IsDisposed)
+                              Assert.Equal(14.5, udtMeas.Cf)
                               Assert.True(Global.DorriVan.My.MyProject.Forms.frmWelcome.Visible)
                               oMessages.AddRange(drv.Messages)
                               Main.Close()
