@@ -178,8 +178,8 @@ Public Class SaveJobTests
     End Sub
 
     ' J11: the catalog lists the saved style; opened on it from the save, it shows the style's summary
-    ' and sketches and each tab; the catalog page lists it; Open Patterns brings it back on its
-    ' garment screen.
+    ' and each tab (the guide sheet, the style's saved layout); the catalog page lists it; Open
+    ' Patterns brings it back on its garment screen.
     <Fact>
     Public Sub Catalog_ShowsSavedStyleTabs_AndOpensItsPatterns()
         Reset()
@@ -187,6 +187,10 @@ Public Class SaveJobTests
                           Using drv As New DialogAnswerer
                               DraftShirt()
                               SaveShirt(drv, "Summer Shirt", False)
+                              ' A layout of the style saved in the yardage calculator.
+                              Sql(ChartsDB, "UPDATE StyleOptions SET LayoutSaved = 1; INSERT INTO Layouts (StyleName, GarmentType, LayoutName, Length, Width) VALUES ('Summer_Shirt', 2, 'Shirt_45', 90, 45);")
+                              Directory.CreateDirectory(Path.Combine(SystemPath, "Layouts"))
+                              File.Copy(Path.Combine(SystemPath, "Patterns", "Shirts", "Summer_Shirt.las"), Path.Combine(SystemPath, "Layouts", "Shirt_45.lyt"))
                               Forms.frmSaveNext.btnOpenStyle.PerformClick()
                               Application.DoEvents()
                               Dim cat = Forms.frmCatalog
@@ -198,6 +202,8 @@ Public Class SaveJobTests
                                   Application.DoEvents()
                               Next
                               Assert.Contains("Sew", cat.rtfGS.Text)
+                              Assert.Equal("Shirt_45", cat.cmbLayouts.Text)
+                              Assert.Equal("2.5", cat.lblLengthYds.Text)
                               Assert.Contains("Summer Shirt", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "catalog.htm")))
                               Click(cat.btnPatterns)
                               Application.DoEvents()
