@@ -29,11 +29,36 @@ Public Class ChartsJobTests
     End Sub
 
     ''' <summary>
+    ''' The chart screen with the chart "Last First" picked in the list and opened.
+    ''' </summary>
+    Friend Shared Sub OpenSavedChart(ByVal sName As String)
+        OpenChartScreen()
+        SelectChart(sName)
+        Click(Measure.btnOpen)
+    End Sub
+
+    ''' <summary>
     ''' Picks "Last First" in the chart list.
     ''' </summary>
     Friend Shared Sub SelectChart(ByVal sName As String)
         Measure.lstCharts.SelectedIndex = Measure.lstCharts.Items.Cast(Of Object)().Select(Function(o) o.ToString).ToList.IndexOf(sName)
     End Sub
+
+    ''' <summary>
+    ''' A licensed user's report editor opened on sReport.docx, a document of one line.
+    ''' </summary>
+    Friend Shared Function OpenReportEditor(ByVal sReport As String) As DorriVan.frmReport
+        Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            srv.Document.AppendText("Fitting notes")
+            srv.SaveDocument(sReport & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+        End Using
+        Main.Show()
+        gbRetailMode = True
+        gsReportName = sReport
+        gsFormFlag = "frmReport"
+        ShowForm()
+        Return Global.DorriVan.My.MyProject.Forms.frmReport
+    End Function
 
     ''' <summary>
     ''' Types a name and the ten required measurements.
@@ -82,9 +107,7 @@ Public Class ChartsJobTests
         Reset(AnnLee)
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              OpenChartScreen()
-                              SelectChart("Lee Ann")
-                              Click(Measure.btnOpen)
+                              OpenSavedChart("Lee Ann")
                               Assert.Equal("Ann", Measure.txtFirstName.Text)
                               Assert.Equal("36", Measure.txtChest.Text)
                               Assert.Equal("130", txtMeasure(10).Text)
@@ -160,9 +183,7 @@ Public Class ChartsJobTests
         Reset(AnnLee)
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              OpenChartScreen()
-                              SelectChart("Lee Ann")
-                              Click(Measure.btnOpen)
+                              OpenSavedChart("Lee Ann")
                               Measure.tabMeas.SelectedTabPage = Measure.tabMeas.TabPages(3)
                               Assert.Contains("Body Measurements", Measure.rtfSummary.Text)
                               Assert.Contains("Short waisted", Measure.rtfSummary.Text)
@@ -177,10 +198,8 @@ Public Class ChartsJobTests
         Reset(AnnLee)
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              OpenChartScreen()
+                              OpenSavedChart("Lee Ann")
                               gbRetailMode = True
-                              SelectChart("Lee Ann")
-                              Click(Measure.btnOpen)
                               Click(Measure.btnEditor)
                               Dim frm As DorriVan.frmReport = Global.DorriVan.My.MyProject.Forms.frmReport
                               Assert.True(frm.Visible)
@@ -197,17 +216,8 @@ Public Class ChartsJobTests
         Reset()
         Dim sReport As String = Path.Combine(SystemPath, "Summaries", "Report")
         RunOnUiThread(Sub()
-                          Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
-                              srv.Document.AppendText("Fitting notes")
-                              srv.SaveDocument(sReport & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
-                          End Using
                           Using drv As New DialogAnswerer
-                              Main.Show()
-                              gbRetailMode = True
-                              gsReportName = sReport
-                              gsFormFlag = "frmReport"
-                              ShowForm()
-                              Dim frm As DorriVan.frmReport = Global.DorriVan.My.MyProject.Forms.frmReport
+                              Dim frm As DorriVan.frmReport = OpenReportEditor(sReport)
                               frm.rtfEdit.Document.AppendText(" and hem")
                               File.Delete(sReport & ".docx")
                               Click(frm.btnSaveDOCX)
@@ -227,10 +237,8 @@ Public Class ChartsJobTests
         Dim sAttachment As String = ""
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              OpenChartScreen()
+                              OpenSavedChart("Lee Ann")
                               gbRetailMode = True
-                              SelectChart("Lee Ann")
-                              Click(Measure.btnOpen)
                               udtReminders.AddNotes = False : udtReminders.TakeMeas = False
                               Click(Measure.btnSave)
                               Using closer As New FormCloser(Of DorriVan.frmEmail)(Sub(f)
@@ -254,9 +262,7 @@ Public Class ChartsJobTests
         Reset(AnnLee)
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              OpenChartScreen()
-                              SelectChart("Lee Ann")
-                              Click(Measure.btnOpen)
+                              OpenSavedChart("Lee Ann")
                               Using closer As New FormCloser(Of DorriVan.frmNotes)(Sub(f)
                                                                                        f.chkOn1.Checked = True
                                                                                        f.lblNote1.Text = "Posture"

@@ -163,9 +163,7 @@ Public Class ChartsRuleTests
         Dim sNote As String = Nothing
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              ChartsJobTests.OpenChartScreen()
-                              ChartsJobTests.SelectChart("Lee Ann")
-                              Click(ChartsJobTests.Measure.btnOpen)
+                              ChartsJobTests.OpenSavedChart("Lee Ann")
                               Using closer As New FormCloser(Of DorriVan.frmNotes)(Sub(f)
                                                                                        sNote = f.txtNote1.Text
                                                                                        Click(f.btnClear)
@@ -189,9 +187,7 @@ Public Class ChartsRuleTests
         End Using
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              ChartsJobTests.OpenChartScreen()
-                              ChartsJobTests.SelectChart("Lee Ann")
-                              Click(ChartsJobTests.Measure.btnOpen)
+                              ChartsJobTests.OpenSavedChart("Lee Ann")
                               Raise(ChartsJobTests.Measure.btnClear0, "OnClick", EventArgs.Empty)
                               Main.Close()
                           End Using
@@ -207,18 +203,9 @@ Public Class ChartsRuleTests
         Dim sReport As String = Path.Combine(SystemPath, "Summaries", "Report")
         Dim oMessages As New List(Of String)
         RunOnUiThread(Sub()
-                          Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
-                              srv.Document.AppendText("Fitting notes")
-                              srv.SaveDocument(sReport & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
-                          End Using
                           Using drv As New DialogAnswerer
                               drv.Answers.Enqueue(False)
-                              Main.Show()
-                              gbRetailMode = True
-                              gsReportName = sReport
-                              gsFormFlag = "frmReport"
-                              ShowForm()
-                              Dim frm As DorriVan.frmReport = Global.DorriVan.My.MyProject.Forms.frmReport
+                              Dim frm As DorriVan.frmReport = ChartsJobTests.OpenReportEditor(sReport)
                               Click(frm.btnSavePDF)
                               Click(frm.btnGridLines)
                               Assert.Equal(DevExpress.XtraRichEdit.RichEditTableGridLinesVisibility.Visible, frm.rtfEdit.Options.TableOptions.GridLines)
