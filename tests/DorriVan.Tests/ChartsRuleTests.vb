@@ -31,7 +31,7 @@ Public Class ChartsRuleTests
         Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Contents", "Summary")))
     End Sub
 
-    ' J2b, J2c: entering a box writes its help page; leaving it with an unlikely value warns, a
+    ' J2b, J2c: entering a box (required or optional) writes its help page; leaving it with an unlikely value warns, a
     ' likely one does not; names keep only letters, digits, spaces and underscores.
     <Fact>
     Public Sub TypedValues_HelpPerBox_RangeWarning_CleanNames()
@@ -44,6 +44,8 @@ Public Class ChartsRuleTests
                               File.Delete(gsMeasHelpHTML)
                               Raise(frm.txtChest, "OnEnter", EventArgs.Empty)
                               Assert.True(File.Exists(gsMeasHelpHTML))
+                              Raise(frm.txtKneeLength, "OnEnter", EventArgs.Empty)
+                              Assert.Contains("Center Back to Knee Length", File.ReadAllText(gsMeasHelpHTML))
                               frm.txtChest.Text = "12"
                               Raise(frm.txtChest, "OnLeave", EventArgs.Empty)
                               frm.txtChest.Text = "36"
