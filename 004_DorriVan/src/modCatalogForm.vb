@@ -365,19 +365,19 @@ Module modCatalogForm
             If udtStyle.FrontView <> String.Empty Then
                 ' A missing photo file is skipped without a message, and that picture stays empty.
                 If File.Exists(sImagePath & udtStyle.FrontView) Then
-                    frmCatalog.picFront.Load(sImagePath & udtStyle.FrontView)
+                    frmCatalog.picFront.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sImagePath & udtStyle.FrontView)))
                 End If
             End If
 
             If udtStyle.BackView <> String.Empty Then
                 If File.Exists(sImagePath & udtStyle.BackView) Then
-                    frmCatalog.picBack.Load(sImagePath & udtStyle.BackView)
+                    frmCatalog.picBack.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sImagePath & udtStyle.BackView)))
                 End If
             End If
 
             If udtStyle.SideView <> String.Empty Then
                 If File.Exists(sImagePath & udtStyle.SideView) Then
-                    frmCatalog.picSide.Load(sImagePath & udtStyle.SideView)
+                    frmCatalog.picSide.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sImagePath & udtStyle.SideView)))
                 End If
             End If
 

@@ -84,16 +84,16 @@ Module modPhotos
                     ' A target that FileInUse reports as busy is skipped without a message,
                     ' leaving the older file in place.
                     If Not FileInUse(fName) Then _
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        SaveImageFile(newImage.ResizePhoto(iSourceImage, New Size(x, y)), fName, ImageFormat.Jpeg)
                 ElseIf fName.EndsWith(".gif") Then
                     If Not FileInUse(fName) Then _
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Gif)
+                        SaveImageFile(newImage.ResizePhoto(iSourceImage, New Size(x, y)), fName, ImageFormat.Gif)
                 ElseIf fName.EndsWith(".bmp") Then
                     If Not FileInUse(fName) Then _
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        SaveImageFile(newImage.ResizePhoto(iSourceImage, New Size(x, y)), fName, ImageFormat.Bmp)
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then _
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Png)
+                        SaveImageFile(newImage.ResizePhoto(iSourceImage, New Size(x, y)), fName, ImageFormat.Png)
                 End If
             End If
         Catch ex As Exception
@@ -102,6 +102,16 @@ Module modPhotos
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Writes an image through a file stream: the file API maps the program's '\' paths on every
+    ''' platform, where GDI+'s own file writing does not under Mono.
+    ''' </summary>
+    Private Sub SaveImageFile(ByVal img As Image, ByVal sFile As String, ByVal fmt As ImageFormat)
+        Using fs As New FileStream(sFile, FileMode.Create)
+            img.Save(fs, fmt)
+        End Using
+    End Sub
 
     Public Sub SaveMeasImageToDB(sField As String, sImage As String) 'gsFirstName, gsLastName
         Try

@@ -219,7 +219,7 @@ Module modPrintDocs
 				If bWatermark Then
 					If File.Exists(sImageName) Then
 						' The watermark is skipped silently when the logo file is missing.
-						Dim shpWatermark As Shape = subDocument.Shapes.InsertPicture(subDocument.CreatePosition(subDocument.Range.End.ToInt), System.Drawing.Image.FromFile(sImageName))
+						Dim shpWatermark As Shape = subDocument.Shapes.InsertPicture(subDocument.CreatePosition(subDocument.Range.End.ToInt), System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(sImageName))))
 						' Offsets are in the document unit that SetRTFPageStyle sets for the same
 						' iUnits value, so that call must run first.
 						Select Case udtGlobal.iUnits
