@@ -112,13 +112,18 @@ Module modMeasuresDB
 
     ''' <summary>
     ''' Sets udtMeas.Photo1 … Photo3 to the chart's photo files (sKey = "Last_First") that are in
-    ''' Charts\Photos, and clears the ones that are not.
+    ''' Charts\Photos, and clears the ones that are not. A photo picked (gbUpdateMeasPhoto) before a
+    ''' new chart had its names was stored under the names current then: it moves to the chart's name.
     ''' </summary>
     Friend Sub CheckForMeasurementPhotos(ByVal sKey As String)
         Dim sPath As String = gsSystemPath & "\Charts\Photos\"
-        Dim sNames(2) As String
+        Dim sNames() As String = {udtMeas.Photo1, udtMeas.Photo2, udtMeas.Photo3}
         For i As Integer = 1 To 3
             Dim sName As String = sKey & "_Photo" & i & ".png"
+            If gbUpdateMeasPhoto(i) AndAlso Not String.IsNullOrEmpty(sNames(i - 1)) AndAlso sNames(i - 1) <> sName AndAlso File.Exists(sPath & sNames(i - 1)) Then
+                If File.Exists(sPath & sName) Then File.Delete(sPath & sName)
+                File.Move(sPath & sNames(i - 1), sPath & sName)
+            End If
             sNames(i - 1) = If(File.Exists(sPath & sName), sName, String.Empty)
         Next
         udtMeas.Photo1 = sNames(0)

@@ -246,4 +246,30 @@ Public Class ChartsRuleTests
         End Using
     End Sub
 
+    ' J2f, J2l: a photo picked for a new chart before it had its names (stored under the names then
+    ' current) is moved to the chart's name when the chart is first saved.
+    <Fact>
+    Public Sub SaveNewChart_MovesItsPhotoToTheChartsName()
+        Reset()
+        Dim sPhotos As String = Path.Combine(SystemPath, "Charts", "Photos")
+        Using bmp As New Bitmap(4, 4)
+            bmp.Save(Path.Combine(sPhotos, "__Photo1.png"))
+        End Using
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenChartScreen()
+                              gbRetailMode = True
+                              udtReminders.AddNotes = False : udtReminders.TakeMeas = False
+                              udtMeas.Photo1 = "__Photo1.png"
+                              gbUpdateMeasPhoto(1) = True
+                              ChartsJobTests.TypeChart("Cy", "Dunn")
+                              Click(ChartsJobTests.Measure.btnSave)
+                              gbUpdateMeasPhoto(1) = False
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal({"Dunn_Cy_Photo1.png"}, Directory.GetFiles(sPhotos).Select(Function(f) Path.GetFileName(f)))
+        Assert.Equal("Dunn_Cy_Photo1.png", Sql(ChartsDB, "SELECT Photo1 FROM Charts WHERE LastName = 'Dunn';"))
+    End Sub
+
 End Class
