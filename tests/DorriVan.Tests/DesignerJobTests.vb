@@ -1,0 +1,202 @@
+Imports System.Reflection
+
+''' <summary>
+''' Issue 9's jobs, one test each, from the home screen on the evaluation edition's chart: the
+''' designer and the drafting onto the garment screens (J4, J17), the garment screens' commands and
+''' full-screen editing (J5), the wild styles gallery (J16).
+''' </summary>
+Public Class DesignerJobTests
+
+    ''' <summary>
+    ''' The chart the evaluation edition drafts from: Done on the chart screen loads it.
+    ''' </summary>
+    Friend Const SampleChart As String = "INSERT INTO Charts (FirstName, LastName, ChestCir, Cb, BWidth, NeckCir, WaistCir, HipCir, " &
+        "CrotchLength, Bicep, Height, Weight, ChartActive) VALUES ('Sample', 'Measurements', 36, 16, 15, 14, 28, 38, 26, 11, 64, 130, 1);"
+
+    Friend Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
+        Get
+            Return Global.DorriVan.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A fresh install with the sample chart and the designer's pictures (one blank picture in each
+    ''' folder); the paths the program builds from its folder at start point into it.
+    ''' </summary>
+    Friend Shared Sub Install(Optional ByVal sMoreSQL As String = "")
+        Reset(SampleChart & sMoreSQL)
+        For Each sFolder In {"FitGarments", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories", "Closures", "Collars",
+                             "Components", "Darts", "Hemlines", "Lengths", "Necklines", "Pockets", "Sleeves", "Yokes"}
+            Dim sDir As String = Path.Combine(SystemPath, "Drawings", "Designer", sFolder)
+            Directory.CreateDirectory(sDir)
+            Using bmp As New Bitmap(8, 8)
+                bmp.Save(Path.Combine(sDir, "Blank.png"), Imaging.ImageFormat.Png)
+            End Using
+        Next
+        gsDesignerImagesPath = gsSystemPath & "\Drawings\Designer\"
+        gsSummaryRTF = gsSystemPath & "\Contents\Summary\summary.docx"
+        gsDimensionsRTF = gsSystemPath & "\Contents\Summary\dimensions.docx"
+        gsWildStylesHTML = gsSystemPath & "\Contents\HTML\wildstyles.htm"
+    End Sub
+
+    ''' <summary>
+    ''' The main window, the chart screen and its Done (the sample chart), back on the home screen.
+    ''' </summary>
+    Friend Shared Sub StartOnChart()
+        Main.Show()
+        Application.DoEvents()
+        Forms.frmWelcome.btnMeasure.PerformClick()
+        Application.DoEvents()
+        Click(Forms.frmMeasure.btnDone)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A home screen button, as the user clicks it (the home screen is shown first if it is not).
+    ''' </summary>
+    Friend Shared Sub Home(ByVal sButton As String)
+        If Not Forms.frmWelcome.Visible Then
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+        End If
+        Forms.frmWelcome.Controls.Find(sButton, True).OfType(Of Button).First().PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Friend Shared Function Entities(ByVal cad As CADEngine.NET.CADControl, Optional ByVal iLayer As Integer = -1) As List(Of Integer)
+        Dim h As Integer
+        Dim lst As New List(Of Integer)
+        If cad.First(h) Then
+            Do
+                If iLayer < 0 OrElse cad.GetLayer(h) = iLayer Then lst.Add(h)
+            Loop While cad.Next(h)
+        End If
+        Return lst
+    End Function
+
+    ''' <summary>
+    ''' The width across a piece: the extents of the entities on its layer.
+    ''' </summary>
+    Friend Shared Function PieceWidth(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer) As Double
+        Dim x0, y0, x1, y1 As Double
+        Dim dMin As Double = Double.MaxValue, dMax As Double = Double.MinValue
+        For Each h In Entities(cad, iLayer)
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                dMin = Math.Min(dMin, Math.Min(x0, x1)) : dMax = Math.Max(dMax, Math.Max(x0, x1))
+            End If
+        Next
+        Return dMax - dMin
+    End Function
+
+    ''' <summary>
+    ''' The routine and error lines of the error messages the program showed.
+    ''' </summary>
+    Friend Shared Function Errors(ByVal drv As DialogAnswerer) As String
+        Return String.Join(" | ", drv.Messages.SelectMany(Function(m) m.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)).Where(Function(l) l.StartsWith("Error")))
+    End Function
+
+    Friend Shared Sub ClickGalleryItem(ByVal gallery As DevExpress.XtraBars.Ribbon.GalleryControl, ByVal sCaption As String)
+        Dim item = gallery.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) i.Caption = sCaption)
+        gallery.Gallery.GetType().GetMethod("Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gallery.Gallery, {item})
+        Application.DoEvents()
+    End Sub
+
+    ' J4/J17: each garment type's designer opens with its styles and a preview, a style and an option
+    ' page can be picked, and Draft shows the garment screen with the pieces drafted into its CAD1.
+    <Fact>
+    Public Sub Designer_EachGarmentTypeDraftsOntoItsScreen()
+        Install()
+        Dim sDrafted As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              For Each sScreen In {"Slopers", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories"}
+                                  udtGlobal.InterfaceStyle = 0
+                                  Home("btn" & sScreen)
+                                  Dim designer As DorriVan.frmDesigner = Forms.frmDesigner
+                                  Assert.True(designer.galleryStyle.Gallery.Groups(0).Items.Count > 1, sScreen)
+                                  Assert.NotEmpty(Entities(designer.CAD1))
+                                  If sScreen = "Shirts" Then
+                                      ClickGalleryItem(designer.galleryStyle, "Raglan")
+                                      Assert.Equal("Raglan", udtStyleText.UStyle)
+                                      Click(designer.btnNext)
+                                      Assert.NotEqual("Style", gsCurrentNav)
+                                  End If
+                                  Click(designer.btnDraft)
+                                  Application.DoEvents()
+                                  Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = "frm" & sScreen)
+                                  Dim cad As CADEngine.NET.CADControl = CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                                  If Entities(cad).Count > 0 Then sDrafted.Add(sScreen)
+                                  screen.Dispose()
+                              Next
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+        Assert.Equal({"Slopers", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories"}, sDrafted)
+    End Sub
+
+    ' J5: on the garment screen the overlay toggles, the full screen shows the drafted pieces for
+    ' editing (select all, delete), and Done goes back to the garment screen.
+    <Fact>
+    Public Sub GarmentScreen_OverlayFullScreenAndEditing()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnShirts")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                              Dim iPieces As Integer = Entities(shirts.CAD1).Count
+                              Dim bOverlay As Boolean = udtGlobal.ShowSloper
+                              Click(shirts.tbSloper)
+                              Assert.Equal(Not bOverlay, udtGlobal.ShowSloper)
+                              Assert.Equal(If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay"), shirts.tbSloper.Caption)
+                              Click(shirts.tbSloper)
+                              Assert.Equal(iPieces, Entities(shirts.CAD1).Count)
+                              Click(shirts.tbFullScreen)
+                              Application.DoEvents()
+                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              Assert.Equal(iPieces, Entities(full.CADAll).Count)
+                              full.btnSelectAll.PerformClick()
+                              full.btnDelete.PerformClick()
+                              Assert.Empty(Entities(full.CADAll))
+                              full.btnDone.PerformClick()
+                              Application.DoEvents()
+                              Assert.False(gbFullScreenFlag)
+                              Assert.True(Forms.frmShirts.Visible)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' J16: the wild styles gallery lists the saved wild styles by garment type; a style shows its
+    ' record and sketches; Patterns opens it on its garment screen drafted.
+    <Fact>
+    Public Sub WildStyles_ListShowAndOpenAStyle()
+        Install("")
+        Dim sStyles As String = Path.Combine(SystemPath, "Databases", "PM8Styles.sdf")
+        Sql(sStyles, "INSERT INTO StyleOptions (StyleName, GarmentType, Active, WildStyle, Description, UStyle) VALUES ('Wild_Raglan', 2, 1, 1, 'A raglan shirt', 7);" &
+                     "INSERT INTO StyleText (StyleName, GarmentType, UStyle) VALUES ('Wild_Raglan', 2, 'Raglan');")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              Home("btnWildStyles")
+                              Dim wild As DorriVan.frmWildStyles = Forms.frmWildStyles
+                              Dim shirts = wild.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).First(Function(g) g.Caption = "Shirts")
+                              Assert.True(shirts.Visible)
+                              Assert.Equal("Wild_Raglan", shirts.ItemLinks(0).Item.Tag)
+                              Assert.Contains("Wild_Raglan", File.ReadAllText(gsWildStylesHTML))
+                              wild.GetStyleName("Wild_Raglan", 2)
+                              Assert.Equal("Raglan", udtStyleText.UStyle)
+                              Assert.Equal("A raglan shirt", wild.txtStyleDescription.Text)
+                              Click(wild.btnPatterns)
+                              Application.DoEvents()
+                              Assert.NotEmpty(Entities(Forms.frmShirts.CAD1))
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,55 @@
+''' <summary>
+''' The drafting rules the designer and garment screens rest on: the pieces' sizes follow the
+''' chart and the ease.
+''' </summary>
+Public Class DraftingRuleTests
+
+    ''' <summary>
+    ''' The widths of the classic shirt's front (layer 100) and back (104) as the shirt designer
+    ''' drafts them from the sample chart with this chest, then on the shirt screen once the chest
+    ''' ease is raised by dMoreEase there.
+    ''' </summary>
+    Private Shared Function Widths(ByVal dChest As Double, ByVal dMoreEase As Double) As Double()
+        Dim d(3) As Double
+        DesignerJobTests.Install()
+        Sql(ChartsDB, "UPDATE Charts SET ChestCir = " & dChest & ";")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnShirts")
+                              Dim cad As CADEngine.NET.CADControl = DesignerJobTests.Forms.frmDesigner.CAD1
+                              d(0) = DesignerJobTests.PieceWidth(cad, 100)
+                              d(1) = DesignerJobTests.PieceWidth(cad, 104)
+                              Click(DesignerJobTests.Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim shirts As DorriVan.frmShirts = DesignerJobTests.Forms.frmShirts
+                              Dim page As Control = shirts.cmbChestEase
+                              Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                                  page = page.Parent
+                              Loop
+                              shirts.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+                              shirts.cmbChestEase.Focus()
+                              shirts.cmbChestEase.EditValue = (udtSetting.ChestEase + dMoreEase).ToString
+                              Application.DoEvents()
+                              d(2) = DesignerJobTests.PieceWidth(shirts.CAD1, 100)
+                              d(3) = DesignerJobTests.PieceWidth(shirts.CAD1, 104)
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+        Return d
+    End Function
+
+    ' A larger chest gives a wider front and back, each by a quarter of the extra chest; more chest
+    ' ease on the garment screen widens them the same way.
+    <Fact>
+    Public Sub PieceWidths_FollowChestAndEase()
+        Dim d40() As Double = Widths(40, 4)
+        Dim d48() As Double = Widths(48, 4)
+        Assert.Equal(2.0, d48(0) - d40(0), 2)
+        Assert.Equal(2.0, d48(1) - d40(1), 2)
+        Assert.Equal(1.0, d40(2) - d40(0), 2)
+        Assert.Equal(1.0, d40(3) - d40(1), 2)
+    End Sub
+
+End Class
