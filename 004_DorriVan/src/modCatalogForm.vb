@@ -723,6 +723,7 @@ Module modCatalogForm
         Dim sCurrStyleName As String
 
         sCurrStyleName = udtStyle.StyleName
+        Dim iCurrGarmentType As Integer = giGarmentType
 
         Try
 
@@ -740,6 +741,9 @@ Module modCatalogForm
                 udtStyle.Description = frmCatalog.txtStyleDescription.Text
                 UpdateStyleRecord()
                 LoadCatalogStylesNavBar()
+                ' The reload clears the style and its garment type; the summary below and the
+                ' buttons after the update (delete, open patterns) act on them.
+                udtStyle.StyleName = sCurrStyleName : giGarmentType = iCurrGarmentType
 
                 'Update yardage info if available
                 If udtStyle.LayoutSaved Then

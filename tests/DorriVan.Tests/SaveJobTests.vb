@@ -256,6 +256,30 @@ Public Class SaveRuleTests
         Assert.Equal("Summer_Shirt|Linen", Sql(ChartsDB, "SELECT StyleName, ShortDesc FROM StyleOptions;"))
     End Sub
 
+    ' The catalog's Update keeps the style's notes; a Delete after it removes the style's pattern files,
+    ' summaries and record (the nav bar reload of the update does not lose the style's garment type).
+    <Fact>
+    Public Sub Catalog_UpdateThenDelete_RemovesTheStyle()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              SaveJobTests.DraftShirt()
+                              gbRetailMode = True
+                              Click(Forms.frmShirts.tbSave)
+                              Forms.frmSave.txtStyleName.Text = "Summer Shirt"
+                              Click(Forms.frmSave.btnSave)
+                              Forms.frmSaveNext.btnOpenStyle.PerformClick()
+                              Forms.frmCatalog.txtNotes.Text = "Lined"
+                              Click(Forms.frmCatalog.btnUpdate)
+                              Assert.Equal("Lined", Sql(ChartsDB, "SELECT Notes FROM StyleOptions;"))
+                              Click(Forms.frmCatalog.btnDelete)
+                          End Using
+                      End Sub)
+        Assert.Equal("0", Sql(ChartsDB, "SELECT COUNT(*) FROM StyleOptions;"))
+        Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Patterns", "Shirts"), "*", SearchOption.AllDirectories))
+        Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Summaries", "Shirts"), "*", SearchOption.AllDirectories))
+    End Sub
+
     ' Reprinting is refused in evaluation mode, and when no layout has been kept.
     <Fact>
     Public Sub Reprint_RefusedInEvaluation_AndWithoutKeptLayouts()
