@@ -272,4 +272,61 @@ Public Class ChartsRuleTests
         Assert.Equal("Dunn_Cy_Photo1.png", Sql(ChartsDB, "SELECT Photo1 FROM Charts WHERE LastName = 'Dunn';"))
     End Sub
 
+    ' J10b: Open loads the .docx the user picks into the report editor.
+    <Fact>
+    Public Sub ReportEditor_OpensAnotherDocument()
+        Reset()
+        Dim sOther As String = Path.Combine(SystemPath, "Summaries", "Other.docx")
+        RunOnUiThread(Sub()
+                          Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+                              srv.Document.AppendText("Second fitting")
+                              srv.SaveDocument(sOther, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+                          End Using
+                          Using drv As New DialogAnswerer
+                              Dim frm As DorriVan.frmReport = ChartsJobTests.OpenReportEditor(Path.Combine(SystemPath, "Summaries", "Report"))
+                              Using picker As New FilePicker(frm.CD1, sOther)
+                                  Click(frm.btnOpen)
+                              End Using
+                              Assert.Equal("Second fitting", frm.rtfEdit.Text.Trim())
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The user at an open-file dialog: a timer on the UI thread types the file name into the dialog
+''' as Mono's FileDialog shows it and clicks Open.
+''' </summary>
+Friend NotInheritable Class FilePicker
+    Implements IDisposable
+
+    Private ReadOnly oDialog As FileDialog
+    Private ReadOnly sFile As String
+    Private WithEvents oTimer As New Windows.Forms.Timer With {.Interval = 50}
+
+    Friend Sub New(ByVal dialog As FileDialog, ByVal sFileName As String)
+        oDialog = dialog
+        sFile = sFileName
+        oTimer.Start()
+    End Sub
+
+    Private Function Part(ByVal sName As String) As Object
+        Return GetType(FileDialog).GetField(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDialog)
+    End Function
+
+    Private Sub oTimer_Tick(sender As Object, e As EventArgs) Handles oTimer.Tick
+        Dim frm As Form = CType(Part("form"), Form)
+        If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
+        oTimer.Stop()
+        CType(Part("fileNameComboBox"), ComboBox).Text = sFile
+        CType(Part("openSaveButton"), Button).PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oTimer.Stop()
+        oTimer.Dispose()
+    End Sub
+
 End Class
