@@ -41,7 +41,7 @@ Public Class SaveJobTests
     ''' <summary>
     ''' Saves the drafted shirt as the user does, past the evaluation gate, under the name given.
     ''' </summary>
-    Private Shared Sub SaveShirt(ByVal drv As DialogAnswerer, ByVal sName As String, ByVal bFlip As Boolean)
+    Friend Shared Sub SaveShirt(ByVal drv As DialogAnswerer, ByVal sName As String, ByVal bFlip As Boolean)
         Click(Forms.frmShirts.tbSave)
         Assert.Contains("evaluation mode", drv.Messages.LastOrDefault())
         gbRetailMode = True
@@ -264,10 +264,7 @@ Public Class SaveRuleTests
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               SaveJobTests.DraftShirt()
-                              gbRetailMode = True
-                              Click(Forms.frmShirts.tbSave)
-                              Forms.frmSave.txtStyleName.Text = "Summer Shirt"
-                              Click(Forms.frmSave.btnSave)
+                              SaveJobTests.SaveShirt(drv, "Summer Shirt", False)
                               Forms.frmSaveNext.btnOpenStyle.PerformClick()
                               Forms.frmCatalog.txtNotes.Text = "Lined"
                               Click(Forms.frmCatalog.btnUpdate)
