@@ -282,24 +282,27 @@ Public Class ChartsJobTests
 End Class
 
 ''' <summary>
-''' The user at a modal window other than a message box (print preview, e-mail, notes): a timer on
-''' the UI thread acts on the first visible form of type T, or closes it.
+''' The user at a modal window other than a message box (print preview, e-mail, notes, a file
+''' dialog): a timer on the UI thread acts on the first visible form of type T (or the one find
+''' gives), or closes it.
 ''' </summary>
 Friend NotInheritable Class FormCloser(Of T As Form)
     Implements IDisposable
 
     Friend Closed As Boolean
     Private ReadOnly oAction As Action(Of T)
+    Private ReadOnly oFind As Func(Of T)
     Private WithEvents oTimer As New Windows.Forms.Timer With {.Interval = 50}
 
-    Friend Sub New(Optional ByVal action As Action(Of T) = Nothing)
+    Friend Sub New(Optional ByVal action As Action(Of T) = Nothing, Optional ByVal find As Func(Of T) = Nothing)
         oAction = action
+        oFind = If(find, Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible))
         oTimer.Start()
     End Sub
 
     Private Sub oTimer_Tick(sender As Object, e As EventArgs) Handles oTimer.Tick
-        Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-        If frm Is Nothing Then Exit Sub
+        Dim frm As T = oFind()
+        If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
         oTimer.Stop()
         If oAction IsNot Nothing Then oAction(frm)
         If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()

@@ -284,7 +284,10 @@ Public Class ChartsRuleTests
                           End Using
                           Using drv As New DialogAnswerer
                               Dim frm As DorriVan.frmReport = ChartsJobTests.OpenReportEditor(Path.Combine(SystemPath, "Summaries", "Report"))
-                              Using picker As New FilePicker(frm.CD1, sOther)
+                              Using picker As New FormCloser(Of Form)(Sub(f)
+                                                                          CType(DialogPart(frm.CD1, "fileNameComboBox"), ComboBox).Text = sOther
+                                                                          CType(DialogPart(frm.CD1, "openSaveButton"), Button).PerformClick()
+                                                                      End Sub, Function() CType(DialogPart(frm.CD1, "form"), Form))
                                   Click(frm.btnOpen)
                               End Using
                               Assert.Equal("Second fitting", frm.rtfEdit.Text.Trim())
@@ -293,40 +296,11 @@ Public Class ChartsRuleTests
                       End Sub)
     End Sub
 
-End Class
-
-''' <summary>
-''' The user at an open-file dialog: a timer on the UI thread types the file name into the dialog
-''' as Mono's FileDialog shows it and clicks Open.
-''' </summary>
-Friend NotInheritable Class FilePicker
-    Implements IDisposable
-
-    Private ReadOnly oDialog As FileDialog
-    Private ReadOnly sFile As String
-    Private WithEvents oTimer As New Windows.Forms.Timer With {.Interval = 50}
-
-    Friend Sub New(ByVal dialog As FileDialog, ByVal sFileName As String)
-        oDialog = dialog
-        sFile = sFileName
-        oTimer.Start()
-    End Sub
-
-    Private Function Part(ByVal sName As String) As Object
-        Return GetType(FileDialog).GetField(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDialog)
+    ''' <summary>
+    ''' A part of a file dialog as Mono's FileDialog builds it (its form, file name box, Open button).
+    ''' </summary>
+    Private Shared Function DialogPart(ByVal dlg As FileDialog, ByVal sName As String) As Object
+        Return GetType(FileDialog).GetField(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dlg)
     End Function
-
-    Private Sub oTimer_Tick(sender As Object, e As EventArgs) Handles oTimer.Tick
-        Dim frm As Form = CType(Part("form"), Form)
-        If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
-        oTimer.Stop()
-        CType(Part("fileNameComboBox"), ComboBox).Text = sFile
-        CType(Part("openSaveButton"), Button).PerformClick()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oTimer.Stop()
-        oTimer.Dispose()
-    End Sub
 
 End Class
