@@ -549,7 +549,7 @@ Module modEnumerations
     End Enum
 
     Friend Enum ScaleEnum
-        idFullSize = 1
+        idFullSize = 100
     End Enum
 
     Friend Enum enumBClosure

@@ -171,7 +171,8 @@ Public Class SaveJobTests
                               Application.DoEvents()
                           End Using
                       End Sub)
-        Assert.True(File.Exists(Path.Combine(sContents, "PrintShirt_page1.png")))
+        ' A shirt at full size is tiled over several pages.
+        Assert.True(File.Exists(Path.Combine(sContents, "PrintShirt_page2.png")))
         Assert.False(File.Exists(Path.Combine(sContents, "PrintShirt.las")))
         Assert.True(File.Exists(Path.Combine(sContents, "Reprints", "SE", "PrintShirt.las")))
         Assert.True(File.Exists(Path.Combine(sContents, "Reprints", "SE", "PrintShirt_page1.png")))
