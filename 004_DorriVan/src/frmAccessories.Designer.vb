@@ -201,25 +201,25 @@ Partial Class frmAccessories
         Me.CAD1.Name = "CAD1"
         Me.pnlSketch.Dock = System.Windows.Forms.DockStyle.Right
         Me.pnlSketch.Name = "pnlSketch"
-        Me.pnlSketch.Size = New System.Drawing.Size(300, 600)
+        Me.pnlSketch.Size = New System.Drawing.Size(150, 600)
         Me.CAD3.Dock = System.Windows.Forms.DockStyle.Top
         Me.CAD3.Name = "CAD3"
-        Me.CAD3.Size = New System.Drawing.Size(300, 300)
+        Me.CAD3.Size = New System.Drawing.Size(150, 140)
         Me.pnlSketch.Controls.Add(Me.CAD3)
         Me.CAD2.Dock = System.Windows.Forms.DockStyle.Top
         Me.CAD2.Name = "CAD2"
-        Me.CAD2.Size = New System.Drawing.Size(300, 300)
+        Me.CAD2.Size = New System.Drawing.Size(150, 140)
         Me.pnlSketch.Controls.Add(Me.CAD2)
         Me.flpStyles.AutoScroll = True
         Me.flpStyles.Dock = System.Windows.Forms.DockStyle.Left
         Me.flpStyles.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.flpStyles.Name = "flpStyles"
-        Me.flpStyles.Size = New System.Drawing.Size(250, 600)
+        Me.flpStyles.Size = New System.Drawing.Size(150, 600)
         Me.flpStyles.WrapContents = False
         Me.lblMainStyles.Name = "lblMainStyles"
         Me.lblMainStyles.Text = "Main Styles"
         Me.lstMainStyles.Name = "lstMainStyles"
-        Me.lstMainStyles.Size = New System.Drawing.Size(225, 180)
+        Me.lstMainStyles.Size = New System.Drawing.Size(140, 180)
         Me.flpStyles.Controls.Add(Me.lblMainStyles)
         Me.flpStyles.Controls.Add(Me.lstMainStyles)
         Me.pnlStyle.Controls.Add(Me.CAD1)
