@@ -25,6 +25,8 @@ Public Class DesignerJobTests
     ''' </summary>
     Friend Shared Sub Install(Optional ByVal sMoreSQL As String = "")
         Reset(SampleChart & sMoreSQL)
+        ' No chart of an earlier run is reopened on the chart screen.
+        gsChartFirstName = String.Empty : gsChartLastName = String.Empty
         For Each sFolder In {"FitGarments", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories", "Closures", "Collars",
                              "Components", "Darts", "Hemlines", "Lengths", "Necklines", "Pockets", "Sleeves", "Yokes"}
             Dim sDir As String = Path.Combine(SystemPath, "Drawings", "Designer", sFolder)

@@ -46,10 +46,8 @@ Public Class DraftingRuleTests
     Public Sub PieceWidths_FollowChestAndEase()
         Dim d40() As Double = Widths(40, 4)
         Dim d48() As Double = Widths(48, 4)
-        Assert.Equal(2.0, d48(0) - d40(0), 2)
-        Assert.Equal(2.0, d48(1) - d40(1), 2)
-        Assert.Equal(1.0, d40(2) - d40(0), 2)
-        Assert.Equal(1.0, d40(3) - d40(1), 2)
+        ' Front and back widths: with chest 48 against 40, and with four more inches of ease.
+        Assert.Equal({2.0, 2.0, 1.0, 1.0}, {d48(0) - d40(0), d48(1) - d40(1), d40(2) - d40(0), d40(3) - d40(1)}.Select(Function(d) Math.Round(d, 2)))
     End Sub
 
 End Class
