@@ -89,8 +89,12 @@ Module modDrawGarments
                 End Select
         End Select
 
-        ' Godets are a hem treatment cut as a piece of their own.
-        If udtStyleText.HemlineTreatment = "Godets" Then TriangleGodet()
+        ' The hem treatments cut as pieces of their own, sized from the hemlines drafted above.
+        Select Case udtStyleText.HemlineTreatment
+            Case "Godets" : TriangleGodet()
+            Case "Ribbing" : RibbingHem()
+            Case "Band" : HemBand()
+        End Select
 
     End Sub
 
@@ -198,6 +202,13 @@ Module modDrawGarments
         gdBCrotchLength = gdTempLength
         dpP0.X = -(dHip * 2 + udtMeas.HipCir / 8 + 6) : dpP0.Y = 0
         SeparatePieces(112, dpP0)
+
+        ' The leg's hem treatments, cut to the front and back hem widths.
+        gdFHemline = dHem / 2 - 0.5 : gdBHemline = dHem / 2 + 0.5
+        Select Case udtStyle.PantsHemline
+            Case PantHemRibbing : PantRibbingHem()
+            Case PantHemBand : DrawPantHemBand()
+        End Select
 
         Select Case udtStyle.LWaist
             Case 1 : PantWaistband()
