@@ -45,6 +45,10 @@ Public Class DesignerJobTests
     ''' The main window, the chart screen and its Done (the sample chart), back on the home screen.
     ''' </summary>
     Friend Shared Sub StartOnChart()
+        ' A chart screen an earlier test left open is closed, so it opens afresh on the sample chart.
+        For Each f In Application.OpenForms.OfType(Of DorriVan.frmMeasure)().ToList()
+            f.Dispose()
+        Next
         Main.Show()
         Application.DoEvents()
         Forms.frmWelcome.btnMeasure.PerformClick()
