@@ -6,7 +6,7 @@ Public Class DraftingRuleTests
 
     ''' <summary>
     ''' The widths of the classic shirt's front (layer 100) and back (104) as the shirt designer
-    ''' drafts them from the sample chart with this chest, then on the shirt screen once the chest
+    ''' drafts them from the sample chart (loaded as the chart screen loads it) with this chest, then on the shirt screen once the chest
     ''' ease is raised by dMoreEase there.
     ''' </summary>
     Private Shared Function Widths(ByVal dChest As Double, ByVal dMoreEase As Double) As Double()
@@ -15,7 +15,11 @@ Public Class DraftingRuleTests
         Sql(ChartsDB, "UPDATE Charts SET ChestCir = " & dChest & ";")
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
-                              DesignerJobTests.StartOnChart()
+                              Main.Show()
+                              gsFirstName = "Sample" : gsLastName = "Measurements"
+                              LoadMeasurementChart()
+                              gsFormFlag = "frmWelcome"
+                              SetInitialMeasurements()
                               udtGlobal.InterfaceStyle = 0
                               DesignerJobTests.Home("btnShirts")
                               Dim cad As CADEngine.NET.CADControl = DesignerJobTests.Forms.frmDesigner.CAD1
