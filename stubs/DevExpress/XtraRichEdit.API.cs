@@ -555,14 +555,23 @@ namespace DevExpress.XtraRichEdit.API.Native
         }
     }
 
-    public class TableCellCollection : IEnumerable<TableCell>
+    /// <summary>The cells of a row, rows of a table, tables or sections of a document, by index.</summary>
+    public abstract class DocumentObjectList<T> : IEnumerable<T> where T : class
+    {
+        internal abstract List<T> Items { get; }
+        public int Count => Items.Count;
+        public T this[int index] => Items[index];
+        public T First => Items.FirstOrDefault();
+        public T Last => Items.LastOrDefault();
+        public IEnumerator<T> GetEnumerator() => Items.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+    }
+
+    public class TableCellCollection : DocumentObjectList<TableCell>
     {
         private readonly TableRow row;
         internal TableCellCollection(TableRow r) { row = r; }
-        public int Count => row.CellList.Count;
-        public TableCell this[int index] => row.CellList[index];
-        public TableCell First => row.CellList[0];
-        public TableCell Last => row.CellList[row.CellList.Count - 1];
+        internal override List<TableCell> Items => row.CellList;
         /// <summary>Adds an empty cell at the end of the row, formatted as the last one.</summary>
         public TableCell Append() => InsertAfter(Count - 1);
         public TableCell InsertAfter(int index)
@@ -587,8 +596,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             row.CellList.Insert(index, c);
             return c;
         }
-        public IEnumerator<TableCell> GetEnumerator() => row.CellList.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
     public class TableRow
@@ -617,20 +624,15 @@ namespace DevExpress.XtraRichEdit.API.Native
         }
     }
 
-    public class TableRowCollection : IEnumerable<TableRow>
+    public class TableRowCollection : DocumentObjectList<TableRow>
     {
         private readonly Table table;
         internal TableRowCollection(Table t) { table = t; }
-        public int Count => table.RowList.Count;
-        public TableRow this[int index] => table.RowList[index];
-        public TableRow First => table.RowList[0];
-        public TableRow Last => table.RowList[table.RowList.Count - 1];
+        internal override List<TableRow> Items => table.RowList;
         /// <summary>Adds a row after row index with as many empty cells, formatted as that row's cells.</summary>
         public TableRow InsertAfter(int index) => table.InsertRow(index, true);
         public TableRow InsertBefore(int index) => table.InsertRow(index, false);
         public TableRow Append() => table.InsertRow(Count - 1, true);
-        public IEnumerator<TableRow> GetEnumerator() => table.RowList.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
     public class Table
@@ -691,14 +693,11 @@ namespace DevExpress.XtraRichEdit.API.Native
         }
     }
 
-    public class TableCollection : IEnumerable<Table>
+    public class TableCollection : DocumentObjectList<Table>
     {
         private readonly SubDocument doc;
         internal TableCollection(SubDocument d) { doc = d; }
-        public int Count => doc.TableList.Count;
-        public Table this[int index] => doc.TableList[index];
-        public Table First => doc.TableList.FirstOrDefault();
-        public Table Last => doc.TableList.LastOrDefault();
+        internal override List<Table> Items => doc.TableList;
         public Table Create(DocumentPosition pos, int rows, int columns) => Create(pos, rows, columns, AutoFitBehaviorType.AutoFitToWindow);
 
         /// <summary>Inserts an empty table at the paragraph of pos (a paragraph holding text before pos is split there),
@@ -729,8 +728,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             return t;
         }
         public bool Remove(Table table) { doc.Delete(table.Range); return true; }
-        public IEnumerator<Table> GetEnumerator() => doc.TableList.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
     // ------------------------------------------------------------------ sections
@@ -824,16 +821,11 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal SubDocument EffectiveHeader => Header ?? (Index > 0 ? doc.SectionList[Index - 1].EffectiveHeader : null);
     }
 
-    public class SectionCollection : IEnumerable<Section>
+    public class SectionCollection : DocumentObjectList<Section>
     {
         private readonly Document doc;
         internal SectionCollection(Document d) { doc = d; }
-        public int Count => doc.SectionList.Count;
-        public Section this[int index] => doc.SectionList[index];
-        public Section First => doc.SectionList[0];
-        public Section Last => doc.SectionList[doc.SectionList.Count - 1];
-        public IEnumerator<Section> GetEnumerator() => doc.SectionList.GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
+        internal override List<Section> Items => doc.SectionList;
     }
 
     // ------------------------------------------------------------------ sub-documents and the document
