@@ -574,26 +574,19 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal override List<TableCell> Items => row.CellList;
         /// <summary>Adds an empty cell at the end of the row, formatted as the last one.</summary>
         public TableCell Append() => InsertAfter(Count - 1);
-        public TableCell InsertAfter(int index)
+        public TableCell InsertAfter(int index) => Insert(index, true);
+        public TableCell InsertBefore(int index) => Insert(index, false);
+
+        /// <summary>An empty cell beside cell index, formatted as it.</summary>
+        private TableCell Insert(int index, bool after)
         {
             var t = row.Table;
             var src = row.CellList[index];
             var c = new TableCell(row);
             c.CopyFormat(src);
             c.End = t.NewMark(src.End, c);
-            t.Owner.InsertNodes(t.Owner.IndexOf(src.End) + 1, new List<Node> { c.End });
-            row.CellList.Insert(index + 1, c);
-            return c;
-        }
-        public TableCell InsertBefore(int index)
-        {
-            var t = row.Table;
-            var src = row.CellList[index];
-            var c = new TableCell(row);
-            c.CopyFormat(src);
-            c.End = t.NewMark(src.End, c);
-            t.Owner.InsertNodes(src.Range.S, new List<Node> { c.End });
-            row.CellList.Insert(index, c);
+            t.Owner.InsertNodes(after ? t.Owner.IndexOf(src.End) + 1 : src.Range.S, new List<Node> { c.End });
+            row.CellList.Insert(after ? index + 1 : index, c);
             return c;
         }
     }
