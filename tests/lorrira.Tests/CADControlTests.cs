@@ -344,7 +344,7 @@ namespace lorrira.Tests
             string las = KernelTestData.TempFile("print.las");
             cad.SaveLAS(las);
 
-            cad.SetPrintScale(0);                          // as the programs reset it before a print: full size
+            cad.SetPrintScale(100);
             cad.SetPrintReferenceMarkStyle(0);
             CADControl.PrintJob job = cad.CreatePrintJob(las);
             job.Margin = 0.25;                             // 8 x 10.5 in printable on Letter

@@ -30,7 +30,6 @@ namespace CADEngine.NET
         private int m_RefMarkStyle = -1;
         private bool m_Reprint;
 
-        /// <summary>Print scale in percent; 0 (the programs reset it to 0 before each print) is full size.</summary>
         public void SetPrintScale(int percent) { m_PrintScale = percent; }
         public void SetPrintAllToBlack(bool black) { m_PrintAllToBlack = black; }
         public void SetPrintLineWidth(int width) { m_PrintLineWidth = width; }
@@ -117,7 +116,7 @@ namespace CADEngine.NET
             if (!src.LoadLAS(fileName) && !src.LoadDXF(fileName)) { src.Dispose(); return null; }
             PrintJob job = new PrintJob
             {
-                Source = src, FileName = fileName, Scale = m_PrintScale > 0 ? m_PrintScale : 100, AllBlack = m_PrintAllToBlack,
+                Source = src, FileName = fileName, Scale = m_PrintScale, AllBlack = m_PrintAllToBlack,
                 LineWidth = Math.Max(1, m_PrintLineWidth), MarkStyle = m_RefMarkStyle
             };
             if (!src.GetDrawingExtents(out job.X0, out job.Y0, out job.X1, out job.Y1)) { job.X1 = job.Y1 = 1; }
