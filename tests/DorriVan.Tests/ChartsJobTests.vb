@@ -97,8 +97,8 @@ Public Class ChartsJobTests
                               Main.Close()
                           End Using
                       End Sub)
-        Assert.Equal("Lee Ann,Ray Bo", sAll)
-        Assert.Equal("Lee Ann", sActive)
+        Assert.Equal("Lee Ann,Measurements Sample,Ray Bo", sAll)
+        Assert.Equal("Lee Ann,Measurements Sample", sActive)
     End Sub
 
     ' J2e: a chart picked in the list opens into the boxes and names the main window's status.
@@ -154,7 +154,7 @@ Public Class ChartsJobTests
                               Main.Close()
                           End Using
                       End Sub)
-        Assert.Equal("Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM Charts;"))
+        Assert.Equal("Measurements,Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM Charts;"))
     End Sub
 
     ' J2h: with no names on screen, Print builds the blank chart and shows it in the print preview.

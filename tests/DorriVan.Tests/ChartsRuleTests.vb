@@ -26,7 +26,7 @@ Public Class ChartsRuleTests
                           End Using
                       End Sub)
         Assert.Equal(4, oMessages.Where(Function(s) s.Contains("evaluation mode")).Count)
-        Assert.Equal("Lee,Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM (SELECT LastName FROM Charts ORDER BY LastName);"))
+        Assert.Equal("Lee,Measurements,Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM (SELECT LastName FROM Charts ORDER BY LastName);"))
         Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Charts")))
         Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Contents", "Summary")))
     End Sub
@@ -88,7 +88,7 @@ Public Class ChartsRuleTests
                       End Sub)
         Assert.Equal("Please enter last name.", oMessages(0))
         Assert.Equal("A measurement must be entered in every text box.", oMessages(1))
-        Assert.Equal("Lee 37.0,Ray 40.0", Sql(ChartsDB, "SELECT group_concat(LastName || ' ' || ChestCir) FROM (SELECT * FROM Charts ORDER BY LastName);"))
+        Assert.Equal("Lee 37.0,Measurements 36.0,Ray 40.0", Sql(ChartsDB, "SELECT group_concat(LastName || ' ' || ChestCir) FROM (SELECT * FROM Charts ORDER BY LastName);"))
     End Sub
 
     ' J2d, J2p: New clears an opened chart; Done refuses to leave without a saved or opened chart

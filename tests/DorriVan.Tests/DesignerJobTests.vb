@@ -7,12 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class DesignerJobTests
 
-    ''' <summary>
-    ''' The chart the evaluation edition drafts from: Done on the chart screen loads it.
-    ''' </summary>
-    Friend Const SampleChart As String = "INSERT INTO Charts (FirstName, LastName, ChestCir, Cb, BWidth, NeckCir, WaistCir, HipCir, " &
-        "CrotchLength, Bicep, Height, Weight, ChartActive) VALUES ('Sample', 'Measurements', 36, 16, 15, 14, 28, 38, 26, 11, 64, 130, 1);"
-
     Friend Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
         Get
             Return Global.DorriVan.My.MyProject.Forms
@@ -20,11 +14,11 @@ Public Class DesignerJobTests
     End Property
 
     ''' <summary>
-    ''' A fresh install with the sample chart and the designer's pictures (one blank picture in each
+    ''' A fresh install (its charts database holds the sample chart) with the designer's pictures (one blank picture in each
     ''' folder); the paths the program builds from its folder at start point into it.
     ''' </summary>
     Friend Shared Sub Install(Optional ByVal sMoreSQL As String = "")
-        Reset(SampleChart & sMoreSQL)
+        Reset(sMoreSQL)
         ' No chart of an earlier run is reopened on the chart screen.
         gsChartFirstName = String.Empty : gsChartLastName = String.Empty
         For Each sFolder In {"FitGarments", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories", "Closures", "Collars",

@@ -43,7 +43,7 @@ Friend Module TestInstall
             Directory.CreateDirectory(Path.Combine(SystemPath, sFolder.Replace("\"c, Path.DirectorySeparatorChar)))
         Next
         Dim sSchemas As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Databases")
-        Sql(ChartsDB, File.ReadAllText(Path.Combine(sSchemas, "PMT8Charts.004.sql")) & sChartsSetup)
+        Sql(ChartsDB, File.ReadAllText(Path.Combine(sSchemas, "PMT8Charts.sql")) & sChartsSetup)
         For Each sName In {"PM8Designer", "PM8Styles", "PM8Language"}
             Sql(Path.Combine(SystemPath, "Databases", sName & ".sdf"), File.ReadAllText(Path.Combine(sSchemas, sName & ".sql")))
         Next

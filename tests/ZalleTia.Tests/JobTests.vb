@@ -462,7 +462,7 @@ Public Class JobTests
     <Fact>
     Public Sub LayoutDetails_Save_StoresTheLayoutFigures()
         Reset()
-        Sql(ChartsDB, "INSERT INTO StyleOptions VALUES ('Blouse', 2, 'True'); INSERT INTO Layouts (StyleName, GarmentType, LayoutName) VALUES ('Blouse', 2, 'Blouse1');")
+        Sql(ChartsDB, "INSERT INTO StyleOptions (StyleName, GarmentType, LayoutSaved) VALUES ('Blouse', 2, 'True'); INSERT INTO Layouts (StyleName, GarmentType, LayoutName) VALUES ('Blouse', 2, 'Blouse1');")
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
                               StartProgram()

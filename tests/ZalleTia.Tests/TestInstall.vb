@@ -26,7 +26,7 @@ Friend Module TestInstall
         ' file on Windows, two names here.
         Sql(Path.Combine(SystemPath, "PMT8.ini"), File.ReadAllText(Path.Combine(sSchemas, "PMT8.ini.sql")))
         File.Copy(Path.Combine(SystemPath, "PMT8.ini"), Path.Combine(SystemPath, "pmt8.ini"))
-        Sql(ChartsDB, File.ReadAllText(Path.Combine(sSchemas, "PMT8Charts.005.sql")))
+        Sql(ChartsDB, File.ReadAllText(Path.Combine(sSchemas, "PMT8Charts.sql")))
 
         gsSystemPath = SystemPath
         gsUndoPath = gsSystemPath & "\Contents\Undo\"

@@ -122,7 +122,7 @@ Friend Module TestApp
         Do Until Directory.Exists(Path.Combine(sRoot, "003_ZendaTia"))
             sRoot = Path.GetDirectoryName(sRoot.TrimEnd(Path.DirectorySeparatorChar))
         Loop
-        Dim sSchema As String = Path.Combine(sRoot, "003_ZendaTia", "src", "Databases", "PMT8Charts.003.sql")
+        Dim sSchema As String = Path.Combine(sRoot, "001_PMUpgradeWizard80", "src", "Databases", "PMT8Charts.sql")
         Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(sDir, "Databases", "Charts.sdf") & """ "".read " & sSchema & """") With {.UseShellExecute = False})
         p.WaitForExit()
         Ui.Run(Sub()

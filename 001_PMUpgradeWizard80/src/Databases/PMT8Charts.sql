@@ -1,6 +1,7 @@
 -- PMT8Charts.sdf: the charts database of the PMT edition, current version (the one the upgrade wizard replaces
 -- with the converted older file). Each table holds the columns that 001, 003, 004 and 005 read and write; text columns
--- compare without regard to letter case (COLLATE NOCASE), as SQL CE does.
+-- compare without regard to letter case (COLLATE NOCASE), as SQL CE does. The evaluation edition drafts from the
+-- Sample Measurements chart.
 CREATE TABLE Config (
   ID INT NOT NULL PRIMARY KEY,
   WindowState INT NULL,
@@ -18,6 +19,7 @@ CREATE TABLE Config (
   formTextY INT NULL,
   formTapeMeasX INT NULL,
   formTapeMeasY INT NULL,
+  LaunchInstance BIT NULL,
   SaveFiles BIT NULL,
   PrintMarks BIT NULL,
   PrintPDF BIT NULL,
@@ -36,9 +38,8 @@ CREATE TABLE Config (
   RemText3 NVARCHAR(255) COLLATE NOCASE NULL,
   RemText4 NVARCHAR(255) COLLATE NOCASE NULL,
   RemText5 NVARCHAR(255) COLLATE NOCASE NULL,
-  LaunchInstance BIT NULL,
-  YCLastSavedFile1 NVARCHAR(260) COLLATE NOCASE NULL,
   PELastSavedFile1 NVARCHAR(260) COLLATE NOCASE NULL,
+  YCLastSavedFile1 NVARCHAR(260) COLLATE NOCASE NULL,
   ReviewSummary BIT NULL,
   PrintNoSeams BIT NULL,
   ReviewGuideSheet BIT NULL,
@@ -59,7 +60,7 @@ CREATE TABLE Config (
   DMeasText10 NVARCHAR(100) COLLATE NOCASE NULL,
   SELastSavedFile1 NVARCHAR(260) COLLATE NOCASE NULL
 );
-INSERT INTO Config (ID, WindowState, formMainX, formMainY, formMainWidth, formMainHeight, formHelpX, formHelpY, formHelpWidth, formHelpHeight, formDockerX, formDockerY, formTextX, formTextY, formTapeMeasX, formTapeMeasY, SaveFiles, PrintMarks, PrintPDF, Reminder1, Reminder2, Reminder3, Reminder4, Reminder5, RemShow1, RemShow2, RemShow3, RemShow4, RemShow5, RemText1, RemText2, RemText3, RemText4, RemText5, LaunchInstance, YCLastSavedFile1, ReviewSummary, PrintNoSeams, ReviewGuideSheet, AddNotes, CheckUpdate, SetFitDefaults, TakeMeas, NewCollections, SELastSavedFile1) VALUES (0, 0, 500, 200, 1280, 720, 600, 225, 1000, 700, 200, 200, 200, 200, 200, 200, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', '', '', '', '', 1, '', 1, 1, 1, 1, 0, 1, 1, 0, '');
+INSERT INTO Config (ID, WindowState, formMainX, formMainY, formMainWidth, formMainHeight, formHelpX, formHelpY, formHelpWidth, formHelpHeight, formDockerX, formDockerY, formTextX, formTextY, formTapeMeasX, formTapeMeasY, LaunchInstance, SaveFiles, PrintMarks, PrintPDF, Reminder1, Reminder2, Reminder3, Reminder4, Reminder5, RemShow1, RemShow2, RemShow3, RemShow4, RemShow5, RemText1, RemText2, RemText3, RemText4, RemText5, YCLastSavedFile1, ReviewSummary, PrintNoSeams, ReviewGuideSheet, AddNotes, CheckUpdate, SetFitDefaults, TakeMeas, NewCollections, SELastSavedFile1) VALUES (0, 0, 500, 200, 1280, 720, 600, 225, 1000, 700, 200, 200, 200, 200, 200, 200, 0, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', '', '', '', '', '', 1, 1, 1, 1, 0, 1, 1, 0, '');
 
 CREATE TABLE Settings (
   ID INT NOT NULL PRIMARY KEY,
@@ -71,24 +72,17 @@ CREATE TABLE Settings (
   DefaultUserStyle NVARCHAR(100) COLLATE NOCASE NULL,
   Units INT NULL,
   Skin NVARCHAR(50) COLLATE NOCASE NULL,
-  Rotate BIT NULL,
+  UnGroup BIT NULL,
   LastUpdate NVARCHAR(50) COLLATE NOCASE NULL,
   LastSavePath NVARCHAR(260) COLLATE NOCASE NULL,
   LastOpenPath NVARCHAR(260) COLLATE NOCASE NULL,
   OpenStyleName NVARCHAR(100) COLLATE NOCASE NULL,
+  OpenPE NVARCHAR(5) COLLATE NOCASE NULL,
   OpenYC BIT NULL,
-  IsLayout BIT NULL,
   AllToBlack BIT NULL,
   PrintMarks BIT NULL,
   PrintMarkStyle INT NULL,
   LineWidth INT NULL,
-  YCFontName NVARCHAR(100) COLLATE NOCASE NULL,
-  YCTextHeight FLOAT NULL,
-  YCTextAngle FLOAT NULL,
-  YCTextColor INT NULL,
-  YCWindowState INT NULL,
-  UnGroup BIT NULL,
-  OpenPE NVARCHAR(5) COLLATE NOCASE NULL,
   ObjLineWidth INT NULL,
   ObjLineStyle INT NULL,
   ObjLineColor INT NULL,
@@ -98,6 +92,13 @@ CREATE TABLE Settings (
   PETextColor INT NULL,
   PEWindowState INT NULL,
   ResetPEToolbar NVARCHAR(5) COLLATE NOCASE NULL,
+  Rotate BIT NULL,
+  IsLayout BIT NULL,
+  YCFontName NVARCHAR(100) COLLATE NOCASE NULL,
+  YCTextHeight FLOAT NULL,
+  YCTextAngle FLOAT NULL,
+  YCTextColor INT NULL,
+  YCWindowState INT NULL,
   ShowSloper BIT NULL,
   ShowAllCharts BIT NULL,
   ShowAllStyles BIT NULL,
@@ -132,7 +133,7 @@ CREATE TABLE Settings (
   NoteText9 NVARCHAR(255) COLLATE NOCASE NULL,
   NoteText10 NVARCHAR(255) COLLATE NOCASE NULL
 );
-INSERT INTO Settings (ID, Upgraded, PrintSquare, Units, Skin, Rotate, ShowSuperTips, LastUpdate, LastSavePath, LastOpenPath, OpenStyleName, OpenYC, IsLayout, AllToBlack, PrintMarks, PrintMarkStyle, LineWidth, YCFontName, YCTextHeight, YCTextAngle, YCTextColor, YCWindowState, UnGroup, OpenPE, ObjLineWidth, ObjLineStyle, ObjLineColor, DefaultUserStyle, PEFontName, PETextHeight, PETextAngle, PETextColor, PEWindowState, ResetPEToolbar, InterfaceStyle, ShowSloper, ShowAllCharts, ShowAllStyles, PrintScale, FontName, TextHeight, PrintText) VALUES (0, 0, 1, 0, 'Metropolis', 0, 1, 'October 01, 2026', '', '', '', 0, 0, 0, 0, 0, 1, 'Arial', 1, 0, -16777216, 0, 0, 'False', 0, 0, -16777216, '', 'Arial', 0.25, 0, -16777216, 0, 'False', 0, 1, 1, 1, 1, 'Arial', 0.25, 1);
+INSERT INTO Settings (ID, Upgraded, PrintSquare, Units, Skin, UnGroup, ShowSuperTips, OpenPE, OpenYC, AllToBlack, PrintMarks, PrintMarkStyle, LineWidth, ObjLineWidth, ObjLineStyle, ObjLineColor, DefaultUserStyle, PEFontName, PETextHeight, PETextAngle, PETextColor, PEWindowState, ResetPEToolbar, Rotate, LastUpdate, LastSavePath, LastOpenPath, OpenStyleName, IsLayout, YCFontName, YCTextHeight, YCTextAngle, YCTextColor, YCWindowState, InterfaceStyle, ShowSloper, ShowAllCharts, ShowAllStyles, PrintScale, FontName, TextHeight, PrintText) VALUES (0, 0, 1, 0, 'Metropolis', 0, 0, 'False', 0, 0, 0, 0, 1, 0, 0, -16777216, '', 'Arial', 0.25, 0, -16777216, 0, 'False', 0, 'October 01, 2026', '', '', '', 0, 'Arial', 1, 0, -16777216, 0, 0, 1, 1, 1, 1, 'Arial', 0.25, 1);
 
 CREATE TABLE Charts (
   ChartType INT NULL,
@@ -208,6 +209,7 @@ CREATE TABLE Charts (
   GeneralNotes NVARCHAR(255) COLLATE NOCASE NULL,
   CustomNotes BIT NULL
 );
+INSERT INTO Charts (FirstName, LastName, ChestCir, Cb, BWidth, NeckCir, WaistCir, HipCir, CrotchLength, Bicep, Height, Weight, ChartActive, Units) VALUES ('Sample', 'Measurements', 36, 16, 15, 14, 28, 38, 26, 11, 64, 130, 1, 0);
 
 CREATE TABLE StyleOptions (
   GarmentType INT NULL,
@@ -963,6 +965,31 @@ CREATE TABLE PEStyles (
 INSERT INTO PEStyles (Name, LineType, Width, Color) VALUES ('Default', 0, 0, -16777216);
 INSERT INTO PEStyles (Name, LineType, Width, Color) VALUES ('TraceMode', 0, 4, -4194112);
 
+CREATE TABLE PERecentFiles (
+  ID INT NOT NULL PRIMARY KEY,
+  Recent1 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent2 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent3 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent4 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent5 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent6 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent7 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent8 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent9 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent10 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent11 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent12 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent13 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent14 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent15 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent16 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent17 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent18 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent19 NVARCHAR(260) COLLATE NOCASE NULL,
+  Recent20 NVARCHAR(260) COLLATE NOCASE NULL
+);
+INSERT INTO PERecentFiles (ID) VALUES (0);
+
 CREATE TABLE YCRecentFiles (
   ID INT NOT NULL PRIMARY KEY,
   Recent1 NVARCHAR(260) COLLATE NOCASE NULL,
@@ -1051,31 +1078,6 @@ CREATE TABLE Stripes (
   LengthColor8 INT NULL,
   LengthColor9 INT NULL
 );
-
-CREATE TABLE PERecentFiles (
-  ID INT NOT NULL PRIMARY KEY,
-  Recent1 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent2 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent3 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent4 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent5 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent6 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent7 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent8 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent9 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent10 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent11 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent12 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent13 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent14 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent15 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent16 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent17 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent18 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent19 NVARCHAR(260) COLLATE NOCASE NULL,
-  Recent20 NVARCHAR(260) COLLATE NOCASE NULL
-);
-INSERT INTO PERecentFiles (ID) VALUES (0);
 
 CREATE TABLE OptionalCharts (
   FirstName NVARCHAR(100) COLLATE NOCASE NULL,
