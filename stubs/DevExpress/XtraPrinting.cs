@@ -155,6 +155,14 @@ namespace DevExpress.XtraPrinting
         /// <summary>Takes the component's current content and draws the pages from it.</summary>
         public void CreateDocument()
         {
+            if (Component is DevExpress.XtraRichEdit.RichEditControl rich)
+            {
+                // a rich-text control prints its document's own pages (tables, pictures, footer)
+                pages?.ForEach(p => p.Dispose());
+                pages = rich.PagePictures(100);
+                if (printingSystem != null) printingSystem.Shown = this;
+                return;
+            }
             var c = Component as Control;
             text = c?.Text ?? Component?.ToString() ?? "";
             font = c?.Font ?? Control.DefaultFont;
@@ -187,10 +195,12 @@ namespace DevExpress.XtraPrinting
         /// <summary>Prints the text on the printer picked in a print dialog (or the default one when owner is null).</summary>
         internal void Print(IWin32Window owner)
         {
-            using (var doc = new PrintDocument { DocumentName = (Component as Control)?.FindForm()?.Text ?? "Document" })
+            using (var doc = Component is DevExpress.XtraRichEdit.RichEditControl rich ? rich.CreatePrintDocument()
+                : new PrintDocument { DocumentName = (Component as Control)?.FindForm()?.Text ?? "Document" })
             {
                 int position = 0;
-                doc.PrintPage += (s, e) => { position = DrawPage(e.Graphics, e.MarginBounds, position); e.HasMorePages = position < text.Length; };
+                if (!(Component is DevExpress.XtraRichEdit.RichEditControl))
+                    doc.PrintPage += (s, e) => { position = DrawPage(e.Graphics, e.MarginBounds, position); e.HasMorePages = position < text.Length; };
                 if (owner != null)
                     using (var dlg = new PrintDialog { Document = doc, UseEXDialog = true })
                         if (dlg.ShowDialog(owner) != DialogResult.OK) return;

@@ -109,7 +109,7 @@ Public Class RuleTests
         ' current database untouched, the report logged in error.txt.
         Assert.Single(oMessages)
         Assert.Matches("Error \d+: BeginUpgrade", oMessages(0))
-        Assert.Equal("0", Sql(ChartsDB, "SELECT COUNT(*) FROM Charts;"))
+        Assert.Equal("1", Sql(ChartsDB, "SELECT COUNT(*) FROM Charts;"))    ' only the shipped Sample Measurements chart
         Assert.Matches("Error \d+: BeginUpgrade", File.ReadAllText(Path.Combine(SystemPath, "error.txt")))
         Assert.False(Directory.Exists(Path.Combine(SystemPath, "Patterns")))
     End Sub
