@@ -1110,7 +1110,7 @@ Module modGlossary
         If File.Exists(sImageName) Then
 
             'Get the size of the image for resizing the html image tag
-            Dim oImage As New Bitmap(sImageName)
+            Dim oImage As New Bitmap(New MemoryStream(File.ReadAllBytes(sImageName)))
 
             'If the image is wider than the max width then set the divisor to resize the image
             If (oImage.Width > iTotalWidth) Then

@@ -275,7 +275,7 @@ Partial Module modHelp
         ' A missing image file adds nothing at all: no row, no divider, no error. The section then
         ' shows only its text.
         If System.IO.File.Exists(sImageName) Then
-            Dim newBitmap As New Bitmap(sImageName)
+            Dim newBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
             If newBitmap.Width > 650 Then ' max width of screen minus left and right borders
                 ' Dividing by this factor pins the width at exactly 650 pixels, since (W - 650) /
                 ' 650 + 1 equals W / 650. For example, a 1300 x 900 screenshot gets a factor of
@@ -309,7 +309,7 @@ Partial Module modHelp
         ' A missing file is skipped without error, and its caption is dropped with it, because the
         ' caption row sits inside this check.
         If File.Exists(sImageName) Then
-            Dim newBitmap As New Bitmap(sImageName)
+            Dim newBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
             ' Place a green divider line above the image
             sBodyText = sBodyText & "<tr>" & vbCrLf
