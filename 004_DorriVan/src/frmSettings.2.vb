@@ -453,7 +453,7 @@ Partial Public Class frmSettings
                 If File.Exists(gsSystemPath & "\PMUpgradeWizard80.exe") Then
                     ' Process.Start returns once the wizard launches. Settings are saved below
                     ' while the wizard is already running.
-                    System.Diagnostics.Process.Start(gsSystemPath & "\PMUpgradeWizard80.exe")
+                    System.Diagnostics.Process.Start((gsSystemPath & "\PMUpgradeWizard80.exe").Replace("\"c, Path.DirectorySeparatorChar))
                 End If
 
                 ' Save important variables.

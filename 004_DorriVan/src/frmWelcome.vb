@@ -66,7 +66,7 @@ Public Class frmWelcome
 
             Dim sExe As String = gsSystemPath & "\" & sProgram & ".exe"
             If File.Exists(sExe) Then
-                Process.Start(sExe)
+                Process.Start(sExe.Replace("\"c, Path.DirectorySeparatorChar))
             Else
                 CustomBox(sExe & " was not found.", 1)
             End If
