@@ -229,4 +229,18 @@ Public Class RuleTests
         Assert.Contains("There is no help for this item.", sBody)
     End Sub
 
+    ' Glossary: a term's picture wider than the page is written scaled down to 700 pixels; its
+    ' path is built with '\'.
+    <Fact>
+    Public Sub Glossary_WidePictureIsScaledToThePage()
+        Reset()
+        Dim sFolder As String = Path.Combine(SystemPath, "Drawings", "GuideSheets", "GLOSSARY")
+        Directory.CreateDirectory(sFolder)
+        Using bmp As New Bitmap(1400, 600)
+            bmp.Save(Path.Combine(sFolder, "ZipperLapped.png"), Imaging.ImageFormat.Png)
+        End Using
+        GenerateGlossaryHTML("zippers - lapped", False)
+        Assert.Contains("width=""700"" height=""300""", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Glossary.htm")))
+    End Sub
+
 End Class
