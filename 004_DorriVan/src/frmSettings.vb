@@ -202,8 +202,8 @@ Partial Public Class frmSettings
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.ItemClick
 
-        ' The save depends on the tab index, 0 to 2. Reordering the pages changes which group is
-        ' saved. Pages 1 and 2 run the same update and differ only in the message.
+        ' The save depends on the tab index (0 Settings, 2 Alerts, 3 Reminders); pages 2 and 3 run
+        ' the same update and differ only in the message.
         If tabAll.SelectedTabPage Is tabAll.TabPages.Item(0) Then
             If udtGlobal.iUnits = 1 Then
                 'Centimeters
@@ -233,13 +233,13 @@ Partial Public Class frmSettings
             'Display message
             sMsg = "Settings have been saved."
             TimedDialog(sMsg, 3000)
-        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages.Item(1) Then
+        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages.Item(2) Then
             UpdateConfigSettings()
 
             'Display message
             sMsg = "Program alerts have been saved."
             TimedDialog(sMsg, 3000)
-        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages.Item(2) Then
+        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages.Item(3) Then
             UpdateConfigSettings()
 
             'Display message

@@ -243,4 +243,25 @@ Public Class RuleTests
         Assert.Contains("width=""700"" height=""300""", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Glossary.htm")))
     End Sub
 
+    ' Settings: Save on the Reminders tab writes the reminders added there.
+    <Fact>
+    Public Sub Settings_SaveOnRemindersTab_WritesTheReminders()
+        Dim sSaved As String = ""
+        Reset()
+        RunOnUiThread(Sub()
+                          Main.Show()
+                          Dim frm As New DorriVan.frmSettings
+                          frm.Show()
+                          frm.tabAll.SelectedTabPage = frm.tabReminders
+                          frm.txtReminder1.Text = "Buy thread"
+                          frm.cmbReminder1.SelectedIndex = 0
+                          frm.btnAdd1.PerformClick()
+                          Click(frm.btnSave)
+                          sSaved = Sql(ChartsDB, "SELECT RemText1 || '/' || RemShow1 FROM Config WHERE ID = 0;")
+                          frm.Close()
+                          Main.Close()
+                      End Sub)
+        Assert.Equal("Buy thread/0", sSaved)
+    End Sub
+
 End Class
