@@ -60,11 +60,12 @@ Module modMeasuresDB
     End Function
 
     ''' <summary>
-    ''' Saves the chart on screen (udtMeas, udtNotes) as a new row.
+    ''' Saves the chart on screen (udtMeas, udtNotes) as a new row, listed at once.
     ''' </summary>
     Friend Sub SaveMeasurementChart()
         Try
             InsertRecord(gsChartsData, "Charts", ChartValues())
+            LoadChartListBox()
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

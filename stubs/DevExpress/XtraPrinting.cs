@@ -36,6 +36,8 @@ namespace DevExpress.XtraPrinting
             Controls.Add(pagesPanel);
             Controls.Add(bar);
             pagesPanel.Resize += (s, e) => { if (fitToPage) SizePages(); };
+            // a closed preview lets its pages go: the link disposes them when it makes the next document
+            FormClosed += (s, e) => { while (pagesPanel.Controls.Count > 0) pagesPanel.Controls[0].Dispose(); };
         }
 
         public bool AllowFormSkin { get; set; }

@@ -117,8 +117,8 @@ Public Class ChartsJobTests
                       End Sub)
     End Sub
 
-    ' J2f: a licensed user saves a new chart: its row and optional row are written and the chart
-    ' document is saved as Charts\First_Last_Chart.docx and .pdf.
+    ' J2f: a licensed user saves a new chart: its row and optional row are written, it is listed, and
+    ' the chart document is saved as Charts\First_Last_Chart.docx and .pdf.
     <Fact>
     Public Sub SaveChart_WritesTheRecordAndTheChartDocuments()
         Reset()
@@ -131,6 +131,7 @@ Public Class ChartsJobTests
                               TypeChart("Cy", "Dunn")
                               Measure.txtKneeLength.Text = "22"
                               Click(Measure.btnSave)
+                              Assert.Contains("Dunn Cy", Measure.lstCharts.Items.Cast(Of Object)().Select(Function(o) o.ToString))
                               Main.Close()
                           End Using
                       End Sub)

@@ -197,6 +197,47 @@ Public Class ChartsRuleTests
         Assert.False(File.Exists(sPhoto))
     End Sub
 
+    ' J2h: a chart printed after another shows its own preview again (the first preview's pages are let go when it closes).
+    <Fact>
+    Public Sub PrintChart_ThenBlankChart_PreviewsBoth()
+        Reset(ChartsJobTests.AnnLee)
+        Dim iPreviews As Integer
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenSavedChart("Lee Ann")
+                              gbRetailMode = True
+                              For Each bBlank In {False, True}
+                                  If bBlank Then Click(ChartsJobTests.Measure.btnNew)
+                                  Using closer As New FormCloser(Of DevExpress.XtraPrinting.PrintPreviewFormEx)
+                                      Click(ChartsJobTests.Measure.btnPrint)
+                                      If closer.Closed Then iPreviews += 1
+                                  End Using
+                              Next
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal(2, iPreviews)
+    End Sub
+
+    ' J10a: the evaluation edition's report editor opens the sample summary that ships with the program.
+    <Fact>
+    Public Sub EvaluationReportEditor_OpensTheShippedSample()
+        Reset()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "out", "Contents", "Summary", "SampleSummary.docx"),
+                  Path.Combine(SystemPath, "Contents", "Summary", "SampleSummary.docx"))
+        Dim sText As String = Nothing
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              gsFormFlag = "frmReport"
+                              ShowForm()
+                              sText = Global.DorriVan.My.MyProject.Forms.frmReport.rtfEdit.Text
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal("Sample Summary", sText.Trim())
+    End Sub
+
     ' J10b: saving as PDF only asks whether to open it (No keeps it closed); Grid Lines shows the
     ' table grid lines and hides them again.
     <Fact>
