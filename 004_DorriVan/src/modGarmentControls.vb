@@ -119,6 +119,7 @@ Module modGarmentControls
             Tuple.Create(CType(tbDecimal, DevExpress.XtraBars.BarItem), "Decimal Chart", "Fractions of an inch as decimals."),
             Tuple.Create(CType(tbEase, DevExpress.XtraBars.BarItem), "Ease Chart", "The ease added for each fit.")}
 
+        If gsFormFlag = "frmMeasure" Then Exit Sub ' the chart screen's Save, Print and Help are its own
         For Each t In tips
             If t.Item1 Is Nothing Then Continue For
             If udtGlobal.ShowSuperTips Then
