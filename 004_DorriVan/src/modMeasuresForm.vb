@@ -700,11 +700,11 @@ Module modMeasuresForm
             'save the picture file
             Select Case iPhoto
                 Case 1
-                    frmMeasure.picPhoto1.Image.Save(sFile, ImageFormat.Png)
+                    SaveImageFile(frmMeasure.picPhoto1.Image, sFile, ImageFormat.Png)
                 Case 2
-                    frmMeasure.picPhoto2.Image.Save(sFile, ImageFormat.Png)
+                    SaveImageFile(frmMeasure.picPhoto2.Image, sFile, ImageFormat.Png)
                 Case 3
-                    frmMeasure.picPhoto3.Image.Save(sFile, ImageFormat.Png)
+                    SaveImageFile(frmMeasure.picPhoto3.Image, sFile, ImageFormat.Png)
             End Select
 
             sMsg = "Photos have been saved to Contents\Customers\ChartsPhotos\"

@@ -107,7 +107,7 @@ Module modPhotos
     ''' Writes an image through a file stream: the file API maps the program's '\' paths on every
     ''' platform, where GDI+'s own file writing does not under Mono.
     ''' </summary>
-    Private Sub SaveImageFile(ByVal img As Image, ByVal sFile As String, ByVal fmt As ImageFormat)
+    Friend Sub SaveImageFile(ByVal img As Image, ByVal sFile As String, ByVal fmt As ImageFormat)
         Using fs As New FileStream(sFile, FileMode.Create)
             img.Save(fs, fmt)
         End Using

@@ -122,6 +122,24 @@ Public Class ChartsRuleTests
         Assert.Equal({"Please create and save a new chart or load an existing chart."}, oMessages)
     End Sub
 
+    ' J2l: the developer's Save Photo writes the photo shown as a PNG in Contents\Customers\ChartsPhotos.
+    <Fact>
+    Public Sub DeveloperSavePhoto_WritesThePng()
+        Reset(ChartsJobTests.AnnLee)
+        Dim sFolder As String = Path.Combine(SystemPath, "Contents", "Customers", "ChartsPhotos")
+        Directory.CreateDirectory(sFolder)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              gbReleaseMode = False
+                              ChartsJobTests.OpenSavedChart("Lee Ann")
+                              ChartsJobTests.Measure.picPhoto1.Image = New Bitmap(4, 4)
+                              Raise(ChartsJobTests.Measure.btnSave1, "OnClick", EventArgs.Empty)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Equal({"Lee_Ann_Photo1.png"}, Directory.GetFiles(sFolder).Select(Function(f) Path.GetFileName(f)))
+    End Sub
+
     ' J2o: the developer buttons convert the typed values between inches and centimetres (weight
     ' between pounds and whole kilograms).
     <Fact>
