@@ -38,6 +38,13 @@ Friend Module TestInstall
     ''' is in evaluation mode.
     ''' </summary>
     Friend Sub Reset(Optional ByVal sChartsSetup As String = "")
+        ' The program's modules as a fresh start has them: what an earlier test left there goes.
+        For Each t In GetType(DorriVan.frmMain).Assembly.GetTypes().Where(Function(m) m.IsDefined(GetType(CompilerServices.StandardModuleAttribute), False))
+            For Each f In t.GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).Where(Function(x) Not x.IsLiteral AndAlso Not x.IsInitOnly)
+                f.SetValue(Nothing, If(f.FieldType.IsValueType, Activator.CreateInstance(f.FieldType), Nothing))
+            Next
+            t.TypeInitializer?.Invoke(Nothing, Nothing)
+        Next
         If Directory.Exists(SystemPath) Then Directory.Delete(SystemPath, True)
         For Each sFolder In {"Databases", "Contents\HTML", "Contents\Summary", "Contents\Images", "Charts\Photos", "BackUp", "Patterns", "Summaries"}
             Directory.CreateDirectory(Path.Combine(SystemPath, sFolder.Replace("\"c, Path.DirectorySeparatorChar)))
@@ -60,6 +67,7 @@ Friend Module TestInstall
         udtText = New NewTextSetting
         udtPrint = New NewPrintSettings
         udtReminders = New NewReminders
+        udtStyle.Gender = 1
         udtGlobal.LastUpdate = "October 01, 2026"
         udtGlobal.ProgramTitle = "PatternMaster Tailor Made v8"
         udtGlobal.Program = "PMT8"
@@ -87,11 +95,20 @@ Friend Module TestInstall
                                     action()
                                 Catch ex As Exception
                                     oError = ex
+                                Finally
+                                    ' The step's windows go with its thread, their fonts freed here and
+                                    ' not by the finalizer while a later step draws (libgdiplus is not
+                                    ' safe for that).
+                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(w) Not w.InvokeRequired).ToList()
+                                        f.Dispose()
+                                    Next
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         t.Join()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If oError IsNot Nothing Then Throw New Exception("UI thread: " & oError.Message, oError)
     End Sub
 
