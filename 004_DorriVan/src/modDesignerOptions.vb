@@ -205,8 +205,9 @@ Module modDesignerOptions
     End Sub
 
     ''' <summary>
-    ''' Finds the step after the current one that is offered, records it as the step to show and
-    ''' in the Back history; with none left Next is switched off and the current step stays.
+    ''' Finds the step after the current one that is offered, makes it the current step (the
+    ''' *Navigation routines load the step named) and records it in the Back history; with none
+    ''' left Next is switched off and the current step stays.
     ''' </summary>
     Private Sub GetNextNavItem(ByVal steps() As DesignerStep)
         Dim iStart As Integer = 0
@@ -215,7 +216,7 @@ Module modDesignerOptions
         Next
         For i As Integer = iStart To steps.Length - 1
             If IsOffered(steps(i)) Then
-                gsPreviousNav = steps(i).Caption
+                gsPreviousNav = steps(i).Caption : gsCurrentNav = gsPreviousNav
                 If giNavFlag >= 0 AndAlso giNavFlag <= giNavigation.GetUpperBound(0) Then giNavigation(giNavFlag) = gsPreviousNav
                 If Not HasLaterStep(steps, i) Then navNext.Enabled = False
                 Exit Sub

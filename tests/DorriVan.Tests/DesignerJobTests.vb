@@ -21,7 +21,7 @@ Public Class DesignerJobTests
         Reset(sMoreSQL)
         ' No chart of an earlier run is reopened on the chart screen.
         gsChartFirstName = String.Empty : gsChartLastName = String.Empty
-        For Each sFolder In {"FitGarments", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories", "Closures", "Collars",
+        For Each sFolder In {"", "FitGarments", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories", "Closures", "Collars",
                              "Components", "Darts", "Hemlines", "Lengths", "Necklines", "Pockets", "Sleeves", "Yokes"}
             Dim sDir As String = Path.Combine(SystemPath, "Drawings", "Designer", sFolder)
             Directory.CreateDirectory(sDir)

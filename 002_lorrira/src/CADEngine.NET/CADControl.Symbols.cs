@@ -180,7 +180,7 @@ namespace CADEngine.NET
                     {
                         bool overlapY = r.Min().y < p.Max().y + gap && r.Max().y > p.Min().y - gap;
                         bool overlapX = r.Min().x + shift < p.Max().x + gap && r.Max().x + shift > p.Min().x - gap;
-                        if (overlapX && overlapY) { shift = p.Max().x + gap - r.Min().x; moved = true; }
+                        if (overlapX && overlapY && p.Max().x + gap - r.Min().x > shift) { shift = p.Max().x + gap - r.Min().x; moved = true; }
                     }
                 }
                 if (shift != 0)
