@@ -10,6 +10,7 @@ Public Class frmShirts
     Private Sub frmShirts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             SetFormControls(Me)
+            frmSlopers.WireOptionButtons(Me)
             gsHelpFlag = Me.Name
             ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
             ' its sketches into CAD2/CAD3, as each option change drafts it again.

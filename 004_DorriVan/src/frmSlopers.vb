@@ -10,6 +10,7 @@ Public Class frmSlopers
     Private Sub frmSlopers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             SetFormControls(Me)
+            frmSlopers.WireOptionButtons(Me)
             gsHelpFlag = Me.Name
             ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
             ' its sketches into CAD2/CAD3, as each option change drafts it again.
@@ -198,6 +199,63 @@ Public Class frmSlopers
                 Case "cmbWaistband" : udtSetting.WaistbandWidth = dInches
             End Select
             If bRedraft Then UpdateStyle()
+        Catch ex As Exception
+            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        Finally
+            bApplying = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The udtStyle field that each option button array and toggle box of modControlArrays keeps its choice
+    ''' in (as the designer's steps keep them); a button's index in its array is the choice's code.
+    ''' </summary>
+    Private Shared ReadOnly OptionFields As New Dictionary(Of String, String) From {
+        {"UClosureBtns", "UClosure"}, {"BClosureBtns", "BClosure"}, {"LClosureBtns", "LClosure"}, {"BNeckBtns", "BNeckline"},
+        {"UFDartBtns", "FDarts"}, {"UBDartBtns", "BDarts"}, {"FTorsoDartBtns", "NumFTorsoDarts"}, {"BTorsoDartBtns", "NumBTorsoDarts"},
+        {"FWaistDartBtns", "NumFWaistDarts"}, {"BWaistDartBtns", "NumBWaistDarts"}, {"WaistFitBtns", "WaistFit"}, {"CbStyleBtns", "CbBackStyle"},
+        {"SleeveLengthBtns", "SleeveLenOption"}, {"SleeveSeamBtns", "SleeveSeam"}, {"SleeveHemShapeBtns", "SleeveHemShape"},
+        {"SleevePlacketBtns", "SleevePlacket"}, {"CollarStyleBtns", "CollarStyleLine"}, {"CollarRollBtns", "CollarRollType"},
+        {"CollarShawlNotchBtns", "NotchShape"}, {"CollarNotchBtns", "NotchShape"}, {"LapelBtns", "LapelStyle"}, {"LapelShapeBtns", "LapelShape"},
+        {"LiningBtns", "Lining"}, {"HemSweepBtns", "HemlineSweep"}, {"HemBtns", "HemlineTreatment"}, {"HemShapeBtns", "HemShape"},
+        {"PantLengthBtns", "PantLenOption"}, {"PantLegStyleBtns", "PantLegStyle"}, {"PantHemBtns", "PantsHemline"}, {"WaistBtns", "LWaist"},
+        {"LDartBtns", "LDarts"}, {"PeplumBtns", "PeplumStyle"}, {"YokeSeamBtns", "YokeSeam"}, {"YokeStyleBtns", "YokeStyle"},
+        {"CrotchCutBtns", "CrotchCut"}, {"BikiniStyleBtns", "LeotardLegStyle"},
+        {"chkFYoke", "FYoke"}, {"chkBYoke", "BYoke"}, {"chkCfBoxPleat", "CFBoxPleat"}, {"chkCbBoxPleat", "CbBoxPleat"},
+        {"chkSfBoxPleat", "SsBoxPleat"}, {"chkBKickPleat", "BKickPleat"}, {"chkBeltFront", "BeltedFront"}, {"chkBeltBack", "BeltedBack"},
+        {"chkCollarBand", "CollarBand"}, {"chkWildCut", "WildCut"}, {"chkBeltLoops", "BeltLoops"}, {"chkCasing", "Casing"},
+        {"chkDetachableSleeve", "SleeveDetachable"}}
+
+    ''' <summary>
+    ''' Binds this screen's option buttons and toggle boxes (those modControlArrays put in the shared arrays
+    ''' before the screen loads): a button picked or a box ticked by the user is stored in udtStyle and the
+    ''' style drafted again.
+    ''' </summary>
+    Friend Shared Sub WireOptionButtons(ByVal frm As Form)
+        For Each f As FieldInfo In GetType(modGlobalControls).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If Not OptionFields.ContainsKey(f.Name) Then Continue For
+            Dim sField As String = OptionFields(f.Name)
+            Dim o As Object = f.GetValue(Nothing)
+            Dim bToggle As Boolean = Not TypeOf o Is Array
+            Dim chks() As DevExpress.XtraEditors.CheckEdit = If(bToggle, {TryCast(o, DevExpress.XtraEditors.CheckEdit)}, CType(o, DevExpress.XtraEditors.CheckEdit()))
+            For i As Integer = 0 To chks.Length - 1
+                Dim chk As DevExpress.XtraEditors.CheckEdit = chks(i), iCode As Integer = i
+                If chk Is Nothing OrElse chk.FindForm() IsNot frm Then Continue For
+                AddHandler chk.CheckedChanged, Sub() OptionButtonChanged(chk, sField, If(bToggle, -1, iCode))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' iCode -1 is a toggle box (its state is stored); a button stores its code when it becomes checked.
+    ''' </summary>
+    Private Shared Sub OptionButtonChanged(ByVal chk As DevExpress.XtraEditors.CheckEdit, ByVal sField As String, ByVal iCode As Integer)
+        If bApplying OrElse Not chk.Focused OrElse (iCode >= 0 AndAlso Not chk.Checked) Then Exit Sub
+        bApplying = True
+        Try
+            SetStyleChoice(sField, If(iCode < 0, If(chk.Checked, 1, 0), iCode), chk.Text)
+            UpdateStyle()
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -43,7 +43,7 @@ Module modControlArrays
             tbZoomWin = frmSlopers.tbZoomWin
             tbFullScreen = frmSlopers.tbFullScreen
             tbEase = frmSlopers.tbEase
-            tbDecimal = frmSlopers.tbEase
+            tbDecimal = frmSlopers.tbDecimal
 
 
             ' CAD1 to CAD3 are replaced together, so the shared drafting code works on this
@@ -182,7 +182,7 @@ Module modControlArrays
             tbZoomWin = frmShirts.tbZoomWin
             tbFullScreen = frmShirts.tbFullScreen
             tbEase = frmShirts.tbEase
-            tbDecimal = frmShirts.tbEase
+            tbDecimal = frmShirts.tbDecimal
 
 
             CAD1 = frmShirts.CAD1
@@ -472,7 +472,7 @@ Module modControlArrays
             tbZoomWin = frmJackets.tbZoomWin
             tbFullScreen = frmJackets.tbFullScreen
             tbEase = frmJackets.tbEase
-            tbDecimal = frmJackets.tbEase
+            tbDecimal = frmJackets.tbDecimal
 
 
             CAD1 = frmJackets.CAD1
@@ -767,7 +767,7 @@ Module modControlArrays
             tbZoomWin = frmJumpsuits.tbZoomWin
             tbFullScreen = frmJumpsuits.tbFullScreen
             tbEase = frmJumpsuits.tbEase
-            tbDecimal = frmJumpsuits.tbEase
+            tbDecimal = frmJumpsuits.tbDecimal
 
 
             CAD1 = frmJumpsuits.CAD1
@@ -1088,7 +1088,7 @@ Module modControlArrays
             tbZoomWin = frmPants.tbZoomWin
             tbFullScreen = frmPants.tbFullScreen
             tbEase = frmPants.tbEase
-            tbDecimal = frmPants.tbEase
+            tbDecimal = frmPants.tbDecimal
 
 
             CAD1 = frmPants.CAD1
@@ -1292,7 +1292,7 @@ Module modControlArrays
             tbZoomWin = frmAccessories.tbZoomWin
             tbFullScreen = frmAccessories.tbFullScreen
             tbEase = frmAccessories.tbEase
-            tbDecimal = frmAccessories.tbEase
+            tbDecimal = frmAccessories.tbDecimal
 
 
             CAD1 = frmAccessories.CAD1

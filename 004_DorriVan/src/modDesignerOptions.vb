@@ -357,7 +357,7 @@ Module modDesignerOptions
     ''' <summary>
     ''' udtStyle.sField = iCode and, where the text structure has the field, udtStyleText.sField = sCaption.
     ''' </summary>
-    Private Sub SetStyleChoice(ByVal sField As String, ByVal iCode As Integer, ByVal sCaption As String)
+    Friend Sub SetStyleChoice(ByVal sField As String, ByVal iCode As Integer, ByVal sCaption As String)
         Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
         Dim f As FieldInfo = GetType(NewStyle).GetField(sField, flags)
         If f IsNot Nothing Then

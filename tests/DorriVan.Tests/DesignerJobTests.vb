@@ -199,4 +199,59 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
+    ' J4c: Next steps through each option page the style offers, loading that page's choices, up to
+    ' the last one; Back returns along the same pages.
+    <Fact>
+    Public Sub Designer_NextAndBackStepThroughTheOptionPages()
+        Install()
+        Dim sPages As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnPants")
+                              Dim designer As DorriVan.frmDesigner = Forms.frmDesigner
+                              Do While designer.btnNext.Enabled AndAlso sPages.Count < 20
+                                  Click(designer.btnNext)
+                                  sPages.Add(gsCurrentNav)
+                                  Assert.Equal(gsCurrentNav, designer.galleryStyle.Gallery.Groups(0).Caption)
+                              Loop
+                              Click(designer.btnBack)
+                              Assert.Equal(sPages(sPages.Count - 2), gsCurrentNav)
+                              Click(designer.tbHome)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+        Assert.Equal({"Waistline", "Dart Style", "Pant Leg Style", "Pant Length", "Number Front Waist Darts", "Number Back Waist Darts", "Closure", "Hemline", "Integrated Pocket"}, sPages)
+    End Sub
+
+    ' J5: an option button picked on a garment screen is kept in the style and drafts it again.
+    <Fact>
+    Public Sub GarmentScreen_OptionButtonRedrafts()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnShirts")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                              Dim dWidth As Double = PieceWidth(shirts.CAD1, 100)
+                              Dim page As Control = shirts.optClosure5
+                              Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                                  page = page.Parent
+                              Loop
+                              shirts.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+                              shirts.optClosure5.Focus()
+                              Raise(shirts.optClosure5, "OnClick", EventArgs.Empty)
+                              Application.DoEvents()
+                              Assert.Equal(5, udtStyle.UClosure)
+                              Assert.NotEqual(dWidth, PieceWidth(shirts.CAD1, 100))
+                              shirts.Dispose()
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
