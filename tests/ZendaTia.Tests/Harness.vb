@@ -49,13 +49,15 @@ Friend NotInheritable Class Ui
     Friend Shared Sub Run(ByVal a As Action)
         EnsureStarted()
         Dim err As Exception = Nothing
-        ctlUi.Invoke(New MethodInvoker(Sub()
-                                           Try
-                                               a()
-                                           Catch ex As Exception
-                                               err = ex
-                                           End Try
-                                       End Sub))
+        Dim ar As IAsyncResult = ctlUi.BeginInvoke(New MethodInvoker(Sub()
+                                                                         Try
+                                                                             a()
+                                                                         Catch ex As Exception
+                                                                             err = ex
+                                                                         End Try
+                                                                     End Sub))
+        ' A window that no answer was queued for would otherwise hold the test host for good.
+        If Not ar.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(120)) Then Throw New TimeoutException("A window is waiting for an answer: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name)))
         If err IsNot Nothing Then Throw New Exception(err.ToString(), err)
     End Sub
 
@@ -148,7 +150,8 @@ Friend Module TestApp
     End Sub
 
     ''' <summary>
-    ''' An empty drawing, no tool, no docker, evaluation mode: the state each job test begins in.
+    ''' An empty drawing, no tool, no docker, evaluation mode, print marks on: the state each job
+    ''' test begins in, whichever test class ran first (the charts database has marks off).
     ''' </summary>
     Friend Sub Reset()
         Start()
@@ -159,6 +162,7 @@ Friend Module TestApp
                    If F.frmDockerOB.Created Then F.frmDockerOB.Dispose()
                    If F.frmDockerMS.Created Then F.frmDockerMS.Dispose()
                    gbRetailMode = False
+                   udtPrint.PrintMarks = True
                    gbShowDocker = False
                    glCurrUserTool = 0
                    glClickCount = 0

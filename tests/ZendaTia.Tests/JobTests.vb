@@ -174,6 +174,8 @@ Public Class JobTests
                    gbRetailMode = True
                    gActiveCAD.AddLine(0, 0, 5, 0)
                    gActiveCAD.SaveLAS(sDir & "\Contents\Reprints\PE\Sleeve.las")
+                   udtPrint.PrintMarks = False
+                   Ui.AnswerNextDialog("btn1")
                    Ui.WhenShown("frmReprint", Sub(f)
                                                   CType(f.Controls("lstFiles"), ListBox).SelectedItem = "Sleeve.las"
                                                   Ui.WhenShown("PrintForm", Sub(p)
@@ -185,6 +187,7 @@ Public Class JobTests
                    F.frmPatterns.btnReprint.PerformClick()
                End Sub)
         Assert.True(bPrintShown)
+        Assert.True(udtPrint.PrintMarks)
     End Sub
 
     <Fact>
