@@ -54,4 +54,23 @@ Public Class DraftingRuleTests
         Assert.Equal({2.0, 2.0, 1.0, 1.0}, {d48(0) - d40(0), d48(1) - d40(1), d40(2) - d40(0), d40(3) - d40(1)}.Select(Function(d) Math.Round(d, 2)))
     End Sub
 
+    ' The designer's style names are the drafting engine's: the hooded wrap drafts its own front
+    ' and its hood (layer 116), not the classic shirt.
+    <Fact>
+    Public Sub HoodedWrap_DraftsItsHood()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnShirts")
+                              DesignerJobTests.ClickGalleryItem(DesignerJobTests.Forms.frmDesigner.galleryStyle, "Hooded Wrap")
+                              Click(DesignerJobTests.Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Assert.NotEmpty(DesignerJobTests.Entities(DesignerJobTests.Forms.frmShirts.CAD1, 116))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class

@@ -35,7 +35,7 @@ INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags, Jackets, JacketsImages, Ja
 INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags) VALUES ('Panel Shirt', 'Blank', 9);
 INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags) VALUES ('Side Placket', 'Blank', 10);
 INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags) VALUES ('Banded Tank', 'Blank', 11);
-INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags) VALUES ('Hooded Coverup', 'Blank', 12);
+INSERT INTO Styles (Shirts, ShirtsImages, ShirtsTags) VALUES ('Hooded Wrap', 'Blank', 12);
 CREATE TABLE UpperStyleOptions (
   Yokes NVARCHAR(100) NULL,
   YokesImage NVARCHAR(100) NULL,
