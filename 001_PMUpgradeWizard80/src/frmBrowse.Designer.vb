@@ -78,7 +78,7 @@ Partial Class frmBrowse
         Me.MinimizeBox = False
         Me.Name = "frmBrowse"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Select the PatternMaster v6 or v7 Files Location"
+        Me.Text = "Select the v6 or v7 Files Location"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -33,7 +33,7 @@ Module modErrorCode
     ''' message. Err.Number is filled from the exception being handled.
     ''' </summary>
     Private Function ErrorHeader(ByVal sKind As String, ByVal routineName As String, ByVal theError As Exception) As String
-        Dim msg As String = "PatternMaster " & udtGlobal.ProgramShortName & " Upgrade Wizard" & vbCrLf
+        Dim msg As String = udtGlobal.ProgramShortName & " Upgrade Wizard" & vbCrLf
         msg = msg & gsWinVer & vbCrLf
         msg = msg & "Current Culture: " & gsCurrCulture & vbCrLf
         msg = msg & "Date: " & DateString & " Time: " & TimeString & vbCrLf & vbCrLf

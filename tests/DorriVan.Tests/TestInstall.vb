@@ -69,7 +69,7 @@ Friend Module TestInstall
         udtReminders = New NewReminders
         udtStyle.Gender = 1
         udtGlobal.LastUpdate = "October 01, 2026"
-        udtGlobal.ProgramTitle = "PatternMaster Tailor Made v8"
+        udtGlobal.ProgramTitle = "Tailor Made v8"
         udtGlobal.Program = "PMT8"
         udtGlobal.ProgramExt = "PMT"
         udtGlobal.ProgramFlag = 3

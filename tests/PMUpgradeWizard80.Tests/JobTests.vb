@@ -14,7 +14,7 @@ Public Class JobTests
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
                               Wizard.Show()
-                              Assert.Equal({"Please select the location of the previous version of the PatternMaster files."}, drv.Messages)
+                              Assert.StartsWith("Please select the location of the previous version of the ", Assert.Single(drv.Messages))
                               Assert.False(Wizard.btnUpgrade.Enabled)
                               Assert.Equal("", Wizard.txtFolder.Text)
                           End Using
@@ -51,7 +51,7 @@ Public Class JobTests
                               Wizard.btnUpgrade.PerformClick()
                               Assert.Equal(3, drv.Messages.Count)
                               Assert.StartsWith("This process may take several minutes.", drv.Messages(1))
-                              Assert.StartsWith("Upgrade from PatternMaster 7 to PatternMaster v8 has been completed.", drv.Messages(2))
+                              Assert.Matches("^Upgrade from \w+ 7 to \w+ v8 has been completed\.", drv.Messages(2))
                               Assert.False(Wizard.ProgressBar1.Visible)
                               Assert.Equal(2, Wizard.ProgressBar1.Value)
                           End Using

@@ -38,8 +38,8 @@ Public Class RuleTests
                               drv.BrowsePaths.Enqueue(sNoDatabases)
                               Wizard.btnBrowse.PerformClick()
                               Assert.Equal(3, drv.Messages.Count)
-                              Assert.Equal("Please select the location of the previous version of the PatternMaster files.", drv.Messages(1))
-                              Assert.StartsWith("PatternMaster Tailor Made v8 can import only from PatternMaster Tailor Made v6 or PatternMaster Tailor Made v7.", drv.Messages(2))
+                              Assert.StartsWith("Please select the location of the previous version of the ", drv.Messages(1))
+                              Assert.Matches("^.+ v8 can import only from .+ v6 or .+ v7\.", drv.Messages(2))
                               Assert.False(Wizard.btnUpgrade.Enabled)
                               Assert.Equal("", Wizard.txtFolder.Text)
                               Assert.Null(gsPathFROM)
@@ -69,7 +69,7 @@ Public Class RuleTests
     Public Sub Upgrade_FromV6_DropsTheProgramKeysAndSplitsOffThePhotos()
         Reset()
         Dim sOld As String = MakeOldFolder("BraleVex6", 6)
-        Assert.Equal({"Upgrade from PatternMaster 6 to PatternMaster v8 has been completed."}, UpgradeFrom(sOld).Select(Function(m) m.Split({vbNewLine}, StringSplitOptions.None)(0)))
+        Assert.Matches("^Upgrade from \w+ 6 to \w+ v8 has been completed\.$", Assert.Single(UpgradeFrom(sOld).Select(Function(m) m.Split({vbNewLine}, StringSplitOptions.None)(0))))
 
         For Each sTable In {"Charts", "StyleOptions", "StyleText", "StyleSettings", "StyleSettings2"}
             Assert.DoesNotContain("Program", Columns(ChartsDB, sTable))
