@@ -60,7 +60,8 @@ Partial Class frmPatterns
             BarManager1.SaveLayoutToXml(sFileName)
             ' The application ends only when the user did not cancel and a path above set
             ' gbProgramClosing. After an error in the retail branch the flag can still be False.
-            If gbCancelExit = False And gbProgramClosing = True Then Application.Exit()
+            ' Not again inside Application.Exit's own closing: Mono raises FormClosing anew for each call.
+            If gbCancelExit = False And gbProgramClosing = True And e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
         End Try
     End Sub
 

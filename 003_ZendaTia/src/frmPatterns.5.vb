@@ -175,7 +175,7 @@ Partial Friend Class frmPatterns
             ' The udtGlobal flags set above are still changed.
             If File.Exists(gsSystemPath & "\ZalleTia.exe") Then
                 UpdateSettings()
-                Process.Start(gsSystemPath & "\ZalleTia.exe")
+                Process.Start((gsSystemPath & "\ZalleTia.exe").Replace("\"c, Path.DirectorySeparatorChar))
                 ' End stops the process at once, without raising FormClosing, so the temp files
                 ' must be removed on this line, before End. UpdateSettings also runs before the
                 ' launch for the same reason.
