@@ -1876,7 +1876,7 @@ Module modHelp
 
         ' The bitmap is loaded only to read its pixel size for the width and height attributes;
         ' its pixels are not copied into the page.
-        Dim bm As New Bitmap(sImageName)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
         ' The divider goes in its own row above the image, so every placed image is visually
         ' separated from whatever came before it.
@@ -1939,7 +1939,7 @@ Module modHelp
         Dim iHeight As Integer
         Dim dScale As Double = 1
 
-        Dim bm As New Bitmap(sImageName)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sImageName)))
 
         iWidth = bm.Width
         iHeight = bm.Height
