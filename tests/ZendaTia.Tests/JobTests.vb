@@ -251,6 +251,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Copy_MakesThePanelsNumberOfCopiesWithoutAskingAgain()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 4, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnCopy.PerformClick()
+                   CADMouseDown(0, 0)
+                   Assert.True(F.frmDocker.fraCO.Visible)
+                   F.frmDocker.txtCO.Text = "2"
+                   F.frmDocker.cmdCOApply.PerformClick()
+                   gActiveCAD.SetXYPoint(0, 0)
+                   gActiveCAD.SetXYPoint(0, 5)
+                   Assert.Equal(3, Entities(1).Count)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RotateByAngle_TurnsTheSelectionAboutTheClickedPoint()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 4, 0)

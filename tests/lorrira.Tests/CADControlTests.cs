@@ -366,6 +366,14 @@ namespace lorrira.Tests
             job.TileOn = null;
             CADControl.LayoutTiles(job);
             Assert.Single(job.TileOn);
+            job.MarkStyle = -1;
+            using (Bitmap fit = CADControl.RenderPages(job, 20)[0])
+            {
+                // the line along the drawing's lower edge prints at the foot of the area, not clipped
+                bool inked = false;
+                for (int y = 200; y < 215; y++) inked |= fit.GetPixel(80, y).GetBrightness() < 0.5f;
+                Assert.True(inked);
+            }
             Assert.Null(cad.CreatePrintJob(KernelTestData.TempFile("missing.las")));
         }
     }

@@ -173,11 +173,14 @@ namespace CADEngine.NET
             int row = tile / job.Cols, col = tile % job.Cols;
             double ppu;                                  // device units per drawing unit
             double ox, oy;                               // drawing point at the area's lower left
+            float pen = (float)(job.LineWidth * unitsPerInch / 100.0);
             if (job.Scale <= 0)
             {
-                ppu = Math.Min(area.Width / Math.Max(job.X1 - job.X0, 1e-9), area.Height / Math.Max(job.Y1 - job.Y0, 1e-9));
-                ox = job.X0;
-                oy = job.Y0;
+                // Fitted inside the area by a pen's width, so lines on the drawing's edges are not clipped.
+                float inset = Math.Max(pen, 1f);
+                ppu = Math.Min((area.Width - 2 * inset) / Math.Max(job.X1 - job.X0, 1e-9), (area.Height - 2 * inset) / Math.Max(job.Y1 - job.Y0, 1e-9));
+                ox = job.X0 - inset / ppu;
+                oy = job.Y0 - inset / ppu;
             }
             else
             {
@@ -186,7 +189,6 @@ namespace CADEngine.NET
                 oy = job.Y1 - (row + 1) * area.Height / ppu;   // row 0 is the top of the drawing
             }
             g.SetClip(area);
-            float pen = (float)(job.LineWidth * unitsPerInch / 100.0);
             RenderOptions ro = new RenderOptions
             {
                 Map = (x, y) => new PointF((float)(area.Left + (x - ox) * ppu), (float)(area.Bottom - (y - oy) * ppu)),

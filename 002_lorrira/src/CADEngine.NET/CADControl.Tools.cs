@@ -388,20 +388,23 @@ namespace CADEngine.NET
 
         /// <summary>
         /// Copies the selection: base point, then destination. The number of copies is asked for
-        /// (unless SetUseToolDialogs(False); then SetToolNumCopies gives it).
+        /// when the points are given (unless SetUseToolDialogs(False); then SetToolNumCopies gives it).
         /// </summary>
         public void CopyTool()
         {
-            if (m_UseToolDialogs)
-            {
-                double[] v = AskValues("Copy", new[] { "Number of copies" }, new double[] { m_ToolNumCopies });
-                if (v == null) return;
-                SetToolNumCopies((int)v[0]);
-            }
             StartTool(new ControlTool
             {
                 Id = 2035, Clicks = 2,
-                OnDone = t => CopySelected(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y, m_ToolNumCopies)
+                OnDone = t =>
+                {
+                    if (m_UseToolDialogs)
+                    {
+                        double[] v = AskValues("Copy", new[] { "Number of copies" }, new double[] { m_ToolNumCopies });
+                        if (v == null) { AbortTool(); return; }
+                        SetToolNumCopies((int)v[0]);
+                    }
+                    CopySelected(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y, m_ToolNumCopies);
+                }
             });
         }
 
@@ -412,19 +415,19 @@ namespace CADEngine.NET
         /// </summary>
         public void RadialCopyTool()
         {
-            if (m_UseToolDialogs)
-            {
-                double[] v = AskValues("Radial copy", new[] { "Number of copies", "Span angle (degrees)" },
-                                       new double[] { m_RadCopyNumCopies, m_RadCopySpanDeg });
-                if (v == null) return;
-                SetRadCopyNumCopies((int)v[0]);
-                SetRadCopySpanAngle(v[1]);
-            }
             StartTool(new ControlTool
             {
                 Id = 2195, Clicks = 2,
                 OnDone = t =>
                 {
+                    if (m_UseToolDialogs)
+                    {
+                        double[] v = AskValues("Radial copy", new[] { "Number of copies", "Span angle (degrees)" },
+                                               new double[] { m_RadCopyNumCopies, m_RadCopySpanDeg });
+                        if (v == null) { AbortTool(); return; }
+                        SetRadCopyNumCopies((int)v[0]);
+                        SetRadCopySpanAngle(v[1]);
+                    }
                     double step = ToRadians(m_RadCopySpanDeg) / m_RadCopyNumCopies;
                     RadialCopySelected(t.Points[0], step, m_RadCopyNumCopies);
                 }
