@@ -61,18 +61,18 @@ Module modWordTables
     End Sub
 
     ''' <summary>
-    ''' nWidth is in document units (1/300 inch), the same units as the fixed column widths. For
-    ''' example, 2.5 in + 3.0 in = 750 + 900 = 1650.
+    ''' nWidth and the sizes are in inches: every caller sets doc.Unit to Inch before building its
+    ''' tables.
     ''' </summary>
     Friend Sub SetColumnWidth(ByVal table As Table, ByVal nWidth As Single)
         Try
             table.Rows(0).FirstCell.PreferredWidthType = WidthType.Fixed
-            table.Rows(0).FirstCell.PreferredWidth = Units.InchesToDocumentsF(2.5F)
+            table.Rows(0).FirstCell.PreferredWidth = 2.5F
             table(0, 1).PreferredWidthType = WidthType.Fixed
-            table(0, 1).PreferredWidth = Units.InchesToDocumentsF(3.0F)
-            ' Only the second cell of row 0 gets an exact 0.3 inch height (90 units).
+            table(0, 1).PreferredWidth = 3.0F
+            ' Only the second cell of row 0 gets an exact 0.3 inch height.
             table(0, 1).HeightType = HeightType.Exact
-            table(0, 1).Height = Units.InchesToDocumentsF(0.3F)
+            table(0, 1).Height = 0.3F
             table.SetPreferredWidth(nWidth, WidthType.Fixed)
 
         Catch ex As Exception
