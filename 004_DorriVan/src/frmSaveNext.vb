@@ -114,7 +114,7 @@ Public Class frmSaveNext
             ' If the executable is missing, nothing starts and no message is shown, but navigation
             ' still goes ahead.
             If System.IO.File.Exists(gsSystemPath & "\ZendaTia.exe") = True Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\ZendaTia.exe")
+                System.Diagnostics.Process.Start((gsSystemPath & "\ZendaTia.exe").Replace("\"c, System.IO.Path.DirectorySeparatorChar))
             End If
 
             Me.Dispose()
@@ -148,7 +148,7 @@ Public Class frmSaveNext
             UpdateConfigSettings()
 
             If System.IO.File.Exists(gsSystemPath & "\ZalleTia.exe") = True Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\ZalleTia.exe")
+                System.Diagnostics.Process.Start((gsSystemPath & "\ZalleTia.exe").Replace("\"c, System.IO.Path.DirectorySeparatorChar))
             End If
 
             Me.Dispose()

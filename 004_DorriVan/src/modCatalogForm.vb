@@ -657,7 +657,7 @@ Module modCatalogForm
 
             If File.Exists(sPE) Then
 
-                Process.Start(sPE)
+                Process.Start(sPE.Replace("\"c, Path.DirectorySeparatorChar))
 
             End If
 
@@ -707,7 +707,7 @@ Module modCatalogForm
 
             If File.Exists(sYC) Then
 
-                Process.Start(sYC)
+                Process.Start(sYC.Replace("\"c, Path.DirectorySeparatorChar))
 
             End If
 
