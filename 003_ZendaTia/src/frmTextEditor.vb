@@ -5,10 +5,7 @@
 ''' </summary>
 Friend Class frmTextEditor
 
-    Private bIsLoading As Boolean
-
     Private Sub frmTextEditor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        bIsLoading = True
         Try
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             TopMost = True
@@ -31,8 +28,6 @@ Friend Class frmTextEditor
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralErrorNoDialog(sProcName, ex)
-        Finally
-            bIsLoading = False
         End Try
     End Sub
 

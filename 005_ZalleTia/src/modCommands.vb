@@ -258,11 +258,9 @@ Module modCommands
                     '* Edit Menu - Color Select: select every object with the color of the
                     ' first selected one
                     Dim lEHandle As Long, lRed As Integer, lGreen As Integer, lBlue As Integer
-                    bReturnValue = gActiveCAD.First(lEHandle)
-                    bReturnValue = gActiveCAD.FirstSelected(lEHandle)
-                    If bReturnValue Then
+                    If gActiveCAD.FirstSelected(lEHandle) Then
                         gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
-                        bReturnValue = gActiveCAD.SetSelectionFilterByRGB(-1, -1, lRed, lGreen, lBlue, -1, -1)
+                        gActiveCAD.SetSelectionFilterByRGB(-1, -1, lRed, lGreen, lBlue, -1, -1)
                         gActiveCAD.SetSelectionFilterActive(True)
                         gActiveCAD.SelectAll()
                         gActiveCAD.RedrawTool()
