@@ -69,7 +69,7 @@ Friend Class ListViewItemSorterClass
             sText = CellText(item, iColumn)
             If sText = String.Empty Then Continue For
             If Not Double.TryParse(sText, NumberStyles.Any, mCulture, dValue) Then bNumber = False
-            If Not Date.TryParse(sText, mCulture, DateTimeStyles.None, dtValue) Then bDate = False
+            If Not Date.TryParse(sText, mCulture, DateTimeStyles.None, dtValue) AndAlso Not Date.TryParse(sText, dtValue) Then bDate = False
         Next
 
         If bNumber Then Return SortColumnType.Number
@@ -95,8 +95,8 @@ Friend Class ListViewItemSorterClass
                 Double.TryParse(sY, NumberStyles.Any, mCulture, dY)
                 iResult = dX.CompareTo(dY)
             Case SortColumnType.DateTime
-                Date.TryParse(sX, mCulture, DateTimeStyles.None, dtX)
-                Date.TryParse(sY, mCulture, DateTimeStyles.None, dtY)
+                If Not Date.TryParse(sX, mCulture, DateTimeStyles.None, dtX) Then Date.TryParse(sX, dtX)
+                If Not Date.TryParse(sY, mCulture, DateTimeStyles.None, dtY) Then Date.TryParse(sY, dtY)
                 iResult = dtX.CompareTo(dtY)
             Case Else
                 If CompareFromLeftToDiff Then
