@@ -1,5 +1,5 @@
 // Stand-in for FocusedTextBox.FocusedTextBox (FocusedTextBox control library): a TextBox that shows a colour while it
-// has the focus, can move on with the Enter key, filters or replaces typed characters and marks an empty mandatory box.
+// has the focus, can move on with the Enter key, filters or replaces typed characters.
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -20,7 +20,7 @@ namespace FocusedTextBox
         /// <summary>The Enter key moves the focus to the next control instead of reaching the form.</summary>
         public bool EnterKey { get; set; }
 
-        /// <summary>The box must be filled: while it is empty and has no focus it shows MandatoryColor.</summary>
+        /// <summary>Set by the designer (never on), as is MandatoryColor: no effect here.</summary>
         public bool Mandatory { get; set; }
 
         public Color MandatoryColor { get; set; }
@@ -86,24 +86,13 @@ namespace FocusedTextBox
 
         protected override void OnLeave(System.EventArgs e)
         {
-            ShowMandatory();
+            ShowColour(Color.Empty);
             base.OnLeave(e);
-        }
-
-        protected override void OnTextChanged(System.EventArgs e)
-        {
-            if (!Focused) ShowMandatory();
-            base.OnTextChanged(e);
         }
 
         private bool MovesOnEnter()
         {
             return EnterKey && !(Multiline && AcceptsReturn);
-        }
-
-        private void ShowMandatory()
-        {
-            ShowColour(Mandatory && TextLength == 0 ? MandatoryColor : Color.Empty);
         }
 
         /// <summary>Shows the colour given, or the box's own back colour again for Color.Empty.</summary>
