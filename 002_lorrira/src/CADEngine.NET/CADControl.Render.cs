@@ -175,7 +175,7 @@ namespace CADEngine.NET
                 GraphicsState state = g.Save();
                 g.TranslateTransform(o.X, o.Y);
                 g.RotateTransform((float)(-t.GetAngle() * 180 / Math.PI));
-                string[] lines = t.GetText().Replace("\r\n", "\n").Replace('\r', '\n').Split('\n');
+                string[] lines = t.Lines();
                 for (int i = 0; i < lines.Length; i++)
                     g.DrawString(lines[i], font, brush, 0, i * px * 1.05f - ascent);
                 g.Restore(state);

@@ -189,13 +189,5 @@ namespace lorrira
             points.Add(GetPoint(0));
             return points.Count;
         }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            Graphics g = graphics;
-            Pipeline pl = PL;
-            double dStep = GetStep(ref g, ref pl, M);
-            DrawPoints(ref graphics, ref DB, ref PL, M, GeneratePoints(ref DB, dStep));
-        }
     }
 }

@@ -11,8 +11,6 @@ namespace lorrira
     public class Bitmap2D : Entity
     {
         protected string m_Path = "";
-        [NonSerialized]
-        private Image m_Image;
 
         public Bitmap2D(string path, Point2D ll, Point2D ur)
         {
@@ -35,7 +33,6 @@ namespace lorrira
         {
             BRect2D r = new BRect2D(GetPoint(0) * M, GetPoint(1) * M);
             Bitmap2D B = new Bitmap2D(m_Path, r.Min(), r.Max());
-            B.m_Image = m_Image;
             B.AssignBaseProperties(this);
             return B;
         }
@@ -49,23 +46,6 @@ namespace lorrira
             double dx = Math.Max(0, Math.Max(r.Min().x - p.x, p.x - r.Max().x));
             double dy = Math.Max(0, Math.Max(r.Min().y - p.y, p.y - r.Max().y));
             return Math.Sqrt(dx * dx + dy * dy);
-        }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            if (m_Image == null)
-            {
-                m_Image = Image.FromFile(m_Path);
-            }
-            BRect2D r = new BRect2D(GetPoint(0) * M, GetPoint(1) * M);
-            Point ul = PL.WorldToScreen(new Point2D(r.Min().x, r.Max().y));
-            Point lr = PL.WorldToScreen(new Point2D(r.Max().x, r.Min().y));
-            graphics.DrawImage(m_Image, new Rectangle(ul.X, ul.Y, lr.X - ul.X, lr.Y - ul.Y));
-            if (m_Selected)
-            {
-                Entity pThis = this;
-                graphics.DrawRectangle(DB.m_PenMgr.GetPen(ref pThis), ul.X, ul.Y, lr.X - ul.X, lr.Y - ul.Y);
-            }
         }
     }
 }

@@ -28,7 +28,12 @@ namespace lorrira
 
         public abstract Entity Clone(Matrix M);
 
-        public abstract void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M);
+        /// <summary>
+        /// Only Circle2D and Line2D draw themselves here; the control renders every kind (CADControl.Render).
+        /// </summary>
+        public virtual void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
+        {
+        }
 
         public abstract double DistanceToPoint(ref DBase DB, Point2D p, Matrix M);
 

@@ -177,26 +177,5 @@ namespace lorrira
             }
             return best;
         }
-
-        /// <summary>
-        /// Draws the definition's entities as this insert places them; they show as selected
-        /// while the insert is.
-        /// </summary>
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            EntList def = FindDef(DB);
-            if (def == null)
-            {
-                return;
-            }
-            Matrix T = GetMatrix(def) * M;
-            foreach (Entity e in def)
-            {
-                bool wasSelected = e.IsSelected();
-                e.SetSelected(m_Selected);
-                e.Draw(ref graphics, ref DB, ref PL, T);
-                e.SetSelected(wasSelected);
-            }
-        }
     }
 }

@@ -85,10 +85,5 @@ namespace lorrira
                 best = Math.Min(best, Math2D.DistToSegment(p, pts[i - 1] * M, pts[i] * M));
             return best;
         }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            DrawPoints(ref graphics, ref DB, ref PL, M, GeneratePoints(ref DB, GetStep(ref graphics, ref PL, M)));
-        }
     }
 }

@@ -30,14 +30,5 @@ namespace lorrira
         {
             return Math2D.Dist(GetPoint(0) * M, p);
         }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            Entity pThis = this;
-            Pen pen = DB.m_PenMgr.GetPen(ref pThis);
-            Point c = PL.WorldToScreen(GetPoint(0) * M);
-            graphics.DrawLine(pen, c.X - 2, c.Y, c.X + 2, c.Y);
-            graphics.DrawLine(pen, c.X, c.Y - 2, c.X, c.Y + 2);
-        }
     }
 }

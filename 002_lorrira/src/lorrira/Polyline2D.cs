@@ -92,10 +92,5 @@ namespace lorrira
             }
             return best;
         }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            DrawPoints(ref graphics, ref DB, ref PL, M, Outline());
-        }
     }
 }

@@ -69,7 +69,7 @@ namespace lorrira
             m_Font = font;
         }
 
-        private string[] Lines()
+        internal string[] Lines()
         {
             return m_Text.Split(new[] { "\r\n", "\r", "\n" }, StringSplitOptions.None);
         }
@@ -124,33 +124,6 @@ namespace lorrira
             double dx = Math.Max(0, Math.Max(-q.x, q.x - w));
             double dy = Math.Max(0, Math.Max(ymin - q.y, q.y - ymax));
             return Math.Sqrt(dx * dx + dy * dy);
-        }
-
-        public override void Draw(ref Graphics graphics, ref DBase DB, ref Pipeline PL, Matrix M)
-        {
-            Text2D T = (Text2D)Clone(M);
-            float px = (float)PL.WorldToScreenD(T.m_Height);
-            if (px < 1 || m_Text.Length == 0)
-            {
-                return;
-            }
-            Entity pThis = this;
-            Pen pen = DB.m_PenMgr.GetPen(ref pThis);
-            using (Font font = new Font(m_Font, px / 0.72f, GraphicsUnit.Pixel))
-            using (Brush brush = new SolidBrush(pen.Color))
-            {
-                float ascent = font.Size * font.FontFamily.GetCellAscent(font.Style) / font.FontFamily.GetEmHeight(font.Style);
-                Point origin = PL.WorldToScreen(T.m_Points[0]);
-                System.Drawing.Drawing2D.GraphicsState state = graphics.Save();
-                graphics.TranslateTransform(origin.X, origin.Y);
-                graphics.RotateTransform((float)(-T.m_Angle * 180 / Math.PI));
-                string[] lines = Lines();
-                for (int i = 0; i < lines.Length; i++)
-                {
-                    graphics.DrawString(lines[i], font, brush, 0, i * px * 1.05f - ascent);
-                }
-                graphics.Restore(state);
-            }
         }
     }
 }
