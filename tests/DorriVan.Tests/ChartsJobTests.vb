@@ -10,7 +10,7 @@ Public Class ChartsJobTests
 
     Friend Shared ReadOnly Property Measure As DorriVan.frmMeasure
         Get
-            Return Global.DorriVan.My.MyProject.Forms.frmMeasure
+            Return Forms.frmMeasure
         End Get
     End Property
 
@@ -24,7 +24,7 @@ Public Class ChartsJobTests
         gsFormFlag = "frmWelcome"
         ShowForm()
         Application.DoEvents()
-        Global.DorriVan.My.MyProject.Forms.frmWelcome.btnMeasure.PerformClick()
+        Forms.frmWelcome.btnMeasure.PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -57,7 +57,7 @@ Public Class ChartsJobTests
         gsReportName = sReport
         gsFormFlag = "frmReport"
         ShowForm()
-        Return Global.DorriVan.My.MyProject.Forms.frmReport
+        Return Forms.frmReport
     End Function
 
     ''' <summary>
@@ -202,7 +202,7 @@ Public Class ChartsJobTests
                               OpenSavedChart("Lee Ann")
                               gbRetailMode = True
                               Click(Measure.btnEditor)
-                              Dim frm As DorriVan.frmReport = Global.DorriVan.My.MyProject.Forms.frmReport
+                              Dim frm As DorriVan.frmReport = Forms.frmReport
                               Assert.True(frm.Visible)
                               Assert.Contains("Body Measurements", frm.rtfEdit.Text)
                               Main.Close()

@@ -20,7 +20,7 @@ Public Class ChartsRuleTests
                               Click(ChartsJobTests.Measure.btnPrint)
                               gsFormFlag = "frmReport"
                               ShowForm()
-                              Click(Global.DorriVan.My.MyProject.Forms.frmReport.btnSaveDOCX)
+                              Click(Forms.frmReport.btnSaveDOCX)
                               oMessages.AddRange(drv.Messages)
                               Main.Close()
                           End Using
@@ -114,7 +114,7 @@ Public Class ChartsRuleTests
                               Click(frm.btnDone)
                               Assert.True(frm.IsDisposed)
                               Assert.Equal(14.5, udtMeas.Cf)
-                              Assert.True(Global.DorriVan.My.MyProject.Forms.frmWelcome.Visible)
+                              Assert.True(Forms.frmWelcome.Visible)
                               oMessages.AddRange(drv.Messages)
                               Main.Close()
                           End Using
@@ -249,7 +249,7 @@ Public Class ChartsRuleTests
                               Main.Show()
                               gsFormFlag = "frmReport"
                               ShowForm()
-                              sText = Global.DorriVan.My.MyProject.Forms.frmReport.rtfEdit.Text
+                              sText = Forms.frmReport.rtfEdit.Text
                               Main.Close()
                           End Using
                       End Sub)

@@ -7,12 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class DesignerJobTests
 
-    Friend Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
-        Get
-            Return Global.DorriVan.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>
     ''' A fresh install (its charts database holds the sample chart) with the designer's pictures (one blank picture in each
     ''' folder); the paths the program builds from its folder at start point into it.

@@ -22,12 +22,12 @@ Public Class DraftingRuleTests
                               SetInitialMeasurements()
                               udtGlobal.InterfaceStyle = 0
                               DesignerJobTests.Home("btnShirts")
-                              Dim cad As CADEngine.NET.CADControl = DesignerJobTests.Forms.frmDesigner.CAD1
+                              Dim cad As CADEngine.NET.CADControl = Forms.frmDesigner.CAD1
                               d(0) = DesignerJobTests.PieceWidth(cad, 100)
                               d(1) = DesignerJobTests.PieceWidth(cad, 104)
-                              Click(DesignerJobTests.Forms.frmDesigner.btnDraft)
+                              Click(Forms.frmDesigner.btnDraft)
                               Application.DoEvents()
-                              Dim shirts As DorriVan.frmShirts = DesignerJobTests.Forms.frmShirts
+                              Dim shirts As DorriVan.frmShirts = Forms.frmShirts
                               Dim page As Control = shirts.cmbChestEase
                               Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
                                   page = page.Parent
@@ -64,10 +64,10 @@ Public Class DraftingRuleTests
                               DesignerJobTests.StartOnChart()
                               udtGlobal.InterfaceStyle = 0
                               DesignerJobTests.Home("btnShirts")
-                              DesignerJobTests.ClickGalleryItem(DesignerJobTests.Forms.frmDesigner.galleryStyle, "Hooded Wrap")
-                              Click(DesignerJobTests.Forms.frmDesigner.btnDraft)
+                              DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, "Hooded Wrap")
+                              Click(Forms.frmDesigner.btnDraft)
                               Application.DoEvents()
-                              Assert.NotEmpty(DesignerJobTests.Entities(DesignerJobTests.Forms.frmShirts.CAD1, 116))
+                              Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmShirts.CAD1, 116))
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
                       End Sub)

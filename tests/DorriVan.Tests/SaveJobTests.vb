@@ -4,12 +4,6 @@
 ''' </summary>
 Public Class SaveJobTests
 
-    Private Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
-        Get
-            Return Global.DorriVan.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>
     ''' A fresh install with the folders of saved styles, a measurement chart of the user's own, and a
     ''' shirt drafted from the designer onto its garment screen.
@@ -59,7 +53,6 @@ Public Class SaveJobTests
     <Fact>
     Public Sub SaveStyle_WritesPatternsRecordSummaries_AndHandsOff()
         Reset()
-        Dim sFlipped As String = Nothing
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               DraftShirt()
@@ -220,12 +213,6 @@ End Class
 ''' The rules the save, print and catalog jobs rest on.
 ''' </summary>
 Public Class SaveRuleTests
-
-    Private Shared ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
-        Get
-            Return Global.DorriVan.My.MyProject.Forms
-        End Get
-    End Property
 
     ' A style needs a name; a name already saved is replaced only after the user agrees, and stays
     ' one record.

@@ -18,21 +18,6 @@ Friend Module TestInstall
     End Property
 
     ''' <summary>
-    ''' Runs SQL on a SQLite file with the sqlite3 tool and returns what it prints.
-    ''' </summary>
-    Friend Function Sql(ByVal sFile As String, ByVal sSQL As String) As String
-        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """") With {
-            .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False}
-        Using p As Process = Process.Start(psi)
-            p.StandardInput.Write(sSQL)
-            p.StandardInput.Close()
-            Dim sOut As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return sOut.Trim()
-        End Using
-    End Function
-
-    ''' <summary>
     ''' A fresh install folder and the start-up of My.MyApplication (program names, data sources,
     ''' culture, settings, document styles). The licence database holds no licence, so the program
     ''' is in evaluation mode.
@@ -127,11 +112,17 @@ Friend Module TestInstall
     End Sub
 
     ''' <summary>
-    ''' The program's main window (the default instance the modules use).
+    ''' The program's default forms, which the modules use; Main is its main window.
     ''' </summary>
+    Friend ReadOnly Property Forms As DorriVan.My.MyProject.MyForms
+        Get
+            Return Global.DorriVan.My.MyProject.Forms
+        End Get
+    End Property
+
     Friend ReadOnly Property Main As DorriVan.frmMain
         Get
-            Return Global.DorriVan.My.MyProject.Forms.frmMain
+            Return Forms.frmMain
         End Get
     End Property
 

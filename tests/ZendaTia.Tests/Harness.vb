@@ -120,13 +120,7 @@ Friend Module TestApp
         For Each sSub As String In {"Databases", "Contents/Undo", "Contents/HTML", "Contents/Toolbars", "Contents/Reprints/PE", "Patterns/Symbols", "Examples", "Help"}
             Directory.CreateDirectory(Path.Combine(sDir, sSub))
         Next
-        Dim sRoot As String = Path.GetDirectoryName(GetType(TestApp).Assembly.Location)
-        Do Until Directory.Exists(Path.Combine(sRoot, "003_ZendaTia"))
-            sRoot = Path.GetDirectoryName(sRoot.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim sSchema As String = Path.Combine(sRoot, "001_PMUpgradeWizard80", "src", "Databases", "PMT8Charts.sql")
-        Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(sDir, "Databases", "Charts.sdf") & """ "".read " & sSchema & """") With {.UseShellExecute = False})
-        p.WaitForExit()
+        Sql(Path.Combine(sDir, "Databases", "Charts.sdf"), File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Databases", "PMT8Charts.sql")))
         Ui.Run(Sub()
                    gsSystemPath = sDir
                    gsUndoPath = sDir & "\Contents\Undo\"

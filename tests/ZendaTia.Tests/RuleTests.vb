@@ -91,8 +91,7 @@ Public Class RuleTests
     <Fact>
     Public Sub Licence_AFileWithoutALicenceRowLeavesEvaluation()
         Dim sIni As String = Path.Combine(sDir, "pmt8.ini")
-        Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & sIni & """ ""CREATE TABLE Settings (Program NVARCHAR(10), LicenseID INT, Password NVARCHAR(50));""") With {.UseShellExecute = False})
-        p.WaitForExit()
+        Sql(sIni, "CREATE TABLE Settings (Program NVARCHAR(10), LicenseID INT, Password NVARCHAR(50));")
         Ui.Run(Sub()
                    Dim sProgram As String = udtGlobal.Program
                    udtGlobal.Program = "PMT8"

@@ -97,10 +97,7 @@ namespace lorrira.Tests
             Assert.Contains("BLOCK\n  5\n3E9\n330\n3E8\n", text);
             Assert.Contains("LAYER\n  5\n102\n330\n2\n100\nAcDbSymbolTableRecord\n100\nAcDbLayerTableRecord\n  2\n2\n", text);
             Assert.DoesNotContain("$CUSTOM", text);
-            DXFParse parse = new DXFParse();
-            DBase back = new DBase();
-            Assert.True(parse.Parse(ref back, path));
-            AssertSameGeometry(db, back, -5, -9.2);
+            AssertSameGeometry(db, ReadBack(path), -5, -9.2);
         }
 
         [Fact]
