@@ -526,14 +526,14 @@ Public Class JobTests
     End Sub
 
     <Theory>
-    <InlineData("Custom Paper Sizes", "Custom Paper Sizes")>
-    <InlineData("Offset", "Offset")>
-    <InlineData("Introduction", "Introduction")>
-    Public Sub HelpArticle_WritesThePage(ByVal sArticle As String, ByVal sHeading As String)
+    <InlineData("Custom Paper Sizes")>
+    <InlineData("Offset")>
+    <InlineData("Introduction")>
+    Public Sub HelpArticle_WritesThePage(ByVal sArticle As String)
         Ui.Run(Sub()
                    CreateArticle(sArticle, False)
                    Dim sPage As String = File.ReadAllText(Path.Combine(sDir, "Contents", "HTML", "article.htm"))
-                   Assert.Contains(sHeading, sPage)
+                   Assert.Contains(sArticle, sPage)
                End Sub)
     End Sub
 
