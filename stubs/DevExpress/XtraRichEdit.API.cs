@@ -17,14 +17,12 @@ using DevExpress.Office;
 namespace DevExpress.XtraRichEdit.API.Native
 {
     public enum ParagraphAlignment { Left, Right, Center, Justify }
-    public enum UnderlineType { None, Single, Double, Dotted, Dashed, Thick }
-    public enum WidthType { None, Auto, Fixed, FiftiethsOfPercent }
-    public enum HeightType { Auto, AtLeast, Exact }
+    public enum UnderlineType { None, Single }
+    public enum WidthType { Auto, Fixed }
+    public enum HeightType { AtLeast, Exact }
     public enum TableCellVerticalAlignment { Top, Center, Bottom }
-    public enum BorderLineStyle { None, Single, Thick, Double, Dotted, Dashed, DotDash, DotDotDash, Triple, Nil = -1 }
-    public enum AutoFitBehaviorType { AutoFitToContents, AutoFitToWindow, FixedColumnWidth }
-    public enum HeaderFooterType { First, Odd, Primary, Even }
-    public enum ParagraphLineSpacing { Single, Sesquialteral, Double, Multiple, Exactly, AtLeast }
+    public enum BorderLineStyle { None, Single, Thick, Double, Dotted, Dashed }
+    public enum AutoFitBehaviorType { FixedColumnWidth }
 
     // ------------------------------------------------------------------ the character run
     /// <summary>Character formatting set directly on a character (null: not set here, taken from the styles).</summary>
@@ -91,7 +89,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             return new SizeF(img.Width * 72f / dx, img.Height * 72f / dy);
         }
         internal PictureNode(RunProps run, byte[] png, SizeF size) : base('\uFFFC', run) { Png = png; Size = size; }
-        internal Image ToImage() => Image.FromStream(new MemoryStream(Png));
     }
 
     /// <summary>A field (PAGE, NUMPAGES …) shown as its result where the document is laid out.</summary>
@@ -111,7 +108,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 case DocumentUnit.Millimeter: return 25.4f / 72f;
                 case DocumentUnit.Centimeter: return 2.54f / 72f;
                 case DocumentUnit.Point: return 1f;
-                default: return 300f / 72f;
+                default: return DevExpress.Office.Utils.Units.DocumentsPerInch / 72f;
             }
         }
         internal static float ToPt(float v, DocumentUnit u) => v / PerPoint(u);
@@ -119,13 +116,12 @@ namespace DevExpress.XtraRichEdit.API.Native
     }
 
     // ------------------------------------------------------------------ positions and ranges
-    public class DocumentPosition : IComparable<DocumentPosition>
+    public class DocumentPosition
     {
         internal readonly int Pos;
         internal DocumentPosition(int pos) { Pos = pos; }
         public int ToInt() => Pos;
         public override string ToString() => Pos.ToString();
-        public int CompareTo(DocumentPosition other) => Pos.CompareTo(other?.Pos ?? 0);
     }
 
     public class DocumentRange
@@ -136,7 +132,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentPosition Start => new DocumentPosition(S);
         public DocumentPosition End => new DocumentPosition(S + L);
         public int Length => L;
-        public bool Contains(DocumentPosition p) => p.Pos >= S && p.Pos <= S + L;
         public override string ToString() => Owner.GetText(this);
     }
 
@@ -182,11 +177,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public float? FontSize { get => Common(e => e.Size); set => Set(r => r.FontSize = value); }
         public bool? Bold { get => Common(e => e.Bold); set => Set(r => r.Bold = value); }
         public bool? Italic { get => Common(e => e.Italic); set => Set(r => r.Italic = value); }
-        public UnderlineType? Underline { get => Common(e => e.Underline ? UnderlineType.Single : UnderlineType.None); set => Set(r => r.Underline = value); }
         public Color? ForeColor { get => Common(e => e.Color); set => Set(r => r.ForeColor = value); }
-        public Color? BackColor { get => Common(e => e.Back); set => Set(r => r.BackColor = value); }
-        public Color? HighlightColor { get => BackColor; set => BackColor = value; }
-        public CharacterStyle Style { get => doc.Nodes[Math.Min(start, doc.Nodes.Count - 1)].Run.Style; set => Set(r => r.Style = value); }
     }
 
     /// <summary>The paragraph formatting of the paragraphs a range touches (sizes in the document's Unit).</summary>
@@ -208,12 +199,6 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         public ParagraphAlignment? Alignment { get => Common<ParagraphAlignment>(p => p.Alignment ?? p.Style?.EffAlignment ?? ParagraphAlignment.Left); set => Set(p => p.Alignment = value); }
         public float? LeftIndent { get => Get(p => p.LeftIndent); set => Set(p => p.LeftIndent = Pt(value)); }
-        public float? RightIndent { get => Get(p => p.RightIndent); set => Set(p => p.RightIndent = Pt(value)); }
-        public float? FirstLineIndent { get => Get(p => p.FirstLineIndent); set => Set(p => p.FirstLineIndent = Pt(value)); }
-        public float? SpacingBefore { get => Get(p => p.SpaceBefore); set => Set(p => p.SpaceBefore = Pt(value)); }
-        public float? SpacingAfter { get => Get(p => p.SpaceAfter); set => Set(p => p.SpaceAfter = Pt(value)); }
-        public float? LineSpacingMultiplier { get => Common(p => p.LineSpacingMultiplier); set => Set(p => p.LineSpacingMultiplier = value); }
-        public ParagraphStyle Style { get => marks.Count > 0 ? marks[0].Para.Style : null; set => Set(p => p.Style = value); }
     }
 
     /// <summary>Formatting resolved through direct formatting, character style, paragraph style and defaults.</summary>
@@ -223,14 +208,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal float Size;
         internal bool Bold, Italic, Underline;
         internal Color Color, Back;
-    }
-
-    public class DefaultCharacterProperties
-    {
-        private readonly Document doc;
-        internal DefaultCharacterProperties(Document d) { doc = d; }
-        public string FontName { get => doc.DefaultFontName; set { doc.DefaultFontName = value ?? "Calibri"; doc.Changed(); } }
-        public float? FontSize { get => doc.DefaultFontSize; set { doc.DefaultFontSize = value ?? 11; doc.Changed(); } }
     }
 
     // ------------------------------------------------------------------ styles
@@ -264,30 +241,17 @@ namespace DevExpress.XtraRichEdit.API.Native
     public class CharacterStyle : StyleBase
     {
         public CharacterStyle Parent { get; set; }
-        public ParagraphStyle LinkedStyle { get; set; }
         internal override StyleBase ParentBase => Parent;
     }
 
-    /// <summary>A paragraph style: character formatting plus paragraph formatting (sizes in points here; the
-    /// document converts them from its Unit when they are set through it).</summary>
+    /// <summary>A paragraph style: character formatting plus paragraph formatting (sizes in points).</summary>
     public class ParagraphStyle : StyleBase
     {
-        internal Document Doc;
         private float? leftIndent, firstLineIndent, spaceBefore, spaceAfter, rightIndent;
         public ParagraphStyle Parent { get; set; }
-        public ParagraphStyle NextStyle { get; set; }
-        public CharacterStyle LinkedStyle { get; set; }
         public ParagraphAlignment? Alignment { get; set; }
         public float? LineSpacingMultiplier { get; set; }
-        public float? LeftIndent { get => From(leftIndent); set => leftIndent = To(value); }
-        public float? RightIndent { get => From(rightIndent); set => rightIndent = To(value); }
-        public float? FirstLineIndent { get => From(firstLineIndent); set => firstLineIndent = To(value); }
-        public float? SpacingBefore { get => From(spaceBefore); set => spaceBefore = To(value); }
-        public float? SpacingAfter { get => From(spaceAfter); set => spaceAfter = To(value); }
         internal override StyleBase ParentBase => Parent;
-
-        private float? To(float? v) => v == null ? (float?)null : (Doc != null ? Doc.ToPt(v.Value) : v);
-        private float? From(float? v) => v == null ? (float?)null : (Doc != null ? Doc.FromPt(v.Value) : v);
 
         internal float? EffLeftOwn => leftIndent;
         internal float? EffRightOwn => rightIndent;
@@ -323,7 +287,7 @@ namespace DevExpress.XtraRichEdit.API.Native
 
     public class ParagraphStyleCollection : StyleCollection<ParagraphStyle>
     {
-        internal ParagraphStyleCollection(Document d) : base(() => new ParagraphStyle { Doc = d }) { }
+        internal ParagraphStyleCollection() : base(() => new ParagraphStyle()) { }
     }
 
     public class CharacterStyleCollection : StyleCollection<CharacterStyle>
@@ -331,71 +295,17 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal CharacterStyleCollection() : base(() => new CharacterStyle()) { }
     }
 
-    // ------------------------------------------------------------------ paragraphs
-    public class Paragraph
-    {
-        private readonly SubDocument doc;
-        internal readonly ParaNode Mark;
-        internal Paragraph(SubDocument d, ParaNode mark) { doc = d; Mark = mark; }
-        private ParagraphProperties Props { get { var r = Range; return new ParagraphProperties(doc, r.S, r.L + 1); } }
-
-        public DocumentRange Range
-        {
-            get
-            {
-                int end = doc.IndexOf(Mark), s = doc.ParagraphStart(end);
-                return new DocumentRange(doc, s, end - s);
-            }
-        }
-        public int Index => doc.Nodes.OfType<ParaNode>().TakeWhile(m => m != Mark).Count();
-        public ParagraphAlignment Alignment { get => Props.Alignment ?? ParagraphAlignment.Left; set => Props.Alignment = value; }
-        public float LeftIndent { get => Props.LeftIndent ?? 0; set => Props.LeftIndent = value; }
-        public float RightIndent { get => Props.RightIndent ?? 0; set => Props.RightIndent = value; }
-        public float FirstLineIndent { get => Props.FirstLineIndent ?? 0; set => Props.FirstLineIndent = value; }
-        public float SpacingBefore { get => Props.SpacingBefore ?? 0; set => Props.SpacingBefore = value; }
-        public float SpacingAfter { get => Props.SpacingAfter ?? 0; set => Props.SpacingAfter = value; }
-        public float LineSpacingMultiplier { get => Props.LineSpacingMultiplier ?? 1; set => Props.LineSpacingMultiplier = value; }
-        public ParagraphStyle Style { get => Mark.Para.Style; set { Mark.Para.Style = value; doc.Changed(); } }
-    }
-
-    public class ParagraphCollection : IEnumerable<Paragraph>
-    {
-        private readonly SubDocument doc;
-        internal ParagraphCollection(SubDocument d) { doc = d; }
-        private List<ParaNode> Marks => doc.Nodes.OfType<ParaNode>().ToList();
-        public int Count => Marks.Count;
-        public Paragraph this[int index] => new Paragraph(doc, Marks[index]);
-        public Paragraph First => this[0];
-        public Paragraph Last => this[Count - 1];
-        public Paragraph Get(DocumentPosition pos) => new Paragraph(doc, doc.MarkAt(pos.Pos));
-        public Paragraph Insert(DocumentPosition pos) => doc.InsertParagraph(pos);
-        public Paragraph Append() => doc.AppendParagraph();
-        public IEnumerator<Paragraph> GetEnumerator() => Marks.Select(m => new Paragraph(doc, m)).GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
-    }
-
     // ------------------------------------------------------------------ fields, shapes, images
     public class Field
     {
-        private readonly SubDocument doc;
-        internal readonly FieldNode Node;
-        internal Field(SubDocument d, FieldNode n) { doc = d; Node = n; }
-        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
-        public DocumentRange CodeRange => Range;
-        public DocumentRange ResultRange => Range;
-        public string Code => Node.Code;
+        internal Field() { }
     }
 
-    /// <summary>The fields, shapes or pictures of a sub-document, in the order they stand in it.</summary>
-    public abstract class InlineObjectCollection<T> : IEnumerable<T>
+    /// <summary>The fields, shapes or pictures of a sub-document.</summary>
+    public abstract class InlineObjectCollection
     {
         internal readonly SubDocument Doc;
         internal InlineObjectCollection(SubDocument d) { Doc = d; }
-        internal abstract List<T> Items();
-        public int Count => Items().Count;
-        public T this[int index] => Items()[index];
-        public IEnumerator<T> GetEnumerator() => Items().GetEnumerator();
-        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
 
         /// <summary>Puts a new object's character at pos, formatted as the text there.</summary>
         internal TNode Put<TNode>(DocumentPosition pos, Func<RunProps, TNode> make) where TNode : Node
@@ -406,13 +316,11 @@ namespace DevExpress.XtraRichEdit.API.Native
         }
     }
 
-    public class FieldCollection : InlineObjectCollection<Field>
+    public class FieldCollection : InlineObjectCollection
     {
         internal FieldCollection(SubDocument d) : base(d) { }
-        internal override List<Field> Items() => Doc.Nodes.OfType<FieldNode>().Select(n => new Field(Doc, n)).ToList();
         /// <summary>Inserts a field with this code (PAGE, NUMPAGES …) at pos.</summary>
-        public Field Create(DocumentPosition pos, string code) => new Field(Doc, Put(pos, r => new FieldNode(r, code)));
-        public Field Create(DocumentRange range) => Create(range.Start, Doc.GetText(range));
+        public Field Create(DocumentPosition pos, string code) { Put(pos, r => new FieldNode(r, code)); return new Field(); }
         /// <summary>Field results are worked out where the document is laid out (page numbers per page).</summary>
         public void Update() => Doc.Changed();
     }
@@ -425,61 +333,22 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal Shape(SubDocument d, PictureNode n) { doc = d; Node = n; }
         public float OffsetX { get => doc.FromPt(Node.OffsetX); set { Node.OffsetX = doc.ToPt(value); Node.Positioned = true; doc.Changed(); } }
         public float OffsetY { get => doc.FromPt(Node.OffsetY); set { Node.OffsetY = doc.ToPt(value); Node.Positioned = true; doc.Changed(); } }
-        public PointF Offset { get => new PointF(OffsetX, OffsetY); set { OffsetX = value.X; OffsetY = value.Y; } }
-        public SizeF Size
-        {
-            get => new SizeF(doc.FromPt(Node.Size.Width), doc.FromPt(Node.Size.Height));
-            set { Node.Size = new SizeF(doc.ToPt(value.Width), doc.ToPt(value.Height)); doc.Changed(); }
-        }
-        public float ScaleX { get; set; } = 1;
-        public float ScaleY { get; set; } = 1;
-        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
     }
 
-    public class ShapeCollection : InlineObjectCollection<Shape>
+    public class ShapeCollection : InlineObjectCollection
     {
         internal ShapeCollection(SubDocument d) : base(d) { }
-        internal override List<Shape> Items() => Doc.Nodes.OfType<PictureNode>().Where(n => n.Floating).Select(n => new Shape(Doc, n)).ToList();
         /// <summary>Inserts a floating picture anchored at pos.</summary>
         public Shape InsertPicture(DocumentPosition pos, Image image) => new Shape(Doc, Put(pos, r => new PictureNode(r, image) { Floating = true }));
-        public Shape InsertPicture(DocumentPosition pos, DocumentImageSource source) => InsertPicture(pos, source.Image);
     }
 
-    /// <summary>Where a picture comes from: an Image, a file or a stream.</summary>
-    public class DocumentImageSource
-    {
-        internal Image Image;
-        private DocumentImageSource(Image img) { Image = img; }
-        public static DocumentImageSource FromImage(Image image) => new DocumentImageSource(image);
-        public static DocumentImageSource FromFile(string fileName) => new DocumentImageSource(Image.FromStream(new MemoryStream(File.ReadAllBytes(fileName))));
-        public static DocumentImageSource FromStream(Stream stream) => new DocumentImageSource(Image.FromStream(stream));
-    }
-
-    /// <summary>An inline picture; Size is in the document's Unit, ScaleX/ScaleY scale its own size.</summary>
-    public class DocumentImage
-    {
-        private readonly SubDocument doc;
-        internal readonly PictureNode Node;
-        private readonly SizeF original;
-        internal DocumentImage(SubDocument d, PictureNode n) { doc = d; Node = n; original = n.Size; }
-        public SizeF Size
-        {
-            get => new SizeF(doc.FromPt(Node.Size.Width), doc.FromPt(Node.Size.Height));
-            set { Node.Size = new SizeF(doc.ToPt(value.Width), doc.ToPt(value.Height)); doc.Changed(); }
-        }
-        public float ScaleX { get => Node.Size.Width / original.Width; set { Node.Size = new SizeF(original.Width * value, Node.Size.Height); doc.Changed(); } }
-        public float ScaleY { get => Node.Size.Height / original.Height; set { Node.Size = new SizeF(Node.Size.Width, original.Height * value); doc.Changed(); } }
-        public DocumentRange Range => new DocumentRange(doc, doc.IndexOf(Node), 1);
-    }
-
-    public class DocumentImageCollection : InlineObjectCollection<DocumentImage>
+    public class DocumentImageCollection : InlineObjectCollection
     {
         internal DocumentImageCollection(SubDocument d) : base(d) { }
-        internal override List<DocumentImage> Items() => Doc.Nodes.OfType<PictureNode>().Where(n => !n.Floating).Select(n => new DocumentImage(Doc, n)).ToList();
-        public DocumentImage Insert(DocumentPosition pos, Image image) => new DocumentImage(Doc, Put(pos, r => new PictureNode(r, image)));
-        public DocumentImage Insert(DocumentPosition pos, DocumentImageSource source) => Insert(pos, source.Image);
-        public DocumentImage Append(Image image) => Insert(Doc.Range.End, image);
-        public DocumentImage Append(DocumentImageSource source) => Insert(Doc.Range.End, source.Image);
+        /// <summary>The inline pictures.</summary>
+        public int Count => Doc.Nodes.OfType<PictureNode>().Count(n => !n.Floating);
+        /// <summary>Inserts an inline picture at pos.</summary>
+        public void Insert(DocumentPosition pos, Image image) => Put(pos, r => new PictureNode(r, image));
     }
 
     // ------------------------------------------------------------------ tables
@@ -522,7 +391,6 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         public TableRow Row { get; internal set; }
         public Table Table => Row.Table;
-        public int Index => Row.CellList.IndexOf(this);
         public TableCellBorders Borders { get; }
 
         /// <summary>From the cell's first character up to (not including) its end mark.</summary>
@@ -536,7 +404,6 @@ namespace DevExpress.XtraRichEdit.API.Native
                 return new DocumentRange(d, s, e - s);
             }
         }
-        public DocumentRange ContentRange => Range;
         public Color BackgroundColor { get => background; set { background = value; Changed(); } }
         public float Height { get => Doc.FromPt(height); set { height = Doc.ToPt(value); Changed(); } }
         public HeightType HeightType { get => heightType; set { heightType = value; Changed(); } }
@@ -561,8 +428,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal abstract List<T> Items { get; }
         public int Count => Items.Count;
         public T this[int index] => Items[index];
-        public T First => Items.FirstOrDefault();
-        public T Last => Items.LastOrDefault();
         public IEnumerator<T> GetEnumerator() => Items.GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
@@ -573,20 +438,15 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal TableCellCollection(TableRow r) { row = r; }
         internal override List<TableCell> Items => row.CellList;
         /// <summary>Adds an empty cell at the end of the row, formatted as the last one.</summary>
-        public TableCell Append() => InsertAfter(Count - 1);
-        public TableCell InsertAfter(int index) => Insert(index, true);
-        public TableCell InsertBefore(int index) => Insert(index, false);
-
-        /// <summary>An empty cell beside cell index, formatted as it.</summary>
-        private TableCell Insert(int index, bool after)
+        public TableCell Append()
         {
             var t = row.Table;
-            var src = row.CellList[index];
+            var src = row.LastCell;
             var c = new TableCell(row);
             c.CopyFormat(src);
             c.End = t.NewMark(src.End, c);
-            t.Owner.InsertNodes(after ? t.Owner.IndexOf(src.End) + 1 : src.Range.S, new List<Node> { c.End });
-            row.CellList.Insert(after ? index + 1 : index, c);
+            t.Owner.InsertNodes(t.Owner.IndexOf(src.End) + 1, new List<Node> { c.End });
+            row.CellList.Add(c);
             return c;
         }
     }
@@ -600,17 +460,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public TableCell FirstCell => CellList[0];
         public TableCell LastCell => CellList[CellList.Count - 1];
         public int Index => Table.RowList.IndexOf(this);
-        public TableCell this[int column] => CellList[column];
-        public float Height
-        {
-            get => Table.Doc.FromPt(CellList.Max(c => c.HeightPt));
-            set { foreach (var c in CellList) c.HeightPt = Table.Doc.ToPt(value); Table.Owner.Changed(); }
-        }
-        public HeightType HeightType
-        {
-            get => FirstCell.HeightType;
-            set { foreach (var c in CellList) c.HeightType = value; }
-        }
         public DocumentRange Range
         {
             get { int s = FirstCell.Range.S, e = Table.Owner.IndexOf(LastCell.End) + 1; return new DocumentRange(Table.Owner, s, e - s); }
@@ -623,9 +472,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal TableRowCollection(Table t) { table = t; }
         internal override List<TableRow> Items => table.RowList;
         /// <summary>Adds a row after row index with as many empty cells, formatted as that row's cells.</summary>
-        public TableRow InsertAfter(int index) => table.InsertRow(index, true);
-        public TableRow InsertBefore(int index) => table.InsertRow(index, false);
-        public TableRow Append() => table.InsertRow(Count - 1, true);
+        public TableRow InsertAfter(int index) => table.InsertRow(index);
     }
 
     public class Table
@@ -643,9 +490,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public TableRow FirstRow => RowList[0];
         public TableRow LastRow => RowList[RowList.Count - 1];
         public TableCell this[int row, int column] => RowList[row].CellList[column];
-        public TableCell Cell(int row, int column) => this[row, column];
-        public int Index => Owner.TableList.IndexOf(this);
-        public float PreferredWidth { get => Doc.FromPt(preferredWidth); set { preferredWidth = Doc.ToPt(value); Owner.Changed(); } }
         public WidthType PreferredWidthType { get => widthType; set { widthType = value; Owner.Changed(); } }
         internal float WidthPt { get => preferredWidth; set => preferredWidth = value; }
         /// <summary>Columns as wide as their contents (else the table takes the page's width).</summary>
@@ -666,7 +510,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         /// <summary>A cell's end mark with the paragraph and run formatting of another mark.</summary>
         internal ParaNode NewMark(ParaNode like, TableCell cell) => new ParaNode(like?.Run.Clone(), like?.Para.Clone(), cell);
 
-        internal TableRow InsertRow(int index, bool after)
+        internal TableRow InsertRow(int index)
         {
             var src = RowList[index];
             var row = new TableRow(this);
@@ -679,9 +523,8 @@ namespace DevExpress.XtraRichEdit.API.Native
                 row.CellList.Add(c);
                 marks.Add(c.End);
             }
-            int at = after ? Owner.IndexOf(src.LastCell.End) + 1 : src.FirstCell.Range.S;
-            Owner.InsertNodes(at, marks);
-            RowList.Insert(after ? index + 1 : index, row);
+            Owner.InsertNodes(Owner.IndexOf(src.LastCell.End) + 1, marks);
+            RowList.Insert(index + 1, row);
             return row;
         }
     }
@@ -691,16 +534,16 @@ namespace DevExpress.XtraRichEdit.API.Native
         private readonly SubDocument doc;
         internal TableCollection(SubDocument d) { doc = d; }
         internal override List<Table> Items => doc.TableList;
-        public Table Create(DocumentPosition pos, int rows, int columns) => Create(pos, rows, columns, AutoFitBehaviorType.AutoFitToWindow);
+        public Table Create(DocumentPosition pos, int rows, int columns, AutoFitBehaviorType autoFit) => Create(pos, rows, columns);
 
         /// <summary>Inserts an empty table at the paragraph of pos (a paragraph holding text before pos is split there),
         /// with single black borders on every cell.</summary>
-        public Table Create(DocumentPosition pos, int rows, int columns, AutoFitBehaviorType autoFit)
+        public Table Create(DocumentPosition pos, int rows, int columns)
         {
             int p = pos.Pos;
             if (p > 0 && !(doc.Nodes[p - 1] is ParaNode)) { doc.InsertText(new DocumentPosition(p), "\r"); p++; }
             var like = doc.MarkAt(p);
-            var t = new Table(doc) { PreferredWidthType = autoFit == AutoFitBehaviorType.FixedColumnWidth ? WidthType.Auto : WidthType.Auto };
+            var t = new Table(doc);
             var marks = new List<Node>();
             for (int r = 0; r < Math.Max(1, rows); r++)
             {
@@ -720,7 +563,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             doc.Changed();
             return t;
         }
-        public bool Remove(Table table) { doc.Delete(table.Range); return true; }
     }
 
     // ------------------------------------------------------------------ sections
@@ -733,7 +575,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public float Right { get => doc.FromPt(R); set { R = doc.ToPt(value); doc.Changed(); } }
         public float Top { get => doc.FromPt(T); set { T = doc.ToPt(value); doc.Changed(); } }
         public float Bottom { get => doc.FromPt(B); set { B = doc.ToPt(value); doc.Changed(); } }
-        public float FooterOffsetValue { get => doc.FromPt(FooterOffset); set { FooterOffset = doc.ToPt(value); doc.Changed(); } }
     }
 
     /// <summary>The paper of a section; Landscape turns it.</summary>
@@ -751,8 +592,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             get => kind;
             set { kind = value; var s = PaperSize(value); W = s.Width; H = s.Height; doc.Changed(); }
         }
-        public float Width { get => doc.FromPt(IsLandscape ? H : W); set { if (IsLandscape) H = doc.ToPt(value); else W = doc.ToPt(value); kind = DXPaperKind.Custom; doc.Changed(); } }
-        public float Height { get => doc.FromPt(IsLandscape ? W : H); set { if (IsLandscape) W = doc.ToPt(value); else H = doc.ToPt(value); kind = DXPaperKind.Custom; doc.Changed(); } }
         internal SizeF SizePt => IsLandscape ? new SizeF(H, W) : new SizeF(W, H);
 
         /// <summary>Portrait size of a paper kind in points.</summary>
@@ -761,15 +600,9 @@ namespace DevExpress.XtraRichEdit.API.Native
             switch (k)
             {
                 case DXPaperKind.Legal: return new SizeF(612, 1008);
-                case DXPaperKind.A4: case DXPaperKind.A4Small: return new SizeF(595.3f, 841.9f);
-                case DXPaperKind.A3: return new SizeF(841.9f, 1190.6f);
+                case DXPaperKind.A4: return new SizeF(595.3f, 841.9f);
                 case DXPaperKind.A5: return new SizeF(419.5f, 595.3f);
-                case DXPaperKind.B4: return new SizeF(708.7f, 1000.6f);
-                case DXPaperKind.B5: return new SizeF(498.9f, 708.7f);
                 case DXPaperKind.Executive: return new SizeF(522, 756);
-                case DXPaperKind.Statement: return new SizeF(396, 612);
-                case DXPaperKind.Tabloid: return new SizeF(792, 1224);
-                case DXPaperKind.Ledger: return new SizeF(1224, 792);
                 default: return new SizeF(612, 792);
             }
         }
@@ -778,8 +611,7 @@ namespace DevExpress.XtraRichEdit.API.Native
     public class Section
     {
         private readonly Document doc;
-        internal SubDocument Footer, Header;
-        internal bool FooterLinked, HeaderLinked;
+        internal SubDocument Footer;
         private bool differentFirstPage;
         internal Section(Document d) { doc = d; Page = new SectionPage(d); Margins = new SectionMargins(d); }
 
@@ -787,31 +619,14 @@ namespace DevExpress.XtraRichEdit.API.Native
         public SectionMargins Margins { get; }
         public bool DifferentFirstPage { get => differentFirstPage; set { differentFirstPage = value; doc.Changed(); } }
 
-        public SubDocument BeginUpdateFooter() => BeginUpdateFooter(HeaderFooterType.Primary);
         /// <summary>The footer to edit (an own copy is made of a footer taken from the section before).</summary>
-        public SubDocument BeginUpdateFooter(HeaderFooterType type)
-        {
-            if (Footer == null) { Footer = EffectiveFooter?.Copy() ?? new SubDocument(doc); FooterLinked = false; }
-            return Footer;
-        }
+        public SubDocument BeginUpdateFooter() => Footer ?? (Footer = EffectiveFooter?.Copy() ?? new SubDocument(doc));
         public void EndUpdateFooter(SubDocument document) => doc.Changed();
-        public SubDocument BeginUpdateHeader() => BeginUpdateHeader(HeaderFooterType.Primary);
-        public SubDocument BeginUpdateHeader(HeaderFooterType type)
-        {
-            if (Header == null) { Header = EffectiveHeader?.Copy() ?? new SubDocument(doc); HeaderLinked = false; }
-            return Header;
-        }
-        public void EndUpdateHeader(SubDocument document) => doc.Changed();
-        public bool HasFooter(HeaderFooterType type) => EffectiveFooter != null;
-        public bool HasHeader(HeaderFooterType type) => EffectiveHeader != null;
         /// <summary>Drops the section's own footer: it shows the footer of the section before.</summary>
-        public void LinkFooterToPrevious() { if (Index > 0) { Footer = null; FooterLinked = true; doc.Changed(); } }
-        public void LinkFooterToPrevious(HeaderFooterType type) => LinkFooterToPrevious();
-        public void LinkHeaderToPrevious() { if (Index > 0) { Header = null; HeaderLinked = true; doc.Changed(); } }
+        public void LinkFooterToPrevious() { if (Index > 0) { Footer = null; doc.Changed(); } }
         public int Index => doc.SectionList.IndexOf(this);
 
         internal SubDocument EffectiveFooter => Footer ?? (Index > 0 ? doc.SectionList[Index - 1].EffectiveFooter : null);
-        internal SubDocument EffectiveHeader => Header ?? (Index > 0 ? doc.SectionList[Index - 1].EffectiveHeader : null);
     }
 
     public class SectionCollection : DocumentObjectList<Section>
@@ -835,7 +650,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             this.owner = owner;
             Nodes.Add(new ParaNode(null, null, null));
             Tables = new TableCollection(this);
-            Paragraphs = new ParagraphCollection(this);
             Fields = new FieldCollection(this);
             Shapes = new ShapeCollection(this);
             Images = new DocumentImageCollection(this);
@@ -846,19 +660,15 @@ namespace DevExpress.XtraRichEdit.API.Native
         internal float FromPt(float v) => UnitConv.FromPt(v, OwnerDoc.Unit);
 
         public TableCollection Tables { get; }
-        public ParagraphCollection Paragraphs { get; }
         public FieldCollection Fields { get; }
         public ShapeCollection Shapes { get; }
         public DocumentImageCollection Images { get; }
 
         /// <summary>All of the text: from 0 up to the final paragraph mark.</summary>
         public DocumentRange Range => new DocumentRange(this, 0, Nodes.Count - 1);
-        public int Length => Nodes.Count;
 
         public DocumentPosition CreatePosition(int pos) => new DocumentPosition(Math.Max(0, Math.Min(pos, Nodes.Count - 1)));
         public DocumentRange CreateRange(int start, int length) => new DocumentRange(this, start, Math.Min(length, Nodes.Count - start));
-        public DocumentRange CreateRange(DocumentPosition start, int length) => CreateRange(start.Pos, length);
-        public DocumentRange CreateRange(DocumentPosition start, DocumentPosition end) => CreateRange(start.Pos, end.Pos - start.Pos);
 
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (updates > 0 && --updates == 0) Changed(); }
@@ -877,13 +687,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         {
             for (int i = Math.Max(0, pos); i < Nodes.Count; i++) if (Nodes[i] is ParaNode p) return p;
             return (ParaNode)Nodes[Nodes.Count - 1];
-        }
-
-        internal int ParagraphStart(int markIndex)
-        {
-            int s = markIndex;
-            while (s > 0 && !(Nodes[s - 1] is ParaNode)) s--;
-            return s;
         }
 
         internal List<ParaNode> MarksIn(int start, int length)
@@ -952,25 +755,6 @@ namespace DevExpress.XtraRichEdit.API.Native
             InsertText(pos, (text ?? "").Replace("\r\n", " ").Replace('\r', ' ').Replace('\n', ' '));
 
         public DocumentRange AppendText(string text) => InsertText(Range.End, text);
-        public DocumentRange AppendSingleLineText(string text) => InsertSingleLineText(Range.End, text);
-
-        public DocumentImage InsertImage(DocumentPosition pos, Image image) => Images.Insert(pos, image);
-        public DocumentImage InsertImage(DocumentPosition pos, DocumentImageSource source) => Images.Insert(pos, source);
-        public DocumentImage AppendImage(Image image) => Images.Append(image);
-        public DocumentImage AppendImage(DocumentImageSource source) => Images.Append(source);
-
-        public Paragraph InsertParagraph(DocumentPosition pos)
-        {
-            InsertText(pos, "\r");
-            return new Paragraph(this, (ParaNode)Nodes[pos.Pos]);
-        }
-
-        /// <summary>Ends the last paragraph and starts a new one after it; returns the new (last) paragraph.</summary>
-        public Paragraph AppendParagraph()
-        {
-            InsertText(Range.End, "\r");
-            return new Paragraph(this, (ParaNode)Nodes[Nodes.Count - 1]);
-        }
 
         /// <summary>Removes the characters of a range (the final paragraph mark stays); table cells whose end mark
         /// goes are removed with it, and rows and tables left without cells.</summary>
@@ -1071,7 +855,7 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         internal Document() : base(null)
         {
-            ParagraphStyles = new ParagraphStyleCollection(this);
+            ParagraphStyles = new ParagraphStyleCollection();
             CharacterStyles = new CharacterStyleCollection();
             AddDefaultStyles();
             SectionList.Add(new Section(this));
@@ -1094,20 +878,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public CharacterStyleCollection CharacterStyles { get; }
         internal string DefaultFontName = "Calibri";
         internal float DefaultFontSize = 11;
-
-        /// <summary>The font that text without its own or a style's font takes.</summary>
-        public DefaultCharacterProperties DefaultCharacterProperties => new DefaultCharacterProperties(this);
-
-        public void AppendDocumentContent(string fileName) => AppendDocumentContent(fileName, Formats.FormatOf(fileName));
-        public void AppendDocumentContent(string fileName, DocumentFormat format)
-        {
-            var d = new Document();
-            using (var s = File.OpenRead(fileName)) Formats.Load(d, s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)));
-            AppendFrom(d);
-            Changed();
-        }
-
-        public void BeginUpdate(bool dummy) => BeginUpdate();
 
         internal void RaiseChanged() => ContentChanged?.Invoke(this, EventArgs.Empty);
 
@@ -1186,8 +956,7 @@ namespace DevExpress.XtraRichEdit.API.Layout
     /// <summary>One page of the laid-out document.</summary>
     public class LayoutPage
     {
-        internal LayoutPage(int index, int start, int length) { Index = index; PageAreas.Add(new LayoutPageArea(start, length)); }
-        public int Index { get; }
+        internal LayoutPage(int start, int length) { PageAreas.Add(new LayoutPageArea(start, length)); }
         public LayoutPageAreaCollection PageAreas { get; } = new LayoutPageAreaCollection();
     }
 }

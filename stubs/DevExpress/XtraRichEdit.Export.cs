@@ -267,7 +267,7 @@ namespace DevExpress.XtraRichEdit
             if (fore != null) rp.Append(new W.Color { Val = Hex(fore.Value) });
             if (size != null) rp.Append(new W.FontSize { Val = ((int)Math.Round(size.Value * 2)).ToString() });
             if (back != null && !back.Value.IsEmpty) rp.Append(new W.Shading { Val = W.ShadingPatternValues.Clear, Fill = Hex(back.Value), Color = "auto" });
-            if (ul != null) rp.Append(new W.Underline { Val = ul.Value == UnderlineType.None ? W.UnderlineValues.None : ul.Value == UnderlineType.Double ? W.UnderlineValues.Double : W.UnderlineValues.Single });
+            if (ul != null) rp.Append(new W.Underline { Val = ul.Value == UnderlineType.None ? W.UnderlineValues.None : W.UnderlineValues.Single });
         }
 
         private static void ParaInto(OpenXmlCompositeElement pp, ParaProps p, ParagraphStyle style)
@@ -441,7 +441,7 @@ namespace DevExpress.XtraRichEdit
 
         private static T Border<T>(T el, TableCellBorder b) where T : W.BorderType
         {
-            el.Val = b.LineStyle == BorderLineStyle.None || b.LineStyle == BorderLineStyle.Nil ? W.BorderValues.Nil
+            el.Val = b.LineStyle == BorderLineStyle.None ? W.BorderValues.Nil
                 : b.LineStyle == BorderLineStyle.Dashed ? W.BorderValues.Dashed : b.LineStyle == BorderLineStyle.Dotted ? W.BorderValues.Dotted
                 : b.LineStyle == BorderLineStyle.Double ? W.BorderValues.Double : W.BorderValues.Single;
             el.Size = (UInt32Value)(uint)Math.Max(2, Math.Round(b.LineThickness * 8));

@@ -492,7 +492,6 @@ namespace DevExpress.XtraRichEdit
                         b.Add(new FieldNode(st.Run, fieldCode));
                         fieldCode = null;
                     }
-                    if (st.Dest == "colortbl") { }
                     st = stack.Count > 0 ? stack.Pop() : new State();
                     i++;
                     continue;

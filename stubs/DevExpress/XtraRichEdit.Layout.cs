@@ -93,7 +93,7 @@ namespace DevExpress.XtraRichEdit
             string dv = kind == "mono" ? "DejaVuSansMono" : kind == "serif" ? "DejaVuSerif" : "DejaVuSans";
             string suffix = b && i ? (kind == "serif" ? "-BoldItalic" : "-BoldOblique") : b ? "-Bold" : i ? (kind == "serif" ? "-Italic" : "-Oblique") : "";
             string win = kind == "mono" ? "cour" : kind == "serif" ? "times" : "arial";
-            string winSuffix = b && i ? (kind == "sans" ? "bi" : "bi") : b ? (kind == "sans" ? "bd" : "bd") : i ? "i" : "";
+            string winSuffix = b && i ? "bi" : b ? "bd" : i ? "i" : "";
             foreach (var d in Dirs)
             {
                 foreach (var name in new[] { dv + suffix + ".ttf", dv + ".ttf", win + winSuffix + ".ttf", win + ".ttf" })
@@ -418,7 +418,7 @@ namespace DevExpress.XtraRichEdit
 
         private void Border(TableCellBorder b, float x1, float y1, float x2, float y2)
         {
-            if (b.LineStyle == BorderLineStyle.None || b.LineStyle == BorderLineStyle.Nil) return;
+            if (b.LineStyle == BorderLineStyle.None) return;
             page.Items.Add(new LineItem { X = x1, Y = y1, X2 = x2, Y2 = y2, Color = b.LineColor.IsEmpty ? Color.Black : b.LineColor, Width = Math.Max(0.25f, b.LineThickness), Style = b.LineStyle });
         }
     }
@@ -548,16 +548,6 @@ namespace DevExpress.XtraRichEdit
                 list.Add(bmp);
             }
             return list;
-        }
-
-        /// <summary>Prints the document on a printer (the default one unless printerName is given).</summary>
-        internal static void Print(Document d, string printerName, string title)
-        {
-            using (var pd = PrintDocumentOf(d, title))
-            {
-                if (!string.IsNullOrEmpty(printerName)) pd.PrinterSettings.PrinterName = printerName;
-                pd.Print();
-            }
         }
 
         /// <summary>A PrintDocument that prints the document's pages, laid out when printing starts.</summary>

@@ -1,7 +1,8 @@
 // Stands in for DevExpress.XtraRichEdit (RichEditControl, RichEditDocumentServer and their options and events).
-// Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text and export as
-// PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells, a mark for a picture);
-// text typed there goes into the document as it is typed, and the bar's formatting commands change both.
+// Both hold a real document (XtraRichEdit.API.cs) that they load and save as .docx, HTML, RTF or text; the control
+// also exports it as PDF. The control is a RichTextBox that shows the document (a table row as a line of its cells,
+// a mark for a picture); text typed there goes into the document as it is typed, and the bar's formatting commands
+// change both.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -15,9 +16,9 @@ using DevExpress.XtraRichEdit.Import;
 
 namespace DevExpress.XtraRichEdit
 {
-    public enum DocumentFormat { Undefined, PlainText, Rtf, Html, OpenXml, Mht, WordML, OpenDocument, Doc, ePub }
-    public enum RichEditRulerVisibility { Auto, Visible, Hidden }
-    public enum RichEditScrollbarVisibility { Auto, Visible, Hidden }
+    public enum DocumentFormat { PlainText, Rtf, Html, OpenXml }
+    public enum RichEditRulerVisibility { Auto, Hidden }
+    public enum RichEditScrollbarVisibility { Auto, Hidden }
     public enum RichEditTableGridLinesVisibility { Auto, Visible, Hidden }
 
     public class BeforeImportEventArgs : EventArgs
@@ -28,17 +29,16 @@ namespace DevExpress.XtraRichEdit
     }
     public delegate void BeforeImportEventHandler(object sender, BeforeImportEventArgs e);
 
-    public class RulerOptions { internal Action Changed; private RichEditRulerVisibility v; public RichEditRulerVisibility Visibility { get => v; set { v = value; Changed?.Invoke(); } } }
+    public class RulerOptions { public RichEditRulerVisibility Visibility { get; set; } }
     public class ScrollbarOptions { internal Action Changed; private RichEditScrollbarVisibility v; public RichEditScrollbarVisibility Visibility { get => v; set { v = value; Changed?.Invoke(); } } }
     public class TableOptions { internal Action Changed; private RichEditTableGridLinesVisibility v; public RichEditTableGridLinesVisibility GridLines { get => v; set { v = value; Changed?.Invoke(); } } }
 
-    /// <summary>The control's options: rulers (there are none to show), scroll bars and table grid lines.</summary>
+    /// <summary>The control's options: rulers (there are none to show), the horizontal scroll bar and table grid lines.</summary>
     public class RichEditControlOptions
     {
         public RulerOptions HorizontalRuler { get; } = new RulerOptions();
         public RulerOptions VerticalRuler { get; } = new RulerOptions();
         public ScrollbarOptions HorizontalScrollbar { get; } = new ScrollbarOptions();
-        public ScrollbarOptions VerticalScrollbar { get; } = new ScrollbarOptions();
         public TableOptions TableOptions { get; } = new TableOptions();
     }
 
@@ -68,9 +68,8 @@ namespace DevExpress.XtraRichEdit
             if (pageIndex < 0 || pageIndex >= pages.Count) return null;
             var p = pages[pageIndex];
             int s = Math.Max(0, p.Start);
-            return new LayoutPage(pageIndex, s, Math.Max(0, p.End - s));
+            return new LayoutPage(s, Math.Max(0, p.End - s));
         }
-        public int GetPageCount() => Pages().Count;
     }
 
     /// <summary>A document without a window: build, load, save and export it.</summary>
@@ -79,29 +78,16 @@ namespace DevExpress.XtraRichEdit
         public RichEditDocumentServer() { DocumentLayout = new DocumentLayout(() => Document); }
         public Document Document { get; } = new Document();
         public DocumentLayout DocumentLayout { get; }
-        public string Text { get => Document.Text; set { Document.Reset(); Document.AppendText(value ?? ""); } }
-
-        public event BeforeImportEventHandler BeforeImport;
+        public string Text => Document.Text;
 
         public bool LoadDocument(string fileName) => LoadDocument(fileName, Formats.FormatOf(fileName));
         public bool LoadDocument(string fileName, DocumentFormat format)
         {
-            using (var s = File.OpenRead(fileName)) Formats.Load(Document, s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)), o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
-            return true;
-        }
-        public bool LoadDocument(Stream stream, DocumentFormat format)
-        {
-            Formats.Load(Document, stream, format, Environment.CurrentDirectory, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
+            using (var s = File.OpenRead(fileName)) Formats.Load(Document, s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)));
             return true;
         }
         public void SaveDocument(string fileName, DocumentFormat format) { using (var s = File.Create(fileName)) Formats.Save(Document, s, format); }
         public void SaveDocument(Stream stream, DocumentFormat format) => Formats.Save(Document, stream, format);
-        public void ExportToPdf(string fileName) { using (var s = File.Create(fileName)) PageRenderer.ExportPdf(Document, s); }
-        public void ExportToPdf(Stream stream) => PageRenderer.ExportPdf(Document, stream);
-        public void Print() => PageRenderer.Print(Document, null, "Document");
-        public void CreateNewDocument() => Document.Reset();
-        public void BeginUpdate() => Document.BeginUpdate();
-        public void EndUpdate() => Document.EndUpdate();
         public void Dispose() { }
     }
 
@@ -124,7 +110,7 @@ namespace DevExpress.XtraRichEdit
             AcceptsTab = true;
             document.ContentChanged += (s, e) => DocumentChanged();
             Options.TableOptions.Changed = ShowDocument;
-            Options.HorizontalScrollbar.Changed = Options.VerticalScrollbar.Changed = ApplyScrollBars;
+            Options.HorizontalScrollbar.Changed = ApplyScrollBars;
             Appearance.Text.Changed += (s, e) => { if (Appearance.Text.HasFont) { Font = Appearance.Text.Font; ShowDocument(); } };
         }
 
@@ -145,26 +131,15 @@ namespace DevExpress.XtraRichEdit
             if (updates == 0) ShowDocument();
         }
 
-        public void LoadDocument(string fileName) => LoadDocument(fileName, Formats.FormatOf(fileName));
-        public void LoadDocument(string fileName, DocumentFormat format)
-        {
-            using (var s = File.OpenRead(fileName)) LoadFrom(s, format, Path.GetDirectoryName(Path.GetFullPath(fileName)));
-        }
-        public void LoadDocument(Stream stream, DocumentFormat format) => LoadFrom(stream, format, Environment.CurrentDirectory);
-
-        private void LoadFrom(Stream s, DocumentFormat format, string folder)
+        public void LoadDocument(Stream stream, DocumentFormat format)
         {
             rebuildNeeded = false;
-            Formats.Load(document, s, format, folder, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
+            Formats.Load(document, stream, format, Environment.CurrentDirectory, o => BeforeImport?.Invoke(this, new BeforeImportEventArgs(format, o)));
             ShowDocument();
         }
 
         public void SaveDocument(string fileName, DocumentFormat format) { TakeEdits(); using (var s = File.Create(fileName)) Formats.Save(document, s, format); }
-        public void SaveDocument(Stream stream, DocumentFormat format) { TakeEdits(); Formats.Save(document, stream, format); }
         public void ExportToPdf(string fileName) { TakeEdits(); using (var s = File.Create(fileName)) PageRenderer.ExportPdf(document, s); }
-        public void ExportToPdf(Stream stream) { TakeEdits(); PageRenderer.ExportPdf(document, stream); }
-        public void Print() { TakeEdits(); PageRenderer.Print(document, null, FindForm()?.Text); }
-        public void CreateNewDocument() { rebuildNeeded = false; textAssigned = false; document.Reset(); ShowDocument(); }
 
         /// <summary>A PrintDocument that prints the document's pages (for a printing link).</summary>
         internal System.Drawing.Printing.PrintDocument CreatePrintDocument() { TakeEdits(); return PageRenderer.PrintDocumentOf(document, FindForm()?.Text); }
@@ -320,8 +295,7 @@ namespace DevExpress.XtraRichEdit
         private void ApplyScrollBars()
         {
             bool h = Options.HorizontalScrollbar.Visibility != RichEditScrollbarVisibility.Hidden;
-            bool v = Options.VerticalScrollbar.Visibility != RichEditScrollbarVisibility.Hidden;
-            ScrollBars = h && v ? RichTextBoxScrollBars.Both : h ? RichTextBoxScrollBars.Horizontal : v ? RichTextBoxScrollBars.Vertical : RichTextBoxScrollBars.None;
+            ScrollBars = h ? RichTextBoxScrollBars.Both : RichTextBoxScrollBars.Vertical;
         }
 
         protected override void OnHandleCreated(EventArgs e)
@@ -343,7 +317,6 @@ namespace DevExpress.XtraRichEdit
                 case ".docx": return DocumentFormat.OpenXml;
                 case ".htm": case ".html": return DocumentFormat.Html;
                 case ".rtf": return DocumentFormat.Rtf;
-                case ".mht": return DocumentFormat.Mht;
                 default: return DocumentFormat.PlainText;
             }
         }
