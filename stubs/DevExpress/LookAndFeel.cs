@@ -31,8 +31,7 @@ namespace DevExpress.LookAndFeel
     /// <summary>The component that sets the application's default look.</summary>
     public class DefaultLookAndFeel : Component
     {
-        public DefaultLookAndFeel() { }
-        public DefaultLookAndFeel(IContainer container) : this() { container?.Add(this); }
+        public DefaultLookAndFeel(IContainer container) { container?.Add(this); }
         public UserLookAndFeel LookAndFeel => UserLookAndFeel.Default;
     }
 }

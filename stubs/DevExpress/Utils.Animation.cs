@@ -2,16 +2,11 @@
 // switch at once here; the transition is kept, not animated.
 namespace DevExpress.Utils.Animation
 {
-    public enum Transitions { Fade, Shape, Clock, SlideFade, Cover, Dissolve, Push, Comb, Zoom }
+    /// <summary>The kind a navigation frame is given (the designer sets it by number).</summary>
+    public enum Transitions { Push = 6 }
 
     /// <summary>A page-change animation setting.</summary>
-    public abstract class BaseTransition
-    {
-        public abstract Transitions Kind { get; }
-    }
+    public abstract class BaseTransition { }
 
-    public class SlideFadeTransition : BaseTransition
-    {
-        public override Transitions Kind => Transitions.SlideFade;
-    }
+    public class SlideFadeTransition : BaseTransition { }
 }

@@ -11,10 +11,10 @@ using System.Windows.Forms;
 namespace DevExpress.Utils
 {
     public enum DefaultBoolean { True = 0, False = 1, Default = 2 }
-    public enum HorzAlignment { Default, Near, Center, Far }
-    public enum WordWrap { Default, Wrap, NoWrap }
-    public enum FormatType { None, Numeric, DateTime, Custom }
-    public enum GroupElementLocation { Default, BeforeText, AfterText }
+    public enum HorzAlignment { Default, Near, Center }
+    public enum WordWrap { Default, Wrap }
+    public enum FormatType { None, Numeric }
+    public enum GroupElementLocation { Default, BeforeText }
 
     /// <summary>Which of an appearance's values are in use.</summary>
     public class AppearanceOptions
@@ -107,11 +107,10 @@ namespace DevExpress.Utils
         internal List<Image> Images = new List<Image>();
     }
 
-    /// <summary>A list of images with key names, filled from a resource stream.</summary>
+    /// <summary>A list of images, filled from a resource stream.</summary>
     public class ImageCollection : Component, ISupportInitialize
     {
-        public ImageCollection() { }
-        public ImageCollection(IContainer container) : this() { container?.Add(this); }
+        public ImageCollection(IContainer container) { container?.Add(this); }
 
         public ImageCollectionImages Images { get; } = new ImageCollectionImages();
 
@@ -125,15 +124,13 @@ namespace DevExpress.Utils
         public void EndInit() { }
     }
 
-    /// <summary>The images of an ImageCollection, each reachable by index or key name.</summary>
+    /// <summary>The images of an ImageCollection, each reachable by index (key names are not kept).</summary>
     public class ImageCollectionImages
     {
         internal readonly List<Image> List = new List<Image>();
-        private readonly Dictionary<int, string> keys = new Dictionary<int, string>();
         public int Count => List.Count;
         public Image this[int index] => List[index];
-        public Image this[string key] { get { foreach (var k in keys) if (k.Value == key && k.Key < List.Count) return List[k.Key]; return null; } }
-        public void SetKeyName(int index, string name) { keys[index] = name; }
+        public void SetKeyName(int index, string name) { }
     }
 
     /// <summary>One line of a super tooltip.</summary>
@@ -182,8 +179,7 @@ namespace DevExpress.Utils
     public class ToolTipController : Component
     {
         internal readonly ToolTip ToolTip = new ToolTip();
-        public ToolTipController() { }
-        public ToolTipController(IContainer container) : this() { container?.Add(this); }
+        public ToolTipController(IContainer container) { container?.Add(this); }
 
         public bool AllowHtmlText { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();

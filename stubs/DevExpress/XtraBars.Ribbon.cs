@@ -24,11 +24,10 @@ namespace DevExpress.XtraBars.Ribbon
     public delegate void GalleryItemClickEventHandler(object sender, GalleryItemClickEventArgs e);
     public delegate void GalleryItemEventHandler(object sender, GalleryItemEventArgs e);
 
-    /// <summary>The item that was clicked, and its gallery.</summary>
+    /// <summary>The item that was clicked.</summary>
     public class GalleryItemClickEventArgs : EventArgs
     {
-        public GalleryItemClickEventArgs(GalleryControlGallery gallery, GalleryItem item) { Gallery = gallery; Item = item; }
-        public GalleryControlGallery Gallery { get; }
+        public GalleryItemClickEventArgs(GalleryItem item) { Item = item; }
         public GalleryItem Item { get; }
     }
 
@@ -56,11 +55,10 @@ namespace DevExpress.XtraBars.Ribbon
         {
             ImageOptions.Image = image;
             Caption = caption;
-            Description = description;
         }
 
-        /// <summary>A copy of another item: image, caption, description, tag and states.</summary>
-        public GalleryItem(GalleryItem source) : this(source.ImageOptions.Image, source.Caption, source.Description)
+        /// <summary>A copy of another item: image, caption, tag and states.</summary>
+        public GalleryItem(GalleryItem source) : this(source.ImageOptions.Image, source.Caption, null)
         {
             Tag = source.Tag;
             enabled = source.Enabled;
@@ -69,7 +67,6 @@ namespace DevExpress.XtraBars.Ribbon
         }
 
         public GalleryItemGroup GalleryGroup { get; internal set; }
-        public string Description { get; set; } = "";
         public object Tag { get; set; }
         public ImageOptions ImageOptions { get; } = new ImageOptions();
         public StateAppearances AppearanceCaption { get; } = new StateAppearances();
@@ -182,7 +179,7 @@ namespace DevExpress.XtraBars.Ribbon
                 default:
                     item.Checked = !item.Checked; break;
             }
-            ItemClick?.Invoke(this, new GalleryItemClickEventArgs(this, item));
+            ItemClick?.Invoke(this, new GalleryItemClickEventArgs(item));
         }
     }
 

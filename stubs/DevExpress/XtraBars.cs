@@ -19,19 +19,19 @@ using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraBars.Docking2010.Views
 {
-    public enum DockingViewStyle { Default, Classic, Light }
+    public enum DockingViewStyle { Default, Light }
 }
 
 namespace DevExpress.XtraBars
 {
-    public enum BarDockStyle { None, Left, Top, Right, Bottom, Standalone }
-    [Flags] public enum BarCanDockStyle { None = 0, Floating = 1, Left = 2, Top = 4, Right = 8, Bottom = 16, Standalone = 32, All = 63 }
-    public enum BarItemPaintStyle { Standard, Caption, CaptionInMenu, CaptionGlyph }
-    public enum BarItemVisibility { Always, Never, OnlyInCustomizing, OnlyInRuntime }
-    public enum BarItemLinkAlignment { Default, Left, Right }
-    [Flags] public enum BarLinkUserDefines { None = 0, Caption = 1, Glyph = 2, PaintStyle = 4, Width = 8, KeyTip = 16 }
-    public enum BarButtonStyle { Default, Check, DropDown, CheckDropDown }
-    public enum BarItemCaptionAlignment { Bottom, Left, Right, Top }
+    public enum BarDockStyle { None, Left, Top, Right, Bottom }
+    [Flags] public enum BarCanDockStyle { Top = 4, Bottom = 16 }
+    public enum BarItemPaintStyle { Standard, Caption, CaptionGlyph }
+    public enum BarItemVisibility { Always, Never, OnlyInCustomizing }
+    public enum BarItemLinkAlignment { Default, Right }
+    [Flags] public enum BarLinkUserDefines { PaintStyle = 4, Width = 8, KeyTip = 16 }
+    public enum BarButtonStyle { Default, Check }
+    public enum BarItemCaptionAlignment { Bottom, Left }
     public enum CheckBoxVisibility { None, BeforeText, AfterText }
 
     public delegate void ItemClickEventHandler(object sender, ItemClickEventArgs e);
@@ -171,7 +171,7 @@ namespace DevExpress.XtraBars
                 t.DisplayStyle = DisplayStyleFor(v, img);
             }
             t.Enabled = enabled;
-            t.Visible = (visibility == BarItemVisibility.Always || visibility == BarItemVisibility.OnlyInRuntime) && (v.Link == null || v.Link.Visible);
+            t.Visible = visibility == BarItemVisibility.Always && (v.Link == null || v.Link.Visible);
             t.Alignment = alignment == BarItemLinkAlignment.Right ? ToolStripItemAlignment.Right : ToolStripItemAlignment.Left;
             var a = v.Place == BarPlace.Menu ? ItemInMenuAppearance.Normal : ItemAppearance.Normal;
             if (a.HasFont) t.Font = a.Font;
@@ -234,7 +234,7 @@ namespace DevExpress.XtraBars
         public override void PerformClick()
         {
             if (!Enabled) return;
-            if (buttonStyle == BarButtonStyle.Check || buttonStyle == BarButtonStyle.CheckDropDown) { down = !down; Refresh(); }
+            if (buttonStyle == BarButtonStyle.Check) { down = !down; Refresh(); }
             base.PerformClick();
         }
 
@@ -261,8 +261,6 @@ namespace DevExpress.XtraBars
             switch (captionAlignment)
             {
                 case BarItemCaptionAlignment.Left: v.Strip.TextImageRelation = TextImageRelation.TextBeforeImage; break;
-                case BarItemCaptionAlignment.Right: v.Strip.TextImageRelation = TextImageRelation.ImageBeforeText; break;
-                case BarItemCaptionAlignment.Top: v.Strip.TextImageRelation = TextImageRelation.TextAboveImage; break;
                 default: v.Strip.TextImageRelation = TextImageRelation.ImageAboveText; break;
             }
         }
@@ -552,7 +550,6 @@ namespace DevExpress.XtraBars
     /// The constructors take the argument lists the designers write.</summary>
     public class LinkPersistInfo
     {
-        public LinkPersistInfo() { }
         public LinkPersistInfo(BarItem item) { Item = item; }
         public LinkPersistInfo(BarItem item, bool beginGroup) { Item = item; BeginGroup = beginGroup; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, BarItemPaintStyle paintStyle)
@@ -561,38 +558,26 @@ namespace DevExpress.XtraBars
         }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string keyTip, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
         {
-            UserDefine = userDefine; Item = item; KeyTip = keyTip; BeginGroup = beginGroup; MostRecentlyUsed = mostRecentlyUsed; Visible = visible; Width = width;
+            UserDefine = userDefine; Item = item; BeginGroup = beginGroup; Visible = visible; Width = width;
         }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string keyTip, bool beginGroup, bool mostRecentlyUsed, bool visible, int width,
             string userCaption, BarItemPaintStyle paintStyle)
             : this(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width)
         {
-            UserCaption = userCaption; UserPaintStyle = paintStyle;
+            UserPaintStyle = paintStyle;
         }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, bool actAsButtonGroup, string keyTip, bool beginGroup, bool mostRecentlyUsed,
             bool visible, int width, string userCaption, BarItemPaintStyle paintStyle)
-            : this(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width, userCaption, paintStyle)
-        {
-            ActAsButtonGroup = actAsButtonGroup;
-        }
+            : this(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width, userCaption, paintStyle) { }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string keyTip, bool beginGroup, bool mostRecentlyUsed, bool visible, int width,
             string userCaption, BarItemPaintStyle paintStyle, string dropDownKeyTip, string userHint)
-            : this(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width, userCaption, paintStyle)
-        {
-            DropDownKeyTip = dropDownKeyTip; UserHint = userHint;
-        }
+            : this(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width, userCaption, paintStyle) { }
 
         internal BarItem Item { get; set; }
         internal bool BeginGroup { get; set; }
         internal BarLinkUserDefines UserDefine { get; set; }
         internal BarItemPaintStyle UserPaintStyle { get; set; }
-        internal string KeyTip { get; set; } = "";
-        internal string DropDownKeyTip { get; set; } = "";
-        internal string UserCaption { get; set; }
-        internal string UserHint { get; set; }
-        internal bool MostRecentlyUsed { get; set; } = true;
         internal bool Visible { get; set; } = true;
-        internal bool ActAsButtonGroup { get; set; }
         internal int Width { get; set; }
     }
 
@@ -655,7 +640,7 @@ namespace DevExpress.XtraBars
 
         internal BarManager Manager { get; set; }
         public string BarName { get; set; } = "";
-        public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
+        public BarCanDockStyle CanDockStyle { get; set; }
         public BarDockStyle DockStyle { get; set; } = BarDockStyle.None;
         public int DockCol { get; set; }
         public int DockRow { get; set; }
@@ -853,13 +838,10 @@ namespace DevExpress.XtraBars
         }
     }
 
-    /// <summary>A category of items (only named and kept).</summary>
+    /// <summary>A category of items (only named).</summary>
     public class BarManagerCategory
     {
-        public BarManagerCategory() { }
-        public BarManagerCategory(string name, Guid guid) { Name = name; Guid = guid; }
-        internal string Name { get; }
-        internal Guid Guid { get; }
+        public BarManagerCategory(string name, Guid guid) { }
     }
 
     /// <summary>A list with an owner that is told of each element added and removed.</summary>
@@ -886,16 +868,15 @@ namespace DevExpress.XtraBars
         private bool initializing;
         private bool showScreenTipsInMenus = true;
 
-        public BarManager()
+        public BarManager(IContainer container)
         {
             Bars = new OwnedCollection<Bar>(b => b.Manager = this);
             Items = new OwnedCollection<BarItem>(i => i.Manager = this);
             DockControls = new OwnedCollection<BarDockControl>(d => d.Manager = this);
             Categories = new OwnedCollection<BarManagerCategory>(null);
             RepositoryItems = new OwnedCollection<RepositoryItem>(null);
+            container?.Add(this);
         }
-
-        public BarManager(IContainer container) : this() { container?.Add(this); }
 
         public OwnedCollection<Bar> Bars { get; }
         public OwnedCollection<BarItem> Items { get; }
@@ -1008,8 +989,7 @@ namespace DevExpress.XtraBars
     /// <summary>Appearance shared by the bars of the managers that use it (fonts of toolbars, main menu, status bar).</summary>
     public class BarAndDockingController : Component, ISupportInitialize
     {
-        public BarAndDockingController() { }
-        public BarAndDockingController(IContainer container) : this() { container?.Add(this); }
+        public BarAndDockingController(IContainer container) { container?.Add(this); }
 
         public BarControllerAppearances AppearancesBar { get; } = new BarControllerAppearances();
         public DocumentManagerAppearances AppearancesDocumentManager { get; } = new DocumentManagerAppearances();

@@ -5,17 +5,15 @@ using System.Collections.Generic;
 
 namespace DevExpress.XtraEditors.Controls
 {
-    public enum BorderStyles { Default, NoBorder, Flat, HotFlat, UltraFlat, Simple, Office2003, Style3D }
-    public enum ButtonPredefines { Ellipsis, Close, Right, Left, Up, Down, OK, Plus, Minus, Undo, Redo, Delete, Search, Clear, Separator, Combo, SpinUp, SpinDown, SpinRight, SpinLeft, DropDown, Glyph }
+    public enum BorderStyles { Default, NoBorder, HotFlat, UltraFlat, Simple }
+    public enum ButtonPredefines { Down, Search, Clear, Combo, Glyph }
     public enum CheckStyles { Standard, Radio }
-    public enum TextEditStyles { Standard, DisableTextEditor, HideTextEditor }
+    public enum TextEditStyles { Standard, DisableTextEditor }
 
-    /// <summary>A button drawn in an editor's box (drop-down arrow, glyph …).</summary>
+    /// <summary>A button of an editor's box (drop-down arrow, glyph …); it is not drawn.</summary>
     public class EditorButton
     {
-        public EditorButton() { }
-        public EditorButton(ButtonPredefines kind) { Kind = kind; }
-        public ButtonPredefines Kind { get; set; } = ButtonPredefines.Ellipsis;
+        public EditorButton(ButtonPredefines kind) { }
     }
 
     public class EditorButtonCollection : List<EditorButton> { }
@@ -23,7 +21,6 @@ namespace DevExpress.XtraEditors.Controls
     /// <summary>An item of an image combo box: its caption, value and image index.</summary>
     public class ImageComboBoxItem
     {
-        public ImageComboBoxItem() { }
         public ImageComboBoxItem(string description, object value, int imageIndex)
         {
             Description = description; Value = value; ImageIndex = imageIndex;
@@ -48,15 +45,10 @@ namespace DevExpress.XtraEditors.Controls
             list = target;
         }
 
-        public int Count => list.Count;
         public object this[int index] { get => list[index]; set => list[index] = value; }
         public int Add(object item) => list.Add(item);
         public void AddRange(object[] items) { foreach (var o in items) list.Add(o); }
-        public void Insert(int index, object item) => list.Insert(index, item);
-        public void Remove(object item) => list.Remove(item);
-        public void RemoveAt(int index) => list.RemoveAt(index);
         public void Clear() => list.Clear();
-        public bool Contains(object item) => list.Contains(item);
         public int IndexOf(object item) => list.IndexOf(item);
         public IEnumerator GetEnumerator() => list.GetEnumerator();
     }

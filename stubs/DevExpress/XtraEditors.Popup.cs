@@ -1,5 +1,5 @@
 // Stands in for DevExpress.XtraEditors.Popup: the kind of colour dialog a colour editor opens.
 namespace DevExpress.XtraEditors.Popup
 {
-    public enum ColorDialogType { Default, Simple, Advanced, Wheel }
+    public enum ColorDialogType { Default, Wheel }
 }

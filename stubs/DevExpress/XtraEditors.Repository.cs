@@ -3,7 +3,6 @@
 // its appearance and settings on to that control.
 using System;
 using System.Collections;
-using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -32,9 +31,7 @@ namespace DevExpress.XtraEditors.Repository
         public string Name { get; set; }
         public bool AutoHeight { get; set; } = true;
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceReadOnly { get; } = new AppearanceObject();
 
         public void BeginInit() { }
         public void EndInit() { }
@@ -44,15 +41,12 @@ namespace DevExpress.XtraEditors.Repository
     public class FormatInfo
     {
         public FormatType FormatType { get; set; }
-        public string FormatString { get; set; } = "";
     }
 
-    /// <summary>Mask settings kept by name (MaskManagerType, MaskExpression …).</summary>
+    /// <summary>Mask settings by name (MaskManagerType, MaskExpression …); no mask is applied.</summary>
     public class MaskSettings
     {
-        private readonly Dictionary<string, object> values = new Dictionary<string, object>();
-        public void Set(string name, object value) { values[name] = value; }
-        public object Get(string name) => values.TryGetValue(name, out var v) ? v : null;
+        public void Set(string name, object value) { }
     }
 
     public class RepositoryItemTextEdit : RepositoryItem

@@ -13,7 +13,7 @@ using DevExpress.XtraBars;
 
 namespace DevExpress.XtraNavBar
 {
-    public enum NavBarHitTest { None, GroupCaption, Link, GroupClient }
+    public enum NavBarHitTest { None, GroupCaption, Link }
 
     public delegate void NavBarLinkEventHandler(object sender, NavBarLinkEventArgs e);
 
@@ -27,20 +27,16 @@ namespace DevExpress.XtraNavBar
     /// <summary>What lies under a point of the bar: a group header, a link, or nothing.</summary>
     public class NavBarHitInfo
     {
-        internal NavBarHitInfo(NavBarHitTest hitTest, NavBarGroup group, NavBarItemLink link) { HitTest = hitTest; Group = group; Link = link; }
+        internal NavBarHitInfo(NavBarHitTest hitTest, NavBarGroup group) { HitTest = hitTest; Group = group; }
         public NavBarHitTest HitTest { get; }
         public NavBarGroup Group { get; }
-        internal NavBarItemLink Link { get; }
     }
 
     /// <summary>An item of the bar; it is shown through its links in groups.</summary>
     public class NavBarItem
     {
-        private string caption = "";
-        public NavBarItem() { }
-        public NavBarItem(string caption) { this.caption = caption ?? ""; }
-        internal NavBarControl NavBar { get; set; }
-        public string Caption { get => caption; set { caption = value ?? ""; NavBar?.Relayout(); } }
+        public NavBarItem(string caption) { Caption = caption ?? ""; }
+        public string Caption { get; }
         public int SmallImageIndex { get; set; } = -1;
         public object Tag { get; set; }
     }
@@ -109,7 +105,7 @@ namespace DevExpress.XtraNavBar
     public class NavBarItemCollection : OwnedCollection<NavBarItem>
     {
         private readonly NavBarControl bar;
-        internal NavBarItemCollection(NavBarControl bar) : base(i => i.NavBar = bar, i => i.NavBar = null) { this.bar = bar; }
+        internal NavBarItemCollection(NavBarControl bar) : base(null) { this.bar = bar; }
 
         protected override void ClearItems()
         {
@@ -182,8 +178,8 @@ namespace DevExpress.XtraNavBar
         public NavBarHitInfo CalcHitInfo(Point pt)
         {
             var row = RowAt(pt);
-            if (row == null) return new NavBarHitInfo(NavBarHitTest.None, null, null);
-            return row.Link == null ? new NavBarHitInfo(NavBarHitTest.GroupCaption, row.Group, null) : new NavBarHitInfo(NavBarHitTest.Link, row.Group, row.Link);
+            if (row == null) return new NavBarHitInfo(NavBarHitTest.None, null);
+            return new NavBarHitInfo(row.Link == null ? NavBarHitTest.GroupCaption : NavBarHitTest.Link, row.Group);
         }
 
         private Font boldFont;

@@ -13,7 +13,7 @@ using DevExpress.LookAndFeel;
 
 namespace DevExpress.XtraPrinting
 {
-    public enum PrintingSystemCommand { None, Print, PrintDirect, PageSetup, FitToPage, ZoomToWholePage, ClosePreview }
+    public enum PrintingSystemCommand { FitToPage }
 
     /// <summary>The preview window of a printing system: the pages one under another, a Print and a Close button.</summary>
     public class PrintPreviewFormEx : Form
@@ -84,7 +84,7 @@ namespace DevExpress.XtraPrinting
                 if (previewForm == null || previewForm.IsDisposed)
                 {
                     previewForm = new PrintPreviewFormEx();
-                    previewForm.PrintRequested += (s, e) => ExecCommand(PrintingSystemCommand.Print);
+                    previewForm.PrintRequested += (s, e) => Shown?.Print(previewForm);
                 }
                 return previewForm;
             }
@@ -93,24 +93,10 @@ namespace DevExpress.XtraPrinting
         /// <summary>The link whose document the preview shows.</summary>
         internal PrintableComponentLink Shown { get; set; }
 
-        /// <summary>FitToPage and ZoomToWholePage zoom the preview to whole pages; Print asks for a printer and prints
-        /// the shown document; ClosePreview closes the preview.</summary>
+        /// <summary>FitToPage zooms the preview to whole pages.</summary>
         public void ExecCommand(PrintingSystemCommand command)
         {
-            switch (command)
-            {
-                case PrintingSystemCommand.FitToPage:
-                case PrintingSystemCommand.ZoomToWholePage:
-                    PreviewFormEx.FitToPage();
-                    break;
-                case PrintingSystemCommand.Print:
-                case PrintingSystemCommand.PrintDirect:
-                    Shown?.Print(command == PrintingSystemCommand.Print ? previewForm : null);
-                    break;
-                case PrintingSystemCommand.ClosePreview:
-                    previewForm?.Close();
-                    break;
-            }
+            if (command == PrintingSystemCommand.FitToPage) PreviewFormEx.FitToPage();
         }
 
         protected override void Dispose(bool disposing)
@@ -123,7 +109,7 @@ namespace DevExpress.XtraPrinting
     public class PrintingSystem : PrintingSystemBase, ISupportInitialize
     {
         public PrintingSystem() { }
-        public PrintingSystem(IContainer container) : this() { container?.Add(this); }
+        public PrintingSystem(IContainer container) { container?.Add(this); }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -140,9 +126,7 @@ namespace DevExpress.XtraPrinting
         private Font font = Control.DefaultFont;
         private List<Bitmap> pages;
 
-        public PrintableComponentLink() { }
-        public PrintableComponentLink(IContainer container) : this() { container?.Add(this); }
-        public PrintableComponentLink(PrintingSystemBase ps) : this() { PrintingSystemBase = ps; }
+        public PrintableComponentLink(IContainer container) { container?.Add(this); }
 
         public object Component { get; set; }
 
@@ -194,7 +178,7 @@ namespace DevExpress.XtraPrinting
             return position + chars;
         }
 
-        /// <summary>Prints the text on the printer picked in a print dialog (or the default one when owner is null).</summary>
+        /// <summary>Prints the text on the printer picked in a print dialog.</summary>
         internal void Print(IWin32Window owner)
         {
             using (var doc = Component is DevExpress.XtraRichEdit.RichEditControl rich ? rich.CreatePrintDocument()
@@ -203,9 +187,8 @@ namespace DevExpress.XtraPrinting
                 int position = 0;
                 if (!(Component is DevExpress.XtraRichEdit.RichEditControl))
                     doc.PrintPage += (s, e) => { position = DrawPage(e.Graphics, e.MarginBounds, position); e.HasMorePages = position < text.Length; };
-                if (owner != null)
-                    using (var dlg = new PrintDialog { Document = doc, UseEXDialog = true })
-                        if (dlg.ShowDialog(owner) != DialogResult.OK) return;
+                using (var dlg = new PrintDialog { Document = doc, UseEXDialog = true })
+                    if (dlg.ShowDialog(owner) != DialogResult.OK) return;
                 doc.Print();
             }
         }

@@ -1,6 +1,6 @@
 // Stands in for DevExpress.XtraTab: a tab control (WinForms TabControl) whose TabPages list keeps every page, shown or
 // hidden, in its place; a hidden page (PageVisible False) is taken out of the WinForms tabs and put back where it was.
-// SelectedPageChanged reports the new and previous page.
+// SelectedPageChanged reports the new page.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -14,8 +14,7 @@ namespace DevExpress.XtraTab
 {
     public class TabPageChangedEventArgs : EventArgs
     {
-        public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
-        public XtraTabPage PrevPage { get; }
+        public TabPageChangedEventArgs(XtraTabPage page) { Page = page; }
         public XtraTabPage Page { get; }
     }
 
@@ -28,7 +27,6 @@ namespace DevExpress.XtraTab
         public AppearanceObject HeaderActive { get; } = new AppearanceObject();
         public AppearanceObject HeaderDisabled { get; } = new AppearanceObject();
         public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject();
-        public AppearanceObject PageClient { get; } = new AppearanceObject();
     }
 
     /// <summary>The animation setting used when the page changes (kept only).</summary>
@@ -47,8 +45,6 @@ namespace DevExpress.XtraTab
 
         public int Count => pages.Count;
         public XtraTabPage this[int index] => pages[index];
-        public int IndexOf(XtraTabPage page) => pages.IndexOf(page);
-        public bool Contains(XtraTabPage page) => pages.Contains(page);
 
         public XtraTabPage Add(XtraTabPage page)
         {
@@ -58,18 +54,7 @@ namespace DevExpress.XtraTab
             return page;
         }
 
-        public XtraTabPage Add(string text) => Add(new XtraTabPage { Text = text });
-
         public void AddRange(XtraTabPage[] newPages) { foreach (var p in newPages) Add(p); }
-
-        public void Remove(XtraTabPage page)
-        {
-            if (!pages.Remove(page)) return;
-            owner.TakeOut(page);
-            page.Owner = null;
-        }
-
-        public void RemoveAt(int index) => Remove(pages[index]);
 
         public IEnumerator GetEnumerator() => pages.GetEnumerator();
 
@@ -120,9 +105,8 @@ namespace DevExpress.XtraTab
         {
             var page = SelectedTabPage;
             if (reshowing || initializing || page == previous) return;
-            var prev = previous;
             previous = page;
-            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, page));
+            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(page));
         }
 
         /// <summary>Puts a page among the WinForms tabs, or takes it out, as its PageVisible says.</summary>
