@@ -250,16 +250,6 @@ namespace DevExpress.XtraNavBar
             }
         }
 
-        /// <summary>The large image of a group (from an image collection or an image list).</summary>
-        private Image LargeImage(NavBarGroup g)
-        {
-            int i = g.LargeImageIndex;
-            if (i < 0) return null;
-            if (LargeImages is ImageCollection ic && i < ic.Images.Count) return ic.Images[i];
-            if (LargeImages is ImageList il && i < il.Images.Count) return il.Images[i];
-            return null;
-        }
-
         private static AppearanceObject Pick(params AppearanceObject[] states) => states.FirstOrDefault(a => a.HasFont || a.HasForeColor) ?? states[states.Length - 1];
 
         protected override void OnPaint(PaintEventArgs e)
@@ -279,7 +269,7 @@ namespace DevExpress.XtraNavBar
                         g.FillRectangle(b, r.Bounds);
                     g.DrawLine(SystemPens.ControlDark, r.Bounds.Left, r.Bounds.Bottom - 1, r.Bounds.Right, r.Bounds.Bottom - 1);
                     int x = 6;
-                    var img = LargeImage(r.Group);
+                    var img = ImageSource.Get(LargeImages, r.Group.LargeImageIndex);
                     if (img != null)
                     {
                         int s = r.Bounds.Height - 6;
