@@ -108,7 +108,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 case DocumentUnit.Millimeter: return 25.4f / 72f;
                 case DocumentUnit.Centimeter: return 2.54f / 72f;
                 case DocumentUnit.Point: return 1f;
-                default: return DevExpress.Office.Utils.Units.DocumentsPerInch / 72f;
+                default: return 300f / 72f;                      // documents: 300 to the inch
             }
         }
         internal static float ToPt(float v, DocumentUnit u) => v / PerPoint(u);
