@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The accessories screen: style lists, option pages and the three drawings (CAD1 the patterns, CAD2/CAD3 the
 ''' front and back sketches). ShowForm binds its controls into the shared globals
@@ -8,20 +6,7 @@ Imports System.Reflection
 Public Class frmAccessories
 
     Private Sub frmAccessories_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Try
-            SetFormControls(Me)
-            gsHelpFlag = Me.Name
-            ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
-            ' its sketches into CAD2/CAD3, as each option change drafts it again.
-            ' A style opened here without the designer starts at the screen's main pieces.
-            If giComponentFlag = 0 Then giComponentFlag = modEnumerations.Components.Torso
-            LoadDrawingSymbolFiles()
-            GetStretchReduction()
-            UpdateStyle()
-        Catch ex As Exception
-            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
-            GeneralError(sProcName, ex)
-        End Try
+        frmSlopers.LoadGarmentScreen(Me, False, modEnumerations.Components.Torso)
     End Sub
 
     Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) _

@@ -8,21 +8,7 @@ Imports System.Reflection
 Public Class frmSlopers
 
     Private Sub frmSlopers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Try
-            SetFormControls(Me)
-            frmSlopers.WireOptionButtons(Me)
-            gsHelpFlag = Me.Name
-            ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
-            ' its sketches into CAD2/CAD3, as each option change drafts it again.
-            ' A style opened here without the designer starts at the screen's main pieces.
-            If giComponentFlag = 0 Then giComponentFlag = modEnumerations.Components.Torso
-            LoadDrawingSymbolFiles()
-            GetStretchReduction()
-            UpdateStyle()
-        Catch ex As Exception
-            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
-            GeneralError(sProcName, ex)
-        End Try
+        frmSlopers.LoadGarmentScreen(Me, True, modEnumerations.Components.Torso)
     End Sub
 
     Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) _
@@ -83,6 +69,27 @@ Public Class frmSlopers
     End Sub
 
 #Region "Shared by the garment screens"
+
+    ''' <summary>
+    ''' A garment screen's Load (bOptionButtons: it has option buttons to bind; iComponent: the pieces it starts at).
+    ''' </summary>
+    Friend Shared Sub LoadGarmentScreen(ByVal frm As Form, ByVal bOptionButtons As Boolean, ByVal iComponent As Integer)
+        Try
+            SetFormControls(frm)
+            If bOptionButtons Then WireOptionButtons(frm)
+            gsHelpFlag = frm.Name
+            ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
+            ' its sketches into CAD2/CAD3, as each option change drafts it again.
+            ' A style opened here without the designer starts at the screen's main pieces.
+            If giComponentFlag = 0 Then giComponentFlag = iComponent
+            LoadDrawingSymbolFiles()
+            GetStretchReduction()
+            UpdateStyle()
+        Catch ex As Exception
+            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
 
     ''' <summary>
     ''' True while a value is being applied, so the combos and spinners that the redraft refills do not
@@ -330,10 +337,7 @@ Public Class frmSlopers
         Dim seUpDown As DevExpress.XtraEditors.SpinEdit = DirectCast(frm.Controls.Find("se" & sPart & "UpDown", True)(0), DevExpress.XtraEditors.SpinEdit)
         Dim seLeftRight As DevExpress.XtraEditors.SpinEdit = DirectCast(frm.Controls.Find("se" & sPart & "LeftRight", True)(0), DevExpress.XtraEditors.SpinEdit)
         Select Case sPart
-            Case "FNeck"
-                seUpDown.Value = CDec(udtDefault.FNeckHeight)
-                seLeftRight.Value = CDec(udtDefault.FNeckWidth)
-            Case "BNeck"
+            Case "FNeck", "BNeck"
                 seUpDown.Value = CDec(udtDefault.FNeckHeight)
                 seLeftRight.Value = CDec(udtDefault.FNeckWidth)
             Case "FArm"

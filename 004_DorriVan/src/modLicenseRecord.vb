@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports System.Data.SqlServerCe
-
 ''' <summary>
 ''' The licence record: the edition's .ini beside the program is a database whose Settings table
 ''' holds one row per program (LicenseID, Password), as in 003/005. The first-launch flag comes from
@@ -23,12 +21,7 @@ Module modLicenseRecord
     ''' The program's row of the licence database, or Nothing.
     ''' </summary>
     Private Function LicenseRow() As DataRow
-        Dim dt As New DataTable
-        Using oCn As New SqlCeConnection(LicenseData())
-            Dim oDa As New SqlCeDataAdapter("SELECT * FROM Settings WHERE Program = @Program", oCn)
-            oDa.SelectCommand.Parameters.AddWithValue("@Program", If(udtGlobal.Program, ""))
-            oDa.Fill(dt)
-        End Using
+        Dim dt As DataTable = SelectRows(LicenseData(), "SELECT * FROM Settings WHERE Program = @Program", Params("Program", udtGlobal.Program))
         If dt.Rows.Count = 0 Then Return Nothing
         Return dt.Rows(0)
     End Function
@@ -91,13 +84,9 @@ Module modLicenseRecord
     ''' Reads Config.LaunchInstance of the charts database.
     ''' </summary>
     Private Sub LoadLaunchInstance()
-        Dim dt As New DataTable
-        Using oCn As New SqlCeConnection(gsChartsData)
-            Dim oDa As New SqlCeDataAdapter("SELECT * FROM Config WHERE ID = 0", oCn)
-            oDa.Fill(dt)
-        End Using
-        If dt.Rows.Count <> 0 AndAlso dt.Columns.Contains("LaunchInstance") AndAlso Not IsDBNull(dt.Rows(0).Item("LaunchInstance")) Then
-            udtGlobal.LaunchInstance = CBool(dt.Rows(0).Item("LaunchInstance"))
+        Dim r As DataRow = FirstRow("Config")
+        If r IsNot Nothing AndAlso r.Table.Columns.Contains("LaunchInstance") AndAlso Not IsDBNull(r.Item("LaunchInstance")) Then
+            udtGlobal.LaunchInstance = CBool(r.Item("LaunchInstance"))
         End If
     End Sub
 

@@ -12,7 +12,7 @@ Module modMeasuresDB
     'udtNotes fields that are program settings, not part of a chart
     Private ReadOnly sNoteSettings() As String = {"NoteN"}
 
-    Private Function ChartKeys() As Dictionary(Of String, Object)
+    Friend Function ChartKeys() As Dictionary(Of String, Object)
         Return Params("FirstName", gsFirstName, "LastName", gsLastName)
     End Function
 

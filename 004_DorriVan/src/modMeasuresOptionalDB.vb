@@ -10,10 +10,6 @@ Module modMeasuresOptionalDB
     Private ReadOnly sDefaultCaptions() As String = {"DMeasText1", "DMeasText2", "DMeasText3", "DMeasText4", "DMeasText5",
                                                       "DMeasText6", "DMeasText7", "DMeasText8", "DMeasText9", "DMeasText10"}
 
-    Private Function ChartKeys() As Dictionary(Of String, Object)
-        Return Params("FirstName", gsFirstName, "LastName", gsLastName)
-    End Function
-
     Private Function OptionalValues() As Dictionary(Of String, Object)
         Dim oValues As Dictionary(Of String, Object) = RecordValues(udtOptionalChart, sDefaultCaptions)
         oValues("FirstName") = If(gsFirstName, "")

@@ -1,6 +1,5 @@
 Option Explicit On
 
-Imports System.Data.SqlServerCe
 Imports System.IO
 Imports System.Reflection
 
@@ -135,12 +134,8 @@ Module modSettings
     ''' <summary>
     ''' The first row of a table of the charts database, or Nothing when it has none.
     ''' </summary>
-    Private Function FirstRow(ByVal sTable As String) As DataRow
-        Dim dt As New DataTable
-        Using oCn As New SqlCeConnection(gsChartsData)
-            Dim oDa As New SqlCeDataAdapter("SELECT * FROM " & sTable & " WHERE ID = 0", oCn)
-            oDa.Fill(dt)
-        End Using
+    Friend Function FirstRow(ByVal sTable As String) As DataRow
+        Dim dt As DataTable = SelectRows(gsChartsData, "SELECT * FROM " & sTable & " WHERE ID = 0", Nothing)
         If dt.Rows.Count = 0 Then Return Nothing
         Return dt.Rows(0)
     End Function
@@ -222,14 +217,6 @@ Module modSettings
     End Sub
 
     ''' <summary>
-    ''' Writes the values into the row ID = 0 of a table of the charts database (columns the table
-    ''' has not got are left out).
-    ''' </summary>
-    Private Sub UpdateRow(ByVal sTable As String, ByVal oValues As Dictionary(Of String, Object))
-        UpdateRecord(gsChartsData, sTable, oValues, Params("ID", 0))
-    End Sub
-
-    ''' <summary>
     ''' Writes the program settings back into the Settings row.
     ''' </summary>
     Friend Sub UpdateSettings()
@@ -241,7 +228,7 @@ Module modSettings
             WriteFields(udtPrint, sPrintFields, oValues)
             WriteFields(udtText, sTextFields, oValues)
             WriteFields(udtNotes, sNotesFields, oValues)
-            UpdateRow("Settings", oValues)
+            UpdateRecord(gsChartsData, "Settings", oValues, Params("ID", 0))
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
@@ -269,7 +256,7 @@ Module modSettings
             End With
             WriteFields(udtReminders, sReminderFields, oValues)
             WriteFields(udtOptionalChart, sOptionalChartFields, oValues)
-            UpdateRow("Config", oValues)
+            UpdateRecord(gsChartsData, "Config", oValues, Params("ID", 0))
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -34,9 +34,7 @@ Module modStyleRecordsDB
     End Function
 
     Private Function StyleOptionValues() As Dictionary(Of String, Object)
-        Dim oValues As Dictionary(Of String, Object) = RecordValues(udtStyle, sStyleKeyFields)
-        oValues("StyleName") = If(udtStyle.StyleName, "")
-        oValues("GarmentType") = giGarmentType
+        Dim oValues As Dictionary(Of String, Object) = KeyedValues(udtStyle)
         oValues("Active") = udtStyle.StyleActive
         Return oValues
     End Function
@@ -146,10 +144,8 @@ Module modStyleRecordsDB
     ''' </summary>
     Friend Function GetSELastSavedFile() As String
         Try
-            Dim dt As DataTable = SelectRows(gsChartsData, "SELECT * FROM Config WHERE ID = 0", Nothing)
-            If dt.Rows.Count > 0 AndAlso dt.Columns.Contains("SELastSavedFile1") AndAlso Not IsDBNull(dt.Rows(0).Item("SELastSavedFile1")) Then
-                Return CStr(dt.Rows(0).Item("SELastSavedFile1"))
-            End If
+            Dim r As DataRow = FirstRow("Config")
+            If r IsNot Nothing AndAlso r.Table.Columns.Contains("SELastSavedFile1") AndAlso Not IsDBNull(r.Item("SELastSavedFile1")) Then Return CStr(r.Item("SELastSavedFile1"))
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

@@ -34,7 +34,7 @@ Friend Class ListViewItemSorterClass
             Return oCulture.Name
         End Get
         Set(value As String)
-            oCulture = CultureInfo.GetCultureInfo(value)
+            oCulture = If(value = "iv", CultureInfo.InvariantCulture, CultureInfo.GetCultureInfo(value))
         End Set
     End Property
 
