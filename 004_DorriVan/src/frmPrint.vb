@@ -64,20 +64,12 @@ Public Class frmPrint
         PrintStyle()
     End Sub
 
-    Private Sub btnPrintSummary_Click(sender As Object, e As EventArgs) Handles btnPrintSummary.Click
+    Private Sub PrintButtons_Click(sender As Object, e As EventArgs) Handles btnPrintSummary.Click, btnPrintGuideSheet.Click
         If Not gbRetailMode Then
             CustomBox("This program is running in evaluation mode.  Printing has been disabled.", 1)
             Exit Sub
         End If
-        PrintRTFDocument(True, ctrlPrintLink)
-    End Sub
-
-    Private Sub btnPrintGuideSheet_Click(sender As Object, e As EventArgs) Handles btnPrintGuideSheet.Click
-        If Not gbRetailMode Then
-            CustomBox("This program is running in evaluation mode.  Printing has been disabled.", 1)
-            Exit Sub
-        End If
-        PrintRTFDocument(True, ctrlGSPrintLink)
+        PrintRTFDocument(True, If(sender Is btnPrintSummary, ctrlPrintLink, ctrlGSPrintLink))
     End Sub
 
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click

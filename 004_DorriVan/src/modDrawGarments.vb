@@ -36,12 +36,7 @@ Module modDrawGarments
     End Sub
 
     Friend Sub DrawJacket()
-        Try
-            StartBody()
-            DrawUpperStyle()
-        Catch ex As Exception
-            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
-        End Try
+        DrawShirt()
     End Sub
 
     ''' <summary>
@@ -704,7 +699,7 @@ Module modDrawGarments
     End Sub
 
     Friend Sub GetJacketDrawing()
-        PlaceTechDrawing(UpperFrontSymbols(), UpperBackSymbols())
+        GetShirtDrawing()
     End Sub
 
     Friend Sub GetJumpsuitDrawing()
