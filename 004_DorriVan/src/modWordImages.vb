@@ -110,7 +110,6 @@ Module modWordImages
     ''' </summary>
     Friend Sub SaveStyleTechDrawings()
         Dim sPath As String = GetFilePathForSummaries(giGarmentType) & "\Images\"
-        If Not Directory.Exists(sPath) Then Directory.CreateDirectory(sPath)
         SaveTechDrawings(sPath & udtStyle.StyleName & "_Front.png", sPath & udtStyle.StyleName & "_Back.png")
     End Sub
 
