@@ -13,6 +13,7 @@ Public Class frmSelectStripe
             Exit Sub
         End If
         udtStripe.StripePlaidName = Trim(lstStripes.Text)
+        Me.DialogResult = DialogResult.OK
         Me.Dispose()
     End Sub
 

@@ -283,9 +283,14 @@ Module modCommands
                             ' Stripes are drawn only when the layer is empty, so turning the
                             ' display on twice does not duplicate them.
                             If gActiveCAD.GetLayerHasData(41) = False Then
-                                frmSelectStripe.ShowDialog()
-                                ShowStripePlaidOnLayout()
-                                gActiveCAD.RedrawTool()
+                                If frmSelectStripe.ShowDialog() = DialogResult.OK Then
+                                    ShowStripePlaidOnLayout()
+                                    gActiveCAD.RedrawTool()
+                                Else
+                                    ' Cancel: nothing is drawn, so the stripes stay hidden.
+                                    gbShowStripePlaid = False
+                                    frmYardage.btnShowStripes.Glyph = My.Resources.HideStripe
+                                End If
                             End If
                     End Select
                     gActiveCAD.SetLayerLock(41, True)

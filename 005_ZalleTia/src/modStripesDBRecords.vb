@@ -752,6 +752,7 @@ CheckStripesInputExit:
             dRotateAngle = DEG2RAD(90)
             bFilterSet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
+            gActiveCAD.DeSelectAll()
             bFilterSet = gActiveCAD.SelectAll()
 
             pVertUL.X = 0

@@ -267,6 +267,7 @@ Public Class JobTests
         Sql(ChartsDB, "INSERT INTO Stripes (StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Plaid', 10, 10, 1, 1, 5, -65536, 5, -16776961);")
         RunOnUiThread(Sub()
                           Using drv As New FormDriver
+                              LoadControlArrays()
                               StartProgram()
                               AddPiece(Main.CAD1, 0, 20, 20, 8)
                               SetUpLayout(drv, 40, 50)

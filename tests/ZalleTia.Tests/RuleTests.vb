@@ -125,6 +125,66 @@ Public Class RuleTests
         Assert.Equal("0", Sql(ChartsDB, "SELECT COUNT(*) FROM Stripes;"))
     End Sub
 
+    ' Show Stripe/Plaid turns and moves only the stripes: a piece left selected stays where it is.
+    <Fact>
+    Public Sub ShowStripes_SelectedPiece_StaysInPlace()
+        Reset()
+        Sql(ChartsDB, "INSERT INTO Stripes (StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Plaid', 10, 10, 1, 1, 5, -65536, 5, -16776961);")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              LoadControlArrays()
+                              StartProgram()
+                              AddPiece(Main.CAD1, 1, -2, 20, 8)
+                              SetUpLayout(drv, 40, 50)
+                              Dim hPiece As Integer = Entities(Main.CAD1).First(Function(x) x.Kind = 14).Handle
+                              Main.CAD1.SetSelected(hPiece, True)
+                              drv.OnForm(Of ZalleTia.frmSelectStripe)(Sub(f)
+                                                                          f.lstStripes.SelectedIndex = 0
+                                                                          f.btnOK.PerformClick()
+                                                                      End Sub)
+                              Main.btnShowStripes.PerformClick()
+                              Assert.True(Main.CAD1.GetLayerHasData(41))
+                              Dim x0, y0, x1, y1 As Double
+                              Assert.Equal({hPiece}, Entities(Main.CAD1).Where(Function(x) x.Kind = 14).Select(Function(x) x.Handle))
+                              Main.CAD1.GetEntityExtents(hPiece, x0, y0, x1, y1)
+                              Assert.Equal({1.0, -10.0, 21.0, -2.0}, {x0, y0, x1, y1})
+                              Assert.Equal(0, Main.CAD1.GetSymAngle(hPiece))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Cancel in Select Stripe/Plaid leaves the layout as it was: nothing drawn, no error logged.
+    <Fact>
+    Public Sub ShowStripes_Cancel_LeavesTheLayoutAlone()
+        Reset()
+        Sql(ChartsDB, "INSERT INTO Stripes (StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Plaid', 10, 10, 1, 1, 5, -65536, 5, -16776961);")
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              LoadControlArrays()
+                              StartProgram()
+                              AddPiece(Main.CAD1, 1, -2, 20, 8)
+                              SetUpLayout(drv, 40, 50)
+                              Dim oBefore = Entities(Main.CAD1)
+                              drv.OnForm(Of ZalleTia.frmSelectStripe)(Sub(f) f.btnCancel.PerformClick())
+                              Main.btnShowStripes.PerformClick()
+                              Assert.Equal(oBefore, Entities(Main.CAD1))
+                              Assert.False(gbShowStripePlaid)
+                              Assert.Empty(drv.Messages)
+                          End Using
+                      End Sub)
+        Assert.False(File.Exists(Path.Combine(SystemPath, "error.txt")))
+    End Sub
+
+    ' The build makes the folders the program reads and writes beside the exe: the open window's
+    ' backup list, the thumbnails Save As writes, undo snapshots, print copies and help pages.
+    <Fact>
+    Public Sub Build_MakesTheFoldersTheProgramUses()
+        Dim sOut As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "out")
+        For Each sFolder In {"Layouts\BackUp", "Layouts\Images", "Contents\Undo", "Contents\Reprints\YC", "Contents\HTML"}
+            Assert.True(Directory.Exists(Path.Combine(sOut, sFolder.Replace("\"c, Path.DirectorySeparatorChar))), sFolder)
+        Next
+    End Sub
+
     ' The recent list of the open window shows only the recent files that still exist.
     <Fact>
     Public Sub RecentFiles_MissingFile_IsNotListed()
