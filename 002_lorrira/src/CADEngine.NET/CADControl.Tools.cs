@@ -17,6 +17,7 @@ namespace CADEngine.NET
         internal const int IdUserTool = 2245;
         internal const int IdLinDim = 2218;
         internal const int IdZoomWindow = 2273;
+        internal const int IdMove = 2139;
 
         /// <summary>One running tool: what it has collected and what it does with it.</summary>
         internal class ControlTool
@@ -56,7 +57,7 @@ namespace CADEngine.NET
                         { 2120, LineTool }, { 2040, ContinuousLineTool }, { 2031, CurveTool },
                         { 2039, ParabolaTool }, { 2004, ArcTool }, { 2033, CircleTool },
                         { 2192, RectangleTool }, { 2181, PointTool }, { 2218, LinDimTool },
-                        { 2020, BreakEntityTool }, { 2110, TrimTool }, { 2135, MovePointTool },
+                        { 2020, BreakEntityTool }, { 2110, TrimTool }, { 2135, MovePointTool }, { IdMove, MoveTool },
                         { 2194, RotateTool }, { 2035, CopyTool }, { 2195, RadialCopyTool },
                         { 2032, ChamferTool }, { 2136, MeasureDistanceTool }, { 2130, MeasureAngleTool },
                         { 2070, EraseTool }, { 2071, ExplodeTool }, { 2212, SelectCrossingTool },
@@ -370,6 +371,16 @@ namespace CADEngine.NET
                     int idx = NearestHostPointIndex(t.Picks[0], t.Points[0]);
                     if (idx >= 0 && SetPoint(t.Picks[0], idx, t.Points[1].x, t.Points[1].y)) OnDrawingModified();
                 }
+            });
+        }
+
+        /// <summary>Moves the selection: base point, then where it goes.</summary>
+        internal void MoveTool()
+        {
+            StartTool(new ControlTool
+            {
+                Id = IdMove, Clicks = 2,
+                OnDone = t => MoveSelected(t.Points[0].x, t.Points[0].y, t.Points[1].x, t.Points[1].y)
             });
         }
 

@@ -38,6 +38,11 @@ namespace CADEngine.NET
         private int m_IgnoreMouseMessages;
         private Point2D m_LastMouseWorld = new Point2D(0, 0);
 
+        // A press on the selection with no tool running: where it was (world, screen) and whether it is a drag yet.
+        private Point2D m_DragFrom;
+        private Point m_DragPress;
+        private bool m_Dragging;
+
         public CADControl()
         {
             SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer |
@@ -245,6 +250,11 @@ namespace CADEngine.NET
                 LineWidthScale = 1.0f
             };
             RenderDrawing(g, ro);
+            if (m_Dragging)
+            {
+                lorrira.Matrix M = new lorrira.Matrix().Translate(m_LastMouseWorld.x - m_DragFrom.x, m_LastMouseWorld.y - m_DragFrom.y);
+                foreach (Entity d in SelectedEntities()) DrawEntity(g, d, M, ro, true, 0);
+            }
             if (!m_PreviewMode) DrawToolFeedback(g);
             m_DB.m_DrawingModified = false;
         }
@@ -277,6 +287,14 @@ namespace CADEngine.NET
             if (e.Button == MouseButtons.Left)
             {
                 Point2D p = SnapPoint(ScreenToWorld(e.X, e.Y));
+                // With no tool running, a press on the selection may be a drag: its pick waits for the release.
+                Entity hit = m_Tool == null ? EntityAt(p) : null;
+                if (hit != null && hit.IsSelected())
+                {
+                    m_DragFrom = p;
+                    m_DragPress = e.Location;
+                    return;
+                }
                 ToolClick(p, ModifierKeys);
             }
             else if (e.Button == MouseButtons.Right)
@@ -289,7 +307,24 @@ namespace CADEngine.NET
         {
             base.OnMouseMove(e);
             m_LastMouseWorld = ScreenToWorld(e.X, e.Y);
-            if (m_Tool != null && m_Tool.Points.Count > 0) Invalidate();
+            if (m_DragFrom != null && (Math.Abs(e.X - m_DragPress.X) > 3 || Math.Abs(e.Y - m_DragPress.Y) > 3)) m_Dragging = true;
+            if (m_Dragging || (m_Tool != null && m_Tool.Points.Count > 0)) Invalidate();
+        }
+
+        /// <summary>
+        /// The release of a press on the selection: after a drag the selection is moved by it
+        /// and the move completes as the move tool's (2139) does; without one it is the pick.
+        /// </summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            if (m_DragFrom == null || e.Button != MouseButtons.Left) return;
+            Point2D from = m_DragFrom, to = ScreenToWorld(e.X, e.Y);
+            bool drag = m_Dragging;
+            m_DragFrom = null;
+            m_Dragging = false;
+            if (!drag) ToolClick(from, ModifierKeys);
+            else if (MoveSelected(from.x, from.y, to.x, to.y)) ToolComplete?.Invoke(IdMove);
         }
 
         protected override void OnMouseWheel(MouseEventArgs e)
@@ -317,6 +352,20 @@ namespace CADEngine.NET
             return base.IsInputKey(keyData);
         }
 
+        /// <summary>
+        /// The characters of a typed command or number are the control's own, so the form does not
+        /// take them as menu mnemonics while the drawing has the focus.
+        /// </summary>
+        protected override bool IsInputChar(char charCode)
+        {
+            return IsCommandChar(charCode) || base.IsInputChar(charCode);
+        }
+
+        private static bool IsCommandChar(char c)
+        {
+            return char.IsLetterOrDigit(c) || c == '.' || c == ',' || c == '-';
+        }
+
         protected override void OnKeyDown(KeyEventArgs e)
         {
             base.OnKeyDown(e);
@@ -327,7 +376,7 @@ namespace CADEngine.NET
         {
             base.OnKeyPress(e);
             char c = e.KeyChar;
-            if (char.IsLetterOrDigit(c) || c == '.' || c == ',' || c == '-')
+            if (IsCommandChar(c))
             {
                 TypeChar(c);
                 e.Handled = true;
@@ -383,6 +432,8 @@ namespace CADEngine.NET
                 int id = m_CmdMgr.FindIDByCmdName(cmd);
                 m_CommandLine = "";
                 NewCommandLine?.Invoke();
+                // A command typed in full came from no menu: no click is skipped for it.
+                m_IgnoreMouseMessages = 0;
                 if (id != 0) RunCommand(id);
             }
         }
@@ -396,7 +447,8 @@ namespace CADEngine.NET
             if (m_InterceptCommand)
             {
                 NewCommand?.Invoke(id);
-                return;
+                // The hosts only record a move and leave it to the control's own tool.
+                if (id != IdMove) return;
             }
             Action start;
             if (m_BuiltInTools.TryGetValue(id, out start)) start();
@@ -447,6 +499,8 @@ namespace CADEngine.NET
                 else SetDirectDistancePoint(x);
             }
             NewCommandLine?.Invoke();
+            // A typed entry sent with Enter came from no menu: the next click counts.
+            m_IgnoreMouseMessages = 0;
         }
 
         public void SetIgnoreNextMouseMessage(int count)
