@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.IO;
 using System.Linq;
+using System.Windows.Forms;
 using CADEngine.NET;
 using Xunit;
 
@@ -312,6 +313,166 @@ namespace lorrira.Tests
             cad.ProcessEnterKey();
             cad.ProcessKey(System.Windows.Forms.Keys.Escape);
             Assert.Equal(new[] { "command 2273", "xy 2,3", "escape" }, events.ToArray());
+        }
+
+        /// <summary>The control with the user's keys and mouse at drawing points, as the form's message loop hands them on.</summary>
+        private class UserCad : CADControl
+        {
+            public UserCad() { Size = new Size(400, 300); }
+
+            /// <summary>A typed character: the form's dialog-char (mnemonic) pass first, then the control's own handling when not taken.</summary>
+            public bool Type(char c, bool alt = false)
+            {
+                Message m = Message.Create(Handle, alt ? 0x0106 : 0x0102, (IntPtr)c, IntPtr.Zero);   // WM_SYSCHAR / WM_CHAR
+                if (PreProcessMessage(ref m)) return false;
+                WndProc(ref m);
+                return true;
+            }
+
+            private MouseEventArgs At(double x, double y)
+            {
+                PointF s = WorldToScreen(x, y);
+                return new MouseEventArgs(MouseButtons.Left, 1, (int)Math.Round(s.X), (int)Math.Round(s.Y), 0);
+            }
+
+            public void Click(double x, double y)
+            {
+                OnMouseDown(At(x, y));
+                OnMouseUp(At(x, y));
+            }
+
+            public void Drag(double x0, double y0, double x1, double y1)
+            {
+                OnMouseDown(At(x0, y0));
+                OnMouseMove(At(x1, y1));
+                OnMouseUp(At(x1, y1));
+            }
+        }
+
+        private static void AssertLine(CADControl cad, int h, double x0, double y0, double x1, double y1)
+        {
+            double ax = 0, ay = 0, bx = 0, by = 0;
+            Assert.True(cad.GetPoint(h, 0, ref ax, ref ay));
+            Assert.True(cad.GetPoint(h, 1, ref bx, ref by));
+            Assert.Equal(new[] { x0, y0, x1, y1 }, new[] { ax, ay, bx, by });
+        }
+
+        [Fact]
+        public void TypedLetters_ReachTheDrawing_NotTheMenuMnemonics()
+        {
+            using (Form f = new Form { ClientSize = new Size(400, 330) })
+            {
+                MenuStrip menu = new MenuStrip();
+                ToolStripMenuItem create = new ToolStripMenuItem("&Create");
+                create.DropDownItems.Add("Circle");
+                menu.Items.Add(create);
+                UserCad cad = new UserCad { Dock = DockStyle.Fill };
+                f.Controls.Add(cad);
+                f.Controls.Add(menu);
+                f.MainMenuStrip = menu;
+                f.Show();
+                cad.Focus();
+
+                Assert.True(cad.Type('c'));
+                Assert.True(cad.Type('i'));
+                Assert.False(create.DropDown.Visible);
+                Assert.Equal(2033, cad.GetCurrentToolId());    // CI: the circle tool
+                Assert.False(cad.Type('c', alt: true));        // Alt and the letter is the menu's
+                f.Close();
+            }
+        }
+
+        /// <summary>
+        /// The host's command-line handler as the pattern editor writes it: a command line that
+        /// differs from its upper-cased label asks the control to skip the next click.
+        /// </summary>
+        [Fact]
+        public void FirstClickAfterATypedCommand_Counts_AMenuPickStillSkipsItsClick()
+        {
+            UserCad cad = new UserCad();
+            string label = "";
+            cad.NewCommandLine += () =>
+            {
+                string line = cad.GetCommandLine();
+                if (line != label) cad.SetIgnoreNextMouseMessage(1);
+                if (line != "") label = line.ToUpper();
+            };
+            cad.NewCommand += id => { if (id == 2120) { cad.LineTool(); label = "Line: click the first point."; } };
+            cad.EnterKey += () => { cad.ProcessEnterKey(); label = ""; };
+            cad.InterceptCommand(true);
+
+            cad.TypeChar('l');
+            cad.TypeChar('i');
+            cad.ProcessKey(Keys.Enter);
+            cad.Click(2, 8);
+            cad.Click(6, 8);
+            AssertLine(cad, LastHandle(cad), 2, 8, 6, 8);
+
+            // Typed text left on the command line when a command is picked from a menu: the host
+            // clears the line (as it does when the pick closes its docker) and the click is skipped.
+            cad.TypeChar('l');
+            cad.ClearCommand();
+            cad.LineTool();
+            cad.Click(0, 0);
+            cad.Click(1, 1);
+            cad.Click(1, 0);
+            AssertLine(cad, LastHandle(cad), 1, 1, 1, 0);
+        }
+
+        [Fact]
+        public void DraggingTheSelection_MovesIt_OneUndoStep()
+        {
+            UserCad cad = new UserCad();
+            List<string> events = new List<string>();
+            cad.DrawingModified += () => events.Add("modified");
+            cad.ToolComplete += id => events.Add("complete " + id);
+            cad.AddLine(0, 0, 4, 0);
+            cad.AddLine(0, 2, 4, 2);
+            cad.SelectAll();
+
+            cad.Drag(2, 0, 5, 3);
+            Assert.Equal(new[] { "modified", "complete 2139" }, events.ToArray());
+            Assert.Equal(2, cad.GetSelectionCount());
+            int h = -1;
+            Assert.True(cad.FirstSelected(ref h));
+            AssertLine(cad, h, 3, 3, 7, 3);
+
+            cad.m_DB.Undo();
+            cad.PurgeErased();
+            AssertLine(cad, 0, 0, 0, 4, 0);
+            AssertLine(cad, 1, 0, 2, 4, 2);
+
+            // A press and release on the selection without a drag is a plain pick.
+            events.Clear();
+            cad.SelectAll();
+            cad.Click(2, 2);
+            Assert.Equal(1, cad.GetSelectionCount());
+            Assert.Empty(events);
+        }
+
+        [Fact]
+        public void TypedMove_ReachesTheHost_AndMovesTheSelectionFromABasePoint()
+        {
+            CADControl cad = NewCad();
+            List<string> events = new List<string>();
+            cad.NewCommand += id => events.Add("command " + id);
+            cad.ToolComplete += id => events.Add("complete " + id);
+            cad.DrawingModified += () => events.Add("modified");
+            cad.InterceptCommand(true);
+            cad.AddLine(0, 0, 2, 0);
+            cad.SelectAll();
+
+            cad.TypeChar('m');
+            cad.TypeChar('v');
+            Assert.Equal(2139, cad.GetCurrentToolId());
+            cad.SetXYPoint(1, 1);
+            cad.SetXYPoint(4, 5);
+            Assert.Equal(new[] { "command 2139", "modified", "complete 2139" }, events.ToArray());
+            int h = -1;
+            cad.PurgeErased();
+            Assert.True(cad.First(ref h));
+            AssertLine(cad, h, 3, 4, 5, 4);
+            Assert.False(cad.Next(ref h));                 // moved, not copied
         }
 
         [Fact]
