@@ -194,14 +194,14 @@ Partial Class frmDocker
         Me.fraDT.Controls.Add(Me.txtDT)
         Me.optDT0.Location = New System.Drawing.Point(10, 60)
         Me.optDT0.Name = "optDT0"
-        Me.optDT0.Properties.Caption = "Clockwise"
+        Me.optDT0.Properties.Caption = "Counter-clockwise"
         Me.optDT0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optDT0.Properties.RadioGroupIndex = 1
         Me.optDT0.Size = New System.Drawing.Size(200, 20)
         Me.fraDT.Controls.Add(Me.optDT0)
         Me.optDT1.Location = New System.Drawing.Point(10, 84)
         Me.optDT1.Name = "optDT1"
-        Me.optDT1.Properties.Caption = "Counter-clockwise"
+        Me.optDT1.Properties.Caption = "Clockwise"
         Me.optDT1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optDT1.Properties.RadioGroupIndex = 1
         Me.optDT1.Size = New System.Drawing.Size(200, 20)
@@ -595,14 +595,14 @@ Partial Class frmDocker
         Me.fraRU.Controls.Add(Me.txtRU)
         Me.optRU0.Location = New System.Drawing.Point(10, 60)
         Me.optRU0.Name = "optRU0"
-        Me.optRU0.Properties.Caption = "Clockwise"
+        Me.optRU0.Properties.Caption = "Counter-clockwise"
         Me.optRU0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRU0.Properties.RadioGroupIndex = 3
         Me.optRU0.Size = New System.Drawing.Size(200, 20)
         Me.fraRU.Controls.Add(Me.optRU0)
         Me.optRU1.Location = New System.Drawing.Point(10, 84)
         Me.optRU1.Name = "optRU1"
-        Me.optRU1.Properties.Caption = "Counter-clockwise"
+        Me.optRU1.Properties.Caption = "Clockwise"
         Me.optRU1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRU1.Properties.RadioGroupIndex = 3
         Me.optRU1.Size = New System.Drawing.Size(200, 20)
@@ -827,14 +827,14 @@ Partial Class frmDocker
         Me.fraSV.Controls.Add(Me.txtSV)
         Me.optSV0.Location = New System.Drawing.Point(10, 60)
         Me.optSV0.Name = "optSV0"
-        Me.optSV0.Properties.Caption = "Clockwise"
+        Me.optSV0.Properties.Caption = "Counter-clockwise"
         Me.optSV0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSV0.Properties.RadioGroupIndex = 5
         Me.optSV0.Size = New System.Drawing.Size(200, 20)
         Me.fraSV.Controls.Add(Me.optSV0)
         Me.optSV1.Location = New System.Drawing.Point(10, 84)
         Me.optSV1.Name = "optSV1"
-        Me.optSV1.Properties.Caption = "Counter-clockwise"
+        Me.optSV1.Properties.Caption = "Clockwise"
         Me.optSV1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSV1.Properties.RadioGroupIndex = 5
         Me.optSV1.Size = New System.Drawing.Size(200, 20)

@@ -314,6 +314,17 @@ Partial Friend Class frmPatterns
         ' Each key is appended to the current label text, so "12" followed by "5" gives "125".
         w = lblCmd.Text
         lblCmd.Text = w & sKey
+        ' The key goes to the CAD control's command line as a typed one does, so Enter enters it.
+        TypeToCAD(&H102, AscW(sKey))
+    End Sub
+
+    ''' <summary>
+    ''' Hands a key to the CAD control as the keyboard does: iMsg &amp;H102 (WM_CHAR) a character,
+    ''' reaching its KeyPress, or &amp;H100 (WM_KEYDOWN) a key, reaching its KeyDown.
+    ''' </summary>
+    Private Sub TypeToCAD(iMsg As Integer, iKey As Integer)
+        Dim m As Message = Message.Create(CAD1.Handle, iMsg, New IntPtr(iKey), IntPtr.Zero)
+        CAD1.WindowTarget.OnMessage(m)
     End Sub
 
     Private Sub btnHide_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnHide.ItemClick
@@ -405,7 +416,7 @@ Partial Friend Class frmPatterns
     ''' Escape keys do.
     ''' </summary>
     Private Sub btnEnter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnter.ItemClick
-        CAD1_EnterKey()
+        TypeToCAD(&H100, Keys.Enter)
     End Sub
 
     Private Sub btnSpace_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSpace.ItemClick

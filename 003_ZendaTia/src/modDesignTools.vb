@@ -77,9 +77,9 @@ Friend Module modDesignTools
 
     Try
 
-      If iSlashDirection = 0 Then 'clockwise
+      If iSlashDirection = 0 Then 'counterclockwise
         dhalfangle = CalcRotationAngle(dDistance)
-      ElseIf iSlashDirection = 1 Then 'counterclockwise
+      ElseIf iSlashDirection = 1 Then 'clockwise
         dhalfangle = CalcRotationAngle(dDistance)
         dhalfangle = -dhalfangle
       End If

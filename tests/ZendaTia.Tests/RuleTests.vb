@@ -114,6 +114,101 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub OpenWindow_ListsThePatternsFolderOnAFreshInstall()
+        Dim sFresh As String = Path.Combine(sDir, "Databases", "Fresh.sdf")
+        Sql(sFresh, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Databases", "PMT8Charts.sql")))
+        Ui.Run(Sub()
+                   ' The settings as a first start reads them: none in memory, the shipped row stored.
+                   Dim sCharts As String = gsChartsData
+                   Try
+                       gsChartsData = "Data Source=" & sFresh & ";Password=;"
+                       udtGlobal.LastOpenPath = String.Empty
+                       LoadSettings()
+                   Finally
+                       gsChartsData = sCharts
+                   End Try
+                   gActiveCAD.AddLine(0, 0, 1, 0)
+                   gActiveCAD.SaveLAS(sDir & "\Patterns\Cuff.las")
+                   gActiveCAD.ClearDrawing()
+                   gbRetailMode = True
+                   Dim lstShown As New List(Of String)
+                   Ui.WhenShown("frmOpen", Sub(f)
+                                               lstShown.AddRange(CType(f.Controls("lstFiles"), ListBox).Items.Cast(Of String)())
+                                               CType(f.Controls("btnCancel"), IButtonControl).PerformClick()
+                                           End Sub)
+                   F.frmPatterns.btnOpen.PerformClick()
+                   Assert.Contains("Cuff.las", lstShown)
+               End Sub)
+        File.Delete(sFresh)
+    End Sub
+
+    <Fact>
+    Public Sub DirectionOptions_TurnTheWayTheirCaptionsSay()
+        ' A dart transfer with each option: the far line's start (20, 0) turns a quarter turn about
+        ' the dart point (0, 0), below the x axis clockwise, above it counter-clockwise.
+        For Each sCaption As String In {"Clockwise", "Counter-clockwise"}
+            TestApp.Reset()
+            Ui.Run(Sub()
+                       gActiveCAD.AddLine(0, 0, 0, 10)
+                       gActiveCAD.AddLine(20, 0, 24, 0)
+                       F.frmPatterns.btnDartTransfer.PerformClick()
+                       CADMouseDown(0, 5)
+                       CADMouseDown(0, 0)
+                       CADMouseDown(10, 0)
+                       CADMouseDown(0, 10)
+                       F.frmDocker.cmdSE0.PerformClick()
+                       F.frmDocker.cmdSEApply.PerformClick()
+                       F.frmDocker.txtDT.Text = "100"
+                       F.frmDocker.fraDT.Controls.OfType(Of DevExpress.XtraEditors.CheckEdit)().Single(Function(o) o.Properties.Caption = sCaption).Checked = True
+                       F.frmDocker.cmdDTApply.PerformClick()
+                       Dim dY As Double = If(sCaption = "Clockwise", -20.0, 20.0)
+                       Assert.Contains(Entities(1), Function(h)
+                                                        Dim x0, y0 As Double
+                                                        gActiveCAD.GetPoint(h, 0, x0, y0)
+                                                        Return Math.Abs(x0) < 0.000001 AndAlso Math.Abs(y0 - dY) < 0.000001
+                                                    End Function)
+                   End Sub)
+        Next
+        ' Rotate by Units has the same options: clockwise the end (5, 0) goes below the x axis.
+        TestApp.Reset()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnRotateUnits.PerformClick()
+                   CADMouseDown(0, 0)
+                   CADMouseDown(5, 0)
+                   F.frmDocker.txtRU.Text = "5"
+                   F.frmDocker.fraRU.Controls.OfType(Of DevExpress.XtraEditors.CheckEdit)().Single(Function(o) o.Properties.Caption = "Clockwise").Checked = True
+                   F.frmDocker.cmdRUApply.PerformClick()
+                   Dim x1, y1 As Double
+                   gActiveCAD.GetPoint(Entities(1)(0), 1, x1, y1)
+                   Assert.True(y1 < 0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TouchPad_EnterEntersTheKeyedPointAndEndsTheContinuousLine()
+        Ui.Run(Sub()
+                   ' The continuous line tool, as its typed command CL starts it.
+                   glCurrUserTool = 2040
+                   TrackUndo()
+                   gActiveCAD.SetXYPoint(0, 0)
+                   F.frmPatterns.btn2.PerformClick()
+                   F.frmPatterns.btnComma.PerformClick()
+                   F.frmPatterns.btn5.PerformClick()
+                   F.frmPatterns.btnEnter.PerformClick()
+                   Dim x1, y1 As Double
+                   gActiveCAD.GetPoint(Entities(1).Single(), 1, x1, y1)
+                   Assert.Equal(2.0, x1, 6)
+                   Assert.Equal(5.0, y1, 6)
+                   ' Enter with nothing keyed ends the tool, as the Enter key does.
+                   F.frmPatterns.btnEnter.PerformClick()
+                   Assert.Equal(0, gActiveCAD.GetCurrentToolId())
+                   Assert.Equal(0, glCurrUserTool)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Escape_ClosesTheUserStylesWindow()
         Ui.Run(Sub()
                    F.frmPatterns.btnStyles.PerformClick()
