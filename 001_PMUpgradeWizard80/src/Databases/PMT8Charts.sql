@@ -133,7 +133,7 @@ CREATE TABLE Settings (
   NoteText9 NVARCHAR(255) COLLATE NOCASE NULL,
   NoteText10 NVARCHAR(255) COLLATE NOCASE NULL
 );
-INSERT INTO Settings (ID, Upgraded, PrintSquare, Units, Skin, UnGroup, ShowSuperTips, OpenPE, OpenYC, AllToBlack, PrintMarks, PrintMarkStyle, LineWidth, ObjLineWidth, ObjLineStyle, ObjLineColor, DefaultUserStyle, PEFontName, PETextHeight, PETextAngle, PETextColor, PEWindowState, ResetPEToolbar, Rotate, LastUpdate, LastSavePath, LastOpenPath, OpenStyleName, IsLayout, YCFontName, YCTextHeight, YCTextAngle, YCTextColor, YCWindowState, InterfaceStyle, ShowSloper, ShowAllCharts, ShowAllStyles, PrintScale, FontName, TextHeight, PrintText) VALUES (0, 0, 1, 0, 'Metropolis', 0, 0, 'False', 0, 0, 0, 0, 1, 0, 0, -16777216, '', 'Arial', 0.25, 0, -16777216, 0, 'False', 0, 'October 01, 2026', '', NULL, '', 0, 'Arial', 1, 0, -16777216, 0, 0, 1, 1, 1, 1, 'Arial', 0.25, 1);
+INSERT INTO Settings (ID, Upgraded, PrintSquare, Units, Skin, UnGroup, ShowSuperTips, OpenPE, OpenYC, AllToBlack, PrintMarks, PrintMarkStyle, LineWidth, ObjLineWidth, ObjLineStyle, ObjLineColor, DefaultUserStyle, PEFontName, PETextHeight, PETextAngle, PETextColor, PEWindowState, ResetPEToolbar, Rotate, LastUpdate, LastSavePath, LastOpenPath, OpenStyleName, IsLayout, YCFontName, YCTextHeight, YCTextAngle, YCTextColor, YCWindowState, InterfaceStyle, ShowSloper, ShowAllCharts, ShowAllStyles, PrintScale, FontName, TextHeight, PrintText) VALUES (0, 0, 1, 0, 'Metropolis', 0, 0, 'False', 0, 0, 0, 0, 1, 0, 0, -16777216, '', 'Arial', 0.25, 0, -16777216, 0, 'False', 0, 'October 01, 2026', NULL, NULL, '', 0, 'Arial', 1, 0, -16777216, 0, 0, 1, 1, 1, 1, 'Arial', 0.25, 1);
 
 CREATE TABLE Charts (
   ChartType INT NULL,
