@@ -122,6 +122,75 @@ Public Class ChartsRuleTests
         Assert.Equal({"Please create and save a new chart or load an existing chart."}, oMessages)
     End Sub
 
+    ' J2p: Done clicked with the mouse (pointer onto it, pressed, let go, in the program's message
+    ' loop) disposes the chart screen from its own click, and the program runs on at home with the
+    ' chart's name. Mono writes an X error for a window destroyed too early to the console; in the
+    ' program that error ended it.
+    <Fact>
+    Public Sub DoneByMouse_GoesHomeAndTheProgramRunsOn()
+        Reset()
+        Dim bDisposed, bHome As Boolean, sChart As String = ""
+        Dim oErrors As New StringWriter
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenSavedChart("Measurements Sample")
+                              Dim frm As DorriVan.frmMeasure = ChartsJobTests.Measure
+                              Dim bar As ToolStrip = StripOf(frm, "Done")
+                              Dim r As Rectangle = bar.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Done").Bounds
+                              Dim pt As New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+                              Dim iStep As Integer = 0
+                              Dim oUser As New Windows.Forms.Timer With {.Interval = 300}
+                              AddHandler oUser.Tick, Sub()
+                                                         iStep += 1
+                                                         If iStep = 1 Then
+                                                             Cursor.Position = bar.PointToScreen(pt)
+                                                         ElseIf iStep = 2 Then
+                                                             Mouse(bar, &H201, pt)
+                                                             Mouse(bar, &H202, pt)
+                                                         Else
+                                                             oUser.Stop()
+                                                             bDisposed = frm.IsDisposed
+                                                             bHome = Forms.frmWelcome.Visible
+                                                             sChart = Main.sbChartName.Caption
+                                                             Main.Close()
+                                                         End If
+                                                     End Sub
+                              oUser.Start()
+                              Dim oOut As TextWriter = Console.Out
+                              Console.SetOut(oErrors)
+                              Try
+                                  Application.Run(Main)
+                              Finally
+                                  Console.SetOut(oOut)
+                              End Try
+                          End Using
+                      End Sub)
+        Assert.DoesNotContain("X11 Error", oErrors.ToString())
+        Assert.True(bDisposed)
+        Assert.True(bHome)
+        Assert.Equal("Chart: Sample Measurements", sChart)
+    End Sub
+
+    ''' <summary>
+    ''' The strip of a form's bar that shows the item with the caption given.
+    ''' </summary>
+    Private Shared Function StripOf(ByVal ctl As Control, ByVal sCaption As String) As ToolStrip
+        For Each c As Control In ctl.Controls
+            Dim s As ToolStrip = TryCast(c, ToolStrip)
+            If s Is Nothing OrElse Not s.Items.Cast(Of ToolStripItem)().Any(Function(i) i.Text = sCaption) Then s = StripOf(c, sCaption)
+            If s IsNot Nothing Then Return s
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' A mouse message at pt, handled by the control as the pointer's press (&amp;H201) or release (&amp;H202).
+    ''' </summary>
+    Private Shared Sub Mouse(ByVal ctl As Control, ByVal iMsg As Integer, ByVal pt As Point)
+        Dim m As Message = Message.Create(ctl.Handle, iMsg, New IntPtr(If(iMsg = &H201, 1, 0)), New IntPtr(pt.Y << 16 Or pt.X))
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {m})
+    End Sub
+
     ' J2l: the developer's Save Photo writes the photo shown as a PNG in Contents\Customers\ChartsPhotos.
     <Fact>
     Public Sub DeveloperSavePhoto_WritesThePng()
