@@ -11,6 +11,8 @@ Public Class frmDefaults
         Try
             LoadDefaultsControlArrays()
             SetFormControls(Me)
+            ' The lists of the garment type, set to its settings.
+            LoadGarmentControls()
             ' The defaults summary (DefaultsSummaries) in rtfDefaults.
             DisplaySummaries(2)
         Catch ex As Exception

@@ -80,11 +80,15 @@ Public Class frmSlopers
             gsHelpFlag = frm.Name
             ' The screen opens with its style drafted into CAD1 (ShowForm made it gActiveCAD) and
             ' its sketches into CAD2/CAD3, as each option change drafts it again.
-            ' A style opened here without the designer starts at the screen's main pieces.
-            If giComponentFlag = 0 Then giComponentFlag = iComponent
+            ' It starts at its own main pieces, whatever pieces the screen before it drafted.
+            giComponentFlag = iComponent
+            ' Its style list; opened from the home screen it starts a new style of its garment type.
+            LoadMainStylesList(Not gbOpenFromDesigner AndAlso Not gbLoadStyle AndAlso gsPrevFormLoadedFlag = "frmWelcome")
+            AddHandler modGlobalControls.lstMainStyles.SelectedIndexChanged, AddressOf MainStylesListClick
             LoadDrawingSymbolFiles()
             GetStretchReduction()
             UpdateStyle()
+            LoadGarmentControls()
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -406,4 +406,107 @@ Module modDesignerForm
 
     End Sub
 
+    ''' <summary>
+    ''' The codes of the styles in a garment screen's main style list, by name.
+    ''' </summary>
+    Private ReadOnly MainStyleTags As New Dictionary(Of String, Integer)
+    Private bListLoading As Boolean
+
+    ''' <summary>
+    ''' A garment screen's main style list (lstMainStyles): the styles of its garment type as the designer's
+    ''' style gallery lists them (the Styles table of the designer database), the current style selected.
+    ''' bNewStyle (the screen opened from the home screen) starts a new style of the garment type as the
+    ''' designer does when it opens: its defaults and the first style.
+    ''' </summary>
+    Friend Sub LoadMainStylesList(ByVal bNewStyle As Boolean)
+        Dim sColumn As String = GetGarmentTypeForDesignerMainStyles(giGarmentType)
+        bListLoading = True
+        Try
+            lstMainStyles.Items.Clear()
+            MainStyleTags.Clear()
+            For Each r As DataRow In SelectRows(gsDesignerData, "SELECT * FROM Styles", Nothing).Rows
+                If IsDBNull(r(sColumn)) Then Continue For
+                MainStyleTags(r(sColumn).ToString) = CInt(r(sColumn & "Tags"))
+                lstMainStyles.Items.Add(New DevExpress.XtraEditors.ImageListBoxItem(r(sColumn).ToString, -1))
+            Next
+            If bNewStyle AndAlso MainStyleTags.Count > 0 Then
+                ResetStructures()
+                LoadFitDefaultsRecord(giGarmentType)
+                LoadDesignDefaultsRecord(giGarmentType)
+                Dim sFirst As String = If(MainStyleTags.ContainsValue(1), MainStyleTags.First(Function(kv) kv.Value = 1).Key, MainStyleTags.Keys.First())
+                SetGarmentScreenStyle(MainStyleTags(sFirst), sFirst)
+            End If
+            lstMainStyles.SelectedIndex = lstMainStyles.FindStringExact(CurrentMainStyle())
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            bListLoading = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A style picked in a garment screen's main style list is set up and drafted on the screen, and the
+    ''' screen's lists filled again.
+    ''' </summary>
+    Friend Sub MainStylesListClick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim sStyle As String = If(lstMainStyles.SelectedItem, "").ToString
+        If bListLoading OrElse Not MainStyleTags.ContainsKey(sStyle) OrElse sStyle = CurrentMainStyle() Then Exit Sub
+        Try
+            SetGarmentScreenStyle(MainStyleTags(sStyle), sStyle)
+            UpdateStyle()
+            LoadGarmentControls()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The main style's name (pants keep it in the lower style).
+    ''' </summary>
+    Private Function CurrentMainStyle() As String
+        Return If(If(giGarmentType = mGarmentType.Pants, udtStyleText.LStyle, udtStyleText.UStyle), "")
+    End Function
+
+    ''' <summary>
+    ''' The style's code and name and its initial options, as the designer's style gallery sets them
+    ''' (DesignerGalleryItemClick "Style"), without the designer's own galleries and buttons.
+    ''' </summary>
+    Private Sub SetGarmentScreenStyle(ByVal iItemTag As Integer, ByVal sItemCaption As String)
+        gsCurrentNav = "Style"
+        UpdateDesignerStyle("Style", iItemTag, sItemCaption)
+        Select Case giGarmentType
+            Case mGarmentType.Sloper
+                If udtStyleText.UStyle <> "Fitting Leotard" Then SetDesignerGarmentOptions()
+            Case mGarmentType.Shirt, mGarmentType.Jacket
+                SetDesignerGarmentOptions()
+                ChangeDesignerBlouseLength()
+            Case mGarmentType.Jumpsuit
+                SetDesignerGarmentOptions()
+                SetJumpsuitCounts("Style")
+            Case mGarmentType.Pants
+                ' SetDesignerGarmentOptions less SetPantStylesVisible, which works on the designer's gallery.
+                LoadPantsOptionCounts()
+                SetInitialPantsOptions()
+            Case mGarmentType.Accessories
+                AccessoriesFactorySettings()
+        End Select
+        udtStyle.StyleName = CurrentMainStyle()
+        ResetStyleName(False)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the lists of the garment screen shown (or of the defaults screen) for the garment type, as
+    ''' drafting from the designer fills them.
+    ''' </summary>
+    Friend Sub LoadGarmentControls()
+        Select Case giGarmentType
+            Case mGarmentType.Sloper : LoadSloperControls()
+            Case mGarmentType.Shirt : LoadShirtControls()
+            Case mGarmentType.Jacket : LoadJacketControls()
+            Case mGarmentType.Jumpsuit : LoadJumpsuitControls()
+            Case mGarmentType.Pants : LoadPantControls()
+            Case mGarmentType.Accessories : LoadAccessoriesControls()
+        End Select
+    End Sub
+
 End Module

@@ -248,4 +248,34 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
+    ' J5: once the designer's Draft has set InterfaceStyle 1, a garment screen opens from the home screen
+    ' without the designer: it lists its garment type's styles, drafts the first and fills its lists (the
+    ' defaults screen's too); a style picked in the list is drafted.
+    <Fact>
+    Public Sub GarmentScreen_OpenedDirectly_ListsAndDraftsItsStyles()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 1
+                              udtReminders.SaveFiles = False
+                              Home("btnPants")
+                              Dim pants As DorriVan.frmPants = Forms.frmPants
+                              Assert.Contains("Culottes", pants.lstMainStyles.Items.Cast(Of Object).Select(Function(i) i.ToString))
+                              Assert.NotEmpty(Entities(pants.CAD1))
+                              Assert.NotEqual(0, pants.cmbSeams.Items.Count)
+                              Click(pants.tbDefaults)
+                              Application.DoEvents()
+                              Assert.NotEqual(0, Forms.frmDefaults.cmbSeams.Items.Count)
+                              Forms.frmDefaults.Dispose()
+                              Home("btnShirts")
+                              Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                              Assert.Equal("Classic", shirts.lstMainStyles.SelectedItem.ToString)
+                              shirts.lstMainStyles.SelectedIndex = shirts.lstMainStyles.FindStringExact("Hooded Wrap")
+                              Assert.NotEmpty(Entities(shirts.CAD1, 116))
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
