@@ -207,6 +207,34 @@ Public Class SaveJobTests
                       End Sub)
     End Sub
 
+    ' J11: a saved shirt opened from the catalog after pants were drafted is drafted on the shirt screen
+    ' (the screen sets its own main pieces, not the pants' left by the screen before).
+    <Fact>
+    Public Sub Catalog_OpensAShirtAfterPants_Drafted()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DraftShirt()
+                              SaveShirt(drv, "Summer Shirt", False)
+                              Forms.frmSaveNext.Dispose()
+                              udtGlobal.InterfaceStyle = 0
+                              gsFormFlag = "frmPants"
+                              ShowForm()
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmPants.CAD1))
+                              gsFormFlag = "frmCatalog"
+                              ShowForm()
+                              Application.DoEvents()
+                              Forms.frmCatalog.GetOpenStyleName("Summer_Shirt", 2)
+                              Click(Forms.frmCatalog.btnPatterns)
+                              Application.DoEvents()
+                              Assert.True(Forms.frmShirts.Visible)
+                              Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmShirts.CAD1))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
 
 ''' <summary>
