@@ -105,7 +105,7 @@ Module modDraw
 
                     Select Case udtStyleText.UStyle
 
-                        Case Is = "Fitting Shirt", "Fitting Leotard"
+                        Case Is = "Fitting Shirt", "Fitting Leotard", "Fitting Dress"
                             udtSetting.Armdrop = gdBicepArmDrop + udtSetting.ArmDropSetting
                             DrawSlopers()
                             ' Zoom is skipped while the armhole or neck tool is in use, so the
@@ -117,7 +117,7 @@ Module modDraw
                             ' Armdrop.
                             cmbArmhole.Text = RoundNum(udtSetting.ArmDropSetting * udtGlobal.dUnits).ToString 'Return Armhole Drop'
 
-                        Case Is = "Fitting Pants"
+                        Case Is = "Fitting Pants", "Fitting Skirt"
 
                             DrawSlopers()
                             If gbCrotchToolFlag = False Then

@@ -129,6 +129,37 @@ Public Class DesignerJobTests
         Assert.Equal({"Slopers", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories"}, sDrafted)
     End Sub
 
+    ' J4/J17: each fitting garment the designer offers is drafted on the sloper screen with the pieces
+    ' of its preview.
+    <Fact>
+    Public Sub Designer_EachFittingGarmentDraftsItsPreviewOntoTheScreen()
+        Install()
+        Dim sDrafted As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnSlopers")
+                              Dim sFitting As String() = Forms.frmDesigner.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToArray()
+                              For Each sStyle In sFitting
+                                  udtGlobal.InterfaceStyle = 0
+                                  Home("btnSlopers")
+                                  ClickGalleryItem(Forms.frmDesigner.galleryStyle, sStyle)
+                                  Dim cad As CADEngine.NET.CADControl = Forms.frmDesigner.CAD1
+                                  Dim iLayers As Integer() = Entities(cad).Select(Function(h) cad.GetLayer(h)).Distinct().OrderBy(Function(l) l).ToArray()
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  Dim screen As CADEngine.NET.CADControl = Forms.frmSlopers.CAD1
+                                  If iLayers.Length > 0 AndAlso iLayers.SequenceEqual(Entities(screen).Select(Function(h) screen.GetLayer(h)).Distinct().OrderBy(Function(l) l)) Then sDrafted.Add(sStyle)
+                                  Forms.frmSlopers.Dispose()
+                              Next
+                              Assert.Equal({"Fitting Dress", "Fitting Skirt"}, sFitting.Intersect({"Fitting Dress", "Fitting Skirt"}))
+                              Assert.Equal(sFitting, sDrafted)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J5: on the garment screen the overlay toggles, the full screen shows the drafted pieces for
     ' editing (select all, delete), and Done goes back to the garment screen.
     <Fact>
