@@ -211,7 +211,7 @@ Public Class DesignerJobTests
                               Dim wild As DorriVan.frmWildStyles = Forms.frmWildStyles
                               Dim shirts = wild.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).First(Function(g) g.Caption = "Shirts")
                               Assert.True(shirts.Visible)
-                              Assert.Equal("Wild_Raglan", shirts.ItemLinks(0).Item.Tag)
+                              Assert.Contains("Wild_Raglan", shirts.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(l) CStr(l.Item.Tag)))
                               Assert.Contains("Wild_Raglan", File.ReadAllText(gsWildStylesHTML))
                               wild.GetStyleName("Wild_Raglan", 2)
                               Assert.Equal("Raglan", udtStyleText.UStyle)
@@ -219,6 +219,34 @@ Public Class DesignerJobTests
                               Click(wild.btnPatterns)
                               Application.DoEvents()
                               Assert.NotEmpty(Entities(Forms.frmShirts.CAD1))
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' J16: the wild styles shipped with the program are listed by garment type, and each one picked and
+    ' opened with Patterns is drafted on its garment screen.
+    <Fact>
+    Public Sub WildStyles_ShippedStylesOpenDrafted()
+        Install()
+        Dim sDrafted As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              Home("btnWildStyles")
+                              Dim styles = Forms.frmWildStyles.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).SelectMany(
+                                  Function(g) g.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(l) Tuple.Create(CStr(l.Item.Tag), CInt(g.Tag)))).ToList()
+                              Assert.True(styles.Select(Function(s) s.Item2).Distinct().Count() >= 2)
+                              For Each s In styles
+                                  Home("btnWildStyles")
+                                  Forms.frmWildStyles.GetStyleName(s.Item1, s.Item2)
+                                  Click(Forms.frmWildStyles.btnPatterns)
+                                  Application.DoEvents()
+                                  Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible AndAlso f.Name = GetFormNameForCreateStyle())
+                                  If Entities(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)).Count > 0 Then sDrafted.Add(s.Item1)
+                                  screen.Dispose()
+                              Next
+                              Assert.Equal(styles.Select(Function(s) s.Item1), sDrafted)
                               Assert.Equal("", Errors(drv))
                           End Using
                       End Sub)

@@ -129,3 +129,94 @@ CREATE TABLE StyleSettings (
   BraStretchReduction0 FLOAT NULL, BraStretchReduction1 FLOAT NULL, BraStretchReduction2 FLOAT NULL,
   BraStretchReduction3 FLOAT NULL, BraStretchReduction4 FLOAT NULL
 );
+
+-- The ready-made wild styles, each as the designer starts it (its choices and their names); their settings
+-- rows hold no values, so the chart and the design defaults give the sizes.
+INSERT INTO StyleOptions (
+  StyleName, GarmentType, Active, WildStyle, Description, Gender, UStyle, FNeckline, BNeckline, UClosure,
+  BDarts, YokeSeam, YokeStyle, CollarStyleLine, CollarRollType, ShawlType, NotchShape, LapelStyle, LapelShape,
+  Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
+  KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
+  StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+) VALUES (
+  'Banded_Tank', 2, 1, 1, 'A sleeveless tank top with banded neck and armholes.', 1, 11, 1, 1, 1, 1, 1, 1, 1,
+  3, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 4, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 3, 1, 1, 1, 4, 1, 0, 0, 0, 0, 0, 0, 0,
+  0
+);
+INSERT INTO StyleOptions (
+  StyleName, GarmentType, Active, WildStyle, Description, Gender, UStyle, FNeckline, BNeckline, UClosure,
+  BDarts, YokeSeam, YokeStyle, CollarStyleLine, CollarRollType, ShawlType, NotchShape, LapelStyle, LapelShape,
+  Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
+  KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
+  StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+) VALUES (
+  'Princess_Jacket', 4, 1, 1, 'A short sleeveless jacket with shoulder princess seams.', 1, 2, 1, 1, 1, 1, 1,
+  1, 1, 3, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 3, 1, 1, 1, 4, 1, 1, 0, 0, 0, 0,
+  0, 0, 0
+);
+INSERT INTO StyleOptions (
+  StyleName, GarmentType, Active, WildStyle, Description, Gender, UStyle, FNeckline, BNeckline, UClosure,
+  BDarts, YokeSeam, YokeStyle, CollarStyleLine, CollarRollType, ShawlType, NotchShape, LapelStyle, LapelShape,
+  Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
+  KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
+  StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+) VALUES (
+  'Sailor_Pants', 6, 1, 1, 'Sailor pants with a waistband and slim legs.', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0,
+  0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 0, 0, 4, 1, 1, 1, 1, 1, 5
+);
+INSERT INTO StyleText (
+  StyleName, GarmentType, UStyle, LStyle, FNeckline, BNeckline, UClosure, BClosure, FDarts, BDarts, ULength,
+  CollarStyle, CollarRollType, CollarStyleLine, ShawlType, NotchShape, LapelStyle, LapelShape, Lining,
+  SleeveStyle, SleeveCuff, SleeveLenOption, SleeveGodetStyle, SleevePlacket, SleeveHemShape, RaglanStyle,
+  SleevePleat, SleeveSeam, LPocket, WaistFit, HemlineSweep, HemlineTreatment, HemShape, GodetStyle,
+  InsetPleats, MidriffStyle, KimonoStyle, FWaistStyle, BWaistStyle, UYoke, LYoke, YokeSeam, YokeStyle,
+  NumTiers, NumGores, CbBackStyle, PeplumStyle, SkirtWrapShape, SkirtFlounce, TrainStyle, TrainWaist,
+  TrainHemline, FDartShape, BDartShape, SheathLenOption, LClosure, LWaistline, LDarts, PantLenOption,
+  PantsHemline, PantLegStyle, CrotchCut
+) VALUES (
+  'Banded_Tank', 2, 'Banded Tank', 'Classic', 'Jewel', 'Jewel', 'Single Breasted', 'No Closure', 'Side',
+  'Shoulder', 'No Waistline', 'No Collar', 'Roll', 'Straight', 'Standard', 'Straight', 'Traditional',
+  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight', 'One
+  Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle', 'Side
+  Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight', '3
+  Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
+  'Straight', 'Straight', '', '', '', '', '', '', '', ''
+);
+INSERT INTO StyleText (
+  StyleName, GarmentType, UStyle, LStyle, FNeckline, BNeckline, UClosure, BClosure, FDarts, BDarts, ULength,
+  CollarStyle, CollarRollType, CollarStyleLine, ShawlType, NotchShape, LapelStyle, LapelShape, Lining,
+  SleeveStyle, SleeveCuff, SleeveLenOption, SleeveGodetStyle, SleevePlacket, SleeveHemShape, RaglanStyle,
+  SleevePleat, SleeveSeam, LPocket, WaistFit, HemlineSweep, HemlineTreatment, HemShape, GodetStyle,
+  InsetPleats, MidriffStyle, KimonoStyle, FWaistStyle, BWaistStyle, UYoke, LYoke, YokeSeam, YokeStyle,
+  NumTiers, NumGores, CbBackStyle, PeplumStyle, SkirtWrapShape, SkirtFlounce, TrainStyle, TrainWaist,
+  TrainHemline, FDartShape, BDartShape, SheathLenOption, LClosure, LWaistline, LDarts, PantLenOption,
+  PantsHemline, PantLegStyle, CrotchCut
+) VALUES (
+  'Princess_Jacket', 4, 'Shoulder Princess', 'Classic', 'Jewel', 'Jewel', 'Single Breasted', 'No Closure',
+  'Side', 'Shoulder', 'No Waistline', 'No Collar', 'Roll', 'Straight', 'Standard', 'Straight', 'Traditional',
+  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight', 'One
+  Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle', 'Side
+  Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight', '3
+  Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
+  'Straight', 'Straight', 'Short', '', '', '', '', '', '', ''
+);
+INSERT INTO StyleText (
+  StyleName, GarmentType, UStyle, LStyle, FNeckline, BNeckline, UClosure, BClosure, FDarts, BDarts, ULength,
+  CollarStyle, CollarRollType, CollarStyleLine, ShawlType, NotchShape, LapelStyle, LapelShape, Lining,
+  SleeveStyle, SleeveCuff, SleeveLenOption, SleeveGodetStyle, SleevePlacket, SleeveHemShape, RaglanStyle,
+  SleevePleat, SleeveSeam, LPocket, WaistFit, HemlineSweep, HemlineTreatment, HemShape, GodetStyle,
+  InsetPleats, MidriffStyle, KimonoStyle, FWaistStyle, BWaistStyle, UYoke, LYoke, YokeSeam, YokeStyle,
+  NumTiers, NumGores, CbBackStyle, PeplumStyle, SkirtWrapShape, SkirtFlounce, TrainStyle, TrainWaist,
+  TrainHemline, FDartShape, BDartShape, SheathLenOption, LClosure, LWaistline, LDarts, PantLenOption,
+  PantsHemline, PantLegStyle, CrotchCut
+) VALUES (
+  'Sailor_Pants', 6, '', 'Sailor', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '',
+  '', '', '', '', '', '', 'Fitted', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '',
+  '', '', '', '', '', '', '', 'No Closure', 'Waistband', 'Darts', 'Pant', 'None', 'Slim Cut', 'Slack Cut'
+);
+INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Banded_Tank', 2);
+INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Princess_Jacket', 4);
+INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Sailor_Pants', 6);
