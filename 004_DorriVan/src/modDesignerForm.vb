@@ -289,7 +289,7 @@ Module modDesignerForm
 
     ''' <summary>
     ''' Slopers only load their counts, with no initial options or visibility changes. Accessories
-    ''' are not handled here.
+    ''' take their factory sizes, as a click on a style's tile gives them.
     ''' </summary>
     Friend Sub SetDesignerGarmentOptions()
 
@@ -317,6 +317,8 @@ Module modDesignerForm
                     Case "Fitting Pants", "Fitting Skirt" : SetInitialPantsOptions()
                     Case Else : SetInitialTopsOptions()
                 End Select
+            Case mGarmentType.Accessories
+                AccessoriesFactorySettings()
         End Select
 
     End Sub

@@ -278,6 +278,27 @@ Public Class DesignerJobTests
         Assert.Equal({"Waistline", "Dart Style", "Pant Leg Style", "Pant Length", "Number Front Waist Darts", "Number Back Waist Darts", "Closure", "Hemline", "Integrated Pocket"}, sPages)
     End Sub
 
+    ' J4: the accessory the designer preselects (the first tile) is drafted from its factory sizes, as
+    ' a click on its tile drafts it.
+    <Fact>
+    Public Sub Designer_PreselectedAccessoryHasItsFactorySizes()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnAccessories")
+                              Dim designer As DorriVan.frmDesigner = Forms.frmDesigner
+                              Dim sTile As String = designer.galleryStyle.Gallery.GetCheckedItems()(0).Caption
+                              Dim dPreselected As Double = PieceWidth(designer.CAD1, designer.CAD1.GetLayer(Entities(designer.CAD1)(0)))
+                              ClickGalleryItem(designer.galleryStyle, sTile)
+                              Assert.True(dPreselected > 1)
+                              Assert.Equal(PieceWidth(designer.CAD1, designer.CAD1.GetLayer(Entities(designer.CAD1)(0))), dPreselected, 6)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J5: an option button picked on a garment screen is kept in the style and drafts it again.
     <Fact>
     Public Sub GarmentScreen_OptionButtonRedrafts()
