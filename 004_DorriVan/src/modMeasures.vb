@@ -294,6 +294,7 @@ Module modMeasures
             ' Order matters: the chart must be in udtMeas before SetMeasures copies it into the
             ' controls.
             LoadMeasurementChart()
+            ShowMeasurementPhotos()
 
             SetMeasures()
 
@@ -321,6 +322,19 @@ Module modMeasures
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
     End Sub
+    ''' <summary>
+    ''' Shows the chart's saved photos (udtMeas.Photo1 … Photo3, files in Charts\Photos) in its picture boxes.
+    ''' </summary>
+    Friend Sub ShowMeasurementPhotos()
+        Dim sNames() As String = {udtMeas.Photo1, udtMeas.Photo2, udtMeas.Photo3}
+        For i As Integer = 1 To 3
+            Dim sFile As String = gsSystemPath & "\Charts\Photos\" & sNames(i - 1)
+            If String.IsNullOrEmpty(sNames(i - 1)) OrElse Not File.Exists(sFile) Then Continue For
+            picMeasPhoto(i).Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(sFile)))
+            picMeasPhoto(i).SizeMode = PictureBoxSizeMode.Zoom
+        Next
+    End Sub
+
     'Clear the chart from the measure screen
     Friend Sub ClearChart()
         Try

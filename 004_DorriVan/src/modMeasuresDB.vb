@@ -97,11 +97,12 @@ Module modMeasuresDB
     End Sub
 
     ''' <summary>
-    ''' Deletes the chart of gsFirstName gsLastName and its photo files.
+    ''' Deletes the chart of gsFirstName gsLastName and its photo files; it leaves the list at once.
     ''' </summary>
     Friend Sub DeleteMeasurementRecord()
         Try
             ExecuteSQL(gsChartsData, "DELETE FROM Charts WHERE " & KeyClause(ChartKeys()), ChartKeys())
+            LoadChartListBox()
             For i As Integer = 1 To 3
                 Dim sFile As String = gsSystemPath & "\Charts\Photos\" & gsLastName & "_" & gsFirstName & "_Photo" & i & ".png"
                 If File.Exists(sFile) AndAlso Not FileInUse(sFile) Then File.Delete(sFile)

@@ -141,7 +141,7 @@ Public Class ChartsJobTests
         Assert.Equal("%PDF", File.ReadAllText(Path.ChangeExtension(sDocx, ".pdf")).Substring(0, 4))
     End Sub
 
-    ' J2g: a licensed user deletes the chart picked in the list after confirming.
+    ' J2g: a licensed user deletes the chart picked in the list after confirming; it leaves the list.
     <Fact>
     Public Sub DeleteChart_RemovesItsRecord()
         Reset(AnnLee)
@@ -152,6 +152,7 @@ Public Class ChartsJobTests
                               SelectChart("Lee Ann")
                               Click(Measure.btnDelete)
                               Assert.Equal(String.Empty, Measure.txtFirstName.Text)
+                              Assert.DoesNotContain("Lee Ann", Measure.lstCharts.Items.Cast(Of Object)().Select(Function(o) o.ToString))
                               Main.Close()
                           End Using
                       End Sub)

@@ -197,6 +197,24 @@ Public Class ChartsRuleTests
         Assert.Equal("|", Sql(ChartsDB, "SELECT ifnull(NoteText1, '') || '|' || ifnull(Notes, '') FROM Charts WHERE LastName = 'Lee';"))
     End Sub
 
+    ' J2e, J2l: a chart's saved photo (its Photo1 file in Charts\Photos) is shown when the chart is
+    ' opened in a fresh start of the program.
+    <Fact>
+    Public Sub OpenChart_ShowsItsSavedPhoto()
+        Reset(ChartsJobTests.AnnLee & "UPDATE Charts SET Photo1 = 'Lee_Ann_Photo1.png' WHERE LastName = 'Lee';")
+        Using bmp As New Bitmap(4, 4)
+            bmp.Save(Path.Combine(SystemPath, "Charts", "Photos", "Lee_Ann_Photo1.png"))
+        End Using
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenSavedChart("Lee Ann")
+                              Assert.NotNull(ChartsJobTests.Measure.picPhoto1.Image)
+                              Assert.Null(ChartsJobTests.Measure.picPhoto2.Image)
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J2l: clearing a photo after confirming deletes its file from Charts\Photos.
     <Fact>
     Public Sub ClearPhoto_DeletesItsFile()
