@@ -417,13 +417,14 @@ Partial Class frmCatalog
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
         Me.TableLayoutPanel2.RowCount = 2
-        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 320.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
         Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.GroupControl8.Controls.Add(Me.picFront)
         Me.GroupControl8.Controls.Add(Me.btnOpen0)
         Me.GroupControl8.Controls.Add(Me.btnClear0)
         Me.GroupControl8.Controls.Add(Me.btnSave1)
         Me.GroupControl8.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl8.AutoSize = True
         Me.GroupControl8.Name = "GroupControl8"
         Me.GroupControl8.Text = "Front"
         Me.GroupControl6.Controls.Add(Me.picBack)
@@ -431,6 +432,7 @@ Partial Class frmCatalog
         Me.GroupControl6.Controls.Add(Me.btnClear1)
         Me.GroupControl6.Controls.Add(Me.btnSave2)
         Me.GroupControl6.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl6.AutoSize = True
         Me.GroupControl6.Name = "GroupControl6"
         Me.GroupControl6.Text = "Back"
         Me.GroupControl2.Controls.Add(Me.picSide)
@@ -438,6 +440,7 @@ Partial Class frmCatalog
         Me.GroupControl2.Controls.Add(Me.btnClear2)
         Me.GroupControl2.Controls.Add(Me.btnSave3)
         Me.GroupControl2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl2.AutoSize = True
         Me.GroupControl2.Name = "GroupControl2"
         Me.GroupControl2.Text = "Side"
         Me.picFront.Location = New System.Drawing.Point(8, 26)

@@ -360,4 +360,27 @@ Public Class SaveRuleTests
                       End Sub)
     End Sub
 
+    ' The catalog's Photos tab shows each photo's Open and Clear buttons inside its frame, clear of the
+    ' picture.
+    <Fact>
+    Public Sub CatalogPhotos_OpenAndClearShow()
+        Reset()
+        Dim sHidden As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              gsFormFlag = "frmCatalog"
+                              ShowForm()
+                              Dim cat = Forms.frmCatalog
+                              cat.tabAll.SelectedTabPage = cat.tabPhotos
+                              Application.DoEvents()
+                              For Each btn As Control In {cat.btnOpen0, cat.btnClear0, cat.btnOpen1, cat.btnClear1, cat.btnOpen2, cat.btnClear2}
+                                  Dim pic As Control = btn.Parent.Controls.OfType(Of PictureBox)().First()
+                                  If Not btn.Parent.ClientRectangle.Contains(btn.Bounds) OrElse pic.Bounds.IntersectsWith(btn.Bounds) Then sHidden.Add(btn.Name)
+                              Next
+                          End Using
+                      End Sub)
+        Assert.Empty(sHidden)
+    End Sub
+
 End Class
