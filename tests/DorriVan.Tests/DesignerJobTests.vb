@@ -129,6 +129,37 @@ Public Class DesignerJobTests
         Assert.Equal({"Slopers", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories"}, sDrafted)
     End Sub
 
+    ' J4/J17: each fitting garment the designer offers is drafted on the sloper screen with the pieces
+    ' of its preview.
+    <Fact>
+    Public Sub Designer_EachFittingGarmentDraftsItsPreviewOntoTheScreen()
+        Install()
+        Dim sDrafted As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnSlopers")
+                              Dim sFitting As String() = Forms.frmDesigner.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToArray()
+                              For Each sStyle In sFitting
+                                  udtGlobal.InterfaceStyle = 0
+                                  Home("btnSlopers")
+                                  ClickGalleryItem(Forms.frmDesigner.galleryStyle, sStyle)
+                                  Dim cad As CADEngine.NET.CADControl = Forms.frmDesigner.CAD1
+                                  Dim iLayers As Integer() = Entities(cad).Select(Function(h) cad.GetLayer(h)).Distinct().OrderBy(Function(l) l).ToArray()
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  Dim screen As CADEngine.NET.CADControl = Forms.frmSlopers.CAD1
+                                  If iLayers.Length > 0 AndAlso iLayers.SequenceEqual(Entities(screen).Select(Function(h) screen.GetLayer(h)).Distinct().OrderBy(Function(l) l)) Then sDrafted.Add(sStyle)
+                                  Forms.frmSlopers.Dispose()
+                              Next
+                              Assert.Equal({"Fitting Dress", "Fitting Skirt"}, sFitting.Intersect({"Fitting Dress", "Fitting Skirt"}))
+                              Assert.Equal(sFitting, sDrafted)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J5: on the garment screen the overlay toggles, the full screen shows the drafted pieces for
     ' editing (select all, delete), and Done goes back to the garment screen.
     <Fact>
@@ -180,7 +211,7 @@ Public Class DesignerJobTests
                               Dim wild As DorriVan.frmWildStyles = Forms.frmWildStyles
                               Dim shirts = wild.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).First(Function(g) g.Caption = "Shirts")
                               Assert.True(shirts.Visible)
-                              Assert.Equal("Wild_Raglan", shirts.ItemLinks(0).Item.Tag)
+                              Assert.Contains("Wild_Raglan", shirts.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(l) CStr(l.Item.Tag)))
                               Assert.Contains("Wild_Raglan", File.ReadAllText(gsWildStylesHTML))
                               wild.GetStyleName("Wild_Raglan", 2)
                               Assert.Equal("Raglan", udtStyleText.UStyle)
@@ -188,6 +219,34 @@ Public Class DesignerJobTests
                               Click(wild.btnPatterns)
                               Application.DoEvents()
                               Assert.NotEmpty(Entities(Forms.frmShirts.CAD1))
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' J16: the wild styles shipped with the program are listed by garment type, and each one picked and
+    ' opened with Patterns is drafted on its garment screen.
+    <Fact>
+    Public Sub WildStyles_ShippedStylesOpenDrafted()
+        Install()
+        Dim sDrafted As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              Home("btnWildStyles")
+                              Dim styles = Forms.frmWildStyles.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).SelectMany(
+                                  Function(g) g.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(l) Tuple.Create(CStr(l.Item.Tag), CInt(g.Tag)))).ToList()
+                              Assert.True(styles.Select(Function(s) s.Item2).Distinct().Count() >= 2)
+                              For Each s In styles
+                                  Home("btnWildStyles")
+                                  Forms.frmWildStyles.GetStyleName(s.Item1, s.Item2)
+                                  Click(Forms.frmWildStyles.btnPatterns)
+                                  Application.DoEvents()
+                                  Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible AndAlso f.Name = GetFormNameForCreateStyle())
+                                  If Entities(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)).Count > 0 Then sDrafted.Add(s.Item1)
+                                  screen.Dispose()
+                              Next
+                              Assert.Equal(styles.Select(Function(s) s.Item1), sDrafted)
                               Assert.Equal("", Errors(drv))
                           End Using
                       End Sub)
@@ -219,6 +278,27 @@ Public Class DesignerJobTests
         Assert.Equal({"Waistline", "Dart Style", "Pant Leg Style", "Pant Length", "Number Front Waist Darts", "Number Back Waist Darts", "Closure", "Hemline", "Integrated Pocket"}, sPages)
     End Sub
 
+    ' J4: the accessory the designer preselects (the first tile) is drafted from its factory sizes, as
+    ' a click on its tile drafts it.
+    <Fact>
+    Public Sub Designer_PreselectedAccessoryHasItsFactorySizes()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnAccessories")
+                              Dim designer As DorriVan.frmDesigner = Forms.frmDesigner
+                              Dim sTile As String = designer.galleryStyle.Gallery.GetCheckedItems()(0).Caption
+                              Dim dPreselected As Double = PieceWidth(designer.CAD1, designer.CAD1.GetLayer(Entities(designer.CAD1)(0)))
+                              ClickGalleryItem(designer.galleryStyle, sTile)
+                              Assert.True(dPreselected > 1)
+                              Assert.Equal(PieceWidth(designer.CAD1, designer.CAD1.GetLayer(Entities(designer.CAD1)(0))), dPreselected, 6)
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J5: an option button picked on a garment screen is kept in the style and drafts it again.
     <Fact>
     Public Sub GarmentScreen_OptionButtonRedrafts()
@@ -243,6 +323,36 @@ Public Class DesignerJobTests
                               Assert.Equal(5, udtStyle.UClosure)
                               Assert.NotEqual(dWidth, PieceWidth(shirts.CAD1, 100))
                               shirts.Dispose()
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' J5: once the designer's Draft has set InterfaceStyle 1, a garment screen opens from the home screen
+    ' without the designer: it lists its garment type's styles, drafts the first and fills its lists (the
+    ' defaults screen's too); a style picked in the list is drafted.
+    <Fact>
+    Public Sub GarmentScreen_OpenedDirectly_ListsAndDraftsItsStyles()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 1
+                              udtReminders.SaveFiles = False
+                              Home("btnPants")
+                              Dim pants As DorriVan.frmPants = Forms.frmPants
+                              Assert.Contains("Culottes", pants.lstMainStyles.Items.Cast(Of Object).Select(Function(i) i.ToString))
+                              Assert.NotEmpty(Entities(pants.CAD1))
+                              Assert.NotEqual(0, pants.cmbSeams.Items.Count)
+                              Click(pants.tbDefaults)
+                              Application.DoEvents()
+                              Assert.NotEqual(0, Forms.frmDefaults.cmbSeams.Items.Count)
+                              Forms.frmDefaults.Dispose()
+                              Home("btnShirts")
+                              Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                              Assert.Equal("Classic", shirts.lstMainStyles.SelectedItem.ToString)
+                              shirts.lstMainStyles.SelectedIndex = shirts.lstMainStyles.FindStringExact("Hooded Wrap")
+                              Assert.NotEmpty(Entities(shirts.CAD1, 116))
                               Assert.Equal("", Errors(drv))
                           End Using
                       End Sub)

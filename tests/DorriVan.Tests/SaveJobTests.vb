@@ -207,6 +207,34 @@ Public Class SaveJobTests
                       End Sub)
     End Sub
 
+    ' J11: a saved shirt opened from the catalog after pants were drafted is drafted on the shirt screen
+    ' (the screen sets its own main pieces, not the pants' left by the screen before).
+    <Fact>
+    Public Sub Catalog_OpensAShirtAfterPants_Drafted()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DraftShirt()
+                              SaveShirt(drv, "Summer Shirt", False)
+                              Forms.frmSaveNext.Dispose()
+                              udtGlobal.InterfaceStyle = 0
+                              gsFormFlag = "frmPants"
+                              ShowForm()
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmPants.CAD1))
+                              gsFormFlag = "frmCatalog"
+                              ShowForm()
+                              Application.DoEvents()
+                              Forms.frmCatalog.GetOpenStyleName("Summer_Shirt", 2)
+                              Click(Forms.frmCatalog.btnPatterns)
+                              Application.DoEvents()
+                              Assert.True(Forms.frmShirts.Visible)
+                              Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmShirts.CAD1))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -330,6 +358,29 @@ Public Class SaveRuleTests
                               Assert.True(Forms.frmCatalog.Visible)
                           End Using
                       End Sub)
+    End Sub
+
+    ' The catalog's Photos tab shows each photo's Open and Clear buttons inside its frame, clear of the
+    ' picture.
+    <Fact>
+    Public Sub CatalogPhotos_OpenAndClearShow()
+        Reset()
+        Dim sHidden As New List(Of String)
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              gsFormFlag = "frmCatalog"
+                              ShowForm()
+                              Dim cat = Forms.frmCatalog
+                              cat.tabAll.SelectedTabPage = cat.tabPhotos
+                              Application.DoEvents()
+                              For Each btn As Control In {cat.btnOpen0, cat.btnClear0, cat.btnOpen1, cat.btnClear1, cat.btnOpen2, cat.btnClear2}
+                                  Dim pic As Control = btn.Parent.Controls.OfType(Of PictureBox)().First()
+                                  If Not btn.Parent.ClientRectangle.Contains(btn.Bounds) OrElse pic.Bounds.IntersectsWith(btn.Bounds) Then sHidden.Add(btn.Name)
+                              Next
+                          End Using
+                      End Sub)
+        Assert.Empty(sHidden)
     End Sub
 
 End Class
