@@ -179,7 +179,7 @@ Module modDrawGarments
     ''' extensions of a sixteenth (front) and an eighth (back) of the hip, legs hung from a crease
     ''' line to the knee (KneeCir) and the hem (PantHemCir), each about half the circumference
     ''' per piece (the back half an inch wider than the front), at the pants length; then the
-    ''' waistband of the waistline style.
+    ''' waistband of the waistline style (LWaist, the waist treatment constants; a facing has no band).
     ''' </summary>
     Private Sub DrawPantPieces()
         Dim dWaist As Double = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
@@ -206,11 +206,13 @@ Module modDrawGarments
         End Select
 
         Select Case udtStyle.LWaist
-            Case 1 : PantWaistband()
-            Case 2 : ContouredWaistband()
-            Case 3 : ElasticWaistband()
-            Case 7 : PantWaistband() : BeltLoops()
-            Case 8 : SailorWaistband(gdFWaistLength / 2, gdFWaistLength / 2) : SailorBackWaistband()
+            Case Waistband : PantWaistband()
+            Case WaistCasing, WaistDrawstring : ElasticWaistband()
+            Case WaistElasticBack, WaistElasticFront : ElasticWaistband() : ElasticBackWaistband()
+            Case WaistContoured, WaistCurved : ContouredWaistband()
+            Case WaistRibbing : RibbingWaistband()
+            Case WaistBuckle : BuckleWaistband()
+            Case WaistSuspenders : SuspenderWaistband()
         End Select
 
     End Sub

@@ -73,4 +73,26 @@ Public Class DraftingRuleTests
                       End Sub)
     End Sub
 
+    ' The pants waistline drafts by the waist treatment the designer shows: Contoured (6) drafts the
+    ' curved band on the waistband layer (135), not none.
+    <Fact>
+    Public Sub PantsWaistline_DraftsByItsConstant()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnPants")
+                              Click(Forms.frmDesigner.btnNext)
+                              DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, "Contoured")
+                              Assert.Equal(WaistContoured, udtStyle.LWaist)
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim cad As CADEngine.NET.CADControl = Forms.frmPants.CAD1
+                              Assert.Contains(DesignerJobTests.Entities(cad, 135), Function(h) cad.GetKind(h) = 8)
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
