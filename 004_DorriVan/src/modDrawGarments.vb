@@ -82,6 +82,8 @@ Module modDrawGarments
                     Case 9 : ShirtActionPleatBack()
                     Case Else : ClassicShirtBack()
                 End Select
+                If udtStyle.FYoke Then DrawYoke(NLayer100, colUFront, 131, colYFront, gdpFNeckPt, gdpFShldPt, 0, udtSetting.FYokeDepth, 0.25)
+                If udtStyle.BYoke Then DrawYoke(NLayer104, colUBack, 132, colYBack, gdpBNeckPt, gdpBShldPt, -gdBodyWidth, udtSetting.BYokeDepth, -0.25)
         End Select
 
         ' The hem treatments cut as pieces of their own, sized from the hemlines drafted above.
@@ -90,6 +92,42 @@ Module modDrawGarments
             Case "Ribbing" : RibbingHem()
             Case "Band" : HemBand()
         End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' A yoke across the top of the front or back: its seam dDepth below the shoulder point from the
+    ''' centre (dCentreX) to the armhole (dArmIn in from the shoulder point), drawn on the body and on
+    ''' the yoke layer, which the neckline (the front's by DrawYokeFrontNeckline), shoulder and armhole
+    ''' close; the yoke is moved up clear of the body, the back's with the back (gdBackXOffset).
+    ''' </summary>
+    Private Sub DrawYoke(ByVal iBody As Integer, ByVal BodyColor As Color, ByVal iYoke As Integer, ByVal YokeColor As Color, ByVal NeckPt As Point2d,
+                         ByVal ShldPt As Point2d, ByVal dCentreX As Double, ByVal dDepth As Double, ByVal dArmIn As Double)
+        Dim SeamC As Point2d, SeamArm As Point2d, CbNeckPt As Point2d
+        Dim dShift As Double = If(iBody = NLayer104, gdBackXOffset, 0)
+
+        SeamC.X = dCentreX : SeamC.Y = ShldPt.Y - dDepth
+        SeamArm.X = ShldPt.X + dArmIn : SeamArm.Y = SeamC.Y
+        gActiveCAD.SetLayer(-1, iBody)
+        gActiveCAD.SetColor(-1, BodyColor)
+        AddLineBP(New Point2d With {.X = SeamC.X + dShift, .Y = SeamC.Y}, New Point2d With {.X = SeamArm.X + dShift, .Y = SeamArm.Y})
+        If iBody = NLayer100 Then DrawYokeFrontNeckline(SeamC.Y)
+        gActiveCAD.SetLayer(-1, iYoke)
+        gActiveCAD.SetColor(-1, YokeColor)
+        If iBody = NLayer104 Then
+            GetCbNeckPoint(CbNeckPt)
+            dpP1.X = CbNeckPt.X + 0.5 : dpP1.Y = CbNeckPt.Y
+            AddArcBP(CbNeckPt, dpP1, NeckPt)
+            AddLineBP(CbNeckPt, SeamC)
+        End If
+        AddLineBP(NeckPt, ShldPt)
+        AddLineBP(ShldPt, SeamArm)
+        AddLineBP(SeamArm, SeamC)
+        dpP0.X = (SeamC.X + SeamArm.X) / 2 - 1 : dpP0.Y = SeamC.Y + 0.5
+        gsPieceName = "Yoke" : DrawText(dpP0, iYoke)
+        If udtSetting.SeamAll > 0 Then AddSeams(iYoke, YokeColor, True)
+        dpP0.X = dShift : dpP0.Y = dDepth + 3
+        SeparatePieces(iYoke, dpP0)
 
     End Sub
 
@@ -145,6 +183,8 @@ Module modDrawGarments
                 Case "Fitting Pants" : DrawPantPieces()
                 Case "Fitting Skirt" : DrawSkirtSloper()
                 Case Else
+                    ' The fitting designer sets the waist darts the classic pieces draft as torso darts.
+                    udtStyle.NumFTorsoDarts = udtStyle.NumFWaistDarts : udtStyle.NumBTorsoDarts = udtStyle.NumBWaistDarts
                     ClassicShirtFront()
                     ClassicShirtBack()
                     DrawSleeve()
@@ -389,7 +429,7 @@ Module modDrawGarments
     ''' longer than the armhole (gdCapDiff is what remains), underarm seams to the hem width at the
     ''' sleeve length; the cuff below it when one is chosen. Raglan, kimono and dolman sleeves are
     ''' cut with the body and have no piece here. The sleeve is drafted beside the front, its centre
-    ''' line at X = bicep + 6.
+    ''' line at X = bicep + 6. The sleeve style changes its hem width or length or adds its lines.
     ''' </summary>
     Friend Sub DrawSleeve()
         Dim dBicep As Double, dCapH As Double, dLength As Double, dHemW As Double, dArmhole As Double, i As Integer
@@ -424,6 +464,11 @@ Module modDrawGarments
                 dCapH = Math.Max(dCapH + gdCapIncrement, 0.5)
             Next
 
+            ' The sleeve style: bell and bishop sleeves flare to the hem, cap sleeves end below the bicep.
+            Select Case udtStyle.SleeveStyle
+                Case 3, 4 : dHemW = dBicep * 1.5
+                Case 6, 7 : dLength = dCapH + If(udtStyle.SleeveStyle = 6, 2, 0.75)
+            End Select
             AddArcBP(FBicep, FLow, FMid)
             AddArcBP(FMid, FUp, Top)
             AddArcBP(BBicep, BLow, BMid)
@@ -433,6 +478,29 @@ Module modDrawGarments
             AddLineBP(FBicep, FHem)
             AddLineBP(BBicep, BHem)
             AddLineBP(FHem, BHem)
+            ' Its lines: the seam of the two piece sleeve from the back cap notch, marked on the mock
+            ' two piece, and of the overarm seam sleeve down the overarm; the opening up to the elbow
+            ' of the split, darted split and centre placket sleeves; the hem facing's edge; the
+            ' pleats beside the cap's top.
+            dpP0.X = Top.X : dpP0.Y = FHem.Y
+            dpP1.X = Top.X : dpP1.Y = FHem.Y + (dLength - dCapH) / 2
+            dpP2.X = Top.X + dHemW / 4 : dpP2.Y = FHem.Y
+            Select Case udtStyle.SleeveStyle
+                Case 9 : AddLineBP(BMid, dpP2)
+                Case 18 : DrawMarkings(BMid, dpP2)
+                Case 10 : AddLineBP(Top, dpP0)
+                Case 5, 14, 17 : DrawMarkings(dpP0, dpP1)
+                Case 1
+                    dpP0.X = FHem.X : dpP0.Y = FHem.Y + 1.5
+                    dpP1.X = BHem.X : dpP1.Y = dpP0.Y
+                    DrawMarkings(dpP0, dpP1)
+                Case 8
+                    For Each Side As Point2d In {FMid, BMid}
+                        LocatePtArc(Top, If(Side.X < Top.X, FUp, BUp), Side, 1, dpP0)
+                        dpP1.X = dpP0.X : dpP1.Y = dpP0.Y - 2
+                        DrawMarkings(dpP0, dpP1)
+                    Next
+            End Select
             DrawMarkings(FBicep, BBicep)
             FilledCircleMarking(Top)
             CircleMarking(FMid)

@@ -95,4 +95,84 @@ Public Class DraftingRuleTests
                       End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The designer's option page sPage, reached with Next, and its item sItem picked.
+    ''' </summary>
+    Private Shared Sub Pick(ByVal sPage As String, ByVal sItem As String)
+        Do While gsCurrentNav <> sPage AndAlso Forms.frmDesigner.btnNext.Enabled
+            Click(Forms.frmDesigner.btnNext)
+        Loop
+        DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, sItem)
+    End Sub
+
+    ''' <summary>
+    ''' The number of entities on each layer of the pieces that the designer drafts for the home
+    ''' screen button sButton with the options picked (page, item, ...): the garment screen's after
+    ''' Draft; with bPreview, under -1, the lines of the sleeve drawing (Contents\Sleeve.las) that
+    ''' the designer's pattern preview drafts.
+    ''' </summary>
+    Private Shared Function Drafted(ByVal sButton As String, ByVal bPreview As Boolean, ByVal ParamArray picks() As String) As Dictionary(Of Integer, Integer)
+        Dim layers As New Dictionary(Of Integer, Integer)
+        Dim Count = Sub(cad As CADEngine.NET.CADControl)
+                        For Each h In DesignerJobTests.Entities(cad)
+                            layers(cad.GetLayer(h)) = If(layers.ContainsKey(cad.GetLayer(h)), layers(cad.GetLayer(h)), 0) + 1
+                        Next
+                    End Sub
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer, tmr As New Windows.Forms.Timer With {.Interval = 50}
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home(sButton)
+                              For i = 0 To picks.Length - 1 Step 2
+                                  Pick(picks(i), picks(i + 1))
+                              Next
+                              If bPreview Then
+                                  AddHandler tmr.Tick, Sub()
+                                                           If Not Forms.frmPatternPreview.Visible Then Exit Sub
+                                                           tmr.Stop()
+                                                           layers(-1) = File.ReadAllLines(Path.Combine(SystemPath, "Contents", "Sleeve.las")).Length
+                                                           Forms.frmPatternPreview.Close()
+                                                       End Sub
+                                  tmr.Start()
+                                  Click(Forms.frmDesigner.btnPreview)
+                              Else
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = "frm" & sButton.Substring(3))
+                                  Count(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl))
+                              End If
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+        Return layers
+    End Function
+
+    ' The front and back yokes the designer switches on are drafted: the yoke pieces (131, 132)
+    ' come with them and not without.
+    <Fact>
+    Public Sub Yokes_DraftTheirPieces()
+        Dim plain = Drafted("btnShirts", False)
+        Dim yoked = Drafted("btnShirts", False, "Yokes", "Front Yoke OFF", "Yokes", "Back Yoke OFF")
+        Assert.Equal({False, False, True, True}, {plain.ContainsKey(131), plain.ContainsKey(132), yoked.ContainsKey(131), yoked.ContainsKey(132)})
+    End Sub
+
+    ' A sleeve style changes the sleeve that the pattern preview drafts: the mock two piece sleeve
+    ' has its seam line marked where the set-in sleeve has none.
+    <Fact>
+    Public Sub SleeveStyle_ChangesTheSleeve()
+        Dim setIn = Drafted("btnShirts", True, "Sleeve Style", "Set-In")
+        Dim mock = Drafted("btnShirts", True, "Sleeve Style", "Mock Two Piece")
+        Assert.True(mock(-1) > setIn(-1), setIn(-1) & " / " & mock(-1))
+    End Sub
+
+    ' The fitting shirt's number of waist darts, as the fitting designer sets it, gives the front
+    ' (100) and back (104) their darts.
+    <Fact>
+    Public Sub FittingShirt_WaistDartsFollowTheDesigner()
+        Dim none = Drafted("btnSlopers", False, "Number Front Waist Darts", "None", "Number Back Waist Darts", "None")
+        Dim two = Drafted("btnSlopers", False, "Number Front Waist Darts", "Two", "Number Back Waist Darts", "Two")
+        Assert.Equal({True, True}, {two(100) > none(100), two(104) > none(104)})
+    End Sub
+
 End Class
