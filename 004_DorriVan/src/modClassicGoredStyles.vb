@@ -295,7 +295,9 @@ Module modClassicGoredStyles
             ArmscyeTop.X = UArmMid.X + 0.25 - udtSetting.FChestWidth
             ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel - udtSetting.Armdrop
 
-            GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
+            ' The lower armhole leaves ArmscyeTop downward, as in the peplum's armscye princess, so the
+            ' side front's princess seam meets it at an angle and not along it.
+            LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
             DrawUpperFrontArmhole(ShoulderPt, UArmMid, ArmscyeTop)
 
             dpP0.X = -(FChest / 2)

@@ -53,7 +53,12 @@ Module modDrawGarments
             Case "Oversized Shirt", "Oversized", "Straight Arm", "Sweatshirt" : OversizedShirtFront()
             Case "Bike Shirt" : BikeShirtFront()
             Case "Dress Shirt" : DressShirtFront()
-            Case "Raglan", "Warm Up", "Peasant" : RaglanFront()
+            Case "Raglan", "Warm Up", "Peasant"
+                ' The raglan sleeve, cut with the body, takes the shell's sleeve length and hem where
+                ' no sleeve length has set them (a zero hem folds the sleeve onto itself).
+                If udtSetting.SleeveLength = 0 Then udtSetting.SleeveLength = udtDefault.ShellSleeveLength
+                If udtSetting.SleeveHemCir = 0 Then udtSetting.SleeveHemCir = udtDefault.ShellSleeveHemCir
+                RaglanFront()
             Case "Hooded Wrap" : HoodedCoverupFront()
             Case "Banded Tank" : BandedTankFront() : BandedTankBack()
             Case "Bolero Vest" : BoleroVestFront()
@@ -146,6 +151,8 @@ Module modDrawGarments
                     DrawLeotard()
                     Exit Sub
             End Select
+            ' The top ends at the waist seam to the pants, whatever length a shirt left in FinLength.
+            udtSetting.FinLength = 0
             DrawUpperStyle()
             If udtSetting.SeamAll > 0 Then
                 AddSeams(NLayer100, colUFront, True)

@@ -9,10 +9,11 @@ Module modGarmentLengths
 
     ''' <summary>
     ''' The hem allowance of the current hem: the hem width for a plain turned hem, the seam
-    ''' allowance for a faced, banded or trimmed hem, nothing when the patterns have no allowances.
+    ''' allowance for a faced, banded or trimmed hem, nothing when the patterns have no allowances
+    ''' or for a jumpsuit's top, whose waist seam gets its allowance with the pants.
     ''' </summary>
     Friend Sub GetHemAllowance(ByRef HemAllowance As Double)
-        If udtSetting.SeamAll = 0 Then
+        If udtSetting.SeamAll = 0 Or giGarmentType = gtJumpsuit Then
             HemAllowance = 0
         ElseIf udtStyle.HemlineTreatment = 0 Then
             HemAllowance = If(udtSetting.HemWidth > 0, udtSetting.HemWidth, udtSetting.SeamAll)

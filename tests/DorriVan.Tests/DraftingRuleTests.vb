@@ -175,4 +175,84 @@ Public Class DraftingRuleTests
         Assert.Equal({True, True}, {two(100) > none(100), two(104) > none(104)})
     End Sub
 
+    ''' <summary>
+    ''' The lowest and highest Y of the entities of the given kinds on a layer.
+    ''' </summary>
+    Private Shared Function Span(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer, ByVal ParamArray kinds() As Integer) As Double()
+        Dim x0, y0, x1, y1 As Double
+        Dim d() As Double = {Double.MaxValue, Double.MinValue}
+        For Each h In DesignerJobTests.Entities(cad, iLayer).Where(Function(e) kinds.Contains(cad.GetKind(e)))
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then d = {Math.Min(d(0), Math.Min(y0, y1)), Math.Max(d(1), Math.Max(y0, y1))}
+        Next
+        Return d
+    End Function
+
+    ''' <summary>
+    ''' The designer's pieces for the home screen button sButton after the styles picked (a style
+    ''' name, or a page and its item), drafted onto the garment screen; check reads its drawing.
+    ''' </summary>
+    Private Shared Sub DraftAndCheck(ByVal sButton As String, ByVal check As Action(Of CADEngine.NET.CADControl), ByVal ParamArray picks() As String)
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home(sButton)
+                              For i = 0 To picks.Length - 1 Step 2
+                                  If picks(i) = "Style" Then DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, picks(i + 1)) Else Pick(picks(i), picks(i + 1))
+                              Next
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = "frm" & sButton.Substring(3))
+                              check(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The armscye princess side front (102) meets its armhole at an angle: its seam allowance
+    ' (kind 19) rises no more than a mitred corner above the piece, not in a spike past the armhole.
+    <Fact>
+    Public Sub ArmscyeGoredSideFront_SeamStaysAtTheArmhole()
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim dRise As Double = Span(cad, 102, 19)(1) - Span(cad, 102, 1, 8)(1)
+                                       Assert.True(dRise < udtSetting.SeamAll * 4, dRise.ToString)
+                                   End Sub, "Front Darts", "Armscye Gored")
+    End Sub
+
+    ' The jumpsuit top (100) ends at the waist seam to the pants, also after a shirt style set a hip
+    ' length.
+    <Fact>
+    Public Sub JumpsuitTop_EndsAtTheWaist()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnShirts")
+                              DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, "Classic")
+                              Assert.True(udtSetting.FinLength > 0)
+                              Click(Forms.frmDesigner.tbHome)
+                              DesignerJobTests.Home("btnJumpsuits")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Assert.Equal(0.0, Math.Round(Span(Forms.frmJumpsuits.CAD1, 100, 1, 8)(0), 2))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The raglan sleeve (120), cut with the body, has a hem of its own and does not fold onto
+    ' itself (no line of it shrinks to a point) when no sleeve length option has set its length and hem.
+    <Fact>
+    Public Sub RaglanSleeve_HasItsHem()
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim x0, y0, x1, y1 As Double
+                                       For Each h In DesignerJobTests.Entities(cad, 120).Where(Function(e) cad.GetKind(e) = 1)
+                                           cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                           Assert.True(Math.Abs(x1 - x0) + Math.Abs(y1 - y0) > 0.01)
+                                       Next
+                                   End Sub, "Style", "Raglan")
+    End Sub
+
 End Class
