@@ -92,7 +92,7 @@ Module modSetInitialDesignerOptions
         udtStyleText.BNeckline = "Jewel"    'jewel
         udtStyleText.UClosure = "Single Breasted"
         udtStyleText.BClosure = "No Closure"
-        udtStyleText.FDarts = "Side"
+        udtStyleText.FDarts = "No Darts"
         udtStyleText.BDarts = "Shoulder"
         udtStyleText.FDartShape = "Straight"    'no shape
         udtStyleText.BDartShape = "Straight"    'no shape

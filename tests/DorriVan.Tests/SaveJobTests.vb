@@ -332,4 +332,24 @@ Public Class SaveRuleTests
                       End Sub)
     End Sub
 
+    ' The saved summary tells the design as drafted: the shirt designed with no front darts says so
+    ' (its front darts' name follows their code).
+    <Fact>
+    Public Sub SaveStyle_SummaryNamesTheDesignedDarts()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              SaveJobTests.DraftShirt()
+                              Assert.Equal(0, udtStyle.FDarts)
+                              SaveJobTests.SaveShirt(drv, "Summer Shirt", False)
+                          End Using
+                      End Sub)
+        Using zip As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(Path.Combine(SystemPath, "Summaries", "Shirts", "Summer_Shirt.docx"))
+            Using rd As New StreamReader(zip.GetEntry("word/document.xml").Open())
+                Dim sText As String = Text.RegularExpressions.Regex.Replace(rd.ReadToEnd(), "<[^>]+>", "|")
+                Assert.Matches("Front Darts:\|+No Darts\|", sText)
+            End Using
+        End Using
+    End Sub
+
 End Class
