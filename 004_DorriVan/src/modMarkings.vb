@@ -1910,7 +1910,7 @@ Module modMarkings
 	End Sub
 	
 	''' <summary>
-	''' Adds up the lengths of selected lines (kind 1), lightweight polylines (8) and arcs (3) and
+	''' Adds up the lengths of selected lines (kind 1), lightweight polylines (8, 19) and arcs (3) and
 	''' shows the total in the status bar. Lengths are taken as inches. An empty selection shows 0.
 	''' </summary>
 	Friend Sub GetSelectedLengths()
@@ -1932,7 +1932,7 @@ Module modMarkings
 					gActiveCAD.EntityLength(EntityH, Line1)
 					Line2 = 0
 					Line3 = 0
-				Case 8 'lngLwPolyline
+				Case 8, 19 'lngLwPolyline; the drafted seam outlines are polylines (19)
 					gActiveCAD.EntityLength(EntityH, Line2)
 					Line1 = 0
 					Line3 = 0

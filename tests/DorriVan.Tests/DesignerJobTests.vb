@@ -248,4 +248,35 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
+    ' The full screen's Measure Lengths gives the length of a drafted seam outline (a polyline) picked
+    ' on the drawing, not 0.
+    <Fact>
+    Public Sub FullScreen_MeasureLengthsOfASeamOutline()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnShirts")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Click(Forms.frmShirts.tbFullScreen)
+                              Application.DoEvents()
+                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              Dim cad As CADEngine.NET.CADControl = full.CADAll
+                              Dim h As Integer = Entities(cad).First(Function(e) cad.GetKind(e) = 19)
+                              Dim x, y, dLength As Double
+                              cad.GetPoint(h, 0, x, y)
+                              cad.SelectObject(x, y)
+                              Assert.Equal(1, cad.GetSelectionCount())
+                              cad.EntityLength(h, dLength)
+                              Assert.True(dLength > 0)
+                              full.btnMeasureLengths.PerformClick()
+                              Assert.Equal(Math.Round(dLength * udtGlobal.dUnits, 3) & " " & udtGlobal.sUnitsAbr, Main.sbShowMeas.Caption)
+                              full.btnDone.PerformClick()
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
