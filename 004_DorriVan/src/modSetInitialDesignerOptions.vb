@@ -186,6 +186,10 @@ Module modSetInitialDesignerOptions
                 udtStyleText.BDarts = "No Darts"
                 udtStyle.UClosure = 4        'button placket
                 udtStyleText.UClosure = "Button Placket"
+            Case "Yoked"
+                'front and back yokes
+                udtStyle.FYoke = True
+                udtStyle.BYoke = True
             Case "Classic Vest", "Box", "Formal Vest"
                 'hip waist
                 ChangeDesignerFinishedLength(2)

@@ -148,13 +148,14 @@ Public Class DraftingRuleTests
         Return layers
     End Function
 
-    ' The front and back yokes the designer switches on are drafted: the yoke pieces (131, 132)
-    ' come with them and not without.
+    ' The front and back yokes the designer switches on, or the Yoked style, are drafted: the yoke
+    ' pieces (131, 132) come with them and not without.
     <Fact>
     Public Sub Yokes_DraftTheirPieces()
         Dim plain = Drafted("btnShirts", False)
         Dim yoked = Drafted("btnShirts", False, "Yokes", "Front Yoke OFF", "Yokes", "Back Yoke OFF")
-        Assert.Equal({False, False, True, True}, {plain.ContainsKey(131), plain.ContainsKey(132), yoked.ContainsKey(131), yoked.ContainsKey(132)})
+        Dim style = Drafted("btnShirts", False, "Style", "Yoked")
+        Assert.Equal({False, False, True, True, True, True}, {plain.ContainsKey(131), plain.ContainsKey(132), yoked.ContainsKey(131), yoked.ContainsKey(132), style.ContainsKey(131), style.ContainsKey(132)})
     End Sub
 
     ' A sleeve style changes the sleeve that the pattern preview drafts: the mock two piece sleeve
