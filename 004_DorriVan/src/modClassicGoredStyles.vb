@@ -379,6 +379,7 @@ Module modClassicGoredStyles
         WaistLeftDart.X = -(gdBodyWidth - (udtSetting.BTorsoDartPosition - dDartWidth))
         WaistLeftDart.Y = 0
 
+        NeckPt.X = gdpBNeckPt.X : NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
@@ -389,7 +390,8 @@ Module modClassicGoredStyles
         ArmscyeTop.X = UArmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = (ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2)) + udtSetting.BChestLevel
 
-        GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
+        ' As the front's, the lower armhole leaves ArmscyeTop downward, as in the peplum's back.
+        LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
 
         DrawUpperBackArmhole(ShoulderPt, UArmMid, ArmscyeTop)
 

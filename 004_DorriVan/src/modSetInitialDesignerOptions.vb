@@ -186,6 +186,12 @@ Module modSetInitialDesignerOptions
                 udtStyleText.BDarts = "No Darts"
                 udtStyle.UClosure = 4        'button placket
                 udtStyleText.UClosure = "Button Placket"
+            Case "Shoulder Princess", "Armscye Princess"
+                'princess seams from the shoulder or the armscye, front and back
+                udtStyle.FDarts = If(udtStyleText.UStyle = "Shoulder Princess", 1, 2)
+                udtStyleText.FDarts = If(udtStyle.FDarts = 1, "Shoulder Gored", "Armscye Gored")
+                udtStyle.BDarts = udtStyle.FDarts + 4
+                udtStyleText.BDarts = udtStyleText.FDarts
             Case "Yoked"
                 'front and back yokes
                 udtStyle.FYoke = True

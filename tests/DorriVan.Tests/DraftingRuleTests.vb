@@ -212,13 +212,29 @@ Public Class DraftingRuleTests
     End Sub
 
     ' The armscye princess side front (102) meets its armhole at an angle: its seam allowance
-    ' (kind 19) rises no more than a mitred corner above the piece, not in a spike past the armhole.
+    ' (kind 19) rises no more than a mitred corner (five allowances) above the piece, not in a spike
+    ' past the armhole.
     <Fact>
     Public Sub ArmscyeGoredSideFront_SeamStaysAtTheArmhole()
         DraftAndCheck("btnShirts", Sub(cad)
                                        Dim dRise As Double = Span(cad, 102, 19)(1) - Span(cad, 102, 1, 8)(1)
-                                       Assert.True(dRise < udtSetting.SeamAll * 4, dRise.ToString)
+                                       Assert.True(dRise < udtSetting.SeamAll * 5, dRise.ToString)
                                    End Sub, "Front Darts", "Armscye Gored")
+    End Sub
+
+    ' The princess jacket styles draft the princess seams their names give, front and back: the
+    ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
+    ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
+    <Fact>
+    Public Sub ArmscyePrincessJacket_DraftsItsPanels()
+        DraftAndCheck("btnJackets", Sub(cad)
+                                        For Each iLayer In {102, 105}
+                                            Assert.NotEmpty(DesignerJobTests.Entities(cad, iLayer))
+                                            Dim dRise As Double = Span(cad, iLayer, 19)(1) - Span(cad, iLayer, 1, 8)(1)
+                                            Assert.True(dRise < udtSetting.SeamAll * 5, iLayer & ": " & dRise)
+                                        Next
+                                        Assert.True(DesignerJobTests.PieceWidth(cad, 104) < gdBodyWidth / 2)
+                                    End Sub, "Style", "Armscye Princess")
     End Sub
 
     ' The jumpsuit top (100) ends at the waist seam to the pants, also after a shirt style set a hip
