@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The drafting rules the designer and garment screens rest on: the pieces' sizes follow the
-''' chart and the ease.
+''' chart and the ease, the options the designer offers change the pieces as their names say, and
+''' the pieces are drawn whole.
 ''' </summary>
 Public Class DraftingRuleTests
 
