@@ -453,6 +453,7 @@ Module modDrawGarments
 
             dArmhole = gdFArmLength + gdBArmLength
             dBicep = udtMeas.Bicep + 2 + gdDesignEase * 2
+            If udtSetting.SleeveLength = 0 Then GetSleeveLength()
             dLength = If(udtSetting.SleeveLength > 0, udtSetting.SleeveLength, gdShWrist)
             dHemW = If(udtSetting.SleeveHemCir > 0, udtSetting.SleeveHemCir, gdWristCir + 2)
             dCapH = If(udtSetting.SleeveCapHeight > 0, udtSetting.SleeveCapHeight, dArmhole / 3)

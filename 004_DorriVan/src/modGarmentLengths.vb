@@ -80,7 +80,8 @@ Module modGarmentLengths
 
     ''' <summary>
     ''' The sleeve length and hem circumference for the sleeve length option: short, elbow, three
-    ''' quarter or wrist, from the fit defaults where they are set.
+    ''' quarter or wrist, from the fit defaults where they are set, else from the shoulder to wrist
+    ''' length (gdShWrist; the elbow halfway down). DrawSleeve takes it when no length is set.
     ''' </summary>
     Friend Sub GetSleeveLength()
         With udtSetting
@@ -89,13 +90,13 @@ Module modGarmentLengths
                     .SleeveLength = If(udtDefault.SleeveShortLen > 0, udtDefault.SleeveShortLen, 6)
                     If udtDefault.SleeveShortHem > 0 Then .SleeveHemCir = udtDefault.SleeveShortHem
                 Case 2
-                    .SleeveLength = If(udtDefault.SleeveElbowLen > 0, udtDefault.SleeveElbowLen, .SleeveElbowDepth)
+                    .SleeveLength = If(udtDefault.SleeveElbowLen > 0, udtDefault.SleeveElbowLen, If(.SleeveElbowDepth > 0, .SleeveElbowDepth, gdShWrist / 2))
                     If udtDefault.SleeveElbowHem > 0 Then .SleeveHemCir = udtDefault.SleeveElbowHem
                 Case 3
-                    .SleeveLength = If(udtDefault.SleeveThreeQtrLen > 0, udtDefault.SleeveThreeQtrLen, (.SleeveElbowDepth + udtMeas.ShWrist) / 2)
+                    .SleeveLength = If(udtDefault.SleeveThreeQtrLen > 0, udtDefault.SleeveThreeQtrLen, (If(.SleeveElbowDepth > 0, .SleeveElbowDepth, gdShWrist / 2) + gdShWrist) / 2)
                     If udtDefault.SleeveThreeQtrHem > 0 Then .SleeveHemCir = udtDefault.SleeveThreeQtrHem
                 Case Else
-                    .SleeveLength = If(udtDefault.SleeveWristLen > 0, udtDefault.SleeveWristLen, udtMeas.ShWrist)
+                    .SleeveLength = If(udtDefault.SleeveWristLen > 0, udtDefault.SleeveWristLen, gdShWrist)
                     If udtDefault.SleeveWristHem > 0 Then .SleeveHemCir = udtDefault.SleeveWristHem
             End Select
         End With

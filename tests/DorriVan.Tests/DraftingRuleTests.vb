@@ -168,6 +168,19 @@ Public Class DraftingRuleTests
         Assert.True(mock(-1) > setIn(-1), setIn(-1) & " / " & mock(-1))
     End Sub
 
+    ' The sleeve length the designer offers sets the sleeve that the pattern preview drafts (its
+    ' overarm length, as the dimensions table shows it), also with no fit defaults saved: a short
+    ' sleeve is shorter than an elbow one, and that than a wrist one.
+    <Fact>
+    Public Sub SleeveLength_SetsTheSleeve()
+        Dim d As New List(Of Double)
+        For Each sLength In {"Short", "Elbow", "Wrist"}
+            Drafted("btnShirts", True, "Sleeve Style", "Set-In", "Sleeve Length", sLength)
+            d.Add(gdSleeveOverarmLength)
+        Next
+        Assert.True(d(0) < d(1) AndAlso d(1) < d(2), String.Join(" ", d))
+    End Sub
+
     ' The fitting shirt's number of waist darts, as the fitting designer sets it, gives the front
     ' (100) and back (104) their darts.
     <Fact>
