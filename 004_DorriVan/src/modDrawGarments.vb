@@ -53,12 +53,7 @@ Module modDrawGarments
             Case "Oversized Shirt", "Oversized", "Straight Arm", "Sweatshirt" : OversizedShirtFront()
             Case "Bike Shirt" : BikeShirtFront()
             Case "Dress Shirt" : DressShirtFront()
-            Case "Raglan", "Warm Up", "Peasant"
-                ' The raglan sleeve, cut with the body, takes the shell's sleeve length and hem where
-                ' no sleeve length has set them (a zero hem folds the sleeve onto itself).
-                If udtSetting.SleeveLength = 0 Then udtSetting.SleeveLength = udtDefault.ShellSleeveLength
-                If udtSetting.SleeveHemCir = 0 Then udtSetting.SleeveHemCir = udtDefault.ShellSleeveHemCir
-                RaglanFront()
+            Case "Raglan", "Warm Up", "Peasant" : RaglanBody()
             Case "Hooded Wrap" : HoodedCoverupFront()
             Case "Banded Tank" : BandedTankFront() : BandedTankBack()
             Case "Bolero Vest" : BoleroVestFront()
@@ -73,6 +68,9 @@ Module modDrawGarments
                     Case Else : PeplumGoredFront() : PeplumGoredBack()
                 End Select
             Case Else
+                ' A raglan, dolman or kimono sleeve is cut with the body, as the raglan and caftan styles draft it.
+                If udtStyle.SleeveStyle = sSleeveStyle.eRaglan Then RaglanBody() : Exit Select
+                If udtStyle.SleeveStyle = sSleeveStyle.eDolman Or udtStyle.SleeveStyle = sSleeveStyle.eKimono Then CaftanFront() : Exit Select
                 Select Case udtStyle.FDarts
                     Case 1 : ShoulderGoredFront()
                     Case 2 : ArmscyeGoredFront()
@@ -98,6 +96,17 @@ Module modDrawGarments
             Case "Band" : HemBand()
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' The raglan front and back with their sleeves; the sleeve, cut with the body, takes the
+    ''' shell's sleeve length and hem where no sleeve length has set them (a zero hem folds the
+    ''' sleeve onto itself).
+    ''' </summary>
+    Private Sub RaglanBody()
+        If udtSetting.SleeveLength = 0 Then udtSetting.SleeveLength = udtDefault.ShellSleeveLength
+        If udtSetting.SleeveHemCir = 0 Then udtSetting.SleeveHemCir = udtDefault.ShellSleeveHemCir
+        RaglanFront()
     End Sub
 
     ''' <summary>

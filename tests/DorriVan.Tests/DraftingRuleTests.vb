@@ -160,12 +160,14 @@ Public Class DraftingRuleTests
     End Sub
 
     ' A sleeve style changes the sleeve that the pattern preview drafts: the mock two piece sleeve
-    ' has its seam line marked where the set-in sleeve has none.
+    ' has its seam line marked where the set-in sleeve has none; a raglan sleeve on the classic
+    ' shirt is cut with the body, as the raglan style's (120).
     <Fact>
     Public Sub SleeveStyle_ChangesTheSleeve()
         Dim setIn = Drafted("btnShirts", True, "Sleeve Style", "Set-In")
         Dim mock = Drafted("btnShirts", True, "Sleeve Style", "Mock Two Piece")
         Assert.True(mock(-1) > setIn(-1), setIn(-1) & " / " & mock(-1))
+        Assert.True(Drafted("btnShirts", False, "Sleeve Style", "Raglan").ContainsKey(120))
     End Sub
 
     ' The sleeve length the designer offers sets the sleeve that the pattern preview drafts (its
