@@ -295,7 +295,9 @@ Module modClassicGoredStyles
             ArmscyeTop.X = UArmMid.X + 0.25 - udtSetting.FChestWidth
             ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel - udtSetting.Armdrop
 
-            GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
+            ' The lower armhole leaves ArmscyeTop downward, as in the peplum's armscye princess, so the
+            ' side front's princess seam meets it at an angle and not along it.
+            LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
             DrawUpperFrontArmhole(ShoulderPt, UArmMid, ArmscyeTop)
 
             dpP0.X = -(FChest / 2)
@@ -377,6 +379,7 @@ Module modClassicGoredStyles
         WaistLeftDart.X = -(gdBodyWidth - (udtSetting.BTorsoDartPosition - dDartWidth))
         WaistLeftDart.Y = 0
 
+        NeckPt.X = gdpBNeckPt.X : NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
@@ -387,7 +390,8 @@ Module modClassicGoredStyles
         ArmscyeTop.X = UArmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = (ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2)) + udtSetting.BChestLevel
 
-        GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
+        ' As the front's, the lower armhole leaves ArmscyeTop downward, as in the peplum's back.
+        LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
 
         DrawUpperBackArmhole(ShoulderPt, UArmMid, ArmscyeTop)
 

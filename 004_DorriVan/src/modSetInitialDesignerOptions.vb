@@ -92,7 +92,7 @@ Module modSetInitialDesignerOptions
         udtStyleText.BNeckline = "Jewel"    'jewel
         udtStyleText.UClosure = "Single Breasted"
         udtStyleText.BClosure = "No Closure"
-        udtStyleText.FDarts = "Side"
+        udtStyleText.FDarts = "No Darts"
         udtStyleText.BDarts = "Shoulder"
         udtStyleText.FDartShape = "Straight"    'no shape
         udtStyleText.BDartShape = "Straight"    'no shape
@@ -186,6 +186,16 @@ Module modSetInitialDesignerOptions
                 udtStyleText.BDarts = "No Darts"
                 udtStyle.UClosure = 4        'button placket
                 udtStyleText.UClosure = "Button Placket"
+            Case "Shoulder Princess", "Armscye Princess"
+                'princess seams from the shoulder or the armscye, front and back
+                udtStyle.FDarts = If(udtStyleText.UStyle = "Shoulder Princess", 1, 2)
+                udtStyleText.FDarts = If(udtStyle.FDarts = 1, "Shoulder Gored", "Armscye Gored")
+                udtStyle.BDarts = udtStyle.FDarts + 4
+                udtStyleText.BDarts = udtStyleText.FDarts
+            Case "Yoked"
+                'front and back yokes
+                udtStyle.FYoke = True
+                udtStyle.BYoke = True
             Case "Classic Vest", "Box", "Formal Vest"
                 'hip waist
                 ChangeDesignerFinishedLength(2)

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The drafting rules the designer and garment screens rest on: the pieces' sizes follow the
-''' chart and the ease.
+''' chart and the ease, the options the designer offers change the pieces as their names say, and
+''' the pieces are drawn whole.
 ''' </summary>
 Public Class DraftingRuleTests
 
@@ -71,6 +72,220 @@ Public Class DraftingRuleTests
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
                       End Sub)
+    End Sub
+
+    ' The pants waistline drafts by the waist treatment the designer shows: Contoured (6) drafts the
+    ' curved band on the waistband layer (135), not none.
+    <Fact>
+    Public Sub PantsWaistline_DraftsByItsConstant()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnPants")
+                              Click(Forms.frmDesigner.btnNext)
+                              DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, "Contoured")
+                              Assert.Equal(WaistContoured, udtStyle.LWaist)
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim cad As CADEngine.NET.CADControl = Forms.frmPants.CAD1
+                              Assert.Contains(DesignerJobTests.Entities(cad, 135), Function(h) cad.GetKind(h) = 8)
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The designer's option page sPage, reached with Next, and its item sItem picked.
+    ''' </summary>
+    Private Shared Sub Pick(ByVal sPage As String, ByVal sItem As String)
+        Do While gsCurrentNav <> sPage AndAlso Forms.frmDesigner.btnNext.Enabled
+            Click(Forms.frmDesigner.btnNext)
+        Loop
+        DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, sItem)
+    End Sub
+
+    ''' <summary>
+    ''' The number of entities on each layer of the pieces that the designer drafts for the home
+    ''' screen button sButton with the options picked (page, item, ...): the garment screen's after
+    ''' Draft; with bPreview, under -1, the lines of the sleeve drawing (Contents\Sleeve.las) that
+    ''' the designer's pattern preview drafts.
+    ''' </summary>
+    Private Shared Function Drafted(ByVal sButton As String, ByVal bPreview As Boolean, ByVal ParamArray picks() As String) As Dictionary(Of Integer, Integer)
+        Dim layers As New Dictionary(Of Integer, Integer)
+        Dim Count = Sub(cad As CADEngine.NET.CADControl)
+                        For Each h In DesignerJobTests.Entities(cad)
+                            layers(cad.GetLayer(h)) = If(layers.ContainsKey(cad.GetLayer(h)), layers(cad.GetLayer(h)), 0) + 1
+                        Next
+                    End Sub
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer, tmr As New Windows.Forms.Timer With {.Interval = 50}
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home(sButton)
+                              For i = 0 To picks.Length - 1 Step 2
+                                  Pick(picks(i), picks(i + 1))
+                              Next
+                              If bPreview Then
+                                  AddHandler tmr.Tick, Sub()
+                                                           If Not Forms.frmPatternPreview.Visible Then Exit Sub
+                                                           tmr.Stop()
+                                                           layers(-1) = File.ReadAllLines(Path.Combine(SystemPath, "Contents", "Sleeve.las")).Length
+                                                           Forms.frmPatternPreview.Close()
+                                                       End Sub
+                                  tmr.Start()
+                                  Click(Forms.frmDesigner.btnPreview)
+                              Else
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = "frm" & sButton.Substring(3))
+                                  Count(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl))
+                              End If
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+        Return layers
+    End Function
+
+    ' The front and back yokes the designer switches on, or the Yoked style, are drafted: the yoke
+    ' pieces (131, 132) come with them and not without.
+    <Fact>
+    Public Sub Yokes_DraftTheirPieces()
+        Dim plain = Drafted("btnShirts", False)
+        Dim yoked = Drafted("btnShirts", False, "Yokes", "Front Yoke OFF", "Yokes", "Back Yoke OFF")
+        Dim style = Drafted("btnShirts", False, "Style", "Yoked")
+        Assert.Equal({False, False, True, True, True, True}, {plain.ContainsKey(131), plain.ContainsKey(132), yoked.ContainsKey(131), yoked.ContainsKey(132), style.ContainsKey(131), style.ContainsKey(132)})
+    End Sub
+
+    ' A sleeve style changes the sleeve that the pattern preview drafts: the mock two piece sleeve
+    ' has its seam line marked where the set-in sleeve has none; a raglan sleeve on the classic
+    ' shirt is cut with the body, as the raglan style's (120).
+    <Fact>
+    Public Sub SleeveStyle_ChangesTheSleeve()
+        Dim setIn = Drafted("btnShirts", True, "Sleeve Style", "Set-In")
+        Dim mock = Drafted("btnShirts", True, "Sleeve Style", "Mock Two Piece")
+        Assert.True(mock(-1) > setIn(-1), setIn(-1) & " / " & mock(-1))
+        Assert.True(Drafted("btnShirts", False, "Sleeve Style", "Raglan").ContainsKey(120))
+    End Sub
+
+    ' The sleeve length the designer offers sets the sleeve that the pattern preview drafts (its
+    ' overarm length, as the dimensions table shows it), also with no fit defaults saved: a short
+    ' sleeve is shorter than an elbow one, and that than a wrist one.
+    <Fact>
+    Public Sub SleeveLength_SetsTheSleeve()
+        Dim d As New List(Of Double)
+        For Each sLength In {"Short", "Elbow", "Wrist"}
+            Drafted("btnShirts", True, "Sleeve Style", "Set-In", "Sleeve Length", sLength)
+            d.Add(gdSleeveOverarmLength)
+        Next
+        Assert.True(d(0) < d(1) AndAlso d(1) < d(2), String.Join(" ", d))
+    End Sub
+
+    ' The fitting shirt's number of waist darts, as the fitting designer sets it, gives the front
+    ' (100) and back (104) their darts.
+    <Fact>
+    Public Sub FittingShirt_WaistDartsFollowTheDesigner()
+        Dim none = Drafted("btnSlopers", False, "Number Front Waist Darts", "None", "Number Back Waist Darts", "None")
+        Dim two = Drafted("btnSlopers", False, "Number Front Waist Darts", "Two", "Number Back Waist Darts", "Two")
+        Assert.Equal({True, True}, {two(100) > none(100), two(104) > none(104)})
+    End Sub
+
+    ''' <summary>
+    ''' The lowest and highest Y of the entities of the given kinds on a layer.
+    ''' </summary>
+    Private Shared Function Span(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer, ByVal ParamArray kinds() As Integer) As Double()
+        Dim x0, y0, x1, y1 As Double
+        Dim d() As Double = {Double.MaxValue, Double.MinValue}
+        For Each h In DesignerJobTests.Entities(cad, iLayer).Where(Function(e) kinds.Contains(cad.GetKind(e)))
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then d = {Math.Min(d(0), Math.Min(y0, y1)), Math.Max(d(1), Math.Max(y0, y1))}
+        Next
+        Return d
+    End Function
+
+    ''' <summary>
+    ''' The designer's pieces for the home screen button sButton after the styles picked (a style
+    ''' name, or a page and its item), drafted onto the garment screen; check reads its drawing.
+    ''' </summary>
+    Private Shared Sub DraftAndCheck(ByVal sButton As String, ByVal check As Action(Of CADEngine.NET.CADControl), ByVal ParamArray picks() As String)
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home(sButton)
+                              For i = 0 To picks.Length - 1 Step 2
+                                  If picks(i) = "Style" Then DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, picks(i + 1)) Else Pick(picks(i), picks(i + 1))
+                              Next
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim screen As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Name = "frm" & sButton.Substring(3))
+                              check(CType(screen.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The armscye princess side front (102) meets its armhole at an angle: its seam allowance
+    ' (kind 19) rises no more than a mitred corner (five allowances) above the piece, not in a spike
+    ' past the armhole.
+    <Fact>
+    Public Sub ArmscyeGoredSideFront_SeamStaysAtTheArmhole()
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim dRise As Double = Span(cad, 102, 19)(1) - Span(cad, 102, 1, 8)(1)
+                                       Assert.True(dRise < udtSetting.SeamAll * 5, dRise.ToString)
+                                   End Sub, "Front Darts", "Armscye Gored")
+    End Sub
+
+    ' The princess jacket styles draft the princess seams their names give, front and back: the
+    ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
+    ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
+    <Fact>
+    Public Sub ArmscyePrincessJacket_DraftsItsPanels()
+        DraftAndCheck("btnJackets", Sub(cad)
+                                        For Each iLayer In {102, 105}
+                                            Assert.NotEmpty(DesignerJobTests.Entities(cad, iLayer))
+                                            Dim dRise As Double = Span(cad, iLayer, 19)(1) - Span(cad, iLayer, 1, 8)(1)
+                                            Assert.True(dRise < udtSetting.SeamAll * 5, iLayer & ": " & dRise)
+                                        Next
+                                        Assert.True(DesignerJobTests.PieceWidth(cad, 104) < gdBodyWidth / 2)
+                                    End Sub, "Style", "Armscye Princess")
+    End Sub
+
+    ' The jumpsuit top (100) ends at the waist seam to the pants, also after a shirt style set a hip
+    ' length.
+    <Fact>
+    Public Sub JumpsuitTop_EndsAtTheWaist()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnShirts")
+                              DesignerJobTests.ClickGalleryItem(Forms.frmDesigner.galleryStyle, "Classic")
+                              Assert.True(udtSetting.FinLength > 0)
+                              Click(Forms.frmDesigner.tbHome)
+                              DesignerJobTests.Home("btnJumpsuits")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Assert.Equal(0.0, Math.Round(Span(Forms.frmJumpsuits.CAD1, 100, 1, 8)(0), 2))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' The raglan sleeve (120), cut with the body, has a hem of its own and does not fold onto
+    ' itself (no line of it shrinks to a point) when no sleeve length option has set its length and hem.
+    <Fact>
+    Public Sub RaglanSleeve_HasItsHem()
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim x0, y0, x1, y1 As Double
+                                       For Each h In DesignerJobTests.Entities(cad, 120).Where(Function(e) cad.GetKind(e) = 1)
+                                           cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                           Assert.True(Math.Abs(x1 - x0) + Math.Abs(y1 - y0) > 0.01)
+                                       Next
+                                   End Sub, "Style", "Raglan")
     End Sub
 
 End Class
