@@ -138,11 +138,11 @@ INSERT INTO StyleOptions (
   Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
   KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
   StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
-  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption, FDarts
 ) VALUES (
   'Banded_Tank', 2, 1, 1, 'A sleeveless tank top with banded neck and armholes.', 1, 11, 1, 1, 1, 1, 1, 1, 1,
   3, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 4, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 3, 1, 1, 1, 4, 1, 0, 0, 0, 0, 0, 0, 0,
-  0
+  0, 0
 );
 INSERT INTO StyleOptions (
   StyleName, GarmentType, Active, WildStyle, Description, Gender, UStyle, FNeckline, BNeckline, UClosure,
@@ -150,11 +150,11 @@ INSERT INTO StyleOptions (
   Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
   KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
   StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
-  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption, FDarts
 ) VALUES (
-  'Princess_Jacket', 4, 1, 1, 'A short sleeveless jacket with shoulder princess seams.', 1, 2, 1, 1, 1, 1, 1,
+  'Princess_Jacket', 4, 1, 1, 'A short sleeveless jacket with shoulder princess seams.', 1, 2, 1, 1, 1, 5, 1,
   1, 1, 3, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 3, 1, 1, 1, 4, 1, 1, 0, 0, 0, 0,
-  0, 0, 0
+  0, 0, 0, 1
 );
 INSERT INTO StyleOptions (
   StyleName, GarmentType, Active, WildStyle, Description, Gender, UStyle, FNeckline, BNeckline, UClosure,
@@ -162,10 +162,10 @@ INSERT INTO StyleOptions (
   Lining, SleeveHemShape, SleeveGodetStyle, SleevePleat, SleeveSeam, RaglanStyle, ArmholeType, PeplumStyle,
   KimonoStyle, SkirtWrapShape, MidriffStyle, CbBackStyle, InsetPleats, NumGores, NumTiers, SkirtFlounce,
   StrapStyle, CasingStyle, WaistFit, HemlineSweep, HemShape, GodetStyle, SleeveLenOption, Styleline,
-  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption
+  SheathLenOption, LStyle, LWaist, LDarts, NumBWaistDarts, CrotchCut, PantLegStyle, PantLenOption, FDarts
 ) VALUES (
   'Sailor_Pants', 6, 1, 1, 'Sailor pants with a waistband and slim legs.', 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0,
-  0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 0, 0, 4, 1, 1, 1, 1, 1, 5
+  0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 0, 0, 0, 0, 0, 0, 4, 1, 1, 1, 1, 1, 5, 0
 );
 INSERT INTO StyleText (
   StyleName, GarmentType, UStyle, LStyle, FNeckline, BNeckline, UClosure, BClosure, FDarts, BDarts, ULength,
@@ -177,12 +177,12 @@ INSERT INTO StyleText (
   TrainHemline, FDartShape, BDartShape, SheathLenOption, LClosure, LWaistline, LDarts, PantLenOption,
   PantsHemline, PantLegStyle, CrotchCut
 ) VALUES (
-  'Banded_Tank', 2, 'Banded Tank', 'Classic', 'Jewel', 'Jewel', 'Single Breasted', 'No Closure', 'Side',
+  'Banded_Tank', 2, 'Banded Tank', 'Classic', 'Jewel', 'Jewel', 'Single Breasted', 'No Closure', 'No Darts',
   'Shoulder', 'No Waistline', 'No Collar', 'Roll', 'Straight', 'Standard', 'Straight', 'Traditional',
-  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight', 'One
-  Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle', 'Side
-  Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight', '3
-  Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
+  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight',
+  'One Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle',
+  'Side Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight',
+  '3 Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
   'Straight', 'Straight', '', '', '', '', '', '', '', ''
 );
 INSERT INTO StyleText (
@@ -196,11 +196,11 @@ INSERT INTO StyleText (
   PantsHemline, PantLegStyle, CrotchCut
 ) VALUES (
   'Princess_Jacket', 4, 'Shoulder Princess', 'Classic', 'Jewel', 'Jewel', 'Single Breasted', 'No Closure',
-  'Side', 'Shoulder', 'No Waistline', 'No Collar', 'Roll', 'Straight', 'Standard', 'Straight', 'Traditional',
-  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight', 'One
-  Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle', 'Side
-  Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight', '3
-  Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
+  'Shoulder Gored', 'Shoulder Gored', 'No Waistline', 'No Collar', 'Roll', 'Straight', 'Standard', 'Straight', 'Traditional',
+  'Straight', 'Facings Only', 'No Sleeve', 'No Cuff', 'Wrist', 'Triangle', 'No Placket', 'Straight',
+  'One Piece', 'Vertical', 'Tapered', 'No Pocket', 'Unfitted', 'Straight', 'None', 'Straight', 'Triangle',
+  'Side Panel', 'Straight', 'Rounded', 'Straight', 'Straight', 'No Yoke', 'Straight', 'Armhole', 'Straight',
+  '3 Tiers', '6 Gore', 'Straight', 'Straight', 'Straight', 'Circular', 'No Train', 'Fitted', 'Straight',
   'Straight', 'Straight', 'Short', '', '', '', '', '', '', ''
 );
 INSERT INTO StyleText (
