@@ -903,6 +903,9 @@ Partial Class frmPatterns
             Case 2270, 2271, 2272, 2273, 2274, 2277
                 glCurrZoomTool = id
                 ProcessZoomCommands()
+            Case 2244
+                ' Typed TR toggles the Trace Mode item, as choosing it from the Utilities menu does.
+                chkTR.Checked = Not chkTR.Checked
             Case Else
                 ' Any other command id from the engine becomes the current tool as if it had been
                 ' picked from the toolbar.

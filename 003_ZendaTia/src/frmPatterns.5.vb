@@ -282,14 +282,17 @@ Partial Friend Class frmPatterns
                 sMsg = "Please open a raster image (PNG, BMP, or JPG) to trace."
                 CustomBox(sMsg, 1)
                 gbTraceMode = False
-                ' Clearing Checked here raises this handler again, and that second run takes the
-                ' unchecked path below.
+                ' Clearing Checked here raises this handler again, and that second run finds trace
+                ' mode already off below.
                 chkTR.Checked = False
                 chkTR.Caption = "Trace Mode - OFF"
                 Exit Sub
             End If
         End If
 
+        ' Only a change of state goes on: turning off a trace mode never turned on would restore
+        ' settings that SetTraceMode never saved.
+        If gbTraceMode = chkTR.Checked Then Exit Sub
         gbTraceMode = chkTR.Checked
         glCurrUserTool = 2244
         chkTR.Caption = "Trace Mode - " & GetOnOff(gbTraceMode)

@@ -454,6 +454,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub TraceMode_TypedWithoutAnImageKeepsTheObjectSettings()
+        Ui.Run(Sub()
+                   Dim colBefore As Color = udtObj.Color
+                   Dim iLayer As Integer = udtObj.Layer
+                   Dim miKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   ' TR typed in the drawing, as the Trace Mode item's shortcut says; there is no image to trace.
+                   Ui.AnswerNextDialog("btn0")
+                   For Each c As Char In "tr"
+                       miKeyPress.Invoke(gActiveCAD, {New KeyPressEventArgs(c)})
+                   Next
+                   Assert.False(F.frmPatterns.chkTR.Checked)
+                   Assert.Equal(colBefore, udtObj.Color)
+                   Assert.Equal(colBefore, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
+                   Assert.Equal(iLayer, udtObj.Layer)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UserStyles_SaveAddsTheStyleToBothLists()
         Ui.Run(Sub()
                    F.frmPatterns.btnStyles.PerformClick()
