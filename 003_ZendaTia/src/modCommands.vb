@@ -1173,6 +1173,9 @@ NextLine:
             udtTempObj.Style = udtObj.Style
             udtTempObj.Layer = udtObj.Layer
             udtTempObj.Type = udtObj.Type
+            ' The style box's change handler loads the named style into udtObj, so the box is set
+            ' before the trace attributes, which it would otherwise overwrite.
+            sbcboStyles.EditValue = "Trace_Mode"
             'NOW SET TRACE ATTRIBUTES FOR THE TRACE MODE ONLY
             udtObj.Color = Color.Magenta
             udtObj.Width = 3
@@ -1182,7 +1185,6 @@ NextLine:
 
             'change text style box & comboboxes to display these settings
 
-            sbcboStyles.EditValue = "Trace_Mode"
             ' The ribbon boxes are updated from udtObj first, then the same values are sent to the
             ' CAD control.
             sbColorEdit.EditValue = udtObj.Color
@@ -1217,6 +1219,8 @@ NextLine:
             gActiveCAD.SetLayerLock(89, False)
         End If
 
+        ' Cleared before the restore below, which the style box's change handler would overwrite.
+        sbcboStyles.EditValue = ""
         'RESTORE THE USERS ATTS / LAYER BACK TO WHAT IT WAS
         udtObj.Color = udtTempObj.Color
         udtObj.Width = udtTempObj.Width
@@ -1225,7 +1229,6 @@ NextLine:
         udtObj.Layer = udtTempObj.Layer
 
         'change text style box & comboboxes to display these settings
-        sbcboStyles.EditValue = ""
         sbColorEdit.EditValue = udtObj.Color
         sbcboWidth.EditValue = udtObj.Width
         sbcboLineType.EditValue = ricboStyle.Items(GetLineStyle())

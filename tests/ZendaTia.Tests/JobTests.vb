@@ -454,18 +454,42 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub TraceMode_TypedWithoutAnImageKeepsTheObjectSettings()
+    Public Sub TraceMode_TypedTurnsTheTraceSettingsOnAndGivesTheUsersBack()
         Ui.Run(Sub()
                    Dim colBefore As Color = udtObj.Color
                    Dim iLayer As Integer = udtObj.Layer
                    Dim miKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   ' TR typed in the drawing, as the Trace Mode item's shortcut says; there is no image to trace.
+                   ' TR typed in the drawing, the Trace Mode item's shortcut.
+                   Dim TypeTR As Action = Sub()
+                                              For Each c As Char In "tr"
+                                                  miKeyPress.Invoke(gActiveCAD, {New KeyPressEventArgs(c)})
+                                              Next
+                                          End Sub
+                   ' With no image to trace it says so and leaves the object settings as they were.
                    Ui.AnswerNextDialog("btn0")
-                   For Each c As Char In "tr"
-                       miKeyPress.Invoke(gActiveCAD, {New KeyPressEventArgs(c)})
-                   Next
+                   TypeTR()
                    Assert.False(F.frmPatterns.chkTR.Checked)
-                   Assert.Equal(colBefore, udtObj.Color)
+                   Assert.Equal(colBefore, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
+                   Assert.Equal(iLayer, udtObj.Layer)
+                   ' With an image on layer 89 new lines are magenta while tracing.
+                   Dim sPng As String = Path.Combine(sDir, "Trace.png")
+                   Using bmp As New Bitmap(10, 10)
+                       bmp.Save(sPng, Imaging.ImageFormat.Png)
+                   End Using
+                   gActiveCAD.SetLayer(-1, 89)
+                   gActiveCAD.AddBitmapEntity(sPng)
+                   gActiveCAD.SetLayer(-1, iLayer)
+                   TypeTR()
+                   Assert.True(F.frmPatterns.chkTR.Checked)
+                   Assert.Equal(Color.Magenta, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
+                   gActiveCAD.AddLine(0, 0, 1, 1)
+                   Dim r, g, b As Integer
+                   gActiveCAD.GetColorRGB(Entities(1).Single(), r, g, b)
+                   Assert.Equal(Color.Magenta.ToArgb(), Color.FromArgb(r, g, b).ToArgb())
+                   ' Off again (keeping the image), the user's colour and layer are back.
+                   Ui.AnswerNextDialog("btn2")
+                   TypeTR()
+                   Assert.False(F.frmPatterns.chkTR.Checked)
                    Assert.Equal(colBefore, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
                    Assert.Equal(iLayer, udtObj.Layer)
                End Sub)
