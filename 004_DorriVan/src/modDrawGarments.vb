@@ -201,9 +201,14 @@ Module modDrawGarments
                 Case Else
                     ' The fitting designer sets the waist darts the classic pieces draft as torso darts.
                     udtStyle.NumFTorsoDarts = udtStyle.NumFWaistDarts : udtStyle.NumBTorsoDarts = udtStyle.NumBWaistDarts
+                    ' The fitting dress is the front and back drafted down to the fitting shell's length;
+                    ' the fitting shirt keeps its own.
+                    Dim iFinLength As Integer = udtSetting.FinLength
+                    If udtStyleText.UStyle = "Fitting Dress" Then udtSetting.FinLength = CInt(udtShell.FinLength)
                     ClassicShirtFront()
                     ClassicShirtBack()
                     DrawSleeve()
+                    udtSetting.FinLength = iFinLength
             End Select
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -339,13 +344,13 @@ Module modDrawGarments
     End Function
 
     ''' <summary>
-    ''' Skirt sloper front (108) and back (112): waist to hip curve, straight to the skirt length,
-    ''' one dart each taking up the difference between the eased hip and waist.
+    ''' Skirt sloper front (108) and back (112): waist to hip curve, straight to the skirt length
+    ''' (else the fitting shell's length), one dart each taking up the difference between the eased hip and waist.
     ''' </summary>
     Private Sub DrawSkirtSloper()
         Dim dWaist As Double = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
         Dim dHip As Double = (udtMeas.HipCir + udtSetting.HipEase) / 4
-        Dim dLength As Double = If(udtSetting.SkirtFinLength > 0, udtSetting.SkirtFinLength, udtSetting.FinLength)
+        Dim dLength As Double = If(udtSetting.SkirtFinLength > 0, udtSetting.SkirtFinLength, udtShell.FinLength)
 
         DrawSkirtPiece(108, colLFront, 0, -1, dWaist - 0.25, dHip - 0.5, dLength, udtSetting.LFDartLength, "Front")
         DrawSkirtPiece(112, colLBack, -(dHip * 2 + 4), 1, dWaist + 0.25, dHip + 0.5, dLength, udtSetting.LBDartLength, "Back")
