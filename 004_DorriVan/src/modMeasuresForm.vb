@@ -482,9 +482,10 @@ Module modMeasuresForm
 
             gsFooter = gsFirstName & " " & gsChartLastName
             ' The current form is recorded as the previous one before it is unloaded, and only
-            ' then is the report form shown.
+            ' then is the report form shown; leaving the measure screen works out the chart's
+            ' measures as Done does.
             gsPrevFormLoadedFlag = gsFormFlag
-            UnloadPrevFormLoaded()
+            UnloadForms()
 
             gsFormFlag = "frmReport"
             ShowForm()
