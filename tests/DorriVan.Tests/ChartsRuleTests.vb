@@ -343,6 +343,24 @@ Public Class ChartsRuleTests
         Assert.Equal("Sample Summary", sText.Trim())
     End Sub
 
+    ' Leaving the chart screen by its Editor works out the opened chart's measures as Done does:
+    ' the fitting garments then draft from the home screen with no error (no NaN in LocatePtArc).
+    <Fact>
+    Public Sub EditorFromAnOpenedChart_WorksOutItsMeasuresAsDone()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenSavedChart("Measurements Sample")
+                              Click(ChartsJobTests.Measure.btnEditor)
+                              Click(Forms.frmReport.btnDone)
+                              Application.DoEvents()
+                              DesignerJobTests.Home("btnSlopers")
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' J10b: saving as PDF only asks whether to open it (No keeps it closed); Grid Lines shows the
     ' table grid lines and hides them again.
     <Fact>

@@ -192,6 +192,21 @@ Public Class DraftingRuleTests
         Assert.Equal({True, True}, {two(100) > none(100), two(104) > none(104)})
     End Sub
 
+    ' The fitting skirt's front (108) and back (112) and the fitting dress's front (100) hang from
+    ' the waist past the hip, down to the fitting shell's length, and the skirt's seam allowance
+    ' (kind 19) keeps within a mitred corner of its outline.
+    <Fact>
+    Public Sub FittingSkirtAndDress_HangPastTheHip()
+        DraftAndCheck("btnSlopers", Sub(cad)
+                                        For Each iLayer In {108, 112}
+                                            Dim dLow As Double = Span(cad, iLayer, 1, 8)(0)
+                                            Assert.True(dLow < -udtSetting.HipDepth - 1, iLayer & ": " & dLow)
+                                            Assert.True(Span(cad, iLayer, 19)(0) > dLow - udtSetting.SeamAll * 5)
+                                        Next
+                                    End Sub, "Style", "Fitting Skirt")
+        DraftAndCheck("btnSlopers", Sub(cad) Assert.True(Span(cad, 100, 1, 8)(0) < -udtSetting.HipDepth - 1), "Style", "Fitting Dress")
+    End Sub
+
     ''' <summary>
     ''' The lowest and highest Y of the entities of the given kinds on a layer.
     ''' </summary>
