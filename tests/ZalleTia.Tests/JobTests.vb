@@ -141,6 +141,8 @@ Public Class JobTests
                                                                     End Sub)
                               Main.btnSaveAs.PerformClick()
                               Assert.Equal("Drawing Name: Dress", Main.sbDrawingName.Caption)
+                              ' The dialog hides itself before its work: its ShowDialog has ended and the main window takes input again.
+                              Assert.True(Main.Enabled)
                           End Using
                       End Sub)
         Assert.True(File.Exists(Path.Combine(SystemPath, "Layouts", "Dress.lyt")))

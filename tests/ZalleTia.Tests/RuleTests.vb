@@ -40,26 +40,6 @@ Public Class RuleTests
                       End Sub)
     End Sub
 
-    ' A dialog that hides itself before its work and is disposed after it (Save As here; Open, Merge
-    ' and Reprint do the same) ends its ShowDialog and gives the main window back to the user.
-    <Fact>
-    Public Sub SaveAs_DialogHidesItself_TheMainWindowTakesInputAgain()
-        Reset()
-        RunOnUiThread(Sub()
-                          Using drv As New FormDriver
-                              StartProgram()
-                              gbRetailMode = True
-                              AddPiece(Main.CAD1, 0, 10, 20, 8)
-                              drv.OnForm(Of ZalleTia.frmSaveLayout)(Sub(f)
-                                                                        f.txtLayoutName.Text = "Dress"
-                                                                        f.btnSave.PerformClick()
-                                                                    End Sub)
-                              Main.btnSaveAs.PerformClick()
-                              Assert.True(Main.Enabled)
-                          End Using
-                      End Sub)
-    End Sub
-
     ' The settings and window positions are written back to their rows (ID 0).
     <Fact>
     Public Sub UpdateSettings_WritesTheSettingsAndConfigRows()
