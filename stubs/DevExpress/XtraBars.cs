@@ -191,7 +191,7 @@ namespace DevExpress.XtraBars
         internal ToolStripItemDisplayStyle DisplayStyleFor(ItemView v, Image img)
         {
             if (v.Place == BarPlace.Menu) return img != null ? ToolStripItemDisplayStyle.ImageAndText : ToolStripItemDisplayStyle.Text;
-            var style = v.Link != null && (v.Link.UserDefine & BarLinkUserDefines.PaintStyle) != 0 ? v.Link.UserPaintStyle : paintStyle;
+            var style = v.Link != null && v.Link.HasOwnPaintStyle ? v.Link.UserPaintStyle : paintStyle;
             switch (style)
             {
                 case BarItemPaintStyle.CaptionGlyph:
@@ -579,6 +579,10 @@ namespace DevExpress.XtraBars
         internal BarItemPaintStyle UserPaintStyle { get; set; }
         internal bool Visible { get; set; } = true;
         internal int Width { get; set; }
+
+        /// <summary>Whether the link is shown in its own paint style: one marked as user-defined, or one the designer
+        /// wrote beside another user-defined setting (a width).</summary>
+        internal bool HasOwnPaintStyle => (UserDefine & BarLinkUserDefines.PaintStyle) != 0 || UserPaintStyle != BarItemPaintStyle.Standard;
     }
 
     /// <summary>The links of a bar or sub item, in order.</summary>
