@@ -431,7 +431,7 @@ namespace lorrira.Tests
             cad.SelectAll();
 
             cad.Drag(2, 0, 5, 3);
-            Assert.Equal(new[] { "modified", "complete 2139" }, events.ToArray());
+            Assert.Equal(new[] { "complete 2139", "modified" }, events.ToArray());
             Assert.Equal(2, cad.GetSelectionCount());
             int h = -1;
             Assert.True(cad.FirstSelected(ref h));
@@ -467,7 +467,7 @@ namespace lorrira.Tests
             Assert.Equal(2139, cad.GetCurrentToolId());
             cad.SetXYPoint(1, 1);
             cad.SetXYPoint(4, 5);
-            Assert.Equal(new[] { "command 2139", "modified", "complete 2139" }, events.ToArray());
+            Assert.Equal(new[] { "command 2139", "complete 2139", "modified" }, events.ToArray());
             int h = -1;
             cad.PurgeErased();
             Assert.True(cad.First(ref h));

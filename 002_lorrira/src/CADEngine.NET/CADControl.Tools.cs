@@ -137,15 +137,19 @@ namespace CADEngine.NET
             }
         }
 
-        /// <summary>Completes the current tool: its job, then ToolComplete; an interrupted tool resumes.</summary>
+        /// <summary>
+        /// Completes the current tool: its job, then ToolComplete; an interrupted tool resumes. The move
+        /// (2139) completes before its job, so a host's undo snapshot taken then holds the selection unmoved.
+        /// </summary>
         internal void FinishTool()
         {
             ControlTool t = m_Tool;
             if (t == null) return;
+            if (t.Id == IdMove) ToolComplete?.Invoke(t.Id);
             t.OnDone?.Invoke(t);
             if (m_Tool != t) return;
             m_Tool = t.Transparent ? t.Suspended : null;
-            ToolComplete?.Invoke(t.Id);
+            if (t.Id != IdMove) ToolComplete?.Invoke(t.Id);
             NewMessage?.Invoke();
             Invalidate();
         }

@@ -312,8 +312,8 @@ namespace CADEngine.NET
         }
 
         /// <summary>
-        /// The release of a press on the selection: after a drag the selection is moved by it
-        /// and the move completes as the move tool's (2139) does; without one it is the pick.
+        /// The release of a press on the selection: after a drag the selection is moved by it,
+        /// completing as the move tool's (2139) does, before it moves; without one it is the pick.
         /// </summary>
         protected override void OnMouseUp(MouseEventArgs e)
         {
@@ -324,7 +324,11 @@ namespace CADEngine.NET
             m_DragFrom = null;
             m_Dragging = false;
             if (!drag) ToolClick(from, ModifierKeys);
-            else if (MoveSelected(from.x, from.y, to.x, to.y)) ToolComplete?.Invoke(IdMove);
+            else
+            {
+                ToolComplete?.Invoke(IdMove);
+                MoveSelected(from.x, from.y, to.x, to.y);
+            }
         }
 
         protected override void OnMouseWheel(MouseEventArgs e)
