@@ -171,6 +171,26 @@ namespace lorrira.Tests
             }
         }
 
+        /// <summary>
+        /// A piece with a sharp point (a 10 degree corner at the top): its mitred allowance stops
+        /// within a few allowances of the point, the corner cut square, not in a spike far past it.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_AtASharpCorner_IsCutSquare()
+        {
+            CADControl cad = NewCad();
+            double top = 5 / Math.Tan(5 * Math.PI / 180);
+            cad.AddLine(-5, 0, 5, 0);
+            cad.AddLine(5, 0, 0, top);
+            cad.AddLine(0, top, -5, 0);
+            cad.SelectAll();
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            Assert.True(cad.GetEntityExtents(LastHandle(cad), ref x0, ref y0, ref x1, ref y1));
+            Assert.True(y1 - top < 4, (y1 - top).ToString());
+            Assert.Equal(-1.0, y0, 9);                     // the blunt corners are still mitred
+        }
+
         /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
         [Fact]
         public void ZoomAll_KeepsTheDrawingClearOfTheScrollBars()

@@ -149,7 +149,8 @@ namespace CADEngine.NET
         /// <summary>
         /// Seam allowance: the outline of the selected lines and arcs (chained end to end)
         /// offset outwards by d, drawn as lines on the seam allowance layer and colour.
-        /// With mitre the corners are mitred, otherwise they are cut square at distance d.
+        /// With mitre the corners are mitred (a corner so sharp that its mitre would lie more than
+        /// four allowances out is cut square), otherwise they are cut square at distance d.
         /// An open chain (a piece whose fold or hem is not selected) is offset along the chain
         /// only; each open end stops square and is joined back to the chain's end point.
         /// </summary>
@@ -273,7 +274,8 @@ namespace CADEngine.NET
                 Point2D b0 = new Point2D(p1.x + n1.x * d, p1.y + n1.y * d), b1 = new Point2D(p2.x + n1.x * d, p2.y + n1.y * d);
                 Point2D x = LineLineIntersection(a0, a1, b0, b1);
                 if (x == null) { result.Add(a1); continue; }
-                if (mitre || x.Distance(p1) <= d * 1.0001) result.Add(x);
+                // A mitre more than four allowances out (a sharp corner) would run far past the piece: cut square.
+                if (x.Distance(p1) <= d * (mitre ? 4 : 1.0001)) result.Add(x);
                 else { result.Add(a1); result.Add(b0); }
             }
             if (open) chain = path;
