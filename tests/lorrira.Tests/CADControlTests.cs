@@ -516,6 +516,46 @@ namespace lorrira.Tests
             Assert.Equal(Math.PI / 4, CADControl.ComputeLineAngle(0, 0, 1, 1), 12);
         }
 
+        /// <summary>
+        /// With no printer the pages go to files: the box that says where fits on the screen for a
+        /// drawing of 65 pages (13 x 5 at full size on Letter).
+        /// </summary>
+        [Fact]
+        public void PrintToFiles_SixtyFivePages_TheBoxFitsOnTheScreen()
+        {
+            CADControl cad = NewCad();
+            cad.AddLine(0, 0, 97, 45);
+            string las = KernelTestData.TempFile("big.las");
+            cad.SaveLAS(las);
+            cad.SetPrintScale(100);
+            Rectangle box = Rectangle.Empty;
+            using (Timer timer = new Timer { Interval = 50 })
+            {
+                timer.Tick += (s, a) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(w => w.Visible).ToList())
+                    {
+                        if (f is CADControl.PrintForm && f.Tag == null)
+                        {
+                            f.Tag = "printed";
+                            Button print = f.Controls.OfType<FlowLayoutPanel>().SelectMany(p => p.Controls.OfType<Button>()).First(b => b.Text == "Print");
+                            f.BeginInvoke((Action)print.PerformClick);
+                        }
+                        else if (f.GetType().Name.StartsWith("MessageBox"))
+                        {
+                            box = f.Bounds;
+                            f.Close();
+                        }
+                    }
+                };
+                timer.Start();
+                Assert.True(cad.PrintFile(las));
+            }
+            Assert.Equal(65, Directory.GetFiles(Path.GetDirectoryName(las), "big_page*.png").Length);
+            // A few lines, however many pages: well inside the screen, its OK button within reach.
+            Assert.InRange(box.Height, 1, Screen.PrimaryScreen.WorkingArea.Height / 4);
+        }
+
         [Fact]
         public void PrintJob_TilesTheDrawingOverPagesWithMarks()
         {

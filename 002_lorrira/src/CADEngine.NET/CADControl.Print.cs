@@ -364,7 +364,9 @@ namespace CADEngine.NET
                     {
                         string basePath = Path.Combine(Path.GetDirectoryName(Path.GetFullPath(job.FileName)), Path.GetFileNameWithoutExtension(job.FileName));
                         List<string> files = PrintPagesToFiles(job, basePath, 150);
-                        MessageBox.Show(this, "No printer is installed. The pages were written to:\n" + string.Join("\n", files), "Print");
+                        // The folder, the number of pages and the first, so that the box fits on the screen however many there are.
+                        string first = files.Count > 0 ? "\nThe first page: " + Path.GetFileName(files[0]) : "";
+                        MessageBox.Show(this, "No printer is installed. The pages were written to:\n" + Path.GetDirectoryName(basePath) + "\nPages: " + files.Count + first, "Print");
                     }
                     DialogResult = DialogResult.OK;
                 };
