@@ -712,9 +712,19 @@ namespace CADEngine.NET
 
         #region Extents
 
+        /// <summary>The entity's box, empty when its points (or its symbol's) are not numbers.</summary>
+        private static BRect2D NumberBounds(Entity e, DBase db)
+        {
+            BRect2D r = e.GetBounds(ref db);
+            return double.IsNaN(r.Min().x + r.Min().y + r.Max().x + r.Max().y) ? new BRect2D() : r;
+        }
+
         internal bool GetDrawingExtents(out double x0, out double y0, out double x1, out double y1)
         {
-            BRect2D r = m_DB.ComputeBounds();
+            BRect2D r = new BRect2D();
+            DBase db = m_DB;
+            foreach (Entity e in m_DB.m_EntList)
+                if (!e.IsErased() && m_DB.LayerOK(e.GetLayer())) r = r + NumberBounds(e, db);
             x0 = y0 = x1 = y1 = 0;
             if (r.IsEmpty()) return false;
             x0 = r.Min().x; y0 = r.Min().y; x1 = r.Max().x; y1 = r.Max().y;
@@ -725,7 +735,7 @@ namespace CADEngine.NET
         {
             BRect2D r = new BRect2D();
             DBase db = m_DB;
-            foreach (Entity e in SelectedEntities()) r = r + e.GetBounds(ref db);
+            foreach (Entity e in SelectedEntities()) r = r + NumberBounds(e, db);
             x0 = y0 = x1 = y1 = 0;
             if (r.IsEmpty()) return false;
             x0 = r.Min().x; y0 = r.Min().y; x1 = r.Max().x; y1 = r.Max().y;

@@ -49,7 +49,7 @@ namespace CADEngine.NET
                 {
                     foreach (Entity e in m_DB.m_EntList)
                     {
-                        if (e.IsErased() || !m_DB.LayerOK(e.GetLayer())) continue;
+                        if (e.IsErased() || !m_DB.LayerOK(e.GetLayer()) || !PointsAreNumbers(e)) continue;
                         bool handles = m_ShowHandlePoints && e.IsSelected();
                         if (!handles && !m_ShowConstructionPoints) continue;
                         for (int i = 0; i < e.GetPointCount(); i++)
@@ -88,9 +88,20 @@ namespace CADEngine.NET
             return pen;
         }
 
+        /// <summary>
+        /// False when a point of the entity is not a number (a piece drafted before a chart gave its
+        /// measures): such an entity is left out of the painting and the bounds.
+        /// </summary>
+        internal static bool PointsAreNumbers(Entity e)
+        {
+            for (int i = 0; i < e.GetPointCount(); i++)
+                if (double.IsNaN(e.GetPoint(i).x) || double.IsNaN(e.GetPoint(i).y)) return false;
+            return true;
+        }
+
         private void DrawEntity(Graphics g, Entity e, Matrix M, RenderOptions ro, bool selected, int depth)
         {
-            if (depth > 16) return;
+            if (depth > 16 || !PointsAreNumbers(e)) return;
             DBase db = m_DB;
             Insert2D ins = e as Insert2D;
             if (ins != null)
@@ -148,7 +159,7 @@ namespace CADEngine.NET
             List<PointF> poly = new List<PointF>();
             foreach (Entity d in def)
             {
-                if (d.IsErased() || d is Text2D || d is Insert2D) continue;
+                if (d.IsErased() || d is Text2D || d is Insert2D || !PointsAreNumbers(d)) continue;
                 Point2DArray pts = d.Clone(T).GeneratePoints(ref db, 0.05);
                 if (pts == null) continue;
                 foreach (Point2D p in pts) poly.Add(ro.Map(p.x, p.y));
