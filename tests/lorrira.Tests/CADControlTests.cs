@@ -171,6 +171,26 @@ namespace lorrira.Tests
             }
         }
 
+        /// <summary>
+        /// A piece with a sharp point (a 10 degree corner at the top): its mitred allowance stops
+        /// within a few allowances of the point, the corner cut square, not in a spike far past it.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_AtASharpCorner_IsCutSquare()
+        {
+            CADControl cad = NewCad();
+            double top = 5 / Math.Tan(5 * Math.PI / 180);
+            cad.AddLine(-5, 0, 5, 0);
+            cad.AddLine(5, 0, 0, top);
+            cad.AddLine(0, top, -5, 0);
+            cad.SelectAll();
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
+            double x0 = 0, y0 = 0, x1 = 0, y1 = 0;
+            Assert.True(cad.GetEntityExtents(LastHandle(cad), ref x0, ref y0, ref x1, ref y1));
+            Assert.True(y1 - top < 4, (y1 - top).ToString());
+            Assert.Equal(-1.0, y0, 9);                     // the blunt corners are still mitred
+        }
+
         /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
         [Fact]
         public void ZoomAll_KeepsTheDrawingClearOfTheScrollBars()
@@ -431,7 +451,7 @@ namespace lorrira.Tests
             cad.SelectAll();
 
             cad.Drag(2, 0, 5, 3);
-            Assert.Equal(new[] { "modified", "complete 2139" }, events.ToArray());
+            Assert.Equal(new[] { "complete 2139", "modified" }, events.ToArray());
             Assert.Equal(2, cad.GetSelectionCount());
             int h = -1;
             Assert.True(cad.FirstSelected(ref h));
@@ -467,7 +487,7 @@ namespace lorrira.Tests
             Assert.Equal(2139, cad.GetCurrentToolId());
             cad.SetXYPoint(1, 1);
             cad.SetXYPoint(4, 5);
-            Assert.Equal(new[] { "command 2139", "modified", "complete 2139" }, events.ToArray());
+            Assert.Equal(new[] { "command 2139", "complete 2139", "modified" }, events.ToArray());
             int h = -1;
             cad.PurgeErased();
             Assert.True(cad.First(ref h));
@@ -494,6 +514,46 @@ namespace lorrira.Tests
             Assert.Equal(6.0, x1, 9);
             Assert.Equal(0, CADControl.LocatePointAlongALine(1, 1, 1, 1, 0, 0, 10, ref x1, ref y1));
             Assert.Equal(Math.PI / 4, CADControl.ComputeLineAngle(0, 0, 1, 1), 12);
+        }
+
+        /// <summary>
+        /// With no printer the pages go to files: the box that says where fits on the screen for a
+        /// drawing of 65 pages (13 x 5 at full size on Letter).
+        /// </summary>
+        [Fact]
+        public void PrintToFiles_SixtyFivePages_TheBoxFitsOnTheScreen()
+        {
+            CADControl cad = NewCad();
+            cad.AddLine(0, 0, 97, 45);
+            string las = KernelTestData.TempFile("big.las");
+            cad.SaveLAS(las);
+            cad.SetPrintScale(100);
+            Rectangle box = Rectangle.Empty;
+            using (Timer timer = new Timer { Interval = 50 })
+            {
+                timer.Tick += (s, a) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(w => w.Visible).ToList())
+                    {
+                        if (f is CADControl.PrintForm && f.Tag == null)
+                        {
+                            f.Tag = "printed";
+                            Button print = f.Controls.OfType<FlowLayoutPanel>().SelectMany(p => p.Controls.OfType<Button>()).First(b => b.Text == "Print");
+                            f.BeginInvoke((Action)print.PerformClick);
+                        }
+                        else if (f.GetType().Name.StartsWith("MessageBox"))
+                        {
+                            box = f.Bounds;
+                            f.Close();
+                        }
+                    }
+                };
+                timer.Start();
+                Assert.True(cad.PrintFile(las));
+            }
+            Assert.Equal(65, Directory.GetFiles(Path.GetDirectoryName(las), "big_page*.png").Length);
+            // A few lines, however many pages: well inside the screen, its OK button within reach.
+            Assert.InRange(box.Height, 1, Screen.PrimaryScreen.WorkingArea.Height / 4);
         }
 
         [Fact]
