@@ -192,6 +192,10 @@ Module Settings
                             .ResetPEToolbar = r.Item("ResetPEToolbar")
                         End If
 
+                        If Not DBNull.Value.Equals(r.Item("TouchMode")) Then
+                            .TouchMode = r.Item("TouchMode")
+                        End If
+
                     End With
 
                 End If
