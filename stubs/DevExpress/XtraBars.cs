@@ -629,6 +629,38 @@ namespace DevExpress.XtraBars
         public bool UseWholeRow { get => useWholeRow; set { useWholeRow = value; bar.Restyle(); } }
     }
 
+    /// <summary>The strip of a toolbar. A clicked item shows no tooltip until the pointer leaves it, as a bar shows no
+    /// hint for a clicked item: the ToolStrip would bring the tooltip up after the click, below the pointer, over the
+    /// next button of a vertical bar, and a click there would reach the tooltip instead of the button.</summary>
+    internal class ToolbarStrip : ToolStrip
+    {
+        private ToolStripItem clicked;
+
+        protected override void OnMouseUp(MouseEventArgs mea)
+        {
+            base.OnMouseUp(mea);
+            // The click may have rebuilt the bars and dropped this strip.
+            if (IsDisposed) return;
+            clicked = GetItemAt(mea.Location);
+            ShowItemToolTips = false;
+            // Puts the pending tooltip away; the next move over the item takes it up again without one.
+            base.OnMouseLeave(EventArgs.Empty);
+        }
+
+        protected override void OnMouseMove(MouseEventArgs mea)
+        {
+            if (clicked != null && GetItemAt(mea.Location) != clicked) OnMouseLeave(EventArgs.Empty);
+            base.OnMouseMove(mea);
+        }
+
+        protected override void OnMouseLeave(EventArgs e)
+        {
+            clicked = null;
+            ShowItemToolTips = true;
+            base.OnMouseLeave(e);
+        }
+    }
+
     /// <summary>A toolbar, the main menu or the status bar of a manager. It shows as a ToolStrip (MenuStrip, StatusStrip)
     /// on the BarDockControl of its DockStyle, in row DockRow, ordered by DockCol.</summary>
     public class Bar : Component
@@ -677,7 +709,7 @@ namespace DevExpress.XtraBars
             BarPlace place;
             if (Manager != null && Manager.MainMenu == this) { s = new MenuStrip(); place = BarPlace.MainMenu; }
             else if (Manager != null && Manager.StatusBar == this) { s = new StatusStrip(); place = BarPlace.StatusBar; }
-            else { s = new ToolStrip(); place = BarPlace.Toolbar; }
+            else { s = new ToolbarStrip(); place = BarPlace.Toolbar; }
             s.Dock = System.Windows.Forms.DockStyle.None;
             s.AutoSize = false;
             s.Text = text;
