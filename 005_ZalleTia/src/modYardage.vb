@@ -368,6 +368,7 @@ nextent:
             If gActiveCAD.GetLayerHasData(15) = True Then EraseText()
 
             gActiveCAD.SetLayer(-1, 15)
+            gActiveCAD.SetTextAngle(-1, 0)
             gActiveCAD.SetTextHeight(-1, 1)
             Select Case udtGlobal.iUnits
                 Case 0
