@@ -155,8 +155,19 @@ Friend Module modCommands
                     glCurrUserTool = 0
                     frmPatterns.lblCmd.Text = String.Empty
                 Case 2086
+                    ' Typed FO and FM are refused in evaluation mode as the File menu's Open and Merge are.
+                    If gbRetailMode = False Then
+                        sMsg = "This program is running in evaluation mode.  A sample file has been provided."
+                        CustomBox(sMsg, 1)
+                        Exit Sub
+                    End If
                     OpenDrawing()
                 Case 2084
+                    If gbRetailMode = False Then
+                        sMsg = "This program is running in evaluation mode.  A sample file has been provided."
+                        CustomBox(sMsg, 1)
+                        Exit Sub
+                    End If
                     frmOpen.ShowDialog()
                 Case 2054
                     ClearCurrentDrawing()

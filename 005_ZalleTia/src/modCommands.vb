@@ -149,9 +149,20 @@ Module modCommands
                     End If
 
                 Case 2086
+                    ' Typed FO and FM are refused in evaluation mode as the File menu's Open and Merge are.
+                    If Not gbRetailMode Then
+                        sMsg = "This program is running in evaluation mode.  A sample file has been provided."
+                        CustomBox(sMsg, MsgBoxOk)
+                        Exit Sub
+                    End If
                     OpenDrawing()
 
                 Case 2084
+                    If Not gbRetailMode Then
+                        sMsg = "This program is running in evaluation mode.  A sample file has been provided."
+                        CustomBox(sMsg, MsgBoxOk)
+                        Exit Sub
+                    End If
                     frmOpen.ShowDialog()
 
                 Case 2088
