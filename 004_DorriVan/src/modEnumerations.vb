@@ -291,12 +291,12 @@ Module modEnumerations
     End Enum
 
     Friend Enum udtGarmentTypes
-        bodice = 100
-        wbDress = 100
-        Blazer = 100
+        bodice = 2
+        wbDress = 5
+        Blazer = 4
         UnitedSkirt = 100
         SkirtBodice = 100
-        UnitedPants = 100
+        UnitedPants = 6
         Sleeve = 100
     End Enum
 

@@ -47,6 +47,14 @@ Module modFitDefaultSettings
 
                 ' Sleeve sets no ease, so the ease fields keep whatever udtDefault already held.
                 Case udtGarmentTypes.Sleeve 'sleeve
+
+                ' The fitting garments and accessories have no factory ease, whatever garment
+                ' type was drafted before them.
+                Case Else
+                    .ChestEase = 0
+                    .WaistEase = 0
+                    .HipEase = 0
+                    .CrotchEase = 0
             End Select
 
             .SideArmPoint = 0
