@@ -296,7 +296,7 @@ Module modCatalogForm
 
         Dim sImagePath As String
 
-        sImagePath = GetFilePathForSummaries(giGarmentType) & "\Images\"
+        sImagePath = GetFilePathForSummaries(giGarmentType) & "\Photos\"
 
         Try
 
@@ -583,12 +583,13 @@ Module modCatalogForm
                 udtLayout.Swatch = String.Empty
                 udtLayout.FabricDesc = String.Empty
 
-                ' The catalog is rebuilt so the deleted style disappears, and the view returns to
-                ' the first tab.
+                ' The catalog and the style list are rebuilt so the deleted style disappears, and
+                ' the view returns to the first tab.
                 GenerateCatalogHTML()
                 If File.Exists(sHTMLCatalog) Then
                     frmCatalog.webCatalog.Navigate(sHTMLCatalog)
                 End If
+                LoadCatalogStylesNavBar()
                 frmCatalog.tabAll.SelectedTabPage = frmCatalog.tabAll.TabPages(0)
 
                 frmCatalog.btnPatterns.Enabled = False
@@ -977,7 +978,7 @@ Module modCatalogForm
 
         Dim sPhotoPath As String
 
-        sPhotoPath = GetFilePathForSummaries(giGarmentType) & "\Images\"
+        sPhotoPath = GetFilePathForSummaries(giGarmentType) & "\Photos\"
 
         Try
 
@@ -990,7 +991,7 @@ Module modCatalogForm
 
 
             ' The Tag gives the slot, 1 to 4, as on the open-photo buttons. Front, back and side
-            ' files are looked for in the summary Images folder, and the swatch in the layouts
+            ' files are looked for in the summary Photos folder, and the swatch in the layouts
             ' folder.
             Dim iPhotoIndex As Integer = CInt(DirectCast(sender, DevExpress.XtraEditors.SimpleButton).Tag)
 
