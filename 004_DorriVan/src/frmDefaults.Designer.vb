@@ -1058,28 +1058,28 @@ Partial Class frmDefaults
         Me.flpSleeves.Controls.Add(Me.grpSleeves2)
         Me.optSlvLength1.Location = New System.Drawing.Point(8, 26)
         Me.optSlvLength1.Name = "optSlvLength1"
-        Me.optSlvLength1.Properties.Caption = "Sleeve Length 1"
+        Me.optSlvLength1.Properties.Caption = "Short"
         Me.optSlvLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength1.Properties.RadioGroupIndex = 0
         Me.optSlvLength1.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength1)
         Me.optSlvLength2.Location = New System.Drawing.Point(8, 52)
         Me.optSlvLength2.Name = "optSlvLength2"
-        Me.optSlvLength2.Properties.Caption = "Sleeve Length 2"
+        Me.optSlvLength2.Properties.Caption = "Elbow"
         Me.optSlvLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength2.Properties.RadioGroupIndex = 0
         Me.optSlvLength2.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength2)
         Me.optSlvLength3.Location = New System.Drawing.Point(8, 78)
         Me.optSlvLength3.Name = "optSlvLength3"
-        Me.optSlvLength3.Properties.Caption = "Sleeve Length 3"
+        Me.optSlvLength3.Properties.Caption = "Three Quarter"
         Me.optSlvLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength3.Properties.RadioGroupIndex = 0
         Me.optSlvLength3.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength3)
         Me.optSlvLength4.Location = New System.Drawing.Point(8, 104)
         Me.optSlvLength4.Name = "optSlvLength4"
-        Me.optSlvLength4.Properties.Caption = "Sleeve Length 4"
+        Me.optSlvLength4.Properties.Caption = "Wrist"
         Me.optSlvLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength4.Properties.RadioGroupIndex = 0
         Me.optSlvLength4.Size = New System.Drawing.Size(264, 20)
@@ -1337,21 +1337,21 @@ Partial Class frmDefaults
         Me.flpPants.Controls.Add(Me.grpPantLength)
         Me.optPantCut1.Location = New System.Drawing.Point(8, 26)
         Me.optPantCut1.Name = "optPantCut1"
-        Me.optPantCut1.Properties.Caption = "Pant Cut 1"
+        Me.optPantCut1.Properties.Caption = "Slack Cut"
         Me.optPantCut1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut1.Properties.RadioGroupIndex = 0
         Me.optPantCut1.Size = New System.Drawing.Size(264, 20)
         Me.grpPantCut.Controls.Add(Me.optPantCut1)
         Me.optPantCut2.Location = New System.Drawing.Point(8, 52)
         Me.optPantCut2.Name = "optPantCut2"
-        Me.optPantCut2.Properties.Caption = "Pant Cut 2"
+        Me.optPantCut2.Properties.Caption = "Trousers Cut"
         Me.optPantCut2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut2.Properties.RadioGroupIndex = 0
         Me.optPantCut2.Size = New System.Drawing.Size(264, 20)
         Me.grpPantCut.Controls.Add(Me.optPantCut2)
         Me.optPantCut3.Location = New System.Drawing.Point(8, 78)
         Me.optPantCut3.Name = "optPantCut3"
-        Me.optPantCut3.Properties.Caption = "Pant Cut 3"
+        Me.optPantCut3.Properties.Caption = "Jeans Cut"
         Me.optPantCut3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut3.Properties.RadioGroupIndex = 0
         Me.optPantCut3.Size = New System.Drawing.Size(264, 20)

@@ -1288,21 +1288,21 @@ Partial Class frmPants
         Me.flpPants.Controls.Add(Me.grpPants1)
         Me.optPantCut1.Location = New System.Drawing.Point(8, 26)
         Me.optPantCut1.Name = "optPantCut1"
-        Me.optPantCut1.Properties.Caption = "Pant Cut 1"
+        Me.optPantCut1.Properties.Caption = "Slack Cut"
         Me.optPantCut1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut1.Properties.RadioGroupIndex = 0
         Me.optPantCut1.Size = New System.Drawing.Size(264, 20)
         Me.grpPantCut.Controls.Add(Me.optPantCut1)
         Me.optPantCut2.Location = New System.Drawing.Point(8, 52)
         Me.optPantCut2.Name = "optPantCut2"
-        Me.optPantCut2.Properties.Caption = "Pant Cut 2"
+        Me.optPantCut2.Properties.Caption = "Trousers Cut"
         Me.optPantCut2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut2.Properties.RadioGroupIndex = 0
         Me.optPantCut2.Size = New System.Drawing.Size(264, 20)
         Me.grpPantCut.Controls.Add(Me.optPantCut2)
         Me.optPantCut3.Location = New System.Drawing.Point(8, 78)
         Me.optPantCut3.Name = "optPantCut3"
-        Me.optPantCut3.Properties.Caption = "Pant Cut 3"
+        Me.optPantCut3.Properties.Caption = "Jeans Cut"
         Me.optPantCut3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantCut3.Properties.RadioGroupIndex = 0
         Me.optPantCut3.Size = New System.Drawing.Size(264, 20)
@@ -1313,35 +1313,35 @@ Partial Class frmPants
         Me.flpPants.Controls.Add(Me.grpPantCut)
         Me.optLegCut1.Location = New System.Drawing.Point(8, 26)
         Me.optLegCut1.Name = "optLegCut1"
-        Me.optLegCut1.Properties.Caption = "Leg Cut 1"
+        Me.optLegCut1.Properties.Caption = "Slim Cut"
         Me.optLegCut1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLegCut1.Properties.RadioGroupIndex = 0
         Me.optLegCut1.Size = New System.Drawing.Size(264, 20)
         Me.grpLegCut.Controls.Add(Me.optLegCut1)
         Me.optLegCut2.Location = New System.Drawing.Point(8, 52)
         Me.optLegCut2.Name = "optLegCut2"
-        Me.optLegCut2.Properties.Caption = "Leg Cut 2"
+        Me.optLegCut2.Properties.Caption = "Straight"
         Me.optLegCut2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLegCut2.Properties.RadioGroupIndex = 0
         Me.optLegCut2.Size = New System.Drawing.Size(264, 20)
         Me.grpLegCut.Controls.Add(Me.optLegCut2)
         Me.optLegCut3.Location = New System.Drawing.Point(8, 78)
         Me.optLegCut3.Name = "optLegCut3"
-        Me.optLegCut3.Properties.Caption = "Leg Cut 3"
+        Me.optLegCut3.Properties.Caption = "Chevron"
         Me.optLegCut3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLegCut3.Properties.RadioGroupIndex = 0
         Me.optLegCut3.Size = New System.Drawing.Size(264, 20)
         Me.grpLegCut.Controls.Add(Me.optLegCut3)
         Me.optLegCut4.Location = New System.Drawing.Point(8, 104)
         Me.optLegCut4.Name = "optLegCut4"
-        Me.optLegCut4.Properties.Caption = "Leg Cut 4"
+        Me.optLegCut4.Properties.Caption = "Pedal Pusher"
         Me.optLegCut4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLegCut4.Properties.RadioGroupIndex = 0
         Me.optLegCut4.Size = New System.Drawing.Size(264, 20)
         Me.grpLegCut.Controls.Add(Me.optLegCut4)
         Me.optLegCut5.Location = New System.Drawing.Point(8, 130)
         Me.optLegCut5.Name = "optLegCut5"
-        Me.optLegCut5.Properties.Caption = "Leg Cut 5"
+        Me.optLegCut5.Properties.Caption = "Shorts"
         Me.optLegCut5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLegCut5.Properties.RadioGroupIndex = 0
         Me.optLegCut5.Size = New System.Drawing.Size(264, 20)

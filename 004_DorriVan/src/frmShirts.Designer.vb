@@ -1601,28 +1601,28 @@ Partial Class frmShirts
         Me.flpSleeves.Controls.Add(Me.grpSleeveHemShape)
         Me.optSlvLength1.Location = New System.Drawing.Point(8, 26)
         Me.optSlvLength1.Name = "optSlvLength1"
-        Me.optSlvLength1.Properties.Caption = "Sleeve Length 1"
+        Me.optSlvLength1.Properties.Caption = "Short"
         Me.optSlvLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength1.Properties.RadioGroupIndex = 0
         Me.optSlvLength1.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength1)
         Me.optSlvLength2.Location = New System.Drawing.Point(8, 52)
         Me.optSlvLength2.Name = "optSlvLength2"
-        Me.optSlvLength2.Properties.Caption = "Sleeve Length 2"
+        Me.optSlvLength2.Properties.Caption = "Elbow"
         Me.optSlvLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength2.Properties.RadioGroupIndex = 0
         Me.optSlvLength2.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength2)
         Me.optSlvLength3.Location = New System.Drawing.Point(8, 78)
         Me.optSlvLength3.Name = "optSlvLength3"
-        Me.optSlvLength3.Properties.Caption = "Sleeve Length 3"
+        Me.optSlvLength3.Properties.Caption = "Three Quarter"
         Me.optSlvLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength3.Properties.RadioGroupIndex = 0
         Me.optSlvLength3.Size = New System.Drawing.Size(264, 20)
         Me.grpSlvLength.Controls.Add(Me.optSlvLength3)
         Me.optSlvLength4.Location = New System.Drawing.Point(8, 104)
         Me.optSlvLength4.Name = "optSlvLength4"
-        Me.optSlvLength4.Properties.Caption = "Sleeve Length 4"
+        Me.optSlvLength4.Properties.Caption = "Wrist"
         Me.optSlvLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength4.Properties.RadioGroupIndex = 0
         Me.optSlvLength4.Size = New System.Drawing.Size(264, 20)
