@@ -268,7 +268,8 @@ Module modDrawGarments
 
         Select Case udtStyle.LWaist
             Case Waistband : PantWaistband()
-            Case WaistCasing, WaistDrawstring : ElasticWaistband()
+            ' Casing and Drawstring are turned from the top of the legs (as the guide sheet sews
+            ' them): no band piece, and no routine of the drafting fits one to pants.
             Case WaistElasticBack, WaistElasticFront : ElasticWaistband() : ElasticBackWaistband()
             Case WaistContoured, WaistCurved : ContouredWaistband()
             Case WaistRibbing : RibbingWaistband()
