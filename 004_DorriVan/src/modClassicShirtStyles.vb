@@ -834,11 +834,10 @@ Module modClassicShirtStyles
         dpP1.Y = FYokeNeck.Y - (ShoulderPt.Y - BShoulderPt.Y)
         LegLength = LINELENGTH(BShoulderPt, dpP1)
 
-        ' Front yoke points are moved by the same shoulder-point offset, then set at their
-        ' distance from BShoulderPt at an angle of pi minus dAngle. dAngle is the angle at
-        ' BShoulderPt between BNeckPt and the moved front neck point, so the front strip swings
-        ' onto the back yoke along the shoulder seam.
-        LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeNeck)
+        ' Front yoke points are moved by the same shoulder-point offset, then turned about
+        ' BShoulderPt by dAngle, the angle there between BNeckPt and the moved front neck point, so
+        ' the front strip swings onto the back yoke along the shoulder seam.
+        LinePt(BShoulderPt, dpP1, LegLength, dAngle, FYokeNeck)
 
         ' Arc guide 0.5 in from CB at neck height keeps the neckline square to CB.
         dpP1.X = -(gdBodyWidth - 0.5) : dpP1.Y = CbNeckPt.Y
@@ -857,7 +856,7 @@ Module modClassicShirtStyles
 
         LegLength = LINELENGTH(BShoulderPt, dpP1)
 
-        LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeArm)
+        LinePt(BShoulderPt, dpP1, LegLength, dAngle, FYokeArm)
 
         dpP0.X = FYokeArm.X - 0.05 : dpP0.Y = FYokeArm.Y - 0.25
 
