@@ -201,10 +201,10 @@ Module modDrawGarments
                 Case Else
                     ' The fitting designer sets the waist darts the classic pieces draft as torso darts.
                     udtStyle.NumFTorsoDarts = udtStyle.NumFWaistDarts : udtStyle.NumBTorsoDarts = udtStyle.NumBWaistDarts
-                    ' The fitting dress is the front and back drafted down to the fitting shell's length;
-                    ' the fitting shirt keeps its own.
+                    ' The fitting shirt and dress are the front and back drafted down to the fitting
+                    ' shell's length (not the tops' length, 0 until a shirt style sets one).
                     Dim iFinLength As Integer = udtSetting.FinLength
-                    If udtStyleText.UStyle = "Fitting Dress" Then udtSetting.FinLength = CInt(udtShell.FinLength)
+                    udtSetting.FinLength = CInt(udtShell.FinLength)
                     ClassicShirtFront()
                     ClassicShirtBack()
                     DrawSleeve()
