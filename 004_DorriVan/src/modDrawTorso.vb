@@ -315,7 +315,7 @@ Module modDrawTorso
         End If
         dpP0.X = SideHip.X
         dpP0.Y = SideHip.Y + 0.25
-        AddArcBP(SideHip, dpP0, SideWaist)
+        AddArcBP(SideWaist, dpP0, SideHip)
         AddLineBP(SideHip, SideHem)
         Return LENGTHOFARC(SideHip, dpP0, SideWaist) + LINELENGTH(SideHip, SideHem)
 
