@@ -217,6 +217,6 @@ INSERT INTO StyleText (
   '', '', '', '', '', '', 'Fitted', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '',
   '', '', '', '', '', '', '', 'No Closure', 'Waistband', 'Darts', 'Pant', 'None', 'Slim Cut', 'Slack Cut'
 );
-INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Banded_Tank', 2);
+INSERT INTO StyleSettings (StyleName, GarmentType, ShoulderLength, NeckWidth, FNeckDepth, BNeckDepth) VALUES ('Banded_Tank', 2, -1, 2.25, 7, 1.5);
 INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Princess_Jacket', 4);
 INSERT INTO StyleSettings (StyleName, GarmentType) VALUES ('Sailor_Pants', 6);
