@@ -99,7 +99,7 @@ Public Class DraftingRuleTests
     ''' <summary>
     ''' The designer's option page sPage, reached with Next, and its item sItem picked.
     ''' </summary>
-    Private Shared Sub Pick(ByVal sPage As String, ByVal sItem As String)
+    Friend Shared Sub Pick(ByVal sPage As String, ByVal sItem As String)
         Do While gsCurrentNav <> sPage AndAlso Forms.frmDesigner.btnNext.Enabled
             Click(Forms.frmDesigner.btnNext)
         Loop
@@ -210,7 +210,7 @@ Public Class DraftingRuleTests
     ''' <summary>
     ''' The lowest and highest Y of the entities of the given kinds on a layer.
     ''' </summary>
-    Private Shared Function Span(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer, ByVal ParamArray kinds() As Integer) As Double()
+    Friend Shared Function Span(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer, ByVal ParamArray kinds() As Integer) As Double()
         Dim x0, y0, x1, y1 As Double
         Dim d() As Double = {Double.MaxValue, Double.MinValue}
         For Each h In DesignerJobTests.Entities(cad, iLayer).Where(Function(e) kinds.Contains(cad.GetKind(e)))
@@ -223,7 +223,7 @@ Public Class DraftingRuleTests
     ''' The designer's pieces for the home screen button sButton after the styles picked (a style
     ''' name, or a page and its item), drafted onto the garment screen; check reads its drawing.
     ''' </summary>
-    Private Shared Sub DraftAndCheck(ByVal sButton As String, ByVal check As Action(Of CADEngine.NET.CADControl), ByVal ParamArray picks() As String)
+    Friend Shared Sub DraftAndCheck(ByVal sButton As String, ByVal check As Action(Of CADEngine.NET.CADControl), ByVal ParamArray picks() As String)
         DesignerJobTests.Install()
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
