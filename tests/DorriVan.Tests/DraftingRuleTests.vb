@@ -255,15 +255,14 @@ Public Class DraftingRuleTests
 
     ' The princess jacket styles draft the princess seams their names give, front and back: the
     ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
-    ' its armhole (six allowances: the jacket's ease sharpens the side back's corner a little), and
-    ' its back (104) is shouldered from the back neck, narrower than half the body.
+    ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
     <Fact>
     Public Sub ArmscyePrincessJacket_DraftsItsPanels()
         DraftAndCheck("btnJackets", Sub(cad)
                                         For Each iLayer In {102, 105}
                                             Assert.NotEmpty(DesignerJobTests.Entities(cad, iLayer))
                                             Dim dRise As Double = Span(cad, iLayer, 19)(1) - Span(cad, iLayer, 1, 8)(1)
-                                            Assert.True(dRise < udtSetting.SeamAll * 6, iLayer & ": " & dRise)
+                                            Assert.True(dRise < udtSetting.SeamAll * 5, iLayer & ": " & dRise)
                                         Next
                                         Assert.True(DesignerJobTests.PieceWidth(cad, 104) < gdBodyWidth / 2)
                                     End Sub, "Style", "Armscye Princess")
