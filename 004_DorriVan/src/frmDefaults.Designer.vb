@@ -675,21 +675,21 @@ Partial Class frmDefaults
         Me.flpDarts.Controls.Add(Me.grpDarts1)
         Me.optFTorsoDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFTorsoDarts0.Name = "optFTorsoDarts0"
-        Me.optFTorsoDarts0.Properties.Caption = "Front Torso Darts 0"
+        Me.optFTorsoDarts0.Properties.Caption = "None"
         Me.optFTorsoDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts0.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFTorsoDarts.Controls.Add(Me.optFTorsoDarts0)
         Me.optFTorsoDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFTorsoDarts1.Name = "optFTorsoDarts1"
-        Me.optFTorsoDarts1.Properties.Caption = "Front Torso Darts 1"
+        Me.optFTorsoDarts1.Properties.Caption = "One"
         Me.optFTorsoDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts1.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFTorsoDarts.Controls.Add(Me.optFTorsoDarts1)
         Me.optFTorsoDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFTorsoDarts2.Name = "optFTorsoDarts2"
-        Me.optFTorsoDarts2.Properties.Caption = "Front Torso Darts 2"
+        Me.optFTorsoDarts2.Properties.Caption = "Two"
         Me.optFTorsoDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts2.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts2.Size = New System.Drawing.Size(264, 20)
@@ -700,21 +700,21 @@ Partial Class frmDefaults
         Me.flpDarts.Controls.Add(Me.grpFTorsoDarts)
         Me.optBTorsoDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBTorsoDarts0.Name = "optBTorsoDarts0"
-        Me.optBTorsoDarts0.Properties.Caption = "Back Torso Darts 0"
+        Me.optBTorsoDarts0.Properties.Caption = "None"
         Me.optBTorsoDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts0.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBTorsoDarts.Controls.Add(Me.optBTorsoDarts0)
         Me.optBTorsoDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBTorsoDarts1.Name = "optBTorsoDarts1"
-        Me.optBTorsoDarts1.Properties.Caption = "Back Torso Darts 1"
+        Me.optBTorsoDarts1.Properties.Caption = "One"
         Me.optBTorsoDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts1.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBTorsoDarts.Controls.Add(Me.optBTorsoDarts1)
         Me.optBTorsoDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBTorsoDarts2.Name = "optBTorsoDarts2"
-        Me.optBTorsoDarts2.Properties.Caption = "Back Torso Darts 2"
+        Me.optBTorsoDarts2.Properties.Caption = "Two"
         Me.optBTorsoDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts2.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts2.Size = New System.Drawing.Size(264, 20)
@@ -725,28 +725,28 @@ Partial Class frmDefaults
         Me.flpDarts.Controls.Add(Me.grpBTorsoDarts)
         Me.optFWaistDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFWaistDarts0.Name = "optFWaistDarts0"
-        Me.optFWaistDarts0.Properties.Caption = "Front Waist Darts 0"
+        Me.optFWaistDarts0.Properties.Caption = "None"
         Me.optFWaistDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts0.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts0)
         Me.optFWaistDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFWaistDarts1.Name = "optFWaistDarts1"
-        Me.optFWaistDarts1.Properties.Caption = "Front Waist Darts 1"
+        Me.optFWaistDarts1.Properties.Caption = "One"
         Me.optFWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts1)
         Me.optFWaistDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFWaistDarts2.Name = "optFWaistDarts2"
-        Me.optFWaistDarts2.Properties.Caption = "Front Waist Darts 2"
+        Me.optFWaistDarts2.Properties.Caption = "Two"
         Me.optFWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts2)
         Me.optFWaistDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optFWaistDarts3.Name = "optFWaistDarts3"
-        Me.optFWaistDarts3.Properties.Caption = "Front Waist Darts 3"
+        Me.optFWaistDarts3.Properties.Caption = "Three"
         Me.optFWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -757,21 +757,21 @@ Partial Class frmDefaults
         Me.flpDarts.Controls.Add(Me.grpFWaistDarts)
         Me.optBWaistDarts1.Location = New System.Drawing.Point(8, 26)
         Me.optBWaistDarts1.Name = "optBWaistDarts1"
-        Me.optBWaistDarts1.Properties.Caption = "Back Waist Darts 1"
+        Me.optBWaistDarts1.Properties.Caption = "One"
         Me.optBWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts1)
         Me.optBWaistDarts2.Location = New System.Drawing.Point(8, 52)
         Me.optBWaistDarts2.Name = "optBWaistDarts2"
-        Me.optBWaistDarts2.Properties.Caption = "Back Waist Darts 2"
+        Me.optBWaistDarts2.Properties.Caption = "Two"
         Me.optBWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts2)
         Me.optBWaistDarts3.Location = New System.Drawing.Point(8, 78)
         Me.optBWaistDarts3.Name = "optBWaistDarts3"
-        Me.optBWaistDarts3.Properties.Caption = "Back Waist Darts 3"
+        Me.optBWaistDarts3.Properties.Caption = "Three"
         Me.optBWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -782,35 +782,35 @@ Partial Class frmDefaults
         Me.flpDarts.Controls.Add(Me.grpBWaistDarts)
         Me.optBDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBDarts0.Name = "optBDarts0"
-        Me.optBDarts0.Properties.Caption = "Back Darts 0"
+        Me.optBDarts0.Properties.Caption = "No Darts"
         Me.optBDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts0.Properties.RadioGroupIndex = 0
         Me.optBDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts0)
         Me.optBDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBDarts1.Name = "optBDarts1"
-        Me.optBDarts1.Properties.Caption = "Back Darts 1"
+        Me.optBDarts1.Properties.Caption = "Shoulder Dart"
         Me.optBDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts1.Properties.RadioGroupIndex = 0
         Me.optBDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts1)
         Me.optBDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBDarts2.Name = "optBDarts2"
-        Me.optBDarts2.Properties.Caption = "Back Darts 2"
+        Me.optBDarts2.Properties.Caption = "Neck Dart"
         Me.optBDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts2.Properties.RadioGroupIndex = 0
         Me.optBDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts2)
         Me.optBDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optBDarts3.Name = "optBDarts3"
-        Me.optBDarts3.Properties.Caption = "Back Darts 3"
+        Me.optBDarts3.Properties.Caption = "Armscye Dart"
         Me.optBDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts3.Properties.RadioGroupIndex = 0
         Me.optBDarts3.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts3)
         Me.optBDarts4.Location = New System.Drawing.Point(8, 130)
         Me.optBDarts4.Name = "optBDarts4"
-        Me.optBDarts4.Properties.Caption = "Back Darts 4"
+        Me.optBDarts4.Properties.Caption = "Center Dart"
         Me.optBDarts4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts4.Properties.RadioGroupIndex = 0
         Me.optBDarts4.Size = New System.Drawing.Size(264, 20)
@@ -1298,35 +1298,35 @@ Partial Class frmDefaults
         Me.flpPants.Controls.Add(Me.grpPants2)
         Me.optPantLength1.Location = New System.Drawing.Point(8, 26)
         Me.optPantLength1.Name = "optPantLength1"
-        Me.optPantLength1.Properties.Caption = "Pant Length 1"
+        Me.optPantLength1.Properties.Caption = "Shorts"
         Me.optPantLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength1.Properties.RadioGroupIndex = 0
         Me.optPantLength1.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength1)
         Me.optPantLength2.Location = New System.Drawing.Point(8, 52)
         Me.optPantLength2.Name = "optPantLength2"
-        Me.optPantLength2.Properties.Caption = "Pant Length 2"
+        Me.optPantLength2.Properties.Caption = "Bermuda"
         Me.optPantLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength2.Properties.RadioGroupIndex = 0
         Me.optPantLength2.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength2)
         Me.optPantLength3.Location = New System.Drawing.Point(8, 78)
         Me.optPantLength3.Name = "optPantLength3"
-        Me.optPantLength3.Properties.Caption = "Pant Length 3"
+        Me.optPantLength3.Properties.Caption = "Knee"
         Me.optPantLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength3.Properties.RadioGroupIndex = 0
         Me.optPantLength3.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength3)
         Me.optPantLength4.Location = New System.Drawing.Point(8, 104)
         Me.optPantLength4.Name = "optPantLength4"
-        Me.optPantLength4.Properties.Caption = "Pant Length 4"
+        Me.optPantLength4.Properties.Caption = "Capri"
         Me.optPantLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength4.Properties.RadioGroupIndex = 0
         Me.optPantLength4.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength4)
         Me.optPantLength5.Location = New System.Drawing.Point(8, 130)
         Me.optPantLength5.Name = "optPantLength5"
-        Me.optPantLength5.Properties.Caption = "Pant Length 5"
+        Me.optPantLength5.Properties.Caption = "Pant"
         Me.optPantLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength5.Properties.RadioGroupIndex = 0
         Me.optPantLength5.Size = New System.Drawing.Size(264, 20)

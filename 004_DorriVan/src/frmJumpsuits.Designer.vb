@@ -950,35 +950,35 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpDarts1)
         Me.optFDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFDarts0.Name = "optFDarts0"
-        Me.optFDarts0.Properties.Caption = "Front Darts 0"
+        Me.optFDarts0.Properties.Caption = "No Darts"
         Me.optFDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFDarts0.Properties.RadioGroupIndex = 0
         Me.optFDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFDarts.Controls.Add(Me.optFDarts0)
         Me.optFDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFDarts1.Name = "optFDarts1"
-        Me.optFDarts1.Properties.Caption = "Front Darts 1"
+        Me.optFDarts1.Properties.Caption = "Shoulder Gored"
         Me.optFDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFDarts1.Properties.RadioGroupIndex = 0
         Me.optFDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFDarts.Controls.Add(Me.optFDarts1)
         Me.optFDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFDarts2.Name = "optFDarts2"
-        Me.optFDarts2.Properties.Caption = "Front Darts 2"
+        Me.optFDarts2.Properties.Caption = "Armscye Gored"
         Me.optFDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFDarts2.Properties.RadioGroupIndex = 0
         Me.optFDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpFDarts.Controls.Add(Me.optFDarts2)
         Me.optFDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optFDarts3.Name = "optFDarts3"
-        Me.optFDarts3.Properties.Caption = "Front Darts 3"
+        Me.optFDarts3.Properties.Caption = "Neck Gored"
         Me.optFDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFDarts3.Properties.RadioGroupIndex = 0
         Me.optFDarts3.Size = New System.Drawing.Size(264, 20)
         Me.grpFDarts.Controls.Add(Me.optFDarts3)
         Me.optFDarts4.Location = New System.Drawing.Point(8, 130)
         Me.optFDarts4.Name = "optFDarts4"
-        Me.optFDarts4.Properties.Caption = "Front Darts 4"
+        Me.optFDarts4.Properties.Caption = "Center Gored"
         Me.optFDarts4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFDarts4.Properties.RadioGroupIndex = 0
         Me.optFDarts4.Size = New System.Drawing.Size(264, 20)
@@ -989,70 +989,70 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpFDarts)
         Me.optBDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBDarts0.Name = "optBDarts0"
-        Me.optBDarts0.Properties.Caption = "Back Darts 0"
+        Me.optBDarts0.Properties.Caption = "No Darts"
         Me.optBDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts0.Properties.RadioGroupIndex = 0
         Me.optBDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts0)
         Me.optBDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBDarts1.Name = "optBDarts1"
-        Me.optBDarts1.Properties.Caption = "Back Darts 1"
+        Me.optBDarts1.Properties.Caption = "Shoulder Dart"
         Me.optBDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts1.Properties.RadioGroupIndex = 0
         Me.optBDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts1)
         Me.optBDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBDarts2.Name = "optBDarts2"
-        Me.optBDarts2.Properties.Caption = "Back Darts 2"
+        Me.optBDarts2.Properties.Caption = "Neck Dart"
         Me.optBDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts2.Properties.RadioGroupIndex = 0
         Me.optBDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts2)
         Me.optBDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optBDarts3.Name = "optBDarts3"
-        Me.optBDarts3.Properties.Caption = "Back Darts 3"
+        Me.optBDarts3.Properties.Caption = "Armscye Dart"
         Me.optBDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts3.Properties.RadioGroupIndex = 0
         Me.optBDarts3.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts3)
         Me.optBDarts4.Location = New System.Drawing.Point(8, 130)
         Me.optBDarts4.Name = "optBDarts4"
-        Me.optBDarts4.Properties.Caption = "Back Darts 4"
+        Me.optBDarts4.Properties.Caption = "Center Dart"
         Me.optBDarts4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts4.Properties.RadioGroupIndex = 0
         Me.optBDarts4.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts4)
         Me.optBDarts5.Location = New System.Drawing.Point(8, 156)
         Me.optBDarts5.Name = "optBDarts5"
-        Me.optBDarts5.Properties.Caption = "Back Darts 5"
+        Me.optBDarts5.Properties.Caption = "Shoulder Gored"
         Me.optBDarts5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts5.Properties.RadioGroupIndex = 0
         Me.optBDarts5.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts5)
         Me.optBDarts6.Location = New System.Drawing.Point(8, 182)
         Me.optBDarts6.Name = "optBDarts6"
-        Me.optBDarts6.Properties.Caption = "Back Darts 6"
+        Me.optBDarts6.Properties.Caption = "Armscye Gored"
         Me.optBDarts6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts6.Properties.RadioGroupIndex = 0
         Me.optBDarts6.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts6)
         Me.optBDarts7.Location = New System.Drawing.Point(8, 208)
         Me.optBDarts7.Name = "optBDarts7"
-        Me.optBDarts7.Properties.Caption = "Back Darts 7"
+        Me.optBDarts7.Properties.Caption = "Armscye Unsewn"
         Me.optBDarts7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts7.Properties.RadioGroupIndex = 0
         Me.optBDarts7.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts7)
         Me.optBDarts8.Location = New System.Drawing.Point(8, 234)
         Me.optBDarts8.Name = "optBDarts8"
-        Me.optBDarts8.Properties.Caption = "Back Darts 8"
+        Me.optBDarts8.Properties.Caption = "Back Vent"
         Me.optBDarts8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts8.Properties.RadioGroupIndex = 0
         Me.optBDarts8.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts8)
         Me.optBDarts9.Location = New System.Drawing.Point(8, 260)
         Me.optBDarts9.Name = "optBDarts9"
-        Me.optBDarts9.Properties.Caption = "Back Darts 9"
+        Me.optBDarts9.Properties.Caption = "Action Pleat"
         Me.optBDarts9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts9.Properties.RadioGroupIndex = 0
         Me.optBDarts9.Size = New System.Drawing.Size(264, 20)
@@ -1063,21 +1063,21 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpBDarts)
         Me.optFTorsoDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFTorsoDarts0.Name = "optFTorsoDarts0"
-        Me.optFTorsoDarts0.Properties.Caption = "Front Torso Darts 0"
+        Me.optFTorsoDarts0.Properties.Caption = "None"
         Me.optFTorsoDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts0.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFTorsoDarts.Controls.Add(Me.optFTorsoDarts0)
         Me.optFTorsoDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFTorsoDarts1.Name = "optFTorsoDarts1"
-        Me.optFTorsoDarts1.Properties.Caption = "Front Torso Darts 1"
+        Me.optFTorsoDarts1.Properties.Caption = "One"
         Me.optFTorsoDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts1.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFTorsoDarts.Controls.Add(Me.optFTorsoDarts1)
         Me.optFTorsoDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFTorsoDarts2.Name = "optFTorsoDarts2"
-        Me.optFTorsoDarts2.Properties.Caption = "Front Torso Darts 2"
+        Me.optFTorsoDarts2.Properties.Caption = "Two"
         Me.optFTorsoDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFTorsoDarts2.Properties.RadioGroupIndex = 0
         Me.optFTorsoDarts2.Size = New System.Drawing.Size(264, 20)
@@ -1088,21 +1088,21 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpFTorsoDarts)
         Me.optBTorsoDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBTorsoDarts0.Name = "optBTorsoDarts0"
-        Me.optBTorsoDarts0.Properties.Caption = "Back Torso Darts 0"
+        Me.optBTorsoDarts0.Properties.Caption = "None"
         Me.optBTorsoDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts0.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBTorsoDarts.Controls.Add(Me.optBTorsoDarts0)
         Me.optBTorsoDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBTorsoDarts1.Name = "optBTorsoDarts1"
-        Me.optBTorsoDarts1.Properties.Caption = "Back Torso Darts 1"
+        Me.optBTorsoDarts1.Properties.Caption = "One"
         Me.optBTorsoDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts1.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBTorsoDarts.Controls.Add(Me.optBTorsoDarts1)
         Me.optBTorsoDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBTorsoDarts2.Name = "optBTorsoDarts2"
-        Me.optBTorsoDarts2.Properties.Caption = "Back Torso Darts 2"
+        Me.optBTorsoDarts2.Properties.Caption = "Two"
         Me.optBTorsoDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBTorsoDarts2.Properties.RadioGroupIndex = 0
         Me.optBTorsoDarts2.Size = New System.Drawing.Size(264, 20)
@@ -1113,21 +1113,21 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpBTorsoDarts)
         Me.optFWaistDarts1.Location = New System.Drawing.Point(8, 26)
         Me.optFWaistDarts1.Name = "optFWaistDarts1"
-        Me.optFWaistDarts1.Properties.Caption = "Front Waist Darts 1"
+        Me.optFWaistDarts1.Properties.Caption = "One"
         Me.optFWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts1)
         Me.optFWaistDarts2.Location = New System.Drawing.Point(8, 52)
         Me.optFWaistDarts2.Name = "optFWaistDarts2"
-        Me.optFWaistDarts2.Properties.Caption = "Front Waist Darts 2"
+        Me.optFWaistDarts2.Properties.Caption = "Two"
         Me.optFWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts2)
         Me.optFWaistDarts3.Location = New System.Drawing.Point(8, 78)
         Me.optFWaistDarts3.Name = "optFWaistDarts3"
-        Me.optFWaistDarts3.Properties.Caption = "Front Waist Darts 3"
+        Me.optFWaistDarts3.Properties.Caption = "Three"
         Me.optFWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -1138,21 +1138,21 @@ Partial Class frmJumpsuits
         Me.flpDarts.Controls.Add(Me.grpFWaistDarts)
         Me.optBWaistDarts1.Location = New System.Drawing.Point(8, 26)
         Me.optBWaistDarts1.Name = "optBWaistDarts1"
-        Me.optBWaistDarts1.Properties.Caption = "Back Waist Darts 1"
+        Me.optBWaistDarts1.Properties.Caption = "One"
         Me.optBWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts1)
         Me.optBWaistDarts2.Location = New System.Drawing.Point(8, 52)
         Me.optBWaistDarts2.Name = "optBWaistDarts2"
-        Me.optBWaistDarts2.Properties.Caption = "Back Waist Darts 2"
+        Me.optBWaistDarts2.Properties.Caption = "Two"
         Me.optBWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts2)
         Me.optBWaistDarts3.Location = New System.Drawing.Point(8, 78)
         Me.optBWaistDarts3.Name = "optBWaistDarts3"
-        Me.optBWaistDarts3.Properties.Caption = "Back Waist Darts 3"
+        Me.optBWaistDarts3.Properties.Caption = "Three"
         Me.optBWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -1343,35 +1343,35 @@ Partial Class frmJumpsuits
         Me.flpNeckline.Controls.Add(Me.grpNeckline2)
         Me.optBNeck1.Location = New System.Drawing.Point(8, 26)
         Me.optBNeck1.Name = "optBNeck1"
-        Me.optBNeck1.Properties.Caption = "Back Neck 1"
+        Me.optBNeck1.Properties.Caption = "Jewel"
         Me.optBNeck1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBNeck1.Properties.RadioGroupIndex = 0
         Me.optBNeck1.Size = New System.Drawing.Size(264, 20)
         Me.grpBNeck.Controls.Add(Me.optBNeck1)
         Me.optBNeck2.Location = New System.Drawing.Point(8, 52)
         Me.optBNeck2.Name = "optBNeck2"
-        Me.optBNeck2.Properties.Caption = "Back Neck 2"
+        Me.optBNeck2.Properties.Caption = "Scoop"
         Me.optBNeck2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBNeck2.Properties.RadioGroupIndex = 0
         Me.optBNeck2.Size = New System.Drawing.Size(264, 20)
         Me.grpBNeck.Controls.Add(Me.optBNeck2)
         Me.optBNeck3.Location = New System.Drawing.Point(8, 78)
         Me.optBNeck3.Name = "optBNeck3"
-        Me.optBNeck3.Properties.Caption = "Back Neck 3"
+        Me.optBNeck3.Properties.Caption = "V-Neck"
         Me.optBNeck3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBNeck3.Properties.RadioGroupIndex = 0
         Me.optBNeck3.Size = New System.Drawing.Size(264, 20)
         Me.grpBNeck.Controls.Add(Me.optBNeck3)
         Me.optBNeck4.Location = New System.Drawing.Point(8, 104)
         Me.optBNeck4.Name = "optBNeck4"
-        Me.optBNeck4.Properties.Caption = "Back Neck 4"
+        Me.optBNeck4.Properties.Caption = "Curved Vee"
         Me.optBNeck4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBNeck4.Properties.RadioGroupIndex = 0
         Me.optBNeck4.Size = New System.Drawing.Size(264, 20)
         Me.grpBNeck.Controls.Add(Me.optBNeck4)
         Me.optBNeck5.Location = New System.Drawing.Point(8, 130)
         Me.optBNeck5.Name = "optBNeck5"
-        Me.optBNeck5.Properties.Caption = "Back Neck 5"
+        Me.optBNeck5.Properties.Caption = "Square"
         Me.optBNeck5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBNeck5.Properties.RadioGroupIndex = 0
         Me.optBNeck5.Size = New System.Drawing.Size(264, 20)
@@ -1382,14 +1382,14 @@ Partial Class frmJumpsuits
         Me.flpNeckline.Controls.Add(Me.grpBNeck)
         Me.optCollarLine1.Location = New System.Drawing.Point(8, 26)
         Me.optCollarLine1.Name = "optCollarLine1"
-        Me.optCollarLine1.Properties.Caption = "Collar Line 1"
+        Me.optCollarLine1.Properties.Caption = "Straight"
         Me.optCollarLine1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optCollarLine1.Properties.RadioGroupIndex = 0
         Me.optCollarLine1.Size = New System.Drawing.Size(264, 20)
         Me.grpCollarLine.Controls.Add(Me.optCollarLine1)
         Me.optCollarLine2.Location = New System.Drawing.Point(8, 52)
         Me.optCollarLine2.Name = "optCollarLine2"
-        Me.optCollarLine2.Properties.Caption = "Collar Line 2"
+        Me.optCollarLine2.Properties.Caption = "Curved"
         Me.optCollarLine2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optCollarLine2.Properties.RadioGroupIndex = 0
         Me.optCollarLine2.Size = New System.Drawing.Size(264, 20)
@@ -1443,28 +1443,28 @@ Partial Class frmJumpsuits
         Me.flpNeckline.Controls.Add(Me.grpNotchType)
         Me.optRollType1.Location = New System.Drawing.Point(8, 26)
         Me.optRollType1.Name = "optRollType1"
-        Me.optRollType1.Properties.Caption = "Roll Type 1"
+        Me.optRollType1.Properties.Caption = "Flat"
         Me.optRollType1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRollType1.Properties.RadioGroupIndex = 0
         Me.optRollType1.Size = New System.Drawing.Size(264, 20)
         Me.grpRollType.Controls.Add(Me.optRollType1)
         Me.optRollType2.Location = New System.Drawing.Point(8, 52)
         Me.optRollType2.Name = "optRollType2"
-        Me.optRollType2.Properties.Caption = "Roll Type 2"
+        Me.optRollType2.Properties.Caption = "Partial Roll"
         Me.optRollType2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRollType2.Properties.RadioGroupIndex = 0
         Me.optRollType2.Size = New System.Drawing.Size(264, 20)
         Me.grpRollType.Controls.Add(Me.optRollType2)
         Me.optRollType3.Location = New System.Drawing.Point(8, 78)
         Me.optRollType3.Name = "optRollType3"
-        Me.optRollType3.Properties.Caption = "Roll Type 3"
+        Me.optRollType3.Properties.Caption = "Full Roll"
         Me.optRollType3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRollType3.Properties.RadioGroupIndex = 0
         Me.optRollType3.Size = New System.Drawing.Size(264, 20)
         Me.grpRollType.Controls.Add(Me.optRollType3)
         Me.optRollType4.Location = New System.Drawing.Point(8, 104)
         Me.optRollType4.Name = "optRollType4"
-        Me.optRollType4.Properties.Caption = "Roll Type 4"
+        Me.optRollType4.Properties.Caption = "Stand"
         Me.optRollType4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optRollType4.Properties.RadioGroupIndex = 0
         Me.optRollType4.Size = New System.Drawing.Size(264, 20)
@@ -1475,14 +1475,14 @@ Partial Class frmJumpsuits
         Me.flpNeckline.Controls.Add(Me.grpRollType)
         Me.optLapelShape1.Location = New System.Drawing.Point(8, 26)
         Me.optLapelShape1.Name = "optLapelShape1"
-        Me.optLapelShape1.Properties.Caption = "Lapel Shape 1"
+        Me.optLapelShape1.Properties.Caption = "Straight"
         Me.optLapelShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLapelShape1.Properties.RadioGroupIndex = 0
         Me.optLapelShape1.Size = New System.Drawing.Size(264, 20)
         Me.grpLapelShape.Controls.Add(Me.optLapelShape1)
         Me.optLapelShape2.Location = New System.Drawing.Point(8, 52)
         Me.optLapelShape2.Name = "optLapelShape2"
-        Me.optLapelShape2.Properties.Caption = "Lapel Shape 2"
+        Me.optLapelShape2.Properties.Caption = "Curved"
         Me.optLapelShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLapelShape2.Properties.RadioGroupIndex = 0
         Me.optLapelShape2.Size = New System.Drawing.Size(264, 20)
@@ -1691,28 +1691,28 @@ Partial Class frmJumpsuits
         Me.flpSleeves.Controls.Add(Me.grpUnderarmSeam)
         Me.optSleeveHemShape1.Location = New System.Drawing.Point(8, 26)
         Me.optSleeveHemShape1.Name = "optSleeveHemShape1"
-        Me.optSleeveHemShape1.Properties.Caption = "Sleeve Hem Shape 1"
+        Me.optSleeveHemShape1.Properties.Caption = "Straight"
         Me.optSleeveHemShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSleeveHemShape1.Properties.RadioGroupIndex = 0
         Me.optSleeveHemShape1.Size = New System.Drawing.Size(264, 20)
         Me.grpSleeveHemShape.Controls.Add(Me.optSleeveHemShape1)
         Me.optSleeveHemShape2.Location = New System.Drawing.Point(8, 52)
         Me.optSleeveHemShape2.Name = "optSleeveHemShape2"
-        Me.optSleeveHemShape2.Properties.Caption = "Sleeve Hem Shape 2"
+        Me.optSleeveHemShape2.Properties.Caption = "Gathered"
         Me.optSleeveHemShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSleeveHemShape2.Properties.RadioGroupIndex = 0
         Me.optSleeveHemShape2.Size = New System.Drawing.Size(264, 20)
         Me.grpSleeveHemShape.Controls.Add(Me.optSleeveHemShape2)
         Me.optSleeveHemShape3.Location = New System.Drawing.Point(8, 78)
         Me.optSleeveHemShape3.Name = "optSleeveHemShape3"
-        Me.optSleeveHemShape3.Properties.Caption = "Sleeve Hem Shape 3"
+        Me.optSleeveHemShape3.Properties.Caption = "Curved"
         Me.optSleeveHemShape3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSleeveHemShape3.Properties.RadioGroupIndex = 0
         Me.optSleeveHemShape3.Size = New System.Drawing.Size(264, 20)
         Me.grpSleeveHemShape.Controls.Add(Me.optSleeveHemShape3)
         Me.optSleeveHemShape4.Location = New System.Drawing.Point(8, 104)
         Me.optSleeveHemShape4.Name = "optSleeveHemShape4"
-        Me.optSleeveHemShape4.Properties.Caption = "Sleeve Hem Shape 4"
+        Me.optSleeveHemShape4.Properties.Caption = "Pointed"
         Me.optSleeveHemShape4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSleeveHemShape4.Properties.RadioGroupIndex = 0
         Me.optSleeveHemShape4.Size = New System.Drawing.Size(264, 20)
@@ -2192,28 +2192,28 @@ Partial Class frmJumpsuits
         Me.flpPants.Controls.Add(Me.grpPantCut)
         Me.optLeotardLegCut1.Location = New System.Drawing.Point(8, 26)
         Me.optLeotardLegCut1.Name = "optLeotardLegCut1"
-        Me.optLeotardLegCut1.Properties.Caption = "Leotard Leg Cut 1"
+        Me.optLeotardLegCut1.Properties.Caption = "Low Cut"
         Me.optLeotardLegCut1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLeotardLegCut1.Properties.RadioGroupIndex = 0
         Me.optLeotardLegCut1.Size = New System.Drawing.Size(264, 20)
         Me.grpLeotardLegCut.Controls.Add(Me.optLeotardLegCut1)
         Me.optLeotardLegCut2.Location = New System.Drawing.Point(8, 52)
         Me.optLeotardLegCut2.Name = "optLeotardLegCut2"
-        Me.optLeotardLegCut2.Properties.Caption = "Leotard Leg Cut 2"
+        Me.optLeotardLegCut2.Properties.Caption = "Regular"
         Me.optLeotardLegCut2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLeotardLegCut2.Properties.RadioGroupIndex = 0
         Me.optLeotardLegCut2.Size = New System.Drawing.Size(264, 20)
         Me.grpLeotardLegCut.Controls.Add(Me.optLeotardLegCut2)
         Me.optLeotardLegCut3.Location = New System.Drawing.Point(8, 78)
         Me.optLeotardLegCut3.Name = "optLeotardLegCut3"
-        Me.optLeotardLegCut3.Properties.Caption = "Leotard Leg Cut 3"
+        Me.optLeotardLegCut3.Properties.Caption = "High Cut"
         Me.optLeotardLegCut3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLeotardLegCut3.Properties.RadioGroupIndex = 0
         Me.optLeotardLegCut3.Size = New System.Drawing.Size(264, 20)
         Me.grpLeotardLegCut.Controls.Add(Me.optLeotardLegCut3)
         Me.optLeotardLegCut4.Location = New System.Drawing.Point(8, 104)
         Me.optLeotardLegCut4.Name = "optLeotardLegCut4"
-        Me.optLeotardLegCut4.Properties.Caption = "Leotard Leg Cut 4"
+        Me.optLeotardLegCut4.Properties.Caption = "Boy Leg"
         Me.optLeotardLegCut4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLeotardLegCut4.Properties.RadioGroupIndex = 0
         Me.optLeotardLegCut4.Size = New System.Drawing.Size(264, 20)
@@ -2263,21 +2263,21 @@ Partial Class frmJumpsuits
         Me.flpPants.Controls.Add(Me.grpLegCut)
         Me.optWaistFit1.Location = New System.Drawing.Point(8, 26)
         Me.optWaistFit1.Name = "optWaistFit1"
-        Me.optWaistFit1.Properties.Caption = "Waist Fit 1"
+        Me.optWaistFit1.Properties.Caption = "Fitted"
         Me.optWaistFit1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit1.Properties.RadioGroupIndex = 0
         Me.optWaistFit1.Size = New System.Drawing.Size(264, 20)
         Me.grpWaistFit.Controls.Add(Me.optWaistFit1)
         Me.optWaistFit2.Location = New System.Drawing.Point(8, 52)
         Me.optWaistFit2.Name = "optWaistFit2"
-        Me.optWaistFit2.Properties.Caption = "Waist Fit 2"
+        Me.optWaistFit2.Properties.Caption = "Semi-Fitted"
         Me.optWaistFit2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit2.Properties.RadioGroupIndex = 0
         Me.optWaistFit2.Size = New System.Drawing.Size(264, 20)
         Me.grpWaistFit.Controls.Add(Me.optWaistFit2)
         Me.optWaistFit3.Location = New System.Drawing.Point(8, 78)
         Me.optWaistFit3.Name = "optWaistFit3"
-        Me.optWaistFit3.Properties.Caption = "Waist Fit 3"
+        Me.optWaistFit3.Properties.Caption = "Unfitted"
         Me.optWaistFit3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit3.Properties.RadioGroupIndex = 0
         Me.optWaistFit3.Size = New System.Drawing.Size(264, 20)
@@ -2288,35 +2288,35 @@ Partial Class frmJumpsuits
         Me.flpPants.Controls.Add(Me.grpWaistFit)
         Me.optPantLength1.Location = New System.Drawing.Point(8, 26)
         Me.optPantLength1.Name = "optPantLength1"
-        Me.optPantLength1.Properties.Caption = "Pant Length 1"
+        Me.optPantLength1.Properties.Caption = "Shorts"
         Me.optPantLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength1.Properties.RadioGroupIndex = 0
         Me.optPantLength1.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength1)
         Me.optPantLength2.Location = New System.Drawing.Point(8, 52)
         Me.optPantLength2.Name = "optPantLength2"
-        Me.optPantLength2.Properties.Caption = "Pant Length 2"
+        Me.optPantLength2.Properties.Caption = "Bermuda"
         Me.optPantLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength2.Properties.RadioGroupIndex = 0
         Me.optPantLength2.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength2)
         Me.optPantLength3.Location = New System.Drawing.Point(8, 78)
         Me.optPantLength3.Name = "optPantLength3"
-        Me.optPantLength3.Properties.Caption = "Pant Length 3"
+        Me.optPantLength3.Properties.Caption = "Knee"
         Me.optPantLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength3.Properties.RadioGroupIndex = 0
         Me.optPantLength3.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength3)
         Me.optPantLength4.Location = New System.Drawing.Point(8, 104)
         Me.optPantLength4.Name = "optPantLength4"
-        Me.optPantLength4.Properties.Caption = "Pant Length 4"
+        Me.optPantLength4.Properties.Caption = "Capri"
         Me.optPantLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength4.Properties.RadioGroupIndex = 0
         Me.optPantLength4.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength4)
         Me.optPantLength5.Location = New System.Drawing.Point(8, 130)
         Me.optPantLength5.Name = "optPantLength5"
-        Me.optPantLength5.Properties.Caption = "Pant Length 5"
+        Me.optPantLength5.Properties.Caption = "Pant"
         Me.optPantLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength5.Properties.RadioGroupIndex = 0
         Me.optPantLength5.Size = New System.Drawing.Size(264, 20)
@@ -2450,49 +2450,49 @@ Partial Class frmJumpsuits
         Me.flpDetails.Controls.Add(Me.grpDetails2)
         Me.optClosure0.Location = New System.Drawing.Point(8, 26)
         Me.optClosure0.Name = "optClosure0"
-        Me.optClosure0.Properties.Caption = "Closure 0"
+        Me.optClosure0.Properties.Caption = "No Closure"
         Me.optClosure0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure0.Properties.RadioGroupIndex = 0
         Me.optClosure0.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure0)
         Me.optClosure1.Location = New System.Drawing.Point(8, 52)
         Me.optClosure1.Name = "optClosure1"
-        Me.optClosure1.Properties.Caption = "Closure 1"
+        Me.optClosure1.Properties.Caption = "Single Breasted"
         Me.optClosure1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure1.Properties.RadioGroupIndex = 0
         Me.optClosure1.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure1)
         Me.optClosure2.Location = New System.Drawing.Point(8, 78)
         Me.optClosure2.Name = "optClosure2"
-        Me.optClosure2.Properties.Caption = "Closure 2"
+        Me.optClosure2.Properties.Caption = "Double Breasted"
         Me.optClosure2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure2.Properties.RadioGroupIndex = 0
         Me.optClosure2.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure2)
         Me.optClosure3.Location = New System.Drawing.Point(8, 104)
         Me.optClosure3.Name = "optClosure3"
-        Me.optClosure3.Properties.Caption = "Closure 3"
+        Me.optClosure3.Properties.Caption = "Front Zipper"
         Me.optClosure3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure3.Properties.RadioGroupIndex = 0
         Me.optClosure3.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure3)
         Me.optClosure4.Location = New System.Drawing.Point(8, 130)
         Me.optClosure4.Name = "optClosure4"
-        Me.optClosure4.Properties.Caption = "Closure 4"
+        Me.optClosure4.Properties.Caption = "Button Placket"
         Me.optClosure4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure4.Properties.RadioGroupIndex = 0
         Me.optClosure4.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure4)
         Me.optClosure5.Location = New System.Drawing.Point(8, 156)
         Me.optClosure5.Name = "optClosure5"
-        Me.optClosure5.Properties.Caption = "Closure 5"
+        Me.optClosure5.Properties.Caption = "Hidden Placket"
         Me.optClosure5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure5.Properties.RadioGroupIndex = 0
         Me.optClosure5.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure5)
         Me.optClosure14.Location = New System.Drawing.Point(8, 182)
         Me.optClosure14.Name = "optClosure14"
-        Me.optClosure14.Properties.Caption = "Closure 14"
+        Me.optClosure14.Properties.Caption = "Front Opening"
         Me.optClosure14.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure14.Properties.RadioGroupIndex = 0
         Me.optClosure14.Size = New System.Drawing.Size(264, 20)
@@ -2503,35 +2503,35 @@ Partial Class frmJumpsuits
         Me.flpDetails.Controls.Add(Me.grpClosure)
         Me.optBClosure0.Location = New System.Drawing.Point(8, 26)
         Me.optBClosure0.Name = "optBClosure0"
-        Me.optBClosure0.Properties.Caption = "Back Closure 0"
+        Me.optBClosure0.Properties.Caption = "No Closure"
         Me.optBClosure0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBClosure0.Properties.RadioGroupIndex = 0
         Me.optBClosure0.Size = New System.Drawing.Size(264, 20)
         Me.grpBClosure.Controls.Add(Me.optBClosure0)
         Me.optBClosure1.Location = New System.Drawing.Point(8, 52)
         Me.optBClosure1.Name = "optBClosure1"
-        Me.optBClosure1.Properties.Caption = "Back Closure 1"
+        Me.optBClosure1.Properties.Caption = "Back Zipper"
         Me.optBClosure1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBClosure1.Properties.RadioGroupIndex = 0
         Me.optBClosure1.Size = New System.Drawing.Size(264, 20)
         Me.grpBClosure.Controls.Add(Me.optBClosure1)
         Me.optBClosure2.Location = New System.Drawing.Point(8, 78)
         Me.optBClosure2.Name = "optBClosure2"
-        Me.optBClosure2.Properties.Caption = "Back Closure 2"
+        Me.optBClosure2.Properties.Caption = "Gusset"
         Me.optBClosure2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBClosure2.Properties.RadioGroupIndex = 0
         Me.optBClosure2.Size = New System.Drawing.Size(264, 20)
         Me.grpBClosure.Controls.Add(Me.optBClosure2)
         Me.optBClosure3.Location = New System.Drawing.Point(8, 104)
         Me.optBClosure3.Name = "optBClosure3"
-        Me.optBClosure3.Properties.Caption = "Back Closure 3"
+        Me.optBClosure3.Properties.Caption = "Placket"
         Me.optBClosure3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBClosure3.Properties.RadioGroupIndex = 0
         Me.optBClosure3.Size = New System.Drawing.Size(264, 20)
         Me.grpBClosure.Controls.Add(Me.optBClosure3)
         Me.optBClosure4.Location = New System.Drawing.Point(8, 130)
         Me.optBClosure4.Name = "optBClosure4"
-        Me.optBClosure4.Properties.Caption = "Back Closure 4"
+        Me.optBClosure4.Properties.Caption = "Overlap"
         Me.optBClosure4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBClosure4.Properties.RadioGroupIndex = 0
         Me.optBClosure4.Size = New System.Drawing.Size(264, 20)
@@ -2613,21 +2613,21 @@ Partial Class frmJumpsuits
         Me.flpDetails.Controls.Add(Me.grpYokeSeam)
         Me.optPlacket0.Location = New System.Drawing.Point(8, 26)
         Me.optPlacket0.Name = "optPlacket0"
-        Me.optPlacket0.Properties.Caption = "Placket 0"
+        Me.optPlacket0.Properties.Caption = "No Placket"
         Me.optPlacket0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPlacket0.Properties.RadioGroupIndex = 0
         Me.optPlacket0.Size = New System.Drawing.Size(264, 20)
         Me.grpPlacket.Controls.Add(Me.optPlacket0)
         Me.optPlacket1.Location = New System.Drawing.Point(8, 52)
         Me.optPlacket1.Name = "optPlacket1"
-        Me.optPlacket1.Properties.Caption = "Placket 1"
+        Me.optPlacket1.Properties.Caption = "Tailored"
         Me.optPlacket1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPlacket1.Properties.RadioGroupIndex = 0
         Me.optPlacket1.Size = New System.Drawing.Size(264, 20)
         Me.grpPlacket.Controls.Add(Me.optPlacket1)
         Me.optPlacket2.Location = New System.Drawing.Point(8, 78)
         Me.optPlacket2.Name = "optPlacket2"
-        Me.optPlacket2.Properties.Caption = "Placket 2"
+        Me.optPlacket2.Properties.Caption = "Bias Bound"
         Me.optPlacket2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPlacket2.Properties.RadioGroupIndex = 0
         Me.optPlacket2.Size = New System.Drawing.Size(264, 20)
@@ -2638,35 +2638,35 @@ Partial Class frmJumpsuits
         Me.flpDetails.Controls.Add(Me.grpPlacket)
         Me.optHemShape1.Location = New System.Drawing.Point(8, 26)
         Me.optHemShape1.Name = "optHemShape1"
-        Me.optHemShape1.Properties.Caption = "Hem Shape 1"
+        Me.optHemShape1.Properties.Caption = "Straight"
         Me.optHemShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHemShape1.Properties.RadioGroupIndex = 0
         Me.optHemShape1.Size = New System.Drawing.Size(264, 20)
         Me.grpHemShape.Controls.Add(Me.optHemShape1)
         Me.optHemShape2.Location = New System.Drawing.Point(8, 52)
         Me.optHemShape2.Name = "optHemShape2"
-        Me.optHemShape2.Properties.Caption = "Hem Shape 2"
+        Me.optHemShape2.Properties.Caption = "Shirttail"
         Me.optHemShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHemShape2.Properties.RadioGroupIndex = 0
         Me.optHemShape2.Size = New System.Drawing.Size(264, 20)
         Me.grpHemShape.Controls.Add(Me.optHemShape2)
         Me.optHemShape3.Location = New System.Drawing.Point(8, 78)
         Me.optHemShape3.Name = "optHemShape3"
-        Me.optHemShape3.Properties.Caption = "Hem Shape 3"
+        Me.optHemShape3.Properties.Caption = "Weskit"
         Me.optHemShape3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHemShape3.Properties.RadioGroupIndex = 0
         Me.optHemShape3.Size = New System.Drawing.Size(264, 20)
         Me.grpHemShape.Controls.Add(Me.optHemShape3)
         Me.optHemShape4.Location = New System.Drawing.Point(8, 104)
         Me.optHemShape4.Name = "optHemShape4"
-        Me.optHemShape4.Properties.Caption = "Hem Shape 4"
+        Me.optHemShape4.Properties.Caption = "Round Front"
         Me.optHemShape4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHemShape4.Properties.RadioGroupIndex = 0
         Me.optHemShape4.Size = New System.Drawing.Size(264, 20)
         Me.grpHemShape.Controls.Add(Me.optHemShape4)
         Me.optHemShape5.Location = New System.Drawing.Point(8, 130)
         Me.optHemShape5.Name = "optHemShape5"
-        Me.optHemShape5.Properties.Caption = "Hem Shape 5"
+        Me.optHemShape5.Properties.Caption = "Round Side"
         Me.optHemShape5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHemShape5.Properties.RadioGroupIndex = 0
         Me.optHemShape5.Size = New System.Drawing.Size(264, 20)
@@ -2677,42 +2677,42 @@ Partial Class frmJumpsuits
         Me.flpDetails.Controls.Add(Me.grpHemShape)
         Me.optHem0.Location = New System.Drawing.Point(8, 26)
         Me.optHem0.Name = "optHem0"
-        Me.optHem0.Properties.Caption = "Hem 0"
+        Me.optHem0.Properties.Caption = "None"
         Me.optHem0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem0.Properties.RadioGroupIndex = 0
         Me.optHem0.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem0)
         Me.optHem1.Location = New System.Drawing.Point(8, 52)
         Me.optHem1.Name = "optHem1"
-        Me.optHem1.Properties.Caption = "Hem 1"
+        Me.optHem1.Properties.Caption = "Stirrups"
         Me.optHem1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem1.Properties.RadioGroupIndex = 0
         Me.optHem1.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem1)
         Me.optHem2.Location = New System.Drawing.Point(8, 78)
         Me.optHem2.Name = "optHem2"
-        Me.optHem2.Properties.Caption = "Hem 2"
+        Me.optHem2.Properties.Caption = "Band"
         Me.optHem2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem2.Properties.RadioGroupIndex = 0
         Me.optHem2.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem2)
         Me.optHem3.Location = New System.Drawing.Point(8, 104)
         Me.optHem3.Name = "optHem3"
-        Me.optHem3.Properties.Caption = "Hem 3"
+        Me.optHem3.Properties.Caption = "Cuffed"
         Me.optHem3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem3.Properties.RadioGroupIndex = 0
         Me.optHem3.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem3)
         Me.optHem4.Location = New System.Drawing.Point(8, 130)
         Me.optHem4.Name = "optHem4"
-        Me.optHem4.Properties.Caption = "Hem 4"
+        Me.optHem4.Properties.Caption = "Ribbing"
         Me.optHem4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem4.Properties.RadioGroupIndex = 0
         Me.optHem4.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem4)
         Me.optHem5.Location = New System.Drawing.Point(8, 156)
         Me.optHem5.Name = "optHem5"
-        Me.optHem5.Properties.Caption = "Hem 5"
+        Me.optHem5.Properties.Caption = "Casing"
         Me.optHem5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem5.Properties.RadioGroupIndex = 0
         Me.optHem5.Size = New System.Drawing.Size(264, 20)

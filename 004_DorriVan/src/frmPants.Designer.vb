@@ -614,21 +614,21 @@ Partial Class frmPants
         Me.flpBody.Controls.Add(Me.grpBody2)
         Me.optBikiniStyle1.Location = New System.Drawing.Point(8, 26)
         Me.optBikiniStyle1.Name = "optBikiniStyle1"
-        Me.optBikiniStyle1.Properties.Caption = "Bikini Style 1"
+        Me.optBikiniStyle1.Properties.Caption = "Low Cut"
         Me.optBikiniStyle1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBikiniStyle1.Properties.RadioGroupIndex = 0
         Me.optBikiniStyle1.Size = New System.Drawing.Size(264, 20)
         Me.grpBikiniStyle.Controls.Add(Me.optBikiniStyle1)
         Me.optBikiniStyle2.Location = New System.Drawing.Point(8, 52)
         Me.optBikiniStyle2.Name = "optBikiniStyle2"
-        Me.optBikiniStyle2.Properties.Caption = "Bikini Style 2"
+        Me.optBikiniStyle2.Properties.Caption = "Regular"
         Me.optBikiniStyle2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBikiniStyle2.Properties.RadioGroupIndex = 0
         Me.optBikiniStyle2.Size = New System.Drawing.Size(264, 20)
         Me.grpBikiniStyle.Controls.Add(Me.optBikiniStyle2)
         Me.optBikiniStyle3.Location = New System.Drawing.Point(8, 78)
         Me.optBikiniStyle3.Name = "optBikiniStyle3"
-        Me.optBikiniStyle3.Properties.Caption = "Bikini Style 3"
+        Me.optBikiniStyle3.Properties.Caption = "High Cut"
         Me.optBikiniStyle3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBikiniStyle3.Properties.RadioGroupIndex = 0
         Me.optBikiniStyle3.Size = New System.Drawing.Size(264, 20)
@@ -639,70 +639,70 @@ Partial Class frmPants
         Me.flpBody.Controls.Add(Me.grpBikiniStyle)
         Me.optWaist1.Location = New System.Drawing.Point(8, 26)
         Me.optWaist1.Name = "optWaist1"
-        Me.optWaist1.Properties.Caption = "Waist 1"
+        Me.optWaist1.Properties.Caption = "Waistband"
         Me.optWaist1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist1.Properties.RadioGroupIndex = 0
         Me.optWaist1.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist1)
         Me.optWaist2.Location = New System.Drawing.Point(8, 52)
         Me.optWaist2.Name = "optWaist2"
-        Me.optWaist2.Properties.Caption = "Waist 2"
+        Me.optWaist2.Properties.Caption = "Facing"
         Me.optWaist2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist2.Properties.RadioGroupIndex = 0
         Me.optWaist2.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist2)
         Me.optWaist3.Location = New System.Drawing.Point(8, 78)
         Me.optWaist3.Name = "optWaist3"
-        Me.optWaist3.Properties.Caption = "Waist 3"
+        Me.optWaist3.Properties.Caption = "Casing"
         Me.optWaist3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist3.Properties.RadioGroupIndex = 0
         Me.optWaist3.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist3)
         Me.optWaist4.Location = New System.Drawing.Point(8, 104)
         Me.optWaist4.Name = "optWaist4"
-        Me.optWaist4.Properties.Caption = "Waist 4"
+        Me.optWaist4.Properties.Caption = "Elastic Back"
         Me.optWaist4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist4.Properties.RadioGroupIndex = 0
         Me.optWaist4.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist4)
         Me.optWaist5.Location = New System.Drawing.Point(8, 130)
         Me.optWaist5.Name = "optWaist5"
-        Me.optWaist5.Properties.Caption = "Waist 5"
+        Me.optWaist5.Properties.Caption = "Elastic Front"
         Me.optWaist5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist5.Properties.RadioGroupIndex = 0
         Me.optWaist5.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist5)
         Me.optWaist6.Location = New System.Drawing.Point(8, 156)
         Me.optWaist6.Name = "optWaist6"
-        Me.optWaist6.Properties.Caption = "Waist 6"
+        Me.optWaist6.Properties.Caption = "Contoured"
         Me.optWaist6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist6.Properties.RadioGroupIndex = 0
         Me.optWaist6.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist6)
         Me.optWaist7.Location = New System.Drawing.Point(8, 182)
         Me.optWaist7.Name = "optWaist7"
-        Me.optWaist7.Properties.Caption = "Waist 7"
+        Me.optWaist7.Properties.Caption = "Drawstring"
         Me.optWaist7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist7.Properties.RadioGroupIndex = 0
         Me.optWaist7.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist7)
         Me.optWaist8.Location = New System.Drawing.Point(8, 208)
         Me.optWaist8.Name = "optWaist8"
-        Me.optWaist8.Properties.Caption = "Waist 8"
+        Me.optWaist8.Properties.Caption = "Ribbing"
         Me.optWaist8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist8.Properties.RadioGroupIndex = 0
         Me.optWaist8.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist8)
         Me.optWaist9.Location = New System.Drawing.Point(8, 234)
         Me.optWaist9.Name = "optWaist9"
-        Me.optWaist9.Properties.Caption = "Waist 9"
+        Me.optWaist9.Properties.Caption = "Buckle"
         Me.optWaist9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist9.Properties.RadioGroupIndex = 0
         Me.optWaist9.Size = New System.Drawing.Size(264, 20)
         Me.grpWaist.Controls.Add(Me.optWaist9)
         Me.optWaist10.Location = New System.Drawing.Point(8, 260)
         Me.optWaist10.Name = "optWaist10"
-        Me.optWaist10.Properties.Caption = "Waist 10"
+        Me.optWaist10.Properties.Caption = "Suspenders"
         Me.optWaist10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaist10.Properties.RadioGroupIndex = 0
         Me.optWaist10.Size = New System.Drawing.Size(264, 20)
@@ -758,14 +758,14 @@ Partial Class frmPants
         Me.flpDarts.Controls.Add(Me.grpDarts1)
         Me.optLDarts1.Location = New System.Drawing.Point(8, 26)
         Me.optLDarts1.Name = "optLDarts1"
-        Me.optLDarts1.Properties.Caption = "Lower Darts 1"
+        Me.optLDarts1.Properties.Caption = "Darts"
         Me.optLDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLDarts1.Properties.RadioGroupIndex = 0
         Me.optLDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpLDarts.Controls.Add(Me.optLDarts1)
         Me.optLDarts2.Location = New System.Drawing.Point(8, 52)
         Me.optLDarts2.Name = "optLDarts2"
-        Me.optLDarts2.Properties.Caption = "Lower Darts 2"
+        Me.optLDarts2.Properties.Caption = "Pleats"
         Me.optLDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLDarts2.Properties.RadioGroupIndex = 0
         Me.optLDarts2.Size = New System.Drawing.Size(264, 20)
@@ -776,28 +776,28 @@ Partial Class frmPants
         Me.flpDarts.Controls.Add(Me.grpLDarts)
         Me.optFWaistDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFWaistDarts0.Name = "optFWaistDarts0"
-        Me.optFWaistDarts0.Properties.Caption = "Front Waist Darts 0"
+        Me.optFWaistDarts0.Properties.Caption = "None"
         Me.optFWaistDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts0.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts0)
         Me.optFWaistDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFWaistDarts1.Name = "optFWaistDarts1"
-        Me.optFWaistDarts1.Properties.Caption = "Front Waist Darts 1"
+        Me.optFWaistDarts1.Properties.Caption = "One"
         Me.optFWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts1)
         Me.optFWaistDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFWaistDarts2.Name = "optFWaistDarts2"
-        Me.optFWaistDarts2.Properties.Caption = "Front Waist Darts 2"
+        Me.optFWaistDarts2.Properties.Caption = "Two"
         Me.optFWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts2)
         Me.optFWaistDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optFWaistDarts3.Name = "optFWaistDarts3"
-        Me.optFWaistDarts3.Properties.Caption = "Front Waist Darts 3"
+        Me.optFWaistDarts3.Properties.Caption = "Three"
         Me.optFWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -808,28 +808,28 @@ Partial Class frmPants
         Me.flpDarts.Controls.Add(Me.grpFWaistDarts)
         Me.optBWaistDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBWaistDarts0.Name = "optBWaistDarts0"
-        Me.optBWaistDarts0.Properties.Caption = "Back Waist Darts 0"
+        Me.optBWaistDarts0.Properties.Caption = "None"
         Me.optBWaistDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts0.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts0)
         Me.optBWaistDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBWaistDarts1.Name = "optBWaistDarts1"
-        Me.optBWaistDarts1.Properties.Caption = "Back Waist Darts 1"
+        Me.optBWaistDarts1.Properties.Caption = "One"
         Me.optBWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts1)
         Me.optBWaistDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBWaistDarts2.Name = "optBWaistDarts2"
-        Me.optBWaistDarts2.Properties.Caption = "Back Waist Darts 2"
+        Me.optBWaistDarts2.Properties.Caption = "Two"
         Me.optBWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts2)
         Me.optBWaistDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optBWaistDarts3.Name = "optBWaistDarts3"
-        Me.optBWaistDarts3.Properties.Caption = "Back Waist Darts 3"
+        Me.optBWaistDarts3.Properties.Caption = "Three"
         Me.optBWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -1352,21 +1352,21 @@ Partial Class frmPants
         Me.flpPants.Controls.Add(Me.grpLegCut)
         Me.optWaistFit1.Location = New System.Drawing.Point(8, 26)
         Me.optWaistFit1.Name = "optWaistFit1"
-        Me.optWaistFit1.Properties.Caption = "Waist Fit 1"
+        Me.optWaistFit1.Properties.Caption = "Fitted"
         Me.optWaistFit1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit1.Properties.RadioGroupIndex = 0
         Me.optWaistFit1.Size = New System.Drawing.Size(264, 20)
         Me.grpWaistFit.Controls.Add(Me.optWaistFit1)
         Me.optWaistFit2.Location = New System.Drawing.Point(8, 52)
         Me.optWaistFit2.Name = "optWaistFit2"
-        Me.optWaistFit2.Properties.Caption = "Waist Fit 2"
+        Me.optWaistFit2.Properties.Caption = "Semi-Fitted"
         Me.optWaistFit2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit2.Properties.RadioGroupIndex = 0
         Me.optWaistFit2.Size = New System.Drawing.Size(264, 20)
         Me.grpWaistFit.Controls.Add(Me.optWaistFit2)
         Me.optWaistFit3.Location = New System.Drawing.Point(8, 78)
         Me.optWaistFit3.Name = "optWaistFit3"
-        Me.optWaistFit3.Properties.Caption = "Waist Fit 3"
+        Me.optWaistFit3.Properties.Caption = "Unfitted"
         Me.optWaistFit3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit3.Properties.RadioGroupIndex = 0
         Me.optWaistFit3.Size = New System.Drawing.Size(264, 20)
@@ -1377,35 +1377,35 @@ Partial Class frmPants
         Me.flpPants.Controls.Add(Me.grpWaistFit)
         Me.optPantLength1.Location = New System.Drawing.Point(8, 26)
         Me.optPantLength1.Name = "optPantLength1"
-        Me.optPantLength1.Properties.Caption = "Pant Length 1"
+        Me.optPantLength1.Properties.Caption = "Shorts"
         Me.optPantLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength1.Properties.RadioGroupIndex = 0
         Me.optPantLength1.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength1)
         Me.optPantLength2.Location = New System.Drawing.Point(8, 52)
         Me.optPantLength2.Name = "optPantLength2"
-        Me.optPantLength2.Properties.Caption = "Pant Length 2"
+        Me.optPantLength2.Properties.Caption = "Bermuda"
         Me.optPantLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength2.Properties.RadioGroupIndex = 0
         Me.optPantLength2.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength2)
         Me.optPantLength3.Location = New System.Drawing.Point(8, 78)
         Me.optPantLength3.Name = "optPantLength3"
-        Me.optPantLength3.Properties.Caption = "Pant Length 3"
+        Me.optPantLength3.Properties.Caption = "Knee"
         Me.optPantLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength3.Properties.RadioGroupIndex = 0
         Me.optPantLength3.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength3)
         Me.optPantLength4.Location = New System.Drawing.Point(8, 104)
         Me.optPantLength4.Name = "optPantLength4"
-        Me.optPantLength4.Properties.Caption = "Pant Length 4"
+        Me.optPantLength4.Properties.Caption = "Capri"
         Me.optPantLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength4.Properties.RadioGroupIndex = 0
         Me.optPantLength4.Size = New System.Drawing.Size(264, 20)
         Me.grpPantLength.Controls.Add(Me.optPantLength4)
         Me.optPantLength5.Location = New System.Drawing.Point(8, 130)
         Me.optPantLength5.Name = "optPantLength5"
-        Me.optPantLength5.Properties.Caption = "Pant Length 5"
+        Me.optPantLength5.Properties.Caption = "Pant"
         Me.optPantLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength5.Properties.RadioGroupIndex = 0
         Me.optPantLength5.Size = New System.Drawing.Size(264, 20)
@@ -1478,84 +1478,84 @@ Partial Class frmPants
         Me.flpDetails.Controls.Add(Me.grpDetails1)
         Me.optClosure0.Location = New System.Drawing.Point(8, 26)
         Me.optClosure0.Name = "optClosure0"
-        Me.optClosure0.Properties.Caption = "Closure 0"
+        Me.optClosure0.Properties.Caption = "No Closure"
         Me.optClosure0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure0.Properties.RadioGroupIndex = 0
         Me.optClosure0.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure0)
         Me.optClosure1.Location = New System.Drawing.Point(8, 52)
         Me.optClosure1.Name = "optClosure1"
-        Me.optClosure1.Properties.Caption = "Closure 1"
+        Me.optClosure1.Properties.Caption = "Single Breasted"
         Me.optClosure1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure1.Properties.RadioGroupIndex = 0
         Me.optClosure1.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure1)
         Me.optClosure2.Location = New System.Drawing.Point(8, 78)
         Me.optClosure2.Name = "optClosure2"
-        Me.optClosure2.Properties.Caption = "Closure 2"
+        Me.optClosure2.Properties.Caption = "Double Breasted"
         Me.optClosure2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure2.Properties.RadioGroupIndex = 0
         Me.optClosure2.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure2)
         Me.optClosure3.Location = New System.Drawing.Point(8, 104)
         Me.optClosure3.Name = "optClosure3"
-        Me.optClosure3.Properties.Caption = "Closure 3"
+        Me.optClosure3.Properties.Caption = "Front Zipper"
         Me.optClosure3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure3.Properties.RadioGroupIndex = 0
         Me.optClosure3.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure3)
         Me.optClosure4.Location = New System.Drawing.Point(8, 130)
         Me.optClosure4.Name = "optClosure4"
-        Me.optClosure4.Properties.Caption = "Closure 4"
+        Me.optClosure4.Properties.Caption = "Button Placket"
         Me.optClosure4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure4.Properties.RadioGroupIndex = 0
         Me.optClosure4.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure4)
         Me.optClosure5.Location = New System.Drawing.Point(8, 156)
         Me.optClosure5.Name = "optClosure5"
-        Me.optClosure5.Properties.Caption = "Closure 5"
+        Me.optClosure5.Properties.Caption = "Hidden Placket"
         Me.optClosure5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure5.Properties.RadioGroupIndex = 0
         Me.optClosure5.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure5)
         Me.optClosure6.Location = New System.Drawing.Point(8, 182)
         Me.optClosure6.Name = "optClosure6"
-        Me.optClosure6.Properties.Caption = "Closure 6"
+        Me.optClosure6.Properties.Caption = "Back Zipper"
         Me.optClosure6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure6.Properties.RadioGroupIndex = 0
         Me.optClosure6.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure6)
         Me.optClosure7.Location = New System.Drawing.Point(8, 208)
         Me.optClosure7.Name = "optClosure7"
-        Me.optClosure7.Properties.Caption = "Closure 7"
+        Me.optClosure7.Properties.Caption = "Side Zipper"
         Me.optClosure7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure7.Properties.RadioGroupIndex = 0
         Me.optClosure7.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure7)
         Me.optClosure8.Location = New System.Drawing.Point(8, 234)
         Me.optClosure8.Name = "optClosure8"
-        Me.optClosure8.Properties.Caption = "Closure 8"
+        Me.optClosure8.Properties.Caption = "Zipper Fly"
         Me.optClosure8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure8.Properties.RadioGroupIndex = 0
         Me.optClosure8.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure8)
         Me.optClosure9.Location = New System.Drawing.Point(8, 260)
         Me.optClosure9.Name = "optClosure9"
-        Me.optClosure9.Properties.Caption = "Closure 9"
+        Me.optClosure9.Properties.Caption = "Button Fly"
         Me.optClosure9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure9.Properties.RadioGroupIndex = 0
         Me.optClosure9.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure9)
         Me.optClosure11.Location = New System.Drawing.Point(8, 286)
         Me.optClosure11.Name = "optClosure11"
-        Me.optClosure11.Properties.Caption = "Closure 11"
+        Me.optClosure11.Properties.Caption = "Side Button"
         Me.optClosure11.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure11.Properties.RadioGroupIndex = 0
         Me.optClosure11.Size = New System.Drawing.Size(264, 20)
         Me.grpClosure.Controls.Add(Me.optClosure11)
         Me.optClosure13.Location = New System.Drawing.Point(8, 312)
         Me.optClosure13.Name = "optClosure13"
-        Me.optClosure13.Properties.Caption = "Closure 13"
+        Me.optClosure13.Properties.Caption = "Side Gusset"
         Me.optClosure13.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optClosure13.Properties.RadioGroupIndex = 0
         Me.optClosure13.Size = New System.Drawing.Size(264, 20)
@@ -1566,42 +1566,42 @@ Partial Class frmPants
         Me.flpDetails.Controls.Add(Me.grpClosure)
         Me.optHem0.Location = New System.Drawing.Point(8, 26)
         Me.optHem0.Name = "optHem0"
-        Me.optHem0.Properties.Caption = "Hem 0"
+        Me.optHem0.Properties.Caption = "None"
         Me.optHem0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem0.Properties.RadioGroupIndex = 0
         Me.optHem0.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem0)
         Me.optHem1.Location = New System.Drawing.Point(8, 52)
         Me.optHem1.Name = "optHem1"
-        Me.optHem1.Properties.Caption = "Hem 1"
+        Me.optHem1.Properties.Caption = "Stirrups"
         Me.optHem1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem1.Properties.RadioGroupIndex = 0
         Me.optHem1.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem1)
         Me.optHem2.Location = New System.Drawing.Point(8, 78)
         Me.optHem2.Name = "optHem2"
-        Me.optHem2.Properties.Caption = "Hem 2"
+        Me.optHem2.Properties.Caption = "Band"
         Me.optHem2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem2.Properties.RadioGroupIndex = 0
         Me.optHem2.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem2)
         Me.optHem3.Location = New System.Drawing.Point(8, 104)
         Me.optHem3.Name = "optHem3"
-        Me.optHem3.Properties.Caption = "Hem 3"
+        Me.optHem3.Properties.Caption = "Cuffed"
         Me.optHem3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem3.Properties.RadioGroupIndex = 0
         Me.optHem3.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem3)
         Me.optHem4.Location = New System.Drawing.Point(8, 130)
         Me.optHem4.Name = "optHem4"
-        Me.optHem4.Properties.Caption = "Hem 4"
+        Me.optHem4.Properties.Caption = "Ribbing"
         Me.optHem4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem4.Properties.RadioGroupIndex = 0
         Me.optHem4.Size = New System.Drawing.Size(264, 20)
         Me.grpHem.Controls.Add(Me.optHem4)
         Me.optHem5.Location = New System.Drawing.Point(8, 156)
         Me.optHem5.Name = "optHem5"
-        Me.optHem5.Properties.Caption = "Hem 5"
+        Me.optHem5.Properties.Caption = "Casing"
         Me.optHem5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optHem5.Properties.RadioGroupIndex = 0
         Me.optHem5.Size = New System.Drawing.Size(264, 20)

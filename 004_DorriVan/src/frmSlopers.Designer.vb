@@ -644,35 +644,35 @@ Partial Class frmSlopers
         Me.flpDarts.Controls.Add(Me.grpDarts1)
         Me.optBDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optBDarts0.Name = "optBDarts0"
-        Me.optBDarts0.Properties.Caption = "Back Darts 0"
+        Me.optBDarts0.Properties.Caption = "No Darts"
         Me.optBDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts0.Properties.RadioGroupIndex = 0
         Me.optBDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts0)
         Me.optBDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optBDarts1.Name = "optBDarts1"
-        Me.optBDarts1.Properties.Caption = "Back Darts 1"
+        Me.optBDarts1.Properties.Caption = "Shoulder Dart"
         Me.optBDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts1.Properties.RadioGroupIndex = 0
         Me.optBDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts1)
         Me.optBDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optBDarts2.Name = "optBDarts2"
-        Me.optBDarts2.Properties.Caption = "Back Darts 2"
+        Me.optBDarts2.Properties.Caption = "Neck Dart"
         Me.optBDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts2.Properties.RadioGroupIndex = 0
         Me.optBDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts2)
         Me.optBDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optBDarts3.Name = "optBDarts3"
-        Me.optBDarts3.Properties.Caption = "Back Darts 3"
+        Me.optBDarts3.Properties.Caption = "Armscye Dart"
         Me.optBDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts3.Properties.RadioGroupIndex = 0
         Me.optBDarts3.Size = New System.Drawing.Size(264, 20)
         Me.grpBDarts.Controls.Add(Me.optBDarts3)
         Me.optBDarts4.Location = New System.Drawing.Point(8, 130)
         Me.optBDarts4.Name = "optBDarts4"
-        Me.optBDarts4.Properties.Caption = "Back Darts 4"
+        Me.optBDarts4.Properties.Caption = "Center Dart"
         Me.optBDarts4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBDarts4.Properties.RadioGroupIndex = 0
         Me.optBDarts4.Size = New System.Drawing.Size(264, 20)
@@ -683,28 +683,28 @@ Partial Class frmSlopers
         Me.flpDarts.Controls.Add(Me.grpBDarts)
         Me.optFWaistDarts0.Location = New System.Drawing.Point(8, 26)
         Me.optFWaistDarts0.Name = "optFWaistDarts0"
-        Me.optFWaistDarts0.Properties.Caption = "Front Waist Darts 0"
+        Me.optFWaistDarts0.Properties.Caption = "None"
         Me.optFWaistDarts0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts0.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts0.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts0)
         Me.optFWaistDarts1.Location = New System.Drawing.Point(8, 52)
         Me.optFWaistDarts1.Name = "optFWaistDarts1"
-        Me.optFWaistDarts1.Properties.Caption = "Front Waist Darts 1"
+        Me.optFWaistDarts1.Properties.Caption = "One"
         Me.optFWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts1)
         Me.optFWaistDarts2.Location = New System.Drawing.Point(8, 78)
         Me.optFWaistDarts2.Name = "optFWaistDarts2"
-        Me.optFWaistDarts2.Properties.Caption = "Front Waist Darts 2"
+        Me.optFWaistDarts2.Properties.Caption = "Two"
         Me.optFWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpFWaistDarts.Controls.Add(Me.optFWaistDarts2)
         Me.optFWaistDarts3.Location = New System.Drawing.Point(8, 104)
         Me.optFWaistDarts3.Name = "optFWaistDarts3"
-        Me.optFWaistDarts3.Properties.Caption = "Front Waist Darts 3"
+        Me.optFWaistDarts3.Properties.Caption = "Three"
         Me.optFWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optFWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optFWaistDarts3.Size = New System.Drawing.Size(264, 20)
@@ -715,21 +715,21 @@ Partial Class frmSlopers
         Me.flpDarts.Controls.Add(Me.grpFWaistDarts)
         Me.optBWaistDarts1.Location = New System.Drawing.Point(8, 26)
         Me.optBWaistDarts1.Name = "optBWaistDarts1"
-        Me.optBWaistDarts1.Properties.Caption = "Back Waist Darts 1"
+        Me.optBWaistDarts1.Properties.Caption = "One"
         Me.optBWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts1.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts1.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts1)
         Me.optBWaistDarts2.Location = New System.Drawing.Point(8, 52)
         Me.optBWaistDarts2.Name = "optBWaistDarts2"
-        Me.optBWaistDarts2.Properties.Caption = "Back Waist Darts 2"
+        Me.optBWaistDarts2.Properties.Caption = "Two"
         Me.optBWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts2.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts2.Size = New System.Drawing.Size(264, 20)
         Me.grpBWaistDarts.Controls.Add(Me.optBWaistDarts2)
         Me.optBWaistDarts3.Location = New System.Drawing.Point(8, 78)
         Me.optBWaistDarts3.Name = "optBWaistDarts3"
-        Me.optBWaistDarts3.Properties.Caption = "Back Waist Darts 3"
+        Me.optBWaistDarts3.Properties.Caption = "Three"
         Me.optBWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optBWaistDarts3.Properties.RadioGroupIndex = 0
         Me.optBWaistDarts3.Size = New System.Drawing.Size(264, 20)
