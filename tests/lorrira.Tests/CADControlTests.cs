@@ -172,6 +172,26 @@ namespace lorrira.Tests
         }
 
         /// <summary>
+        /// A 10 x 6 piece whose neck (0,4 to 3,6) and hem are markings, so its cut lines are two runs
+        /// with a gap, and whose side is drawn upwards against the chain: the allowance chains them
+        /// end to end, across the neck, and does not run back down inside the side.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_OfAChainWithAGap_TakesEachLineTheWayTheChainRuns()
+        {
+            CADControl cad = NewCad();
+            cad.AddLine(0, 0, 0, 4);
+            cad.AddLine(3, 6, 10, 6);
+            cad.AddLine(10, 0, 10, 6);
+            cad.SelectAll();
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
+            var pts = new List<string>();
+            double x = 0, y = 0;
+            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
+            Assert.Equal(new[] { "10,0", "11,0", "11,7", "2.697,7", "-1,4.535", "-1,0", "0,0", "0,4", "3,6", "10,6" }, pts);
+        }
+
+        /// <summary>
         /// A piece with a sharp point (a 10 degree corner at the top): its mitred allowance stops
         /// within a few allowances of the point, the corner cut square, not in a spike far past it.
         /// </summary>

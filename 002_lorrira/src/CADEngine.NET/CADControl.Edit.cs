@@ -242,12 +242,18 @@ namespace CADEngine.NET
             if (!m_DB.SortEntList(ref sel, start, false, ref layers, false, out noSort, out sorted, out gap, out minPt)
                 || sorted == null || sorted.Count == 0)
                 sorted = sel;
-            // The path as points (arcs sampled), counter-clockwise.
+            else
+                start = sorted[0].GetFirstPoint();
+            // The path as points (arcs sampled), counter-clockwise, each entity taken the way the
+            // chain runs (reversed where its end meets the chain's end so far, or its start for the
+            // first): the sort leaves them so, but where it fails (a gap) they come as drawn.
             List<Point2D> path = new List<Point2D>();
             DBase db = m_DB;
             foreach (Entity e in sorted)
             {
                 Point2DArray pts = e is Arc2D ? e.GeneratePoints(ref db, 0.05) : new Point2DArray { e.GetFirstPoint(), e.GetLastPoint() };
+                Point2D end = path.Count == 0 ? start : path[path.Count - 1];
+                if (pts[pts.Count - 1].Distance(end) < pts[0].Distance(end)) pts.Reverse();
                 foreach (Point2D p in pts)
                     if (path.Count == 0 || path[path.Count - 1].Distance(p) > 1e-9) path.Add(p);
             }
