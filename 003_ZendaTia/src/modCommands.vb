@@ -396,6 +396,10 @@ Friend Module modCommands
                         ShowDocker()
                         frmPatterns.lblCmd.Text = My.Resources.str950
                     End If
+                Case 2219
+                    If CheckForSelected() = True Then
+                        ShowDocker()
+                    End If
                 Case 2083
                     If CheckForSelected() = True Then
                         FlipSelected()

@@ -231,6 +231,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SeamAllowance_TypedSLOpensItsPanelAndDrawsTheAllowance()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 8, 0)
+                   gActiveCAD.AddLine(8, 0, 8, 6)
+                   gActiveCAD.SelectAll()
+                   ' SL typed in the drawing, as the command table names it (no menu item opens it).
+                   Dim miKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   For Each c As Char In "sl"
+                       miKeyPress.Invoke(gActiveCAD, {New KeyPressEventArgs(c)})
+                   Next
+                   Assert.True(F.frmDocker.fraSL.Visible)
+                   F.frmDocker.txtSL.Text = "0.5"
+                   F.frmDocker.cmdSLApply.PerformClick()
+                   Assert.True(Entities(1).Count > 2)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SquareLine_DrawsAPerpendicularOfTheTypedLength()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 10, 0)
