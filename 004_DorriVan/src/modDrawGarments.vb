@@ -270,7 +270,8 @@ Module modDrawGarments
             Case Waistband : PantWaistband()
             ' Casing and Drawstring are turned from the top of the legs (as the guide sheet sews
             ' them): no band piece, and no routine of the drafting fits one to pants.
-            Case WaistElasticBack, WaistElasticFront : ElasticWaistband() : ElasticBackWaistband()
+            ' Elastic waists: of the elastic bands only ElasticBackWaistband drafts one for pants.
+            Case WaistElasticBack, WaistElasticFront : ElasticBackWaistband()
             Case WaistContoured, WaistCurved : ContouredWaistband()
             Case WaistRibbing : RibbingWaistband()
             Case WaistBuckle : BuckleWaistband()

@@ -116,15 +116,15 @@ Public Class EaseCatalogTests
         Assert.Equal(named, captions)
     End Sub
 
-    ' Pants with a Casing or Drawstring waist (turned from the legs) are drafted with no waistband
-    ' layer (135): no lone label.
+    ' Pants with a Casing or Drawstring waist (turned from the legs) or an elastic one (its band on
+    ' layer 136) are drafted with no waistband layer (135): no lone label.
     <Fact>
     Public Sub PantsCasing_DraftsNoLoneWaistbandLabel()
         DesignerJobTests.Install()
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               DesignerJobTests.StartOnChart()
-                              For Each sWaist In {"Casing", "Drawstring"}
+                              For Each sWaist In {"Casing", "Drawstring", "Elastic Back", "Elastic Front"}
                                   udtGlobal.InterfaceStyle = 0
                                   DesignerJobTests.Home("btnPants")
                                   Click(Forms.frmDesigner.btnNext)
@@ -133,6 +133,7 @@ Public Class EaseCatalogTests
                                   Application.DoEvents()
                                   Assert.NotEmpty(DesignerJobTests.Entities(Forms.frmPants.CAD1, 112))
                                   Assert.Empty(DesignerJobTests.Entities(Forms.frmPants.CAD1, 135))
+                                  Forms.frmPants.Dispose()
                               Next
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
