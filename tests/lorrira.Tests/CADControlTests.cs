@@ -211,6 +211,24 @@ namespace lorrira.Tests
             Assert.Equal(-1.0, y0, 9);                     // the blunt corners are still mitred
         }
 
+        /// <summary>
+        /// An L-shaped piece with square (unmitred) corners: at its inside corner (4,4) the two offset
+        /// lines meet at (4.5,4.5), with no loop back onto the piece; the outside corners are cut square.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_AtAnInsideCorner_TakesTheOffsetLinesMeetingPoint()
+        {
+            CADControl cad = NewCad();
+            double[] c = { 0, 0, 10, 0, 10, 4, 4, 4, 4, 10, 0, 10, 0, 0 };
+            for (int i = 0; i < 12; i += 2) cad.AddLine(c[i], c[i + 1], c[i + 2], c[i + 3]);
+            cad.SelectAll();
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(0.5, false));
+            var pts = new List<string>();
+            double x = 0, y = 0;
+            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
+            Assert.Equal(new[] { "-0.5,0", "0,-0.5", "10,-0.5", "10.5,0", "10.5,4", "10,4.5", "4.5,4.5", "4.5,10", "4,10.5", "0,10.5", "-0.5,10" }, pts);
+        }
+
         /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
         [Fact]
         public void ZoomAll_KeepsTheDrawingClearOfTheScrollBars()

@@ -149,8 +149,9 @@ namespace CADEngine.NET
         /// <summary>
         /// Seam allowance: the outline of the selected lines and arcs (chained end to end)
         /// offset outwards by d, drawn as lines on the seam allowance layer and colour.
-        /// With mitre the corners are mitred (a corner so sharp that its mitre would lie more than
-        /// four allowances out is cut square), otherwise they are cut square at distance d.
+        /// With mitre the outside corners are mitred (a corner so sharp that its mitre would lie more than
+        /// four allowances out is cut square), otherwise they are cut square at distance d; inside corners
+        /// take the offset lines' meeting point.
         /// An open chain (a piece whose fold or hem is not selected) is offset along the chain
         /// only; each open end stops square and is joined back to the chain's end point.
         /// </summary>
@@ -280,8 +281,10 @@ namespace CADEngine.NET
                 Point2D b0 = new Point2D(p1.x + n1.x * d, p1.y + n1.y * d), b1 = new Point2D(p2.x + n1.x * d, p2.y + n1.y * d);
                 Point2D x = LineLineIntersection(a0, a1, b0, b1);
                 if (x == null) { result.Add(a1); continue; }
-                // A mitre more than four allowances out (a sharp corner) would run far past the piece: cut square.
-                if (x.Distance(p1) <= d * (mitre ? 4 : 1.0001)) result.Add(x);
+                // An inside corner (the outline turns right) takes the offset lines' meeting point; at an outside
+                // one a mitre more than four allowances out (a sharp corner) would run far past the piece: cut square.
+                bool inside = (p1.x - p0.x) * (p2.y - p1.y) - (p1.y - p0.y) * (p2.x - p1.x) < 0;
+                if (inside || x.Distance(p1) <= d * (mitre ? 4 : 1.0001)) result.Add(x);
                 else { result.Add(a1); result.Add(b0); }
             }
             if (open) chain = path;
