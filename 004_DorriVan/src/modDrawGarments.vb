@@ -250,6 +250,20 @@ Module modDrawGarments
         Dim dKnee As Double = If(udtSetting.KneeCir > 0, udtSetting.KneeCir, gdThighCir * 0.75)
         Dim dHem As Double = If(udtSetting.PantHemCir > 0, udtSetting.PantHemCir, dKnee * 0.9)
 
+        ' The leg cut (the designer's Leg Cut tags) from the knee down: a slim cut (1) narrows to the
+        ' hem above, a straight leg (2) keeps the knee's width to the hem, pedal pushers (4) and shorts
+        ' (5) end at the capri and shorts lengths whatever the length option, a chevron leg (3) is
+        ' seamed across below the knee (DrawPantLeg).
+        Select Case udtStyle.PantLegStyle
+            Case 2 : dHem = dKnee
+            Case 4, 5
+                Dim iLenOption As Integer = udtStyle.PantLenOption, iFinLength As Integer = udtSetting.PantsFinLength
+                udtStyle.PantLenOption = If(udtStyle.PantLegStyle = 4, PantLenCapri, PantLenShorts)
+                GetPantLength()
+                dLength = udtSetting.PantsFinLength
+                udtStyle.PantLenOption = iLenOption : udtSetting.PantsFinLength = iFinLength
+        End Select
+
         gdFWaistLength = DrawPantLeg(108, colLFront, dWaist - 0.25, dHip - 0.5, dCrotch, udtMeas.HipCir / 16 + udtSetting.FCrotchExt,
                                      dKnee / 4 - 0.25, dHem / 4 - 0.25, dLength, udtStyle.NumFWaistDarts, udtSetting.LFDartLength, 0, "Front")
         gdFCrotchLength = gdTempLength
@@ -323,6 +337,12 @@ Module modDrawGarments
         AddLineBP(OutHem, InHem)
         gdPantSsLength = LENGTHOFARC(SHip, dpP1, SWaist) + LINELENGTH(SHip, OutKnee) + LINELENGTH(OutKnee, OutHem)
         gdFInseamLen = LINELENGTH(CrotchPt, InKnee) + LINELENGTH(InKnee, InHem)
+        If udtStyle.PantLegStyle = 3 Then
+            ' The chevron: a V from the knee down to the crease, where the lower leg is seamed on.
+            dpP0.X = dCrease : dpP0.Y = dKneeY - dKneeHalf
+            DrawMarkings(OutKnee, dpP0)
+            DrawMarkings(dpP0, InKnee)
+        End If
         DrawWaistline(New Point2d With {.X = 0, .Y = 0}, New Point2d With {.X = SHip.X, .Y = 0})
 
         For i = 1 To iDarts
@@ -488,6 +508,8 @@ Module modDrawGarments
                 dCapH = Math.Max(dCapH + gdCapIncrement, 0.5)
             Next
 
+            ' A short sleeve's length runs down from the bicep line (its underarm seam).
+            If udtStyle.SleeveLenOption = SlvLenShort Then dLength = dCapH + dLength
             ' The sleeve style: bell and bishop sleeves flare to the hem, cap sleeves end below the bicep.
             Select Case udtStyle.SleeveStyle
                 Case 3, 4 : dHemW = dBicep * 1.5

@@ -48,14 +48,15 @@ Module modGarmentLengths
     End Sub
 
     ''' <summary>
-    ''' The length of pants (waist to hem at the side) for their length option: shorts, Bermuda, knee,
-    ''' capri or full length, from the fit defaults where they are set.
+    ''' The length of pants (waist to hem at the side) for their length option: shorts (the crotch
+    ''' depth and the shorts inseam), Bermuda, knee, capri or full length, from the fit defaults where
+    ''' they are set.
     ''' </summary>
     Friend Sub GetPantLength()
         Dim dFull As Double = If(udtDefault.PantAnkleLen > 0, udtDefault.PantAnkleLen, gdSideseam)
         With udtSetting
             Select Case udtStyle.PantLenOption
-                Case 1 : .PantsFinLength = CInt(If(udtDefault.PantShortsLen > 0, udtDefault.PantShortsLen, .HipDepth + 4))
+                Case 1 : .PantsFinLength = CInt(gdCrotchDepth + .CrotchEase + If(udtDefault.PantShortsLen > 0, udtDefault.PantShortsLen, 4))
                 Case 2 : .PantsFinLength = CInt(.KneeDepth - 2)
                 Case 3 : .PantsFinLength = CInt(.KneeDepth)
                 Case 4 : .PantsFinLength = CInt(.KneeDepth + (dFull - .KneeDepth) / 2)
@@ -81,13 +82,14 @@ Module modGarmentLengths
     ''' <summary>
     ''' The sleeve length and hem circumference for the sleeve length option: short, elbow, three
     ''' quarter or wrist, from the fit defaults where they are set, else from the shoulder to wrist
-    ''' length (gdShWrist; the elbow halfway down). DrawSleeve takes it when no length is set.
+    ''' length (gdShWrist; the elbow halfway down). A short sleeve's length is its underarm seam, down
+    ''' from the armhole (the bicep line). DrawSleeve takes it when no length is set.
     ''' </summary>
     Friend Sub GetSleeveLength()
         With udtSetting
             Select Case udtStyle.SleeveLenOption
                 Case 1
-                    .SleeveLength = If(udtDefault.SleeveShortLen > 0, udtDefault.SleeveShortLen, 6)
+                    .SleeveLength = If(udtDefault.SleeveShortLen > 0, udtDefault.SleeveShortLen, 3)
                     If udtDefault.SleeveShortHem > 0 Then .SleeveHemCir = udtDefault.SleeveShortHem
                 Case 2
                     .SleeveLength = If(udtDefault.SleeveElbowLen > 0, udtDefault.SleeveElbowLen, If(.SleeveElbowDepth > 0, .SleeveElbowDepth, gdShWrist / 2))

@@ -436,7 +436,7 @@ Module modSetInitialDesignerOptions
                 udtStyleText.LWaistline = "Full Elastic"
                 udtStyle.WaistFit = 3                                 'unfitted
                 udtStyleText.WaistFit = "Unfitted"
-                udtStyle.PantLegStyle = 4
+                udtStyle.PantLegStyle = 2
                 udtStyleText.PantLegStyle = "Straight"
 
             Case "Stretch Yoke"   ' yoga pant

@@ -183,6 +183,16 @@ Public Class DraftingRuleTests
         Assert.True(d(0) < d(1) AndAlso d(1) < d(2), String.Join(" ", d))
     End Sub
 
+    ' A short sleeve ends below the bicep line (Y 0 of the sleeve that the pattern preview drafts, as
+    ' Sleeve.las holds it), its underarm seams running down from it, also with no fit defaults saved.
+    <Fact>
+    Public Sub ShortSleeve_EndsBelowTheBicep()
+        Drafted("btnShirts", True, "Sleeve Style", "Set-In", "Sleeve Length", "Short")
+        Dim dHem As Double = File.ReadAllLines(Path.Combine(SystemPath, "Contents", "Sleeve.las")).Where(Function(l) l.StartsWith("L" & vbTab & "110")).
+            Min(Function(l) Math.Min(Val(l.Split(vbTab)(9)), Val(l.Split(vbTab)(11))))
+        Assert.True(dHem < 0, dHem.ToString)
+    End Sub
+
     ' The fitting shirt's number of waist darts, as the fitting designer sets it, gives the front
     ' (100) and back (104) their darts.
     <Fact>
@@ -285,6 +295,70 @@ Public Class DraftingRuleTests
                               Click(Forms.frmDesigner.btnDraft)
                               Application.DoEvents()
                               Assert.Equal(0.0, Math.Round(Span(Forms.frmJumpsuits.CAD1, 100, 1, 8)(0), 2))
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
+    ' Shorts end below the crotch: the hem of the front (108) and back (112) lies below the back's
+    ' crotch point (half an inch below the front's), so both legs run down from the crotch.
+    <Fact>
+    Public Sub Shorts_EndBelowTheCrotch()
+        DraftAndCheck("btnPants", Sub(cad)
+                                      For Each iLayer In {108, 112}
+                                          Dim dHem As Double = Span(cad, iLayer, 1, 8)(0)
+                                          Assert.True(dHem < -(gdCrotchDepth + udtSetting.CrotchEase + 0.5), iLayer & ": " & dHem)
+                                      Next
+                                  End Sub, "Pant Length", "Shorts")
+    End Sub
+
+    ''' <summary>
+    ''' The front leg (108) on the pants screen: its hem's Y and width, the width across its knee (the
+    ''' side and inseam lines that end at the hem) and its number of lines.
+    ''' </summary>
+    Private Shared Function Leg(ByVal cad As CADEngine.NET.CADControl) As Double()
+        Dim x0, y0, x1, y1 As Double
+        Dim lines = DesignerJobTests.Entities(cad, 108).Where(Function(h) cad.GetKind(h) = 1).Select(Function(h)
+                                                                                                      cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                                                                                      Return {x0, y0, x1, y1}
+                                                                                                  End Function).ToList()
+        Dim dHemY As Double = lines.Min(Function(p) Math.Min(p(1), p(3)))
+        Dim hem = lines.First(Function(p) p(1) = dHemY AndAlso p(3) = dHemY)
+        Dim knees = lines.Where(Function(p) (p(1) = dHemY) <> (p(3) = dHemY)).Select(Function(p) If(p(1) = dHemY, p(2), p(0))).ToList()
+        Return {Math.Round(dHemY, 2), Math.Round(Math.Abs(hem(2) - hem(0)), 2), Math.Round(knees.Max() - knees.Min(), 2), lines.Count}
+    End Function
+
+    ' The leg cut picked on the pants screen shapes the leg from the knee down as its name says: the
+    ' slim cut narrows to its hem, the straight leg keeps the knee's width, the chevron is seamed across
+    ' below the knee, pedal pushers end higher than the full length pants, shorts higher still, below
+    ' the crotch.
+    <Fact>
+    Public Sub LegCut_ShapesTheLeg()
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              DesignerJobTests.Home("btnPants")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Dim pants As DorriVan.frmPants = Forms.frmPants
+                              Dim legs As New List(Of Double())
+                              For Each btn In {pants.optLegCut1, pants.optLegCut2, pants.optLegCut3, pants.optLegCut4, pants.optLegCut5}
+                                  Dim page As Control = btn
+                                  Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                                      page = page.Parent
+                                  Loop
+                                  pants.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+                                  btn.Focus()
+                                  Raise(btn, "OnClick", EventArgs.Empty)
+                                  Application.DoEvents()
+                                  legs.Add(Leg(pants.CAD1))
+                              Next
+                              Dim sLegs As String = String.Join(" / ", legs.Select(Function(l) String.Join(" ", l)))
+                              Assert.True(legs(0)(1) < legs(0)(2) AndAlso legs(1)(1) = legs(1)(2) AndAlso legs(2)(3) > legs(0)(3), sLegs)
+                              Assert.True(legs(0)(0) < legs(3)(0) AndAlso legs(3)(0) < legs(4)(0) AndAlso legs(4)(0) < -(gdCrotchDepth + udtSetting.CrotchEase), sLegs)
+                              pants.Dispose()
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
                       End Sub)
