@@ -266,6 +266,16 @@ Public Class frmSlopers
         bApplying = True
         Try
             SetStyleChoice(sField, If(iCode < 0, If(chk.Checked, 1, 0), iCode), chk.Text)
+            ' A length pick sets the length as the designer's does, and the length box shows it.
+            Select Case sField
+                Case "SleeveLenOption"
+                    ChangeDesignerSleeveSettings()
+                    If udtSetting.SleeveLength = 0 Then GetSleeveLength()
+                    LoadSleeveComboBoxes()
+                Case "PantLenOption"
+                    GetPantLength()
+                    If cmbLength IsNot Nothing Then cmbLength.Text = CInt(udtSetting.PantsFinLength * udtGlobal.dUnits).ToString
+            End Select
             UpdateStyle()
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name

@@ -350,6 +350,10 @@ Module modSetInitialDesignerOptions
                 udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts
         End Select
 
+        ' The style's lengths follow its own length options, not those of the style drafted before.
+        ChangeDesignerSleeveSettings()
+        If giGarmentType = mGarmentType.Jumpsuit Then GetPantLength()
+
     End Sub
     ''' <summary>
     ''' Sets the pants defaults, then applies overrides for the pants style named in
@@ -376,6 +380,8 @@ Module modSetInitialDesignerOptions
 
         udtStyle.PantLenOption = 5     'pant
         udtStyleText.PantLenOption = "Pant"
+        ' The length follows the option, not the length of the pants drafted before.
+        GetPantLength()
 
         udtStyle.PantsHemline = 0      'no pants hemline
         udtStyleText.PantsHemline = "None"

@@ -183,6 +183,71 @@ Public Class DraftingRuleTests
         Assert.True(d(0) < d(1) AndAlso d(1) < d(2), String.Join(" ", d))
     End Sub
 
+    ''' <summary>
+    ''' A garment screen's option button, picked as the user clicks it on its page.
+    ''' </summary>
+    Private Shared Sub PickOnScreen(ByVal opt As DevExpress.XtraEditors.CheckEdit)
+        Dim page As Control = opt
+        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+        opt.Focus()
+        Raise(opt, "OnClick", EventArgs.Empty)
+        Application.DoEvents()
+    End Sub
+
+    ' A length picked on a garment screen sets the length as the designer's pick does, and the length box
+    ' shows it: Short on the shirt screen gives a sleeve shorter than an elbow one; Capri on the pants
+    ' screen raises the pants front's (108) hem by as much as the length box drops from full length.
+    <Fact>
+    Public Sub GarmentScreenLengthPicks_SetTheLength()
+        Dim d As New List(Of Double)
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       PickOnScreen(Forms.frmShirts.optSlvLength1)
+                                       d.Add(Val(Forms.frmShirts.cmbSleeveLength.Text))
+                                   End Sub)
+        DraftAndCheck("btnPants", Sub(cad)
+                                      Dim dLow As Double = Span(cad, 108, 1, 8)(0)
+                                      PickOnScreen(Forms.frmPants.optPantLength4)
+                                      d.Add(Span(cad, 108, 1, 8)(0) - dLow)
+                                      d.Add(gdSideseam - Val(Forms.frmPants.cmbLength.Text))
+                                  End Sub)
+        Assert.True(d(0) > 0 AndAlso d(0) < gdShWrist / 2 AndAlso d(2) > 0 AndAlso Math.Abs(d(1) - d(2)) < 0.5, String.Join(" ", d))
+    End Sub
+
+    ' A new design takes its lengths from its own options: new Classic pants (length Pant) drafted after
+    ' Knee pants hang lower (front 108) than those, and a Fitting Shirt's sleeve (110) drafted after Elbow
+    ' was picked on the shirt screen is as long as before.
+    <Fact>
+    Public Sub NewDesign_TakesItsOwnLengths()
+        Dim d As New List(Of Double)
+        DesignerJobTests.Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              DesignerJobTests.StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              For Each sLength In {"Knee", ""}
+                                  DesignerJobTests.Home("btnPants")
+                                  If sLength <> "" Then Pick("Pant Length", sLength)
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  d.Add(Span(Forms.frmPants.CAD1, 108, 1, 8)(0))
+                                  Click(Forms.frmPants.tbHome)
+                              Next
+                              For Each sButton In {"btnSlopers", "btnShirts", "btnSlopers"}
+                                  DesignerJobTests.Home(sButton)
+                                  Click(Forms.frmDesigner.btnDraft)
+                                  Application.DoEvents()
+                                  If sButton = "btnShirts" Then PickOnScreen(Forms.frmShirts.optSlvLength2) Else d.Add(Span(Forms.frmSlopers.CAD1, 110, 1, 8)(0))
+                                  Click(If(sButton = "btnShirts", Forms.frmShirts.tbHome, Forms.frmSlopers.tbHome))
+                              Next
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+        Assert.True(d(1) < d(0) - 5 AndAlso Math.Abs(d(3) - d(2)) < 0.01, String.Join(" ", d))
+    End Sub
+
     ' The fitting shirt's number of waist darts, as the fitting designer sets it, gives the front
     ' (100) and back (104) their darts.
     <Fact>
