@@ -2000,28 +2000,28 @@ Partial Class frmJumpsuits
         Me.flpPockets.Controls.Add(Me.grpPockets3)
         Me.optLPocket0.Location = New System.Drawing.Point(8, 26)
         Me.optLPocket0.Name = "optLPocket0"
-        Me.optLPocket0.Properties.Caption = "Lower Pocket 0"
+        Me.optLPocket0.Properties.Caption = "No Pocket"
         Me.optLPocket0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket0.Properties.RadioGroupIndex = 0
         Me.optLPocket0.Size = New System.Drawing.Size(264, 20)
         Me.grpLPocket.Controls.Add(Me.optLPocket0)
         Me.optLPocket1.Location = New System.Drawing.Point(8, 52)
         Me.optLPocket1.Name = "optLPocket1"
-        Me.optLPocket1.Properties.Caption = "Lower Pocket 1"
+        Me.optLPocket1.Properties.Caption = "Patch"
         Me.optLPocket1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket1.Properties.RadioGroupIndex = 0
         Me.optLPocket1.Size = New System.Drawing.Size(264, 20)
         Me.grpLPocket.Controls.Add(Me.optLPocket1)
         Me.optLPocket2.Location = New System.Drawing.Point(8, 78)
         Me.optLPocket2.Name = "optLPocket2"
-        Me.optLPocket2.Properties.Caption = "Lower Pocket 2"
+        Me.optLPocket2.Properties.Caption = "Welt"
         Me.optLPocket2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket2.Properties.RadioGroupIndex = 0
         Me.optLPocket2.Size = New System.Drawing.Size(264, 20)
         Me.grpLPocket.Controls.Add(Me.optLPocket2)
         Me.optLPocket3.Location = New System.Drawing.Point(8, 104)
         Me.optLPocket3.Name = "optLPocket3"
-        Me.optLPocket3.Properties.Caption = "Lower Pocket 3"
+        Me.optLPocket3.Properties.Caption = "Flap"
         Me.optLPocket3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket3.Properties.RadioGroupIndex = 0
         Me.optLPocket3.Size = New System.Drawing.Size(264, 20)
@@ -2042,14 +2042,14 @@ Partial Class frmJumpsuits
         Me.grpLPocket.Controls.Add(Me.optLPocket5)
         Me.optLPocket6.Location = New System.Drawing.Point(8, 182)
         Me.optLPocket6.Name = "optLPocket6"
-        Me.optLPocket6.Properties.Caption = "Lower Pocket 6"
+        Me.optLPocket6.Properties.Caption = "Side Seam"
         Me.optLPocket6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket6.Properties.RadioGroupIndex = 0
         Me.optLPocket6.Size = New System.Drawing.Size(264, 20)
         Me.grpLPocket.Controls.Add(Me.optLPocket6)
         Me.optLPocket7.Location = New System.Drawing.Point(8, 208)
         Me.optLPocket7.Name = "optLPocket7"
-        Me.optLPocket7.Properties.Caption = "Lower Pocket 7"
+        Me.optLPocket7.Properties.Caption = "Side Seam Slant"
         Me.optLPocket7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket7.Properties.RadioGroupIndex = 0
         Me.optLPocket7.Size = New System.Drawing.Size(264, 20)
@@ -2063,14 +2063,14 @@ Partial Class frmJumpsuits
         Me.grpLPocket.Controls.Add(Me.optLPocket8)
         Me.optLPocket9.Location = New System.Drawing.Point(8, 260)
         Me.optLPocket9.Name = "optLPocket9"
-        Me.optLPocket9.Properties.Caption = "Lower Pocket 9"
+        Me.optLPocket9.Properties.Caption = "Yoke"
         Me.optLPocket9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket9.Properties.RadioGroupIndex = 0
         Me.optLPocket9.Size = New System.Drawing.Size(264, 20)
         Me.grpLPocket.Controls.Add(Me.optLPocket9)
         Me.optLPocket10.Location = New System.Drawing.Point(8, 286)
         Me.optLPocket10.Name = "optLPocket10"
-        Me.optLPocket10.Properties.Caption = "Lower Pocket 10"
+        Me.optLPocket10.Properties.Caption = "Yoke Curved"
         Me.optLPocket10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optLPocket10.Properties.RadioGroupIndex = 0
         Me.optLPocket10.Size = New System.Drawing.Size(264, 20)

@@ -232,7 +232,7 @@ Public Class frmSlopers
         {"LiningBtns", "Lining"}, {"HemSweepBtns", "HemlineSweep"}, {"HemBtns", "HemlineTreatment"}, {"HemShapeBtns", "HemShape"},
         {"PantLengthBtns", "PantLenOption"}, {"PantLegStyleBtns", "PantLegStyle"}, {"PantHemBtns", "PantsHemline"}, {"WaistBtns", "LWaist"},
         {"LDartBtns", "LDarts"}, {"PeplumBtns", "PeplumStyle"}, {"YokeSeamBtns", "YokeSeam"}, {"YokeStyleBtns", "YokeStyle"},
-        {"CrotchCutBtns", "CrotchCut"}, {"BikiniStyleBtns", "LeotardLegStyle"},
+        {"CrotchCutBtns", "CrotchCut"}, {"BikiniStyleBtns", "LeotardLegStyle"}, {"LPockets", "LPocket"},
         {"chkFYoke", "FYoke"}, {"chkBYoke", "BYoke"}, {"chkCfBoxPleat", "CFBoxPleat"}, {"chkCbBoxPleat", "CbBoxPleat"},
         {"chkSfBoxPleat", "SsBoxPleat"}, {"chkBKickPleat", "BKickPleat"}, {"chkBeltFront", "BeltedFront"}, {"chkBeltBack", "BeltedBack"},
         {"chkCollarBand", "CollarBand"}, {"chkWildCut", "WildCut"}, {"chkBeltLoops", "BeltLoops"}, {"chkCasing", "Casing"},
