@@ -196,7 +196,7 @@ Public Class DraftingRuleTests
     ''' <summary>
     ''' A garment screen's option button, picked as the user clicks it on its page.
     ''' </summary>
-    Private Shared Sub PickOnScreen(ByVal opt As DevExpress.XtraEditors.CheckEdit)
+    Friend Shared Sub PickOnScreen(ByVal opt As DevExpress.XtraEditors.CheckEdit)
         Dim page As Control = opt
         Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
             page = page.Parent

@@ -19,14 +19,7 @@ Public Class LowerPocketTests
                               Application.DoEvents()
                               Dim pants As DorriVan.frmPants = Forms.frmPants
                               captions.AddRange({0, 1, 2, 3, 6, 7, 9, 10}.Select(Function(i) LPockets(i).Text))
-                              Dim page As Control = pants.optLPocket2
-                              Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
-                                  page = page.Parent
-                              Loop
-                              pants.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
-                              pants.optLPocket2.Focus()
-                              Raise(pants.optLPocket2, "OnClick", EventArgs.Empty)
-                              Application.DoEvents()
+                              DraftingRuleTests.PickOnScreen(pants.optLPocket2)
                               Assert.Equal(2, udtStyle.LPocket)
                               Assert.Equal("Welt", udtStyleText.LPocket)
                               Click(pants.tbPrint)
