@@ -57,6 +57,20 @@ Public Class DesignerJobTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' A garment screen's option button, picked as the user clicks it on its page.
+    ''' </summary>
+    Friend Shared Sub PickOnScreen(ByVal opt As DevExpress.XtraEditors.CheckEdit)
+        Dim page As Control = opt
+        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+        opt.Focus()
+        Raise(opt, "OnClick", EventArgs.Empty)
+        Application.DoEvents()
+    End Sub
+
     Friend Shared Function Entities(ByVal cad As CADEngine.NET.CADControl, Optional ByVal iLayer As Integer = -1) As List(Of Integer)
         Dim h As Integer
         Dim lst As New List(Of Integer)
@@ -312,14 +326,7 @@ Public Class DesignerJobTests
                               Application.DoEvents()
                               Dim shirts As DorriVan.frmShirts = Forms.frmShirts
                               Dim dWidth As Double = PieceWidth(shirts.CAD1, 100)
-                              Dim page As Control = shirts.optClosure5
-                              Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
-                                  page = page.Parent
-                              Loop
-                              shirts.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
-                              shirts.optClosure5.Focus()
-                              Raise(shirts.optClosure5, "OnClick", EventArgs.Empty)
-                              Application.DoEvents()
+                              PickOnScreen(shirts.optClosure5)
                               Assert.Equal(5, udtStyle.UClosure)
                               Assert.NotEqual(dWidth, PieceWidth(shirts.CAD1, 100))
                               shirts.Dispose()

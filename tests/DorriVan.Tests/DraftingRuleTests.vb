@@ -193,20 +193,6 @@ Public Class DraftingRuleTests
         Assert.True(dHem < 0, dHem.ToString)
     End Sub
 
-    ''' <summary>
-    ''' A garment screen's option button, picked as the user clicks it on its page.
-    ''' </summary>
-    Friend Shared Sub PickOnScreen(ByVal opt As DevExpress.XtraEditors.CheckEdit)
-        Dim page As Control = opt
-        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
-            page = page.Parent
-        Loop
-        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
-        opt.Focus()
-        Raise(opt, "OnClick", EventArgs.Empty)
-        Application.DoEvents()
-    End Sub
-
     ' A length picked on a garment screen sets the length as the designer's pick does, and the length box
     ' shows it: Short on the shirt screen gives a sleeve shorter than an elbow one; Capri on the pants
     ' screen raises the pants front's (108) hem by as much as the length box drops from full length.
@@ -214,12 +200,12 @@ Public Class DraftingRuleTests
     Public Sub GarmentScreenLengthPicks_SetTheLength()
         Dim d As New List(Of Double)
         DraftAndCheck("btnShirts", Sub(cad)
-                                       PickOnScreen(Forms.frmShirts.optSlvLength1)
+                                       DesignerJobTests.PickOnScreen(Forms.frmShirts.optSlvLength1)
                                        d.Add(Val(Forms.frmShirts.cmbSleeveLength.Text))
                                    End Sub)
         DraftAndCheck("btnPants", Sub(cad)
                                       Dim dLow As Double = Span(cad, 108, 1, 8)(0)
-                                      PickOnScreen(Forms.frmPants.optPantLength4)
+                                      DesignerJobTests.PickOnScreen(Forms.frmPants.optPantLength4)
                                       d.Add(Span(cad, 108, 1, 8)(0) - dLow)
                                       d.Add(gdSideseam - Val(Forms.frmPants.cmbLength.Text))
                                   End Sub)
@@ -249,7 +235,7 @@ Public Class DraftingRuleTests
                                   DesignerJobTests.Home(sButton)
                                   Click(Forms.frmDesigner.btnDraft)
                                   Application.DoEvents()
-                                  If sButton = "btnShirts" Then PickOnScreen(Forms.frmShirts.optSlvLength2) Else d.Add(Span(Forms.frmSlopers.CAD1, 110, 1, 8)(0))
+                                  If sButton = "btnShirts" Then DesignerJobTests.PickOnScreen(Forms.frmShirts.optSlvLength2) Else d.Add(Span(Forms.frmSlopers.CAD1, 110, 1, 8)(0))
                                   Click(If(sButton = "btnShirts", Forms.frmShirts.tbHome, Forms.frmSlopers.tbHome))
                               Next
                               Assert.Equal("", DesignerJobTests.Errors(drv))
@@ -410,14 +396,7 @@ Public Class DraftingRuleTests
                               Dim pants As DorriVan.frmPants = Forms.frmPants
                               Dim legs As New List(Of Double())
                               For Each btn In {pants.optLegCut1, pants.optLegCut2, pants.optLegCut3, pants.optLegCut4, pants.optLegCut5}
-                                  Dim page As Control = btn
-                                  Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
-                                      page = page.Parent
-                                  Loop
-                                  pants.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
-                                  btn.Focus()
-                                  Raise(btn, "OnClick", EventArgs.Empty)
-                                  Application.DoEvents()
+                                  DesignerJobTests.PickOnScreen(btn)
                                   legs.Add(Leg(pants.CAD1))
                               Next
                               Dim sLegs As String = String.Join(" / ", legs.Select(Function(l) String.Join(" ", l)))

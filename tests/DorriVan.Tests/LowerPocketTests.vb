@@ -19,7 +19,7 @@ Public Class LowerPocketTests
                               Application.DoEvents()
                               Dim pants As DorriVan.frmPants = Forms.frmPants
                               captions.AddRange({0, 1, 2, 3, 6, 7, 9, 10}.Select(Function(i) LPockets(i).Text))
-                              DraftingRuleTests.PickOnScreen(pants.optLPocket2)
+                              DesignerJobTests.PickOnScreen(pants.optLPocket2)
                               Assert.Equal(2, udtStyle.LPocket)
                               Assert.Equal("Welt", udtStyleText.LPocket)
                               Click(pants.tbPrint)

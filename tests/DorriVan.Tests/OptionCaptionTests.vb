@@ -22,14 +22,7 @@ Public Class OptionCaptionTests
                               Dim shirts As DorriVan.frmShirts = Forms.frmShirts
                               captions.AddRange(HemBtns.Skip(1).Take(5).Concat(WaistFitBtns.Skip(1)).Select(Function(b) b.Text))
                               Assert.Empty(DesignerJobTests.Entities(shirts.CAD1, 142))
-                              Dim page As Control = shirts.optHem4
-                              Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
-                                  page = page.Parent
-                              Loop
-                              shirts.tabAll.SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
-                              shirts.optHem4.Focus()
-                              Raise(shirts.optHem4, "OnClick", EventArgs.Empty)
-                              Application.DoEvents()
+                              DesignerJobTests.PickOnScreen(shirts.optHem4)
                               Assert.Equal(4, udtStyle.HemlineTreatment)
                               Assert.NotEmpty(DesignerJobTests.Entities(shirts.CAD1, 142))
                               shirts.Dispose()
