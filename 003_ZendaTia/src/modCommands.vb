@@ -13,6 +13,9 @@ Friend Module modCommands
     Friend Sub TrackUndo() 'Tracks which tool/command was used last
         'for undo purposes
 
+        ' CloseDocker clears glCurrUserTool, so the picked command is put back after each call.
+        Dim iPickedTool As Integer = glCurrUserTool
+
         Try
 
             ' Tool 0 means no command is pending. One-shot commands set the tool back to 0, so a
@@ -35,6 +38,7 @@ Friend Module modCommands
 
                     If gbShowDocker Then
                         CloseDocker()
+                        glCurrUserTool = iPickedTool
                     End If
 
                 Case 2139
@@ -67,6 +71,7 @@ Friend Module modCommands
 
                     If gbShowDocker Then
                         CloseDocker()
+                        glCurrUserTool = iPickedTool
                     End If
 
                     sUndoFileName = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"

@@ -380,6 +380,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Undo_WithTheOffsetPanelOpenTakesTheOffsetBackAtOnce()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 8, 0)
+                   F.frmPatterns.btnOffset.PerformClick()
+                   F.frmDocker.txtOF.Text = "0.75"
+                   F.frmDocker.cmdOFApply.PerformClick()
+                   gActiveCAD.SetXYPoint(4, 0)
+                   gActiveCAD.SetXYPoint(4, 1)
+                   Assert.Equal(2, Entities(1).Count)
+                   Assert.True(gbShowDocker)
+                   F.frmPatterns.btnUndo.PerformClick()
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SlashAndSpread_MovesThePickedObjects()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(5, 0, 5, 10)
