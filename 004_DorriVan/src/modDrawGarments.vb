@@ -736,6 +736,8 @@ Module modDrawGarments
     ''' patch pocket on its own layer (151 to 158), side by side, with the turned-down facing
     ''' marked; style 2 rounds the lower corners and style 3 points the bottom. The integrated
     ''' lower pocket (LPocket) is a pocket bag LPocketWidth by LPocketHeight plus BagDepth on 159.
+    ''' Drawn for the print layout (CADPocket), each piece is made a block, as the other components
+    ''' are, so that the layout's NonOverlapSymbols moves it clear of the others.
     ''' </summary>
     Friend Sub DrawPocket()
         Dim aiStyle() As Integer = {udtStyle.Pocket1, udtStyle.Pocket2, udtStyle.Pocket3, udtStyle.Pocket4, udtStyle.Pocket5, udtStyle.Pocket6, udtStyle.Pocket7, udtStyle.Pocket8}
@@ -754,6 +756,7 @@ Module modDrawGarments
             If udtStyle.LPocket > 0 Then
                 DrawPatchPocket(159, dX, udtSetting.LPocketWidth, udtSetting.LPocketHeight + udtSetting.BagDepth, 1, "Pocket Bag")
             End If
+            If gActiveCAD Is CADPocket Then CreateBlocks(gActiveCAD)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try

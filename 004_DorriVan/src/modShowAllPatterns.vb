@@ -41,8 +41,8 @@ Module modShowAllPatterns
                         gbTorsoFile = True
                     End If
                     ' Accessories check only Pocket1 and Pocket5, while the other garment types
-                    ' test every pocket field. Pocket pieces are saved without CreateBlocks, and
-                    ' they keep whatever component flag was last set.
+                    ' test every pocket field. Pocket pieces are made blocks by DrawPocket itself,
+                    ' and they keep whatever component flag was last set.
                     If (udtStyle.Pocket1 > 0 Or udtStyle.Pocket5 > 0) Then
                         gActiveCAD = CADPocket
                         DrawPocket()

@@ -35,4 +35,38 @@ Public Class LowerPocketTests
         Assert.Equal(Sql(sDesigner, "SELECT IntegratedPocket FROM PantsOptions WHERE IntegratedPocketTag IS NOT NULL ORDER BY IntegratedPocketTag;").Split({vbLf}, StringSplitOptions.None), captions)
     End Sub
 
+    ' Issue 32 (item 3): on the print screen the pocket bag (layer 159) of Classic pants with the Patch lower
+    ' pocket, drafted from an own chart, lies clear of every other piece of the layout.
+    <Fact>
+    Public Sub PocketBag_LiesClearOfThePiecesOnThePrintLayout()
+        DesignerJobTests.Install("INSERT INTO Charts (FirstName, LastName, ChestCir, Cb, BWidth, NeckCir, WaistCir, HipCir, " &
+            "CrotchLength, Bicep, Height, Weight, ChartActive) VALUES ('Al', 'Ross', 40, 16, 16, 15, 44, 52, 26, 12, 64, 200, 1);")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              ChartsJobTests.OpenSavedChart("Ross Al")
+                              Click(ChartsJobTests.Measure.btnDone)
+                              udtGlobal.InterfaceStyle = 0 : udtReminders.SetFitDefaults = False
+                              DesignerJobTests.Home("btnPants")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              DesignerJobTests.PickOnScreen(Forms.frmPants.optLPocket1)
+                              Click(Forms.frmPants.tbPrint)
+                              Application.DoEvents()
+                              Forms.frmStyleName.txtStyleName.Text = "PatchPants"
+                              Forms.frmStyleName.btnOk.PerformClick()
+                              Application.DoEvents()
+                              Dim cad As CADEngine.NET.CADControl = Forms.frmPrint.CADAll
+                              Dim Box = Function(h As Integer)
+                                            Dim x0, y0, x1, y1 As Double
+                                            cad.GetEntityExtents(h, x0, y0, x1, y1)
+                                            Return RectangleF.FromLTRB(x0, y0, x1, y1)
+                                        End Function
+                              Dim bag As RectangleF = DesignerJobTests.Entities(cad, 159).Select(Box).Aggregate(AddressOf RectangleF.Union)
+                              Assert.Empty(DesignerJobTests.Entities(cad).Where(Function(h) cad.GetLayer(h) <> 159 AndAlso bag.IntersectsWith(Box(h))).Select(Function(h) cad.GetLayer(h)))
+                              Forms.frmPrint.btnDone.PerformClick()
+                              Assert.Equal("", DesignerJobTests.Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
