@@ -229,6 +229,25 @@ namespace lorrira.Tests
             Assert.Equal(new[] { "-0.5,0", "0,-0.5", "10,-0.5", "10.5,0", "10.5,4", "10,4.5", "4.5,4.5", "4.5,10", "4,10.5", "0,10.5", "-0.5,10" }, pts);
         }
 
+        /// <summary>
+        /// A piece cut on the fold (x = 0, not selected) whose fold line runs from the fold to its side in
+        /// the piece's layer and colour: the allowance runs round the outline's three lines only.
+        /// </summary>
+        [Fact]
+        public void SeamAllowance_LeavesOutALooseLineInsideThePiece()
+        {
+            CADControl cad = NewCad();
+            double[] c = { 0, 6, 4, 6, 4, 0, 0, 0 };
+            for (int i = 0; i < 6; i += 2) cad.AddLine(c[i], c[i + 1], c[i + 2], c[i + 3]);
+            cad.AddLine(0, 3, 4, 3);
+            cad.SelectAll();
+            Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(0.5, false));
+            var pts = new List<string>();
+            double x = 0, y = 0;
+            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
+            Assert.Equal(new[] { "0,0", "0,-0.5", "4,-0.5", "4.5,0", "4.5,6", "4,6.5", "0,6.5", "0,6", "4,6", "4,0" }, pts);
+        }
+
         /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
         [Fact]
         public void ZoomAll_KeepsTheDrawingClearOfTheScrollBars()

@@ -229,17 +229,21 @@ namespace CADEngine.NET
             EntList noSort, sorted;
             double gap;
             Point2D minPt;
+            double eps = m_DB.m_EntitySortEpsilon;
+            DBase db = m_DB;
+            Predicate<Point2D> free = p => sel.FindAll(o => o.GetFirstPoint().Distance(p) < eps || o.GetLastPoint().Distance(p) < eps).Count == 1;
+            // A line or arc whose ends meet no other one's end (a fold line or mark in the piece's layer and
+            // colour) lying within the extents of the joined ones, the piece's outline, stays out of it.
+            Predicate<Entity> loose = l => free(l.GetFirstPoint()) && free(l.GetLastPoint());
+            BRect2D piece = new BRect2D();
+            foreach (Entity e in sel.FindAll(o => !loose(o))) piece = piece + e.GetBounds(ref db);
+            foreach (Entity e in sel.FindAll(loose))
+                if (piece.Inside((e.GetFirstPoint() + e.GetLastPoint()) / 2)) sel.Remove(e);
             // An open chain is sorted from one of its free ends, so the whole of it links up.
             Point2D start = sel[0].GetFirstPoint();
-            double eps = m_DB.m_EntitySortEpsilon;
             foreach (Entity e in sel)
                 foreach (Point2D p in new[] { e.GetFirstPoint(), e.GetLastPoint() })
-                {
-                    int touching = 0;
-                    foreach (Entity o in sel)
-                        if (o.GetFirstPoint().Distance(p) < eps || o.GetLastPoint().Distance(p) < eps) touching++;
-                    if (touching == 1) start = p;
-                }
+                    if (free(p)) start = p;
             if (!m_DB.SortEntList(ref sel, start, false, ref layers, false, out noSort, out sorted, out gap, out minPt)
                 || sorted == null || sorted.Count == 0)
                 sorted = sel;
@@ -249,7 +253,6 @@ namespace CADEngine.NET
             // chain runs (reversed where its end meets the chain's end so far, or its start for the
             // first): the sort leaves them so, but where it fails (a gap) they come as drawn.
             List<Point2D> path = new List<Point2D>();
-            DBase db = m_DB;
             foreach (Entity e in sorted)
             {
                 Point2DArray pts = e is Arc2D ? e.GeneratePoints(ref db, 0.05) : new Point2DArray { e.GetFirstPoint(), e.GetLastPoint() };
