@@ -307,6 +307,7 @@ Partial Class frmAccessories
         Me.cmbSeams.Location = New System.Drawing.Point(160, 234)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody1.Controls.Add(Me.cmbSeams)
         Me.grpBody1.Name = "grpBody1"
         Me.grpBody1.Size = New System.Drawing.Size(284, 266)

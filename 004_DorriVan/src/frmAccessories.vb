@@ -28,7 +28,7 @@ Public Class frmAccessories
         Handles cmbLength.EditValueChanged, cmbWidth.EditValueChanged, cmbDepth.EditValueChanged, _
         cmbHeight.EditValueChanged, cmbDiameter.EditValueChanged, _
         cmbCircum.EditValueChanged, cmbOpenHeight.EditValueChanged, _
-        cmbOpenWidth.EditValueChanged
+        cmbOpenWidth.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

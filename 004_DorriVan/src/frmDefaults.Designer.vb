@@ -376,6 +376,7 @@ Partial Class frmDefaults
         Me.cmbSeams.Location = New System.Drawing.Point(160, 26)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody1.Controls.Add(Me.cmbSeams)
         Me.lblCfExtension.Location = New System.Drawing.Point(8, 55)
         Me.lblCfExtension.Name = "lblCfExtension"

@@ -134,7 +134,7 @@ Public Class frmDefaults
         cmbCbDrop.EditValueChanged, cmbSsDrop.EditValueChanged, _
         cmbFCrotchExt.EditValueChanged, cmbBCrotchExt.EditValueChanged, _
         cmbLowWaist.EditValueChanged, cmbHipDepth.EditValueChanged, _
-        cmbHipShape.EditValueChanged
+        cmbHipShape.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), False)
     End Sub

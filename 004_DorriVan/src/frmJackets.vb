@@ -71,7 +71,7 @@ Public Class frmJackets
         cmbFlare.EditValueChanged, cmbKickPleat.EditValueChanged, _
         cmbBeltWidth.EditValueChanged, cmbChestEase.EditValueChanged, _
         cmbWaistEase.EditValueChanged, cmbHipEase.EditValueChanged, _
-        cmbFacings.EditValueChanged, cmbHem.EditValueChanged
+        cmbFacings.EditValueChanged, cmbHem.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

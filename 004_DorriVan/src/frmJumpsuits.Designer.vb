@@ -830,6 +830,7 @@ Partial Class frmJumpsuits
         Me.cmbSeams.Location = New System.Drawing.Point(160, 26)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody2.Controls.Add(Me.cmbSeams)
         Me.chkDetachable.Location = New System.Drawing.Point(8, 52)
         Me.chkDetachable.Name = "chkDetachable"

@@ -76,7 +76,7 @@ Public Class frmJumpsuits
         cmbFCrotchExt.EditValueChanged, cmbBCrotchExt.EditValueChanged, _
         cmbChestEase.EditValueChanged, cmbWaistEase.EditValueChanged, _
         cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
-        cmbFacings.EditValueChanged, cmbHem.EditValueChanged
+        cmbFacings.EditValueChanged, cmbHem.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

@@ -607,6 +607,7 @@ Partial Class frmPants
         Me.cmbSeams.Location = New System.Drawing.Point(160, 104)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody2.Controls.Add(Me.cmbSeams)
         Me.grpBody2.Name = "grpBody2"
         Me.grpBody2.Size = New System.Drawing.Size(284, 136)

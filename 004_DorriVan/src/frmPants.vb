@@ -54,7 +54,7 @@ Public Class frmPants
         cmbPanelWidth.EditValueChanged, cmbCuffWidth.EditValueChanged, _
         cmbFlounceWidth.EditValueChanged, cmbWaistEase.EditValueChanged, _
         cmbHipEase.EditValueChanged, cmbCrotchEase.EditValueChanged, _
-        cmbFacings.EditValueChanged, cmbHem.EditValueChanged
+        cmbFacings.EditValueChanged, cmbHem.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

@@ -785,6 +785,7 @@ Partial Class frmShirts
         Me.cmbSeams.Location = New System.Drawing.Point(160, 78)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody2.Controls.Add(Me.cmbSeams)
         Me.chkDetachable.Location = New System.Drawing.Point(8, 104)
         Me.chkDetachable.Name = "chkDetachable"

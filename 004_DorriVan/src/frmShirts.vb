@@ -70,7 +70,7 @@ Public Class frmShirts
         cmbCbExtension.EditValueChanged, cmbFlare.EditValueChanged, _
         cmbChestEase.EditValueChanged, cmbWaistEase.EditValueChanged, _
         cmbHipEase.EditValueChanged, cmbFacings.EditValueChanged, _
-        cmbHem.EditValueChanged
+        cmbHem.EditValueChanged, cmbSeams.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

@@ -400,6 +400,7 @@ Partial Class frmSlopers
         Me.cmbSeams.Location = New System.Drawing.Point(160, 130)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Size = New System.Drawing.Size(110, 20)
+        Me.cmbSeams.Tag = "cmbSeams"
         Me.grpBody1.Controls.Add(Me.cmbSeams)
         Me.lblStretch.Location = New System.Drawing.Point(8, 159)
         Me.lblStretch.Name = "lblStretch"

@@ -63,7 +63,7 @@ Public Class frmSlopers
         cmbShoulderPoint.EditValueChanged, cmbFTorsoDartPosition.EditValueChanged, _
         cmbBTorsoDartPosition.EditValueChanged, cmbFUDartLength.EditValueChanged, _
         cmbFLDartLength.EditValueChanged, cmbBUDartLength.EditValueChanged, _
-        cmbBLDartLength.EditValueChanged
+        cmbBLDartLength.EditValueChanged, cmbSeams.EditValueChanged
 
         SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub
@@ -104,7 +104,8 @@ Public Class frmSlopers
     ''' <summary>
     ''' A setting picked or typed in a garment screen's combo is stored and the style drafted again. The combo
     ''' is named in Tag by the shared combo it is bound to (modControlArrays). The Load*ComboBoxes routines show
-    ''' each setting times udtGlobal.dUnits, so the value is divided by it; angles are shown as they are.
+    ''' each setting times udtGlobal.dUnits, so the value is divided by it; angles are shown as they are, the seam
+    ''' allowance in centimetres as ConvertINCM lists it (ConvertCMIN turns it back).
     ''' Values those routines set while the combo has no focus are not applied again. The defaults screen
     ''' stores without drafting (bRedraft False).
     ''' </summary>
@@ -188,6 +189,7 @@ Public Class frmSlopers
                 Case "cmbPleatWidth" : udtSetting.PleatWidth = dInches
                 Case "cmbRaiseWaist" : udtSetting.RaiseWaist = dInches
                 Case "cmbRuffleWidth" : udtSetting.RuffleWidth = dInches
+                Case "cmbSeams" : udtSetting.SeamAll = If(udtGlobal.iUnits = giCENT, ConvertCMIN(dValue), dValue)
                 Case "cmbShoulderDartPos" : udtSetting.ShoulderDartPos = dInches
                 Case "cmbShoulderHeight" : udtSetting.ShoulderHeight = dInches
                 Case "cmbShoulderLength" : udtSetting.ShoulderLength = dInches

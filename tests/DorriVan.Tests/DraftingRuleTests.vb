@@ -303,6 +303,25 @@ Public Class DraftingRuleTests
                       End Sub)
     End Sub
 
+    ' The Seams list on the shirt screen drafts the pieces again with the allowance picked: 1 puts the
+    ' back's (104) cutting line (kind 19) an inch out past its side seam, 0 leaves it none.
+    <Fact>
+    Public Sub SeamsList_DraftsThePiecesWithThePickedAllowance()
+        Dim d As New List(Of Double)
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                                       shirts.tabAll.SelectedTabPage = CType(shirts.cmbSeams.Parent.Parent.Parent, DevExpress.XtraTab.XtraTabPage)
+                                       For Each sSeams In {"1", "0"}
+                                           shirts.cmbSeams.Focus()
+                                           shirts.cmbSeams.EditValue = sSeams
+                                           Application.DoEvents()
+                                           d.Add(DesignerJobTests.PieceWidth(cad, 104))
+                                           d.Add(DesignerJobTests.Entities(cad, 104).Where(Function(e) cad.GetKind(e) = 19).Count)
+                                       Next
+                                   End Sub, "Style", "Classic")
+        Assert.Equal({1.0, 0.0}, {Math.Round(d(0) - d(2), 2), d(3)})
+    End Sub
+
     ' The armscye princess side front (102) meets its armhole at an angle: its seam allowance
     ' (kind 19) rises no more than a mitred corner (five allowances) above the piece, not in a spike
     ' past the armhole.
