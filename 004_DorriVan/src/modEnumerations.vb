@@ -595,7 +595,7 @@ Module modEnumerations
     End Enum
 
     Friend Enum RemindersEnum
-        idPrintNoSeams = 1
+        idPrintNoSeams = 3
     End Enum
 
     Friend Enum Darts
