@@ -203,6 +203,15 @@ namespace DevExpress.XtraRichEdit
             base.OnTextChanged(e);
         }
 
+        /// <summary>A click exactly on the end of a line's text leaves Mono's caret past the line's break, where End does
+        /// not reach and a typed key fails in the box: the caret is put at the end of the clicked line.</summary>
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            int line = GetLineFromCharIndex(GetCharIndexFromPosition(new Point(0, e.Y)));
+            if (SelectionLength == 0 && GetLineFromCharIndex(SelectionStart) > line) SelectionStart = GetFirstCharIndexFromLine(line + 1) - 1;
+        }
+
         /// <summary>Takes a change of the box's text into the document at once: the stretch that differs from the
         /// text before replaces the document's characters there; table cells stay (a change across cells is shown
         /// again as the document now holds it).</summary>

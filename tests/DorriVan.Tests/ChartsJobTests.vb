@@ -231,6 +231,44 @@ Public Class ChartsJobTests
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
+    ' J10b: in the report editor of an own chart, a click on the end of the Weight line, a letter, Return and a
+    ' letter go into the document as typed and are saved (the click left the box's caret past the line's break).
+    <Fact>
+    Public Sub ReportEditor_TypingAtTheEndOfALine_IsSaved()
+        Reset()
+        Dim sReport As String = Path.Combine(SystemPath, "Charts", "Cy_Dunn_Chart")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              OpenChartScreen()
+                              gbRetailMode = True
+                              udtReminders.AddNotes = False : udtReminders.TakeMeas = False
+                              TypeChart("Cy", "Dunn")
+                              txtMeasure(10).Text = "185"
+                              Click(Measure.btnSave)
+                              Click(Measure.btnEditor)
+                              Dim box As DevExpress.XtraRichEdit.RichEditControl = Forms.frmReport.rtfEdit
+                              Dim pt As Point = box.GetPositionFromCharIndex(box.Text.IndexOf("185") + 3)
+                              UserInput(box, &H201, 1, pt.Y * 65536 + pt.X)
+                              UserInput(box, &H202, 0, pt.Y * 65536 + pt.X)
+                              For Each k In {Keys.End, Keys.X, Keys.Return, Keys.Y}
+                                  UserInput(box, &H100, k, 0)
+                                  If k <> Keys.End Then UserInput(box, &H102, If(k = Keys.Return, 13, AscW(Char.ToLower(ChrW(k)))), 0)
+                              Next
+                              Click(Forms.frmReport.btnSaveDOCX)
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Contains("185x" & vbCrLf & "y" & vbCrLf, DocxText(sReport & ".docx"))
+        Assert.True(File.Exists(sReport & ".pdf"))
+    End Sub
+
+    ''' <summary>
+    ''' A mouse or key message (WM_LBUTTONDOWN, WM_KEYDOWN, WM_CHAR …) to a control as the message loop hands it on.
+    ''' </summary>
+    Private Shared Sub UserInput(ByVal ctl As Control, ByVal iMsg As Integer, ByVal iWParam As Integer, ByVal iLParam As Integer)
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {Message.Create(ctl.Handle, iMsg, CType(iWParam, IntPtr), CType(iLParam, IntPtr))})
+    End Sub
+
     ' J2k: E-mail rebuilds the chart's PDF from its document and opens the e-mail dialog with it attached; sending
     ' says that no mail can leave this computer.
     <Fact>
