@@ -213,16 +213,17 @@ namespace DevExpress.XtraRichEdit
         }
 
         /// <summary>Takes a change of the box's text into the document at once: the stretch that differs from the
-        /// text before replaces the document's characters there; table cells stay (a change across cells is shown
-        /// again as the document now holds it).</summary>
+        /// text before (starting where the caret typed it: Return at the end of a cell's line stays in that cell)
+        /// replaces the document's characters there; table cells stay (a change across cells is shown again as the
+        /// document now holds it).</summary>
         private void TakeTyping()
         {
             string now = BoxText(), was = viewText;
             viewText = now;
             if (!mapOk) { rebuildNeeded = true; return; }
             if (now == was) return;
-            int p = 0, s = 0;
-            while (p < was.Length && p < now.Length && was[p] == now[p]) p++;
+            int p = 0, s = 0, c = SelectionStart - Math.Max(0, now.Length - was.Length);
+            while (p < c && p < was.Length && p < now.Length && was[p] == now[p]) p++;
             while (s < was.Length - p && s < now.Length - p && was[was.Length - 1 - s] == now[now.Length - 1 - s]) s++;
             var removed = new System.Collections.Generic.List<Node>();
             bool kept = false;

@@ -232,7 +232,8 @@ Public Class ChartsJobTests
     End Sub
 
     ' J10b: in the report editor of an own chart, a click on the end of the Weight line, a letter, Return and a
-    ' letter go into the document as typed and are saved (the click left the box's caret past the line's break).
+    ' letter go into the value's cell as typed and are saved (the click left the box's caret past the line's break,
+    ' and Return went after the row).
     <Fact>
     Public Sub ReportEditor_TypingAtTheEndOfALine_IsSaved()
         Reset()
@@ -258,7 +259,10 @@ Public Class ChartsJobTests
                               Main.Close()
                           End Using
                       End Sub)
-        Assert.Contains("185x" & vbCrLf & "y" & vbCrLf, DocxText(sReport & ".docx"))
+        Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            srv.LoadDocument(sReport & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+            Assert.Equal("185x" & vbCrLf & "y", srv.Document.GetText(srv.Document.Tables.Last().LastRow.LastCell.Range))
+        End Using
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
