@@ -38,6 +38,15 @@ namespace lorrira.Tests
             return h;
         }
 
+        /// <summary>The points of the last entity drawn (the seam allowance), as "x,y" to three places.</summary>
+        private static List<string> LastPoints(CADControl cad)
+        {
+            var pts = new List<string>();
+            double x = 0, y = 0;
+            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
+            return pts;
+        }
+
         [Fact]
         public void AddedEntities_ReadBackThroughHandles()
         {
@@ -154,10 +163,7 @@ namespace lorrira.Tests
             Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
             int h = LastHandle(cad);
             Assert.Equal(19, cad.GetKind(h));                  // polyline
-            var pts = new List<string>();
-            double x = 0, y = 0;
-            for (int i = 0; cad.GetPoint(h, i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
-            Assert.Equal(new[] { "0,0", "0,-1", "11,-1", "11,7", "0,7", "0,6", "10,6", "10,0" }, pts);
+            Assert.Equal(new[] { "0,0", "0,-1", "11,-1", "11,7", "0,7", "0,6", "10,6", "10,0" }, LastPoints(cad));
 
             // As lines, square corners: the offset path and the two end lines, not closed.
             Assert.True(cad.SelectAll());
@@ -185,10 +191,7 @@ namespace lorrira.Tests
             cad.AddLine(10, 0, 10, 6);
             cad.SelectAll();
             Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(1, true));
-            var pts = new List<string>();
-            double x = 0, y = 0;
-            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
-            Assert.Equal(new[] { "10,0", "11,0", "11,7", "2.697,7", "-1,4.535", "-1,0", "0,0", "0,4", "3,6", "10,6" }, pts);
+            Assert.Equal(new[] { "10,0", "11,0", "11,7", "2.697,7", "-1,4.535", "-1,0", "0,0", "0,4", "3,6", "10,6" }, LastPoints(cad));
         }
 
         /// <summary>
@@ -223,10 +226,7 @@ namespace lorrira.Tests
             for (int i = 0; i < 12; i += 2) cad.AddLine(c[i], c[i + 1], c[i + 2], c[i + 3]);
             cad.SelectAll();
             Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(0.5, false));
-            var pts = new List<string>();
-            double x = 0, y = 0;
-            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
-            Assert.Equal(new[] { "-0.5,0", "0,-0.5", "10,-0.5", "10.5,0", "10.5,4", "10,4.5", "4.5,4.5", "4.5,10", "4,10.5", "0,10.5", "-0.5,10" }, pts);
+            Assert.Equal(new[] { "-0.5,0", "0,-0.5", "10,-0.5", "10.5,0", "10.5,4", "10,4.5", "4.5,4.5", "4.5,10", "4,10.5", "0,10.5", "-0.5,10" }, LastPoints(cad));
         }
 
         /// <summary>
@@ -242,10 +242,7 @@ namespace lorrira.Tests
             cad.AddLine(0, 3, 4, 3);
             cad.SelectAll();
             Assert.True(cad.CreateSeamAllowanceWithAreaFromSelected(0.5, false));
-            var pts = new List<string>();
-            double x = 0, y = 0;
-            for (int i = 0; cad.GetPoint(LastHandle(cad), i, ref x, ref y); i++) pts.Add(x.ToString("0.###") + "," + y.ToString("0.###"));
-            Assert.Equal(new[] { "0,0", "0,-0.5", "4,-0.5", "4.5,0", "4.5,6", "4,6.5", "0,6.5", "0,6", "4,6", "4,0" }, pts);
+            Assert.Equal(new[] { "0,0", "0,-0.5", "4,-0.5", "4.5,0", "4.5,6", "4,6.5", "0,6.5", "0,6", "4,6", "4,0" }, LastPoints(cad));
         }
 
         /// <summary>Zoom All fits the drawing into the part of the control that the scroll bars leave.</summary>
