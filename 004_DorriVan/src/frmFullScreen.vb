@@ -48,6 +48,19 @@ Public Class frmFullScreen
         CADMouseDown(x, y)
     End Sub
 
+    ''' <summary>
+    ''' Measure Distance: each segment, in the screen's units, adds to gdObjLength (zeroed when the
+    ''' tool starts), and the total shows in the status bar, where Measure Lengths shows its total.
+    ''' </summary>
+    Private Sub CADAll_MeasureDistanceSegmentLength(dist As Double) Handles CADAll.MeasureDistanceSegmentLength
+        gdObjLength = RoundNum(gdObjLength + RoundNum(dist * udtGlobal.dUnits))
+        frmMain.sbShowMeas.Caption = gdObjLength & " " & udtGlobal.sUnitsAbr
+    End Sub
+
+    Private Sub CADAll_MeasureAngleToolComplete(dAngle As Double) Handles CADAll.MeasureAngleToolComplete
+        frmMain.sbShowMeas.Caption = Format(CADAll.ToDegrees(dAngle), "##0.00") & " deg"
+    End Sub
+
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
         frmHelp.Show()
         frmHelp.BringToFront()

@@ -93,6 +93,7 @@ Module modCADCommands
                 Case UserTool.MeasureDistance
 
                     glEHandle0 = 0
+                    gdObjLength = 0
                     gActiveCAD.MeasureDistanceTool()
                     glToolID = gActiveCAD.GetCurrentToolId
 

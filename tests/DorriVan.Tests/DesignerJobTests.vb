@@ -396,4 +396,35 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
+    ' The full screen's Measure Distance shows the total of the segments measured one after the
+    ' other, and Measure Angle the angle in degrees, where Measure Lengths shows its total.
+    <Fact>
+    Public Sub FullScreen_MeasureDistanceAndAngle()
+        Install()
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              StartOnChart()
+                              udtGlobal.InterfaceStyle = 0
+                              Home("btnShirts")
+                              Click(Forms.frmDesigner.btnDraft)
+                              Application.DoEvents()
+                              Click(Forms.frmShirts.tbFullScreen)
+                              Application.DoEvents()
+                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              full.btnMeasureDistance.PerformClick()
+                              full.CADAll.SetXYPoint(0, 0)
+                              full.CADAll.SetXYPoint(3, 0)
+                              full.CADAll.SetXYPoint(3, 4)
+                              Assert.Equal("7 in", Main.sbShowMeas.Caption)
+                              full.btnMeasureAngle.PerformClick()
+                              full.CADAll.SetXYPoint(0, 0)
+                              full.CADAll.SetXYPoint(3, 0)
+                              full.CADAll.SetXYPoint(3, 3)
+                              Assert.Equal("45.00 deg", Main.sbShowMeas.Caption)
+                              full.btnDone.PerformClick()
+                              Assert.Equal("", Errors(drv))
+                          End Using
+                      End Sub)
+    End Sub
+
 End Class
