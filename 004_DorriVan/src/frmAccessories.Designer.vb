@@ -323,6 +323,7 @@ Partial Class frmAccessories
         Me.cmbPocket1.Location = New System.Drawing.Point(160, 26)
         Me.cmbPocket1.Name = "cmbPocket1"
         Me.cmbPocket1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket1.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket1)
         Me.lblPocket5.Location = New System.Drawing.Point(8, 55)
         Me.lblPocket5.Name = "lblPocket5"
@@ -331,6 +332,7 @@ Partial Class frmAccessories
         Me.cmbPocket5.Location = New System.Drawing.Point(160, 52)
         Me.cmbPocket5.Name = "cmbPocket5"
         Me.cmbPocket5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket5.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket5)
         Me.lblPktHeight1.Location = New System.Drawing.Point(8, 81)
         Me.lblPktHeight1.Name = "lblPktHeight1"
@@ -339,6 +341,7 @@ Partial Class frmAccessories
         Me.cmbPktHeight1.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktHeight1.Name = "cmbPktHeight1"
         Me.cmbPktHeight1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight1.Tag = "cmbPocketHeight"
         Me.grpPockets1.Controls.Add(Me.cmbPktHeight1)
         Me.lblPktWidth1.Location = New System.Drawing.Point(8, 107)
         Me.lblPktWidth1.Name = "lblPktWidth1"
@@ -347,6 +350,7 @@ Partial Class frmAccessories
         Me.cmbPktWidth1.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktWidth1.Name = "cmbPktWidth1"
         Me.cmbPktWidth1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth1.Tag = "cmbPocketWidth"
         Me.grpPockets1.Controls.Add(Me.cmbPktWidth1)
         Me.lblPktHeight5.Location = New System.Drawing.Point(8, 133)
         Me.lblPktHeight5.Name = "lblPktHeight5"
@@ -355,6 +359,7 @@ Partial Class frmAccessories
         Me.cmbPktHeight5.Location = New System.Drawing.Point(160, 130)
         Me.cmbPktHeight5.Name = "cmbPktHeight5"
         Me.cmbPktHeight5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight5.Tag = "cmbPocketHeight"
         Me.grpPockets1.Controls.Add(Me.cmbPktHeight5)
         Me.lblPktWidth5.Location = New System.Drawing.Point(8, 159)
         Me.lblPktWidth5.Name = "lblPktWidth5"
@@ -363,6 +368,7 @@ Partial Class frmAccessories
         Me.cmbPktWidth5.Location = New System.Drawing.Point(160, 156)
         Me.cmbPktWidth5.Name = "cmbPktWidth5"
         Me.cmbPktWidth5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth5.Tag = "cmbPocketWidth"
         Me.grpPockets1.Controls.Add(Me.cmbPktWidth5)
         Me.grpPockets1.Name = "grpPockets1"
         Me.grpPockets1.Size = New System.Drawing.Size(284, 188)

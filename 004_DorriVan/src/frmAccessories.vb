@@ -28,7 +28,9 @@ Public Class frmAccessories
         Handles cmbLength.EditValueChanged, cmbWidth.EditValueChanged, cmbDepth.EditValueChanged, _
         cmbHeight.EditValueChanged, cmbDiameter.EditValueChanged, _
         cmbCircum.EditValueChanged, cmbOpenHeight.EditValueChanged, _
-        cmbOpenWidth.EditValueChanged, cmbSeams.EditValueChanged
+        cmbOpenWidth.EditValueChanged, cmbSeams.EditValueChanged, _
+        cmbPocket1.EditValueChanged, cmbPocket5.EditValueChanged, cmbPktWidth1.EditValueChanged, cmbPktWidth5.EditValueChanged, _
+        cmbPktHeight1.EditValueChanged, cmbPktHeight5.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

@@ -1791,6 +1791,7 @@ Partial Class frmJackets
         Me.cmbPocket1.Location = New System.Drawing.Point(160, 130)
         Me.cmbPocket1.Name = "cmbPocket1"
         Me.cmbPocket1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket1.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket1)
         Me.lblPocket2.Location = New System.Drawing.Point(8, 159)
         Me.lblPocket2.Name = "lblPocket2"
@@ -1799,6 +1800,7 @@ Partial Class frmJackets
         Me.cmbPocket2.Location = New System.Drawing.Point(160, 156)
         Me.cmbPocket2.Name = "cmbPocket2"
         Me.cmbPocket2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket2.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket2)
         Me.lblPocket3.Location = New System.Drawing.Point(8, 185)
         Me.lblPocket3.Name = "lblPocket3"
@@ -1807,6 +1809,7 @@ Partial Class frmJackets
         Me.cmbPocket3.Location = New System.Drawing.Point(160, 182)
         Me.cmbPocket3.Name = "cmbPocket3"
         Me.cmbPocket3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket3.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket3)
         Me.lblPocket4.Location = New System.Drawing.Point(8, 211)
         Me.lblPocket4.Name = "lblPocket4"
@@ -1815,6 +1818,7 @@ Partial Class frmJackets
         Me.cmbPocket4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPocket4.Name = "cmbPocket4"
         Me.cmbPocket4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket4.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket4)
         Me.lblPocket5.Location = New System.Drawing.Point(8, 237)
         Me.lblPocket5.Name = "lblPocket5"
@@ -1823,6 +1827,7 @@ Partial Class frmJackets
         Me.cmbPocket5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPocket5.Name = "cmbPocket5"
         Me.cmbPocket5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket5.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket5)
         Me.lblPocket6.Location = New System.Drawing.Point(8, 263)
         Me.lblPocket6.Name = "lblPocket6"
@@ -1831,6 +1836,7 @@ Partial Class frmJackets
         Me.cmbPocket6.Location = New System.Drawing.Point(160, 260)
         Me.cmbPocket6.Name = "cmbPocket6"
         Me.cmbPocket6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket6.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket6)
         Me.lblPocket7.Location = New System.Drawing.Point(8, 289)
         Me.lblPocket7.Name = "lblPocket7"
@@ -1839,6 +1845,7 @@ Partial Class frmJackets
         Me.cmbPocket7.Location = New System.Drawing.Point(160, 286)
         Me.cmbPocket7.Name = "cmbPocket7"
         Me.cmbPocket7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket7.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket7)
         Me.lblPocket8.Location = New System.Drawing.Point(8, 315)
         Me.lblPocket8.Name = "lblPocket8"
@@ -1847,6 +1854,7 @@ Partial Class frmJackets
         Me.cmbPocket8.Location = New System.Drawing.Point(160, 312)
         Me.cmbPocket8.Name = "cmbPocket8"
         Me.cmbPocket8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket8.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket8)
         Me.grpPockets1.Name = "grpPockets1"
         Me.grpPockets1.Size = New System.Drawing.Size(284, 344)
@@ -1859,6 +1867,7 @@ Partial Class frmJackets
         Me.cmbPktWidth1.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth1.Name = "cmbPktWidth1"
         Me.cmbPktWidth1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth1.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth1)
         Me.lblPktHeight1.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight1.Name = "lblPktHeight1"
@@ -1867,6 +1876,7 @@ Partial Class frmJackets
         Me.cmbPktHeight1.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight1.Name = "cmbPktHeight1"
         Me.cmbPktHeight1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight1.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight1)
         Me.lblPktWidth2.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth2.Name = "lblPktWidth2"
@@ -1875,6 +1885,7 @@ Partial Class frmJackets
         Me.cmbPktWidth2.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth2.Name = "cmbPktWidth2"
         Me.cmbPktWidth2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth2.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth2)
         Me.lblPktHeight2.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight2.Name = "lblPktHeight2"
@@ -1883,6 +1894,7 @@ Partial Class frmJackets
         Me.cmbPktHeight2.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight2.Name = "cmbPktHeight2"
         Me.cmbPktHeight2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight2.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight2)
         Me.lblPktWidth3.Location = New System.Drawing.Point(8, 133)
         Me.lblPktWidth3.Name = "lblPktWidth3"
@@ -1891,6 +1903,7 @@ Partial Class frmJackets
         Me.cmbPktWidth3.Location = New System.Drawing.Point(160, 130)
         Me.cmbPktWidth3.Name = "cmbPktWidth3"
         Me.cmbPktWidth3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth3.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth3)
         Me.lblPktHeight3.Location = New System.Drawing.Point(8, 159)
         Me.lblPktHeight3.Name = "lblPktHeight3"
@@ -1899,6 +1912,7 @@ Partial Class frmJackets
         Me.cmbPktHeight3.Location = New System.Drawing.Point(160, 156)
         Me.cmbPktHeight3.Name = "cmbPktHeight3"
         Me.cmbPktHeight3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight3.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight3)
         Me.lblPktWidth4.Location = New System.Drawing.Point(8, 185)
         Me.lblPktWidth4.Name = "lblPktWidth4"
@@ -1907,6 +1921,7 @@ Partial Class frmJackets
         Me.cmbPktWidth4.Location = New System.Drawing.Point(160, 182)
         Me.cmbPktWidth4.Name = "cmbPktWidth4"
         Me.cmbPktWidth4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth4.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth4)
         Me.lblPktHeight4.Location = New System.Drawing.Point(8, 211)
         Me.lblPktHeight4.Name = "lblPktHeight4"
@@ -1915,6 +1930,7 @@ Partial Class frmJackets
         Me.cmbPktHeight4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPktHeight4.Name = "cmbPktHeight4"
         Me.cmbPktHeight4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight4.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight4)
         Me.lblPktWidth5.Location = New System.Drawing.Point(8, 237)
         Me.lblPktWidth5.Name = "lblPktWidth5"
@@ -1923,6 +1939,7 @@ Partial Class frmJackets
         Me.cmbPktWidth5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPktWidth5.Name = "cmbPktWidth5"
         Me.cmbPktWidth5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth5.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth5)
         Me.lblPktHeight5.Location = New System.Drawing.Point(8, 263)
         Me.lblPktHeight5.Name = "lblPktHeight5"
@@ -1931,6 +1948,7 @@ Partial Class frmJackets
         Me.cmbPktHeight5.Location = New System.Drawing.Point(160, 260)
         Me.cmbPktHeight5.Name = "cmbPktHeight5"
         Me.cmbPktHeight5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight5.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight5)
         Me.lblPktWidth6.Location = New System.Drawing.Point(8, 289)
         Me.lblPktWidth6.Name = "lblPktWidth6"
@@ -1939,6 +1957,7 @@ Partial Class frmJackets
         Me.cmbPktWidth6.Location = New System.Drawing.Point(160, 286)
         Me.cmbPktWidth6.Name = "cmbPktWidth6"
         Me.cmbPktWidth6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth6.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth6)
         Me.lblPktHeight6.Location = New System.Drawing.Point(8, 315)
         Me.lblPktHeight6.Name = "lblPktHeight6"
@@ -1947,6 +1966,7 @@ Partial Class frmJackets
         Me.cmbPktHeight6.Location = New System.Drawing.Point(160, 312)
         Me.cmbPktHeight6.Name = "cmbPktHeight6"
         Me.cmbPktHeight6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight6.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight6)
         Me.grpPockets2.Name = "grpPockets2"
         Me.grpPockets2.Size = New System.Drawing.Size(284, 344)
@@ -1959,6 +1979,7 @@ Partial Class frmJackets
         Me.cmbPktWidth7.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth7.Name = "cmbPktWidth7"
         Me.cmbPktWidth7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth7.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth7)
         Me.lblPktHeight7.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight7.Name = "lblPktHeight7"
@@ -1967,6 +1988,7 @@ Partial Class frmJackets
         Me.cmbPktHeight7.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight7.Name = "cmbPktHeight7"
         Me.cmbPktHeight7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight7.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight7)
         Me.lblPktWidth8.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth8.Name = "lblPktWidth8"
@@ -1975,6 +1997,7 @@ Partial Class frmJackets
         Me.cmbPktWidth8.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth8.Name = "cmbPktWidth8"
         Me.cmbPktWidth8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth8.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth8)
         Me.lblPktHeight8.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight8.Name = "lblPktHeight8"
@@ -1983,6 +2006,7 @@ Partial Class frmJackets
         Me.cmbPktHeight8.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight8.Name = "cmbPktHeight8"
         Me.cmbPktHeight8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight8.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight8)
         Me.grpPockets3.Name = "grpPockets3"
         Me.grpPockets3.Size = New System.Drawing.Size(284, 136)

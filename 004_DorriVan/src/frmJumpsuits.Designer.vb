@@ -1802,6 +1802,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket1.Location = New System.Drawing.Point(160, 130)
         Me.cmbPocket1.Name = "cmbPocket1"
         Me.cmbPocket1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket1.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket1)
         Me.lblPocket2.Location = New System.Drawing.Point(8, 159)
         Me.lblPocket2.Name = "lblPocket2"
@@ -1810,6 +1811,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket2.Location = New System.Drawing.Point(160, 156)
         Me.cmbPocket2.Name = "cmbPocket2"
         Me.cmbPocket2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket2.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket2)
         Me.lblPocket3.Location = New System.Drawing.Point(8, 185)
         Me.lblPocket3.Name = "lblPocket3"
@@ -1818,6 +1820,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket3.Location = New System.Drawing.Point(160, 182)
         Me.cmbPocket3.Name = "cmbPocket3"
         Me.cmbPocket3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket3.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket3)
         Me.lblPocket4.Location = New System.Drawing.Point(8, 211)
         Me.lblPocket4.Name = "lblPocket4"
@@ -1826,6 +1829,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPocket4.Name = "cmbPocket4"
         Me.cmbPocket4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket4.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket4)
         Me.lblPocket5.Location = New System.Drawing.Point(8, 237)
         Me.lblPocket5.Name = "lblPocket5"
@@ -1834,6 +1838,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPocket5.Name = "cmbPocket5"
         Me.cmbPocket5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket5.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket5)
         Me.lblPocket6.Location = New System.Drawing.Point(8, 263)
         Me.lblPocket6.Name = "lblPocket6"
@@ -1842,6 +1847,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket6.Location = New System.Drawing.Point(160, 260)
         Me.cmbPocket6.Name = "cmbPocket6"
         Me.cmbPocket6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket6.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket6)
         Me.lblPocket7.Location = New System.Drawing.Point(8, 289)
         Me.lblPocket7.Name = "lblPocket7"
@@ -1850,6 +1856,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket7.Location = New System.Drawing.Point(160, 286)
         Me.cmbPocket7.Name = "cmbPocket7"
         Me.cmbPocket7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket7.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket7)
         Me.lblPocket8.Location = New System.Drawing.Point(8, 315)
         Me.lblPocket8.Name = "lblPocket8"
@@ -1858,6 +1865,7 @@ Partial Class frmJumpsuits
         Me.cmbPocket8.Location = New System.Drawing.Point(160, 312)
         Me.cmbPocket8.Name = "cmbPocket8"
         Me.cmbPocket8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket8.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket8)
         Me.grpPockets1.Name = "grpPockets1"
         Me.grpPockets1.Size = New System.Drawing.Size(284, 344)
@@ -1870,6 +1878,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth1.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth1.Name = "cmbPktWidth1"
         Me.cmbPktWidth1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth1.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth1)
         Me.lblPktHeight1.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight1.Name = "lblPktHeight1"
@@ -1878,6 +1887,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight1.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight1.Name = "cmbPktHeight1"
         Me.cmbPktHeight1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight1.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight1)
         Me.lblPktWidth2.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth2.Name = "lblPktWidth2"
@@ -1886,6 +1896,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth2.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth2.Name = "cmbPktWidth2"
         Me.cmbPktWidth2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth2.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth2)
         Me.lblPktHeight2.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight2.Name = "lblPktHeight2"
@@ -1894,6 +1905,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight2.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight2.Name = "cmbPktHeight2"
         Me.cmbPktHeight2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight2.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight2)
         Me.lblPktWidth3.Location = New System.Drawing.Point(8, 133)
         Me.lblPktWidth3.Name = "lblPktWidth3"
@@ -1902,6 +1914,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth3.Location = New System.Drawing.Point(160, 130)
         Me.cmbPktWidth3.Name = "cmbPktWidth3"
         Me.cmbPktWidth3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth3.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth3)
         Me.lblPktHeight3.Location = New System.Drawing.Point(8, 159)
         Me.lblPktHeight3.Name = "lblPktHeight3"
@@ -1910,6 +1923,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight3.Location = New System.Drawing.Point(160, 156)
         Me.cmbPktHeight3.Name = "cmbPktHeight3"
         Me.cmbPktHeight3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight3.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight3)
         Me.lblPktWidth4.Location = New System.Drawing.Point(8, 185)
         Me.lblPktWidth4.Name = "lblPktWidth4"
@@ -1918,6 +1932,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth4.Location = New System.Drawing.Point(160, 182)
         Me.cmbPktWidth4.Name = "cmbPktWidth4"
         Me.cmbPktWidth4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth4.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth4)
         Me.lblPktHeight4.Location = New System.Drawing.Point(8, 211)
         Me.lblPktHeight4.Name = "lblPktHeight4"
@@ -1926,6 +1941,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPktHeight4.Name = "cmbPktHeight4"
         Me.cmbPktHeight4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight4.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight4)
         Me.lblPktWidth5.Location = New System.Drawing.Point(8, 237)
         Me.lblPktWidth5.Name = "lblPktWidth5"
@@ -1934,6 +1950,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPktWidth5.Name = "cmbPktWidth5"
         Me.cmbPktWidth5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth5.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth5)
         Me.lblPktHeight5.Location = New System.Drawing.Point(8, 263)
         Me.lblPktHeight5.Name = "lblPktHeight5"
@@ -1942,6 +1959,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight5.Location = New System.Drawing.Point(160, 260)
         Me.cmbPktHeight5.Name = "cmbPktHeight5"
         Me.cmbPktHeight5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight5.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight5)
         Me.lblPktWidth6.Location = New System.Drawing.Point(8, 289)
         Me.lblPktWidth6.Name = "lblPktWidth6"
@@ -1950,6 +1968,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth6.Location = New System.Drawing.Point(160, 286)
         Me.cmbPktWidth6.Name = "cmbPktWidth6"
         Me.cmbPktWidth6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth6.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth6)
         Me.lblPktHeight6.Location = New System.Drawing.Point(8, 315)
         Me.lblPktHeight6.Name = "lblPktHeight6"
@@ -1958,6 +1977,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight6.Location = New System.Drawing.Point(160, 312)
         Me.cmbPktHeight6.Name = "cmbPktHeight6"
         Me.cmbPktHeight6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight6.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight6)
         Me.grpPockets2.Name = "grpPockets2"
         Me.grpPockets2.Size = New System.Drawing.Size(284, 344)
@@ -1970,6 +1990,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth7.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth7.Name = "cmbPktWidth7"
         Me.cmbPktWidth7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth7.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth7)
         Me.lblPktHeight7.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight7.Name = "lblPktHeight7"
@@ -1978,6 +1999,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight7.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight7.Name = "cmbPktHeight7"
         Me.cmbPktHeight7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight7.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight7)
         Me.lblPktWidth8.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth8.Name = "lblPktWidth8"
@@ -1986,6 +2008,7 @@ Partial Class frmJumpsuits
         Me.cmbPktWidth8.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth8.Name = "cmbPktWidth8"
         Me.cmbPktWidth8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth8.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth8)
         Me.lblPktHeight8.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight8.Name = "lblPktHeight8"
@@ -1994,6 +2017,7 @@ Partial Class frmJumpsuits
         Me.cmbPktHeight8.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight8.Name = "cmbPktHeight8"
         Me.cmbPktHeight8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight8.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight8)
         Me.grpPockets3.Name = "grpPockets3"
         Me.grpPockets3.Size = New System.Drawing.Size(284, 136)

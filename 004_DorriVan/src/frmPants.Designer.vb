@@ -923,6 +923,7 @@ Partial Class frmPants
         Me.cmbPocket1.Location = New System.Drawing.Point(160, 130)
         Me.cmbPocket1.Name = "cmbPocket1"
         Me.cmbPocket1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket1.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket1)
         Me.lblPocket2.Location = New System.Drawing.Point(8, 159)
         Me.lblPocket2.Name = "lblPocket2"
@@ -931,6 +932,7 @@ Partial Class frmPants
         Me.cmbPocket2.Location = New System.Drawing.Point(160, 156)
         Me.cmbPocket2.Name = "cmbPocket2"
         Me.cmbPocket2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket2.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket2)
         Me.lblPocket3.Location = New System.Drawing.Point(8, 185)
         Me.lblPocket3.Name = "lblPocket3"
@@ -939,6 +941,7 @@ Partial Class frmPants
         Me.cmbPocket3.Location = New System.Drawing.Point(160, 182)
         Me.cmbPocket3.Name = "cmbPocket3"
         Me.cmbPocket3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket3.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket3)
         Me.lblPocket4.Location = New System.Drawing.Point(8, 211)
         Me.lblPocket4.Name = "lblPocket4"
@@ -947,6 +950,7 @@ Partial Class frmPants
         Me.cmbPocket4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPocket4.Name = "cmbPocket4"
         Me.cmbPocket4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket4.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket4)
         Me.lblPocket5.Location = New System.Drawing.Point(8, 237)
         Me.lblPocket5.Name = "lblPocket5"
@@ -955,6 +959,7 @@ Partial Class frmPants
         Me.cmbPocket5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPocket5.Name = "cmbPocket5"
         Me.cmbPocket5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket5.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket5)
         Me.lblPocket6.Location = New System.Drawing.Point(8, 263)
         Me.lblPocket6.Name = "lblPocket6"
@@ -963,6 +968,7 @@ Partial Class frmPants
         Me.cmbPocket6.Location = New System.Drawing.Point(160, 260)
         Me.cmbPocket6.Name = "cmbPocket6"
         Me.cmbPocket6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket6.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket6)
         Me.lblPocket7.Location = New System.Drawing.Point(8, 289)
         Me.lblPocket7.Name = "lblPocket7"
@@ -971,6 +977,7 @@ Partial Class frmPants
         Me.cmbPocket7.Location = New System.Drawing.Point(160, 286)
         Me.cmbPocket7.Name = "cmbPocket7"
         Me.cmbPocket7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket7.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket7)
         Me.lblPocket8.Location = New System.Drawing.Point(8, 315)
         Me.lblPocket8.Name = "lblPocket8"
@@ -979,6 +986,7 @@ Partial Class frmPants
         Me.cmbPocket8.Location = New System.Drawing.Point(160, 312)
         Me.cmbPocket8.Name = "cmbPocket8"
         Me.cmbPocket8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPocket8.Tag = "cmbPocket"
         Me.grpPockets1.Controls.Add(Me.cmbPocket8)
         Me.grpPockets1.Name = "grpPockets1"
         Me.grpPockets1.Size = New System.Drawing.Size(284, 344)
@@ -991,6 +999,7 @@ Partial Class frmPants
         Me.cmbPktWidth1.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth1.Name = "cmbPktWidth1"
         Me.cmbPktWidth1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth1.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth1)
         Me.lblPktHeight1.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight1.Name = "lblPktHeight1"
@@ -999,6 +1008,7 @@ Partial Class frmPants
         Me.cmbPktHeight1.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight1.Name = "cmbPktHeight1"
         Me.cmbPktHeight1.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight1.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight1)
         Me.lblPktWidth2.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth2.Name = "lblPktWidth2"
@@ -1007,6 +1017,7 @@ Partial Class frmPants
         Me.cmbPktWidth2.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth2.Name = "cmbPktWidth2"
         Me.cmbPktWidth2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth2.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth2)
         Me.lblPktHeight2.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight2.Name = "lblPktHeight2"
@@ -1015,6 +1026,7 @@ Partial Class frmPants
         Me.cmbPktHeight2.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight2.Name = "cmbPktHeight2"
         Me.cmbPktHeight2.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight2.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight2)
         Me.lblPktWidth3.Location = New System.Drawing.Point(8, 133)
         Me.lblPktWidth3.Name = "lblPktWidth3"
@@ -1023,6 +1035,7 @@ Partial Class frmPants
         Me.cmbPktWidth3.Location = New System.Drawing.Point(160, 130)
         Me.cmbPktWidth3.Name = "cmbPktWidth3"
         Me.cmbPktWidth3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth3.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth3)
         Me.lblPktHeight3.Location = New System.Drawing.Point(8, 159)
         Me.lblPktHeight3.Name = "lblPktHeight3"
@@ -1031,6 +1044,7 @@ Partial Class frmPants
         Me.cmbPktHeight3.Location = New System.Drawing.Point(160, 156)
         Me.cmbPktHeight3.Name = "cmbPktHeight3"
         Me.cmbPktHeight3.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight3.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight3)
         Me.lblPktWidth4.Location = New System.Drawing.Point(8, 185)
         Me.lblPktWidth4.Name = "lblPktWidth4"
@@ -1039,6 +1053,7 @@ Partial Class frmPants
         Me.cmbPktWidth4.Location = New System.Drawing.Point(160, 182)
         Me.cmbPktWidth4.Name = "cmbPktWidth4"
         Me.cmbPktWidth4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth4.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth4)
         Me.lblPktHeight4.Location = New System.Drawing.Point(8, 211)
         Me.lblPktHeight4.Name = "lblPktHeight4"
@@ -1047,6 +1062,7 @@ Partial Class frmPants
         Me.cmbPktHeight4.Location = New System.Drawing.Point(160, 208)
         Me.cmbPktHeight4.Name = "cmbPktHeight4"
         Me.cmbPktHeight4.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight4.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight4)
         Me.lblPktWidth5.Location = New System.Drawing.Point(8, 237)
         Me.lblPktWidth5.Name = "lblPktWidth5"
@@ -1055,6 +1071,7 @@ Partial Class frmPants
         Me.cmbPktWidth5.Location = New System.Drawing.Point(160, 234)
         Me.cmbPktWidth5.Name = "cmbPktWidth5"
         Me.cmbPktWidth5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth5.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth5)
         Me.lblPktHeight5.Location = New System.Drawing.Point(8, 263)
         Me.lblPktHeight5.Name = "lblPktHeight5"
@@ -1063,6 +1080,7 @@ Partial Class frmPants
         Me.cmbPktHeight5.Location = New System.Drawing.Point(160, 260)
         Me.cmbPktHeight5.Name = "cmbPktHeight5"
         Me.cmbPktHeight5.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight5.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight5)
         Me.lblPktWidth6.Location = New System.Drawing.Point(8, 289)
         Me.lblPktWidth6.Name = "lblPktWidth6"
@@ -1071,6 +1089,7 @@ Partial Class frmPants
         Me.cmbPktWidth6.Location = New System.Drawing.Point(160, 286)
         Me.cmbPktWidth6.Name = "cmbPktWidth6"
         Me.cmbPktWidth6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth6.Tag = "cmbPocketWidth"
         Me.grpPockets2.Controls.Add(Me.cmbPktWidth6)
         Me.lblPktHeight6.Location = New System.Drawing.Point(8, 315)
         Me.lblPktHeight6.Name = "lblPktHeight6"
@@ -1079,6 +1098,7 @@ Partial Class frmPants
         Me.cmbPktHeight6.Location = New System.Drawing.Point(160, 312)
         Me.cmbPktHeight6.Name = "cmbPktHeight6"
         Me.cmbPktHeight6.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight6.Tag = "cmbPocketHeight"
         Me.grpPockets2.Controls.Add(Me.cmbPktHeight6)
         Me.grpPockets2.Name = "grpPockets2"
         Me.grpPockets2.Size = New System.Drawing.Size(284, 344)
@@ -1091,6 +1111,7 @@ Partial Class frmPants
         Me.cmbPktWidth7.Location = New System.Drawing.Point(160, 26)
         Me.cmbPktWidth7.Name = "cmbPktWidth7"
         Me.cmbPktWidth7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth7.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth7)
         Me.lblPktHeight7.Location = New System.Drawing.Point(8, 55)
         Me.lblPktHeight7.Name = "lblPktHeight7"
@@ -1099,6 +1120,7 @@ Partial Class frmPants
         Me.cmbPktHeight7.Location = New System.Drawing.Point(160, 52)
         Me.cmbPktHeight7.Name = "cmbPktHeight7"
         Me.cmbPktHeight7.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight7.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight7)
         Me.lblPktWidth8.Location = New System.Drawing.Point(8, 81)
         Me.lblPktWidth8.Name = "lblPktWidth8"
@@ -1107,6 +1129,7 @@ Partial Class frmPants
         Me.cmbPktWidth8.Location = New System.Drawing.Point(160, 78)
         Me.cmbPktWidth8.Name = "cmbPktWidth8"
         Me.cmbPktWidth8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktWidth8.Tag = "cmbPocketWidth"
         Me.grpPockets3.Controls.Add(Me.cmbPktWidth8)
         Me.lblPktHeight8.Location = New System.Drawing.Point(8, 107)
         Me.lblPktHeight8.Name = "lblPktHeight8"
@@ -1115,6 +1138,7 @@ Partial Class frmPants
         Me.cmbPktHeight8.Location = New System.Drawing.Point(160, 104)
         Me.cmbPktHeight8.Name = "cmbPktHeight8"
         Me.cmbPktHeight8.Size = New System.Drawing.Size(110, 20)
+        Me.cmbPktHeight8.Tag = "cmbPocketHeight"
         Me.grpPockets3.Controls.Add(Me.cmbPktHeight8)
         Me.grpPockets3.Name = "grpPockets3"
         Me.grpPockets3.Size = New System.Drawing.Size(284, 136)

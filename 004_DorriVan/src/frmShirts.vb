@@ -70,7 +70,13 @@ Public Class frmShirts
         cmbCbExtension.EditValueChanged, cmbFlare.EditValueChanged, _
         cmbChestEase.EditValueChanged, cmbWaistEase.EditValueChanged, _
         cmbHipEase.EditValueChanged, cmbFacings.EditValueChanged, _
-        cmbHem.EditValueChanged, cmbSeams.EditValueChanged
+        cmbHem.EditValueChanged, cmbSeams.EditValueChanged, _
+        cmbPocket1.EditValueChanged, cmbPocket2.EditValueChanged, cmbPocket3.EditValueChanged, cmbPocket4.EditValueChanged, _
+        cmbPocket5.EditValueChanged, cmbPocket6.EditValueChanged, cmbPocket7.EditValueChanged, cmbPocket8.EditValueChanged, _
+        cmbPktWidth1.EditValueChanged, cmbPktWidth2.EditValueChanged, cmbPktWidth3.EditValueChanged, cmbPktWidth4.EditValueChanged, _
+        cmbPktWidth5.EditValueChanged, cmbPktWidth6.EditValueChanged, cmbPktWidth7.EditValueChanged, cmbPktWidth8.EditValueChanged, _
+        cmbPktHeight1.EditValueChanged, cmbPktHeight2.EditValueChanged, cmbPktHeight3.EditValueChanged, cmbPktHeight4.EditValueChanged, _
+        cmbPktHeight5.EditValueChanged, cmbPktHeight6.EditValueChanged, cmbPktHeight7.EditValueChanged, cmbPktHeight8.EditValueChanged
 
         frmSlopers.SettingComboChanged(DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit), True)
     End Sub

@@ -106,12 +106,14 @@ Public Class frmSlopers
     ''' is named in Tag by the shared combo it is bound to (modControlArrays). The Load*ComboBoxes routines show
     ''' each setting times udtGlobal.dUnits, so the value is divided by it; angles are shown as they are, the seam
     ''' allowance in centimetres as ConvertINCM lists it (ConvertCMIN turns it back).
+    ''' A pocket or flap list (cmbPocket(N), N its index in the array) stores its pick's index and text in
+    ''' udtStyle.PocketN and udtStyleText.PocketN, its width and height lists udtSetting.PktWidthN and PktHeightN.
     ''' Values those routines set while the combo has no focus are not applied again. The defaults screen
     ''' stores without drafting (bRedraft False).
     ''' </summary>
     Friend Shared Sub SettingComboChanged(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit, ByVal bRedraft As Boolean)
         Dim dValue As Double
-        If bApplying OrElse Not cmb.Focused OrElse Not Double.TryParse(cmb.Text, dValue) Then Exit Sub
+        If bApplying OrElse Not cmb.Focused OrElse Not (Double.TryParse(cmb.Text, dValue) OrElse CStr(cmb.Tag) = "cmbPocket") Then Exit Sub
         bApplying = True
         Try
             Dim dInches As Double = If(udtGlobal.dUnits = 0, dValue, dValue / udtGlobal.dUnits)
@@ -187,6 +189,12 @@ Public Class frmSlopers
                 Case "cmbPktDepth" : udtSetting.PktDepth = dInches
                 Case "cmbPktOpen" : udtSetting.PktOpen = dInches
                 Case "cmbPleatWidth" : udtSetting.PleatWidth = dInches
+                Case "cmbPocket" : SetStyleChoice("Pocket" & Array.IndexOf(cmbPocket, cmb), Math.Max(cmb.SelectedIndex, 0), cmb.Text)
+                Case "cmbPocketHeight", "cmbPocketWidth"
+                    Dim o As ValueType = udtSetting
+                    GetType(NewStyleSetting).GetField(If(CStr(cmb.Tag) = "cmbPocketWidth", "PktWidth" & Array.IndexOf(cmbPocketWidth, cmb),
+                        "PktHeight" & Array.IndexOf(cmbPocketHeight, cmb)), BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(o, dInches)
+                    udtSetting = CType(o, NewStyleSetting)
                 Case "cmbRaiseWaist" : udtSetting.RaiseWaist = dInches
                 Case "cmbRuffleWidth" : udtSetting.RuffleWidth = dInches
                 Case "cmbSeams" : udtSetting.SeamAll = If(udtGlobal.iUnits = giCENT, ConvertCMIN(dValue), dValue)

@@ -404,7 +404,10 @@ Partial Module modCommonComboBoxes
       Next
 
       ' Text is set after the Select for both unit branches, always through dUnits and RoundUnits,
-      ' unlike the collar lists, which show the raw value for units 0.
+      ' unlike the collar lists, which show the raw value for units 0. Each list shows its pocket's
+      ' own size (PktHeight1 to PktHeight8, PktWidth1 to PktWidth8), the size DrawPocket draws.
+      Dim adHeight() As Double = {0, udtSetting.PktHeight1, udtSetting.PktHeight2, udtSetting.PktHeight3, udtSetting.PktHeight4, udtSetting.PktHeight5, udtSetting.PktHeight6, udtSetting.PktHeight7, udtSetting.PktHeight8}
+      Dim adWidth() As Double = {0, udtSetting.PktWidth1, udtSetting.PktWidth2, udtSetting.PktWidth3, udtSetting.PktWidth4, udtSetting.PktWidth5, udtSetting.PktWidth6, udtSetting.PktWidth7, udtSetting.PktWidth8}
       For i = 1 To 4
         Select Case udtGlobal.iUnits
           Case Is = 0
@@ -422,11 +425,10 @@ Partial Module modCommonComboBoxes
               iVal += 0.6
             Loop
         End Select
-        cmbPocketHeight(i).Text = Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-        cmbPocketWidth(i).Text = Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbPocketHeight(i).Text = Math.Round(adHeight(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbPocketWidth(i).Text = Math.Round(adWidth(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
       Next
-      ' Flap lists start at 2 with coarser steps than pocket lists, and take their text from the
-      ' flap settings rather than the pocket ones.
+      ' Flap lists start at 2 with coarser steps than pocket lists.
       For i = 5 To 8
         Select Case udtGlobal.iUnits
           Case Is = 0
@@ -444,8 +446,8 @@ Partial Module modCommonComboBoxes
               iVal += 1.3
             Loop
         End Select
-        cmbPocketHeight(i).Text = Math.Round(udtSetting.UFLapHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-        cmbPocketWidth(i).Text = Math.Round(udtSetting.UFlapWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbPocketHeight(i).Text = Math.Round(adHeight(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbPocketWidth(i).Text = Math.Round(adWidth(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
       Next
 
       Select Case udtGlobal.iUnits

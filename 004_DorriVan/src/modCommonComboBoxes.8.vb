@@ -424,11 +424,11 @@ Partial Module modCommonComboBoxes
         ' Unlike the accessory lists, pocket text is scaled by dUnits and rounded in both unit
         ' modes.
         cmbPocketHeight(PocketNum.Upper).Text = _
-         Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).
+         Math.Round(udtSetting.PktHeight1 * udtGlobal.dUnits, udtGlobal.RoundUnits).
          ToString
 
         cmbPocketWidth(PocketNum.Upper).Text = _
-         Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).
+         Math.Round(udtSetting.PktWidth1 * udtGlobal.dUnits, udtGlobal.RoundUnits).
          ToString
 
         'Flap
@@ -461,14 +461,14 @@ Partial Module modCommonComboBoxes
 
         End Select
 
-        ' Flap sizes come from UFLapHeight and UFlapWidth, kept apart from the upper pocket
+        ' Flap sizes come from PktHeight5 and PktWidth5, kept apart from the upper pocket
         ' values.
         cmbPocketHeight(PocketNum.Flap).Text = _
-         Math.Round(udtSetting.UFLapHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).
+         Math.Round(udtSetting.PktHeight5 * udtGlobal.dUnits, udtGlobal.RoundUnits).
          ToString
 
         cmbPocketWidth(PocketNum.Flap).Text = _
-         Math.Round(udtSetting.UFlapWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).
+         Math.Round(udtSetting.PktWidth5 * udtGlobal.dUnits, udtGlobal.RoundUnits).
          ToString
 
     End Sub

@@ -734,13 +734,15 @@ Module modDrawGarments
     ''' <summary>
     ''' Every chosen pocket of the style (Pocket1 to Pocket8 with their PktWidth/PktHeight) as a
     ''' patch pocket on its own layer (151 to 158), side by side, with the turned-down facing
-    ''' marked; style 2 rounds the lower corners and style 3 points the bottom. The integrated
+    ''' marked; by the pick's text, Round rounds the lower corners and Pointed, Vee Patch, Chevron
+    ''' and Triangle point the bottom. The integrated
     ''' lower pocket (LPocket) is a pocket bag LPocketWidth by LPocketHeight plus BagDepth on 159.
     ''' Drawn for the print layout (CADPocket), each piece is made a block, as the other components
     ''' are, so that the layout's NonOverlapSymbols moves it clear of the others.
     ''' </summary>
     Friend Sub DrawPocket()
         Dim aiStyle() As Integer = {udtStyle.Pocket1, udtStyle.Pocket2, udtStyle.Pocket3, udtStyle.Pocket4, udtStyle.Pocket5, udtStyle.Pocket6, udtStyle.Pocket7, udtStyle.Pocket8}
+        Dim asStyle() As String = {udtStyleText.Pocket1, udtStyleText.Pocket2, udtStyleText.Pocket3, udtStyleText.Pocket4, udtStyleText.Pocket5, udtStyleText.Pocket6, udtStyleText.Pocket7, udtStyleText.Pocket8}
         Dim adWidth() As Double = {udtSetting.PktWidth1, udtSetting.PktWidth2, udtSetting.PktWidth3, udtSetting.PktWidth4, udtSetting.PktWidth5, udtSetting.PktWidth6, udtSetting.PktWidth7, udtSetting.PktWidth8}
         Dim adHeight() As Double = {udtSetting.PktHeight1, udtSetting.PktHeight2, udtSetting.PktHeight3, udtSetting.PktHeight4, udtSetting.PktHeight5, udtSetting.PktHeight6, udtSetting.PktHeight7, udtSetting.PktHeight8}
         Dim dX As Double, i As Integer
@@ -749,12 +751,12 @@ Module modDrawGarments
             gActiveCAD.ClearDrawing()
             For i = 0 To 7
                 If aiStyle(i) > 0 Then
-                    DrawPatchPocket(151 + i, dX, adWidth(i), adHeight(i), aiStyle(i), "Pocket " & (i + 1).ToString)
+                    DrawPatchPocket(151 + i, dX, adWidth(i), adHeight(i), asStyle(i), "Pocket " & (i + 1).ToString)
                     dX = dX - adWidth(i) - 3
                 End If
             Next
             If udtStyle.LPocket > 0 Then
-                DrawPatchPocket(159, dX, udtSetting.LPocketWidth, udtSetting.LPocketHeight + udtSetting.BagDepth, 1, "Pocket Bag")
+                DrawPatchPocket(159, dX, udtSetting.LPocketWidth, udtSetting.LPocketHeight + udtSetting.BagDepth, "Patch", "Pocket Bag")
             End If
             If gActiveCAD Is CADPocket Then CreateBlocks(gActiveCAD)
         Catch ex As Exception
@@ -762,7 +764,7 @@ Module modDrawGarments
         End Try
     End Sub
 
-    Private Sub DrawPatchPocket(ByVal iLayerNum As Integer, ByVal dRight As Double, ByVal dWidth As Double, ByVal dHeight As Double, ByVal iStyle As Integer, ByVal sName As String)
+    Private Sub DrawPatchPocket(ByVal iLayerNum As Integer, ByVal dRight As Double, ByVal dWidth As Double, ByVal dHeight As Double, ByVal sStyle As String, ByVal sName As String)
         Dim TopR As Point2d, TopL As Point2d, LowR As Point2d, LowL As Point2d
         Dim dFacing As Double = 1.25
 
@@ -773,8 +775,8 @@ Module modDrawGarments
         LowR.X = dRight : LowR.Y = -dHeight
         LowL.X = TopL.X : LowL.Y = -dHeight
         AddLineBP(TopR, TopL)
-        Select Case iStyle
-            Case 2
+        Select Case sStyle
+            Case "Round"
                 dpP0.X = dRight : dpP0.Y = -dHeight + 1
                 dpP1.X = dRight - 1 : dpP1.Y = -dHeight
                 dpP2.X = dRight - 0.3 : dpP2.Y = -dHeight + 0.3
@@ -784,7 +786,7 @@ Module modDrawGarments
                 AddLineBP(dpP1, dpP2)
                 dpP1.X = TopL.X + 0.3 : dpP1.Y = -dHeight + 0.3
                 AddArcBP(dpP2, dpP1, dpP0) : AddLineBP(dpP0, TopL)
-            Case 3
+            Case "Pointed", "Vee Patch", "Chevron", "Triangle"
                 dpP0.X = dRight - dWidth / 2 : dpP0.Y = -dHeight - dWidth / 4
                 AddLineBP(TopR, LowR) : AddLineBP(LowR, dpP0) : AddLineBP(dpP0, LowL) : AddLineBP(LowL, TopL)
             Case Else

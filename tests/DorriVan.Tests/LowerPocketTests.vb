@@ -69,4 +69,31 @@ Public Class LowerPocketTests
                       End Sub)
     End Sub
 
+    ' Issue 36: on the Classic shirt's screen Pocket 1 Patch with Pocket Width 1 6.5 and Pocket 5 a Round flap are stored
+    ' with their list index and text, and the print layout gets Pocket 1 (layer 151) 6.5 wide inside its seam
+    ' allowance and the flap (155) with rounded corners (arcs in the pocket drawing, Contents\Pocket.las).
+    <Fact>
+    Public Sub PocketLists_StoreThePickAndPrintThePieces()
+        DraftingRuleTests.DraftAndCheck("btnShirts", Sub(cad)
+                                                         Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                                                         udtReminders.SetFitDefaults = False
+                                                         shirts.tabAll.SelectedTabPage = shirts.tabPockets
+                                                         For Each pick In {Tuple.Create(shirts.cmbPocket1, "Patch"), Tuple.Create(shirts.cmbPktWidth1, "6.5"), Tuple.Create(shirts.cmbPocket5, "Round")}
+                                                             pick.Item1.Focus()
+                                                             pick.Item1.EditValue = pick.Item2
+                                                             Application.DoEvents()
+                                                         Next
+                                                         Assert.Equal({"14 Patch", "5 Round"}, {udtStyle.Pocket1 & " " & udtStyleText.Pocket1, udtStyle.Pocket5 & " " & udtStyleText.Pocket5})
+                                                         Click(shirts.tbPrint)
+                                                         Application.DoEvents()
+                                                         Forms.frmStyleName.txtStyleName.Text = "PocketShirt"
+                                                         Forms.frmStyleName.btnOk.PerformClick()
+                                                         Application.DoEvents()
+                                                         Dim cadAll As CADEngine.NET.CADControl = Forms.frmPrint.CADAll
+                                                         Assert.Equal(6.5, Math.Round(DesignerJobTests.PieceWidth(cadAll, 151) - 2 * udtSetting.SeamAll, 2))
+                                                         Assert.Contains(File.ReadAllLines(Path.Combine(SystemPath, "Contents", "Pocket.las")), Function(l) l.StartsWith("A" & vbTab & "155"))
+                                                         Forms.frmPrint.btnDone.PerformClick()
+                                                     End Sub, "Style", "Classic", "Sleeve Style", "Set-In")
+    End Sub
+
 End Class
