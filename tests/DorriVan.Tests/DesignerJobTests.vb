@@ -71,6 +71,19 @@ Public Class DesignerJobTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' The shirt drafted from the designer and shown on the full screen.
+    ''' </summary>
+    Friend Shared Function ShirtOnFullScreen() As DorriVan.frmFullScreen
+        udtGlobal.InterfaceStyle = 0
+        Home("btnShirts")
+        Click(Forms.frmDesigner.btnDraft)
+        Application.DoEvents()
+        Click(Forms.frmShirts.tbFullScreen)
+        Application.DoEvents()
+        Return Forms.frmFullScreen
+    End Function
+
     Friend Shared Function Entities(ByVal cad As CADEngine.NET.CADControl, Optional ByVal iLayer As Integer = -1) As List(Of Integer)
         Dim h As Integer
         Dim lst As New List(Of Integer)
@@ -373,13 +386,7 @@ Public Class DesignerJobTests
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               StartOnChart()
-                              udtGlobal.InterfaceStyle = 0
-                              Home("btnShirts")
-                              Click(Forms.frmDesigner.btnDraft)
-                              Application.DoEvents()
-                              Click(Forms.frmShirts.tbFullScreen)
-                              Application.DoEvents()
-                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              Dim full As DorriVan.frmFullScreen = ShirtOnFullScreen()
                               Dim cad As CADEngine.NET.CADControl = full.CADAll
                               Dim h As Integer = Entities(cad).First(Function(e) cad.GetKind(e) = 19)
                               Dim x, y, dLength As Double
@@ -404,13 +411,7 @@ Public Class DesignerJobTests
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               StartOnChart()
-                              udtGlobal.InterfaceStyle = 0
-                              Home("btnShirts")
-                              Click(Forms.frmDesigner.btnDraft)
-                              Application.DoEvents()
-                              Click(Forms.frmShirts.tbFullScreen)
-                              Application.DoEvents()
-                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              Dim full As DorriVan.frmFullScreen = ShirtOnFullScreen()
                               full.btnMeasureDistance.PerformClick()
                               full.CADAll.SetXYPoint(0, 0)
                               full.CADAll.SetXYPoint(3, 0)

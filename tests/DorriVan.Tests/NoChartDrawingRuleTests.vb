@@ -13,13 +13,7 @@ Public Class NoChartDrawingRuleTests
                           Using drv As New DialogAnswerer
                               Main.Show()
                               Application.DoEvents()
-                              udtGlobal.InterfaceStyle = 0
-                              DesignerJobTests.Home("btnShirts")
-                              Click(Forms.frmDesigner.btnDraft)
-                              Application.DoEvents()
-                              Click(Forms.frmShirts.tbFullScreen)
-                              Application.DoEvents()
-                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              Dim full As DorriVan.frmFullScreen = DesignerJobTests.ShirtOnFullScreen()
                               full.btnLineTool.PerformClick()
                               full.CADAll.SetXYPoint(-40, -40)
                               full.CADAll.SetXYPoint(-30, -30)
