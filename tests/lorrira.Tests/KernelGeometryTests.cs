@@ -39,7 +39,7 @@ namespace lorrira.Tests
             Assert.Equal(12, c.GeneratePoints(ref db, 0.1).Count);
             BRect2D r = c.GetBounds(ref db);
             Assert.Equal(-2.0, r.Min().x, 9);
-            Assert.Equal(1.902, r.Max().y, 3);
+            Assert.Equal(2.0, r.Max().y, 9);
             Assert.Equal(3.0, c.DistanceToPoint(ref db, new Point2D(5, 0)), 9);
             Entity moved = c.Clone(new Matrix().Translate(1, 1));
             Assert.Equal(1.0, moved.GetCenter().x);

@@ -101,9 +101,9 @@ namespace lorrira
         {
             BRect2D rect = new BRect2D();
 
-            // The step is a fraction of a full turn, so 0.1 samples every 36 degrees. The box is
-            // built only from these rim points.
-            double dTheta = 0.1;
+            // The step is a fraction of a full turn, so 0.25 samples every 90 degrees, which hits
+            // the four axis extremes. The box is built only from these rim points.
+            double dTheta = 0.25;
             Point2DArray Pts = GeneratePoints(dTheta, M);
             int Count = Pts.Count;
             for (int i = 0; i < Count; i++)
