@@ -47,7 +47,7 @@ namespace lorrira
             string x = bounds.Center().x.ToString();
             string y = bounds.Center().y.ToString();
             string dy = bounds.DeltaY().ToString();
-            string aspect = (bounds.DeltaX() / bounds.DeltaY()).ToString();
+            string aspect = (bounds.DeltaY() != 0 ? bounds.DeltaX() / bounds.DeltaY() : 1.0).ToString();
             this.m_writer.WriteLine("0");
             this.m_writer.WriteLine("SECTION");
             this.m_writer.WriteLine("2");
