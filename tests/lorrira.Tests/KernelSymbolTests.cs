@@ -164,7 +164,7 @@ namespace lorrira.Tests
             DBase db = Add(new DBase(), Square().ToArray());
             db.m_EntList.ForEach(s => s.SetSelected(true));
             ToolSymbolCreateSorted tool = new ToolSymbolCreateSorted();
-            int boxes = Answering(() => tool.SetData(ref db, "PANEL", new Point2D(0, 0), true, new Point2D(0, 0), true, new int[0]), f => DialogResult.OK);
+            int boxes = Answering(() => tool.SetData(ref db, "PANEL", new Point2D(0, 0), true, new Point2D(10, 10), true, new int[0]), f => DialogResult.OK);
             Assert.Equal(1, boxes);
             Assert.True(tool.m_sortOK);
             Assert.Equal(2235, tool.GetID());
@@ -174,6 +174,7 @@ namespace lorrira.Tests
             Assert.Equal(5, db.GetCount());
             Assert.True(db.m_EntList.Take(4).All(e => e.IsErased()));
             Assert.Equal(14, db.m_EntList[4].GetKind());
+            Assert.Equal(10.0, db.m_EntList[4].GetBounds(ref db).Max().x, 9);
             db.Undo();
             Assert.False(db.m_EntList[0].IsErased());
         }

@@ -104,15 +104,15 @@ namespace lorrira
             // The definition is always built with replace set to true, regardless of m_replace.
             bool replace = true;
             DB.AddSymDefSorted(this.m_name, this.m_refPoint, this.m_startSortPoint, this.m_clockwise, ref this.m_selected, replace, ref this.m_layers, out this.m_sortOK);
-            // When replacing, the insert is placed at the sort start point (p), not the reference
-            // point, on the current layer. The selected objects are then erased. Otherwise the
+            // When replacing, the insert is placed at the reference point, on the current
+            // layer. The selected objects are then erased. Otherwise the
             // selection is just cleared.
             if (this.m_replace)
             {
                 Entity entity = new Insert2D();
                 Insert2D insert2D = (Insert2D)entity;
                 insert2D.SetName(this.m_name);
-                entity.SetPoint(0, p);
+                entity.SetPoint(0, this.m_refPoint);
                 entity.SetLayer(DB.GetCurrentLayer());
                 this.AddRubber(ref entity, ref DB);
                 this.CompleteAddTool(ref DB);
