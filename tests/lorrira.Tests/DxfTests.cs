@@ -98,6 +98,9 @@ namespace lorrira.Tests
             Assert.Contains("LAYER\n  5\n102\n330\n2\n100\nAcDbSymbolTableRecord\n100\nAcDbLayerTableRecord\n  2\n2\n", text);
             Assert.DoesNotContain("$CUSTOM", text);
             AssertSameGeometry(db, ReadBack(path), -5, -9.2);
+            DBase flat = Add(new DBase(), Line(0, 0, 10, 0));
+            Assert.True(new DXFWriteR2000().SaveDXF(ref flat, path));
+            Assert.DoesNotContain("Infinity", File.ReadAllText(path));
         }
 
         [Fact]

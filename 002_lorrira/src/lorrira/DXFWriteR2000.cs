@@ -265,7 +265,7 @@ namespace lorrira
 			text = text.Replace("$CUSTOM_CENTER_Y", bounds.Center().y.ToString());
 			text = text.Replace("$CUSTOM_HEIGHT", bounds.DeltaY().ToString());
 			// Aspect is width over height. For example, a 40 by 20 bounds gives "2".
-			text = text.Replace("$CUSTOM_ASPECT", (bounds.DeltaX() / bounds.DeltaY()).ToString());
+			text = text.Replace("$CUSTOM_ASPECT", (bounds.DeltaY() != 0 ? bounds.DeltaX() / bounds.DeltaY() : 1.0).ToString());
 			text = text.Replace("$CUSTOM_LAYER_TABLE", this.BuildLayerTable(ref db));
 			this.m_writer.WriteLine(text);
 			foreach (KeyValuePair<string, int> keyValuePair in blockHandles)
