@@ -112,40 +112,40 @@ namespace lorrira
 							// A clone is used so that setting each line's text and position never
 							// changes the drawing's own text entity.
 							Text2D text2D = (Text2D)cur.Clone();
-							List<string> list = new List<string>(text2D.GetText().Split(new string[]
+							List<string> lines = new List<string>(text2D.GetText().Split(new string[]
 							{
 								"\r\n",
 								"\r",
 								"\n"
 							}, StringSplitOptions.None));
 							double angle = text2D.GetAngle();
-							Point2D point2D = new Point2D(text2D.GetPoint(0));
+							Point2D linePoint = new Point2D(text2D.GetPoint(0));
 							// Lines step along the text angle minus 90 degrees, one height * 1.05
 							// apart. For example, height 2 at angle 0 moves each line 2.1 units in
 							// -Y.
-							double sweepAngle = angle - 1.5707963267948966;
+							double lineStepAngle = angle - 1.5707963267948966;
 							double height = text2D.GetHeight();
 							Entity entity;
-							foreach (string text in list)
+							foreach (string line in lines)
 							{
 								// An empty line writes no entity but still advances the position,
 								// so blank lines keep their spacing.
-								if (string.IsNullOrEmpty(text))
+								if (string.IsNullOrEmpty(line))
 								{
-									point2D = Math2D.PolarPoint(point2D, height * 1.05, sweepAngle);
-									text2D.SetPoint(0, point2D);
+									linePoint = Math2D.PolarPoint(linePoint, height * 1.05, lineStepAngle);
+									text2D.SetPoint(0, linePoint);
 								}
 								else
 								{
-									text2D.SetText(text);
+									text2D.SetText(line);
 									entity = text2D;
 									if (this.WriteEntityPropertiesR2000(this.m_writer, ref DB, ref entity, ref el))
 									{
 										this.m_dxfUtils.WriteEntityPointsAndSettings(this.m_writer, ref DB, ref entity, ref el, true);
 										// The position advances only after a line is written, so
 										// the first line stays at the original point.
-										point2D = Math2D.PolarPoint(point2D, height * 1.05, sweepAngle);
-										entity.SetPoint(0, point2D);
+										linePoint = Math2D.PolarPoint(linePoint, height * 1.05, lineStepAngle);
+										entity.SetPoint(0, linePoint);
 									}
 								}
 							}
@@ -178,22 +178,22 @@ namespace lorrira
 		/// </summary>
 		private string BuildLayerTable(ref DBase db)
 		{
-			HashSet<int> hashSet = new HashSet<int>();
-			hashSet.Add(0);
+			HashSet<int> layerSet = new HashSet<int>();
+			layerSet.Add(0);
 			for (int i = 0; i < db.m_EntList.Count; i++)
 			{
-				hashSet.Add(db.m_EntList[i].GetLayer());
+				layerSet.Add(db.m_EntList[i].GetLayer());
 			}
-			for (int i2 = 0; i2 < db.m_SymDefs.Count; i2++)
+			for (int d = 0; d < db.m_SymDefs.Count; d++)
 			{
-				EntList cur = db.m_SymDefs[i2];
-				for (int i3 = 0; i3 < cur.Count; i3++)
+				EntList def = db.m_SymDefs[d];
+				for (int i = 0; i < def.Count; i++)
 				{
-					hashSet.Add(cur[i3].GetLayer());
+					layerSet.Add(def[i].GetLayer());
 				}
 			}
-			List<int> list = new List<int>(hashSet);
-			list.Sort();
+			List<int> layers = new List<int>(layerSet);
+			layers.Sort();
 			StringBuilder stringBuilder = new StringBuilder();
 			stringBuilder.AppendLine("  0");
 			stringBuilder.AppendLine("TABLE");
@@ -206,14 +206,14 @@ namespace lorrira
 			stringBuilder.AppendLine("100");
 			stringBuilder.AppendLine("AcDbSymbolTable");
 			stringBuilder.AppendLine(" 70");
-			stringBuilder.AppendLine("    " + list.Count.ToString());
-			int num4 = 256;
-			foreach (int num5 in list)
+			stringBuilder.AppendLine("    " + layers.Count.ToString());
+			int recordHandle = 256;
+			foreach (int layer in layers)
 			{
 				stringBuilder.AppendLine("  0");
 				stringBuilder.AppendLine("LAYER");
 				stringBuilder.AppendLine("  5");
-				stringBuilder.AppendLine(num4.ToString("X"));
+				stringBuilder.AppendLine(recordHandle.ToString("X"));
 				stringBuilder.AppendLine("330");
 				stringBuilder.AppendLine("2");
 				stringBuilder.AppendLine("100");
@@ -221,7 +221,7 @@ namespace lorrira
 				stringBuilder.AppendLine("100");
 				stringBuilder.AppendLine("AcDbLayerTableRecord");
 				stringBuilder.AppendLine("  2");
-				stringBuilder.AppendLine(num5.ToString());
+				stringBuilder.AppendLine(layer.ToString());
 				stringBuilder.AppendLine(" 70");
 				stringBuilder.AppendLine("    0");
 				stringBuilder.AppendLine(" 62");
@@ -232,7 +232,7 @@ namespace lorrira
 				stringBuilder.AppendLine("    0");
 				stringBuilder.AppendLine("390");
 				stringBuilder.AppendLine("F");
-				num4++;
+				recordHandle++;
 			}
 			stringBuilder.AppendLine("  0");
 			stringBuilder.Append("ENDTAB");
@@ -248,34 +248,34 @@ namespace lorrira
 		private void WriteSectionOne(ref DBase db, ref Dictionary<string, int> blockHandles)
 		{
 			BRect2D bounds = db.GetBounds();
-			string text = m_dxfUtils.dxfR2000SectionOne;
-			string text2 = bounds.Min().x.ToString();
-			string text3 = bounds.Min().y.ToString();
-			string text4 = bounds.Max().x.ToString();
-			string text5 = bounds.Max().y.ToString();
-			text = text.Replace("$CUSTOM_EXTMIN_X", text2);
-			text = text.Replace("$CUSTOM_EXTMIN_Y", text3);
-			text = text.Replace("$CUSTOM_EXTMAX_X", text4);
-			text = text.Replace("$CUSTOM_EXTMAX_Y", text5);
-			text = text.Replace("$CUSTOM_LIMMIN_X", text2);
-			text = text.Replace("$CUSTOM_LIMMIN_Y", text3);
-			text = text.Replace("$CUSTOM_LIMMAX_X", text4);
-			text = text.Replace("$CUSTOM_LIMMAX_Y", text5);
-			text = text.Replace("$CUSTOM_CENTER_X", bounds.Center().x.ToString());
-			text = text.Replace("$CUSTOM_CENTER_Y", bounds.Center().y.ToString());
-			text = text.Replace("$CUSTOM_HEIGHT", bounds.DeltaY().ToString());
+			string header = m_dxfUtils.dxfR2000SectionOne;
+			string minX = bounds.Min().x.ToString();
+			string minY = bounds.Min().y.ToString();
+			string maxX = bounds.Max().x.ToString();
+			string maxY = bounds.Max().y.ToString();
+			header = header.Replace("$CUSTOM_EXTMIN_X", minX);
+			header = header.Replace("$CUSTOM_EXTMIN_Y", minY);
+			header = header.Replace("$CUSTOM_EXTMAX_X", maxX);
+			header = header.Replace("$CUSTOM_EXTMAX_Y", maxY);
+			header = header.Replace("$CUSTOM_LIMMIN_X", minX);
+			header = header.Replace("$CUSTOM_LIMMIN_Y", minY);
+			header = header.Replace("$CUSTOM_LIMMAX_X", maxX);
+			header = header.Replace("$CUSTOM_LIMMAX_Y", maxY);
+			header = header.Replace("$CUSTOM_CENTER_X", bounds.Center().x.ToString());
+			header = header.Replace("$CUSTOM_CENTER_Y", bounds.Center().y.ToString());
+			header = header.Replace("$CUSTOM_HEIGHT", bounds.DeltaY().ToString());
 			// Aspect is width over height. For example, a 40 by 20 bounds gives "2".
-			text = text.Replace("$CUSTOM_ASPECT", (bounds.DeltaY() != 0 ? bounds.DeltaX() / bounds.DeltaY() : 1.0).ToString());
-			text = text.Replace("$CUSTOM_LAYER_TABLE", this.BuildLayerTable(ref db));
-			this.m_writer.WriteLine(text);
+			header = header.Replace("$CUSTOM_ASPECT", (bounds.DeltaY() != 0 ? bounds.DeltaX() / bounds.DeltaY() : 1.0).ToString());
+			header = header.Replace("$CUSTOM_LAYER_TABLE", this.BuildLayerTable(ref db));
+			this.m_writer.WriteLine(header);
 			foreach (KeyValuePair<string, int> keyValuePair in blockHandles)
 			{
-				string key = keyValuePair.Key;
-				int value = keyValuePair.Value;
+				string blockName = keyValuePair.Key;
+				int blockHandle = keyValuePair.Value;
 				this.m_writer.WriteLine("  0");
 				this.m_writer.WriteLine("BLOCK_RECORD");
 				this.m_writer.WriteLine("  5");
-				this.m_writer.WriteLine(value.ToString("X"));
+				this.m_writer.WriteLine(blockHandle.ToString("X"));
 				this.m_writer.WriteLine("330");
 				this.m_writer.WriteLine("1");
 				this.m_writer.WriteLine("100");
@@ -283,7 +283,7 @@ namespace lorrira
 				this.m_writer.WriteLine("100");
 				this.m_writer.WriteLine("AcDbBlockTableRecord");
 				this.m_writer.WriteLine("  2");
-				this.m_writer.WriteLine(key);
+				this.m_writer.WriteLine(blockName);
 			}
 			this.m_writer.WriteLine("  0");
 			this.m_writer.WriteLine("ENDTAB");
