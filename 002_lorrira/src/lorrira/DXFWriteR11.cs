@@ -192,32 +192,32 @@ namespace lorrira
                             // A clone keeps the drawing's text unchanged while each line's text
                             // and point are set.
                             Text2D text2D = (Text2D)cur.Clone();
-                            List<string> list = new List<string>(text2D.GetText().Split(new[]
+                            List<string> lines = new List<string>(text2D.GetText().Split(new[]
                             {
                                 "\r\n",
                                 "\r",
                                 "\n"
                             }, StringSplitOptions.None));
                             double angle = text2D.GetAngle();
-                            Point2D point2D = new Point2D(text2D.GetPoint(0));
+                            Point2D linePoint = new Point2D(text2D.GetPoint(0));
                             // Each line moves height * 1.05 along the text angle minus 90 degrees.
                             // For example, height 2 at angle 0 gives 2.1 units in -Y.
-                            double sweepAngle = angle - 1.5707963267948966;
+                            double lineStepAngle = angle - 1.5707963267948966;
                             double height = text2D.GetHeight();
                             Entity entity;
                             // Every line is written here, including empty ones, each as its own
                             // TEXT entity.
-                            foreach (string text in list)
+                            foreach (string line in lines)
                             {
-                                text2D.SetText(text);
+                                text2D.SetText(line);
                                 entity = text2D;
                                 if (this.WriteEntityPropertiesR11(this.m_writer, ref DB, ref entity, ref el))
                                 {
                                     this.m_dxfUtils.WriteEntityPointsAndSettings(this.m_writer, ref DB, ref entity, ref el, false);
                                     // The position advances after writing, so the first line keeps
                                     // the original point.
-                                    point2D = Math2D.PolarPoint(point2D, height * 1.05, sweepAngle);
-                                    entity.SetPoint(0, point2D);
+                                    linePoint = Math2D.PolarPoint(linePoint, height * 1.05, lineStepAngle);
+                                    entity.SetPoint(0, linePoint);
                                 }
                             }
                         }
@@ -259,17 +259,17 @@ namespace lorrira
             this.m_writer.WriteLine("SECTION");
             this.m_writer.WriteLine("2");
             this.m_writer.WriteLine("BLOCKS");
-            for (int num3 = 0; num3 < symDefs.GetDefCount(); num3++)
+            for (int i = 0; i < symDefs.GetDefCount(); i++)
             {
-                symDefs.GetDefName(num3, out string text);
-                Point2D basePoint = symDefs.GetBasePoint(num3);
-                symDefs.GetDef(out EntList el, text);
+                symDefs.GetDefName(i, out string blockName);
+                Point2D basePoint = symDefs.GetBasePoint(i);
+                symDefs.GetDef(out EntList el, blockName);
                 this.m_writer.WriteLine("0");
                 this.m_writer.WriteLine("BLOCK");
                 this.m_writer.WriteLine("8");
                 this.m_writer.WriteLine("0");
                 this.m_writer.WriteLine("2");
-                this.m_writer.WriteLine(text);
+                this.m_writer.WriteLine(blockName);
                 this.m_dxfUtils.WritePoint(this.m_writer, 10, basePoint);
                 this.WriteEntities(ref DB, ref el);
                 this.m_writer.WriteLine("0");
