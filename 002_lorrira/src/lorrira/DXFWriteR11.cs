@@ -202,7 +202,7 @@ namespace lorrira
                             Point2D linePoint = new Point2D(text2D.GetPoint(0));
                             // Each line moves height * 1.05 along the text angle minus 90 degrees.
                             // For example, height 2 at angle 0 gives 2.1 units in -Y.
-                            double lineStepAngle = angle - 1.5707963267948966;
+                            double lineStepAngle = angle - Math.PI / 2;
                             double height = text2D.GetHeight();
                             Entity entity;
                             // Every line is written here, including empty ones, each as its own

@@ -123,7 +123,7 @@ namespace lorrira
 							// Lines step along the text angle minus 90 degrees, one height * 1.05
 							// apart. For example, height 2 at angle 0 moves each line 2.1 units in
 							// -Y.
-							double lineStepAngle = angle - 1.5707963267948966;
+							double lineStepAngle = angle - Math.PI / 2;
 							double height = text2D.GetHeight();
 							Entity entity;
 							foreach (string line in lines)
