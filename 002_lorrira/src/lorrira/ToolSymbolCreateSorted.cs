@@ -24,12 +24,12 @@ namespace lorrira
                 this.IAmDone("No Objects are Selected");
                 return;
             }
-            SymbolCreateSortedDlg symbolCreateSortedDlg = new SymbolCreateSortedDlg();
-            if (symbolCreateSortedDlg.ShowDialog() == DialogResult.OK)
+            SymbolCreateSortedDlg dlg = new SymbolCreateSortedDlg();
+            if (dlg.ShowDialog() == DialogResult.OK)
             {
-                this.m_name = symbolCreateSortedDlg.GetName();
-                this.m_replace = symbolCreateSortedDlg.GetReplace();
-                this.m_clockwise = symbolCreateSortedDlg.GetClockwise();
+                this.m_name = dlg.GetName();
+                this.m_replace = dlg.GetReplace();
+                this.m_clockwise = dlg.GetClockwise();
                 // The dialog names no layers, so the path is taken from layer 1, as SetData does.
                 this.m_layers.Add(1);
                 return;
@@ -60,9 +60,9 @@ namespace lorrira
             }
             else
             {
-                for (int num2 = 0; num2 < layers.Length; num2++)
+                for (int i = 0; i < layers.Length; i++)
                 {
-                    this.m_layers.Add(layers[num2]);
+                    this.m_layers.Add(layers[i]);
                 }
             }
             this.m_name = name;
@@ -82,14 +82,14 @@ namespace lorrira
         {
             // State 0 stores the reference point and state 1 builds the symbol. Other states do
             // nothing.
-            int num = this.IncState();
-            if (num == 0)
+            int state = this.IncState();
+            if (state == 0)
             {
                 this.m_refPoint = new Point2D(p);
                 MessageBox.Show("Enter sort start point.");
                 return;
             }
-            if (num != 1)
+            if (state != 1)
             {
                 return;
             }
