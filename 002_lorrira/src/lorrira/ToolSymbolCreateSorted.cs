@@ -98,8 +98,7 @@ namespace lorrira
             // With no reference point, the lower-left of the drawing bounds is used.
             if (this.m_refPoint == null)
             {
-                BRect2D brect2D = DB.ComputeBounds();
-                this.m_refPoint = new Point2D(brect2D.LL());
+                this.m_refPoint = new Point2D(DB.ComputeBounds().LL());
             }
             // The definition is always built with replace set to true, regardless of m_replace.
             bool replace = true;
