@@ -533,7 +533,7 @@ namespace lorrira
 
 		public BRect2D ComputeBounds()
 		{
-			DBase dBase = this;
+			DBase db = this;
 			BRect2D R = new BRect2D();
 			Entity e = null;
 			if (FirstValid(out e))
@@ -542,7 +542,7 @@ namespace lorrira
 				{
 					if (LayerOK(e.GetLayer()))
 					{
-						BRect2D eR = e.GetBounds(ref dBase);
+						BRect2D eR = e.GetBounds(ref db);
 						R = R + eR;
 					}
 				} while (NextValid(out e));
