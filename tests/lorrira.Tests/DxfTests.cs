@@ -77,7 +77,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J9_R11Export_ReadsBackTheSameDrawing_EveryTextLineAnEntity()
+        public void R11Export_ReadsBackTheSameDrawing_EveryTextLineAnEntity()
         {
             DBase db = Sample();
             string path = TempFile("r11.dxf");
@@ -87,7 +87,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J10_R2000Export_ReadsBackTheSameDrawing_WithHandlesAndLayers()
+        public void R2000Export_ReadsBackTheSameDrawing_WithHandlesAndLayers()
         {
             DBase db = Sample();
             string path = TempFile("r2000.dxf");
@@ -104,7 +104,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J14_SymbolLibraryLoadsOnlyTheBlocks_MergePlacesTheDrawingAtAPoint()
+        public void SymbolLibraryLoadsOnlyTheBlocks_MergePlacesTheDrawingAtAPoint()
         {
             DBase db = Sample();
             string path = TempFile("lib.dxf");

@@ -12,7 +12,7 @@ namespace lorrira.Tests
     public class KernelDrawingTests
     {
         [Fact]
-        public void J1_NewDrawing_KeepsSettings_RemoveAllKeepsSymbols_ClearAllDropsThem()
+        public void NewDrawing_KeepsSettings_RemoveAllKeepsSymbols_ClearAllDropsThem()
         {
             DBase db = new DBase();
             Assert.Equal(49, db.m_Linetypes.Count);
@@ -36,7 +36,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J2_AddIterateAndPurge_KeepsOrder_DefinitionSectionFillsTheNamedSymbol()
+        public void AddIterateAndPurge_KeepsOrder_DefinitionSectionFillsTheNamedSymbol()
         {
             DBase db = Add(new DBase(), Line(0, 0, 1, 0), Line(1, 0, 2, 0), Line(2, 0, 3, 0));
             db.m_EntList[1].SetErased(true);
@@ -63,7 +63,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J3_HiddenLayerLeavesTheBounds_LockedLayerIsReported()
+        public void HiddenLayerLeavesTheBounds_LockedLayerIsReported()
         {
             DBase db = Add(new DBase(), Line(0, 0, 10, 0), Line(0, 0, 50, 50, 2));
             db.m_LayerMgr.SetLayerState(2, false);
@@ -74,7 +74,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J4_PickSelectsTheNearestEntity_AndTheSelectionWalks()
+        public void PickSelectsTheNearestEntity_AndTheSelectionWalks()
         {
             DBase db = Add(new DBase(), Line(0, 0, 10, 0), Line(0, 10, 10, 10));
             View(db);
@@ -93,7 +93,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J5_ZoomAllShowsTheBounds_ScrollPansByPercent()
+        public void ZoomAllShowsTheBounds_ScrollPansByPercent()
         {
             DBase db = Add(new DBase(), Line(0, 0, 10, 0), Line(0, 10, 10, 10));
             View(db);
@@ -108,7 +108,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J6_MoveIsOneUndoStep_UndoRestoresTheOriginal_RedoTheMove()
+        public void MoveIsOneUndoStep_UndoRestoresTheOriginal_RedoTheMove()
         {
             DBase db = Add(new DBase(), Line(0, 0, 10, 0));
             Entity original = db.m_EntList[0];

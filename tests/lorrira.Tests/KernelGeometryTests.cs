@@ -13,7 +13,7 @@ namespace lorrira.Tests
     public class KernelGeometryTests
     {
         [Fact]
-        public void J11_ShortcutLookup_IgnoresCase_UnknownIsZero()
+        public void ShortcutLookup_IgnoresCase_UnknownIsZero()
         {
             CommandMgr cm = new CommandMgr();
             Assert.Equal(2120, cm.FindIDByCmdName("li"));
@@ -27,7 +27,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J12_Circle_LengthAreaPointsBoundsAndDistance()
+        public void Circle_LengthAreaPointsBoundsAndDistance()
         {
             DBase db = new DBase();
             Circle2D c = new Circle2D(new Point2D(0, 0), new Point2D(2, 0));

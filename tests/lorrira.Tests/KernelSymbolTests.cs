@@ -20,7 +20,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J7_SortedSymbolFromASelection_PathFirstThenTheRest_UnusedRemoved()
+        public void SortedSymbolFromASelection_PathFirstThenTheRest_UnusedRemoved()
         {
             DBase db = new DBase();
             EntList sel = Square();
@@ -50,7 +50,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J7_RenameSymbol_RenamesItsInserts_RefusesATakenName()
+        public void RenameSymbol_RenamesItsInserts_RefusesATakenName()
         {
             DBase db = new DBase();
             EntList el = new EntList();
@@ -69,7 +69,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J8_SortChainsTheOutlineFromTheStartPoint_InTheAskedWinding()
+        public void SortChainsTheOutlineFromTheStartPoint_InTheAskedWinding()
         {
             DBase db = new DBase();
             EntList list = Square();
@@ -159,7 +159,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J13_SortedSymbolTool_ReplacesTheSelectionWithAnInsert()
+        public void SortedSymbolTool_ReplacesTheSelectionWithAnInsert()
         {
             DBase db = Add(new DBase(), Square().ToArray());
             db.m_EntList.ForEach(s => s.SetSelected(true));
