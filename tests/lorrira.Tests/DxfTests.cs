@@ -9,8 +9,8 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// DXF export R11 and R2000 read back with the reader (jobs J9, J10, J14), then the rules
-    /// and error paths of writing and reading.
+    /// DXF export R11 and R2000 read back with the reader (also as a symbol library and as a
+    /// merge), then the rules and error paths of writing and reading.
     /// </summary>
     public class DxfTests
     {

@@ -7,7 +7,8 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// The drawing database: jobs J1-J6 of the kernel, then the rules they rest on.
+    /// The drawing database: the kernel's main work with it (a new drawing, adding and walking,
+    /// layers, picking, zoom and scroll, a move with its undo), then the rules they rest on.
     /// </summary>
     public class KernelDrawingTests
     {

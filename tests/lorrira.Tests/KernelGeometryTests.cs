@@ -7,8 +7,8 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// Command shortcuts (J11), circle geometry (J12), then the entity rules the control relies
-    /// on: transforms, hit distances and drawing.
+    /// Command shortcuts, circle geometry, then the entity rules the control relies on:
+    /// transforms, hit distances and drawing.
     /// </summary>
     public class KernelGeometryTests
     {

@@ -9,8 +9,7 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// Symbol definitions, path sorting and the sorted-symbol tool: jobs J7, J8, J13, then the
-    /// rules they rest on.
+    /// Symbol definitions, path sorting and the sorted-symbol tool, then the rules they rest on.
     /// </summary>
     public class KernelSymbolTests
     {
