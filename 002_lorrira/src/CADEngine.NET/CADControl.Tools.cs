@@ -56,14 +56,14 @@ namespace CADEngine.NET
                     {
                         { 2120, LineTool }, { 2040, ContinuousLineTool }, { 2031, CurveTool },
                         { 2039, ParabolaTool }, { 2004, ArcTool }, { 2033, CircleTool },
-                        { 2192, RectangleTool }, { 2181, PointTool }, { 2218, LinDimTool },
+                        { 2192, RectangleTool }, { 2181, PointTool }, { IdLinDim, LinDimTool },
                         { 2020, BreakEntityTool }, { 2110, TrimTool }, { 2135, MovePointTool }, { IdMove, MoveTool },
                         { 2194, RotateTool }, { 2035, CopyTool }, { 2195, RadialCopyTool },
                         { 2032, ChamferTool }, { 2136, MeasureDistanceTool }, { 2130, MeasureAngleTool },
                         { 2070, EraseTool }, { 2071, ExplodeTool }, { 2212, SelectCrossingTool },
                         { 2227, SelectWindowTool }, { 2217, SelectAdjoiningTool }, { 2005, AutoPanTool },
                         { 2270, ZoomAllTool }, { 2271, ZoomInTool }, { 2272, ZoomOutTool },
-                        { 2273, ZoomWindowTool }, { 2274, ZoomPreviousTool }, { 2277, ZoomSelectedTool },
+                        { IdZoomWindow, ZoomWindowTool }, { 2274, ZoomPreviousTool }, { 2277, ZoomSelectedTool },
                         { 2220, SnapMidPointTool }, { 2221, SnapObjectTool }
                     };
                 }
