@@ -194,49 +194,49 @@ namespace lorrira
 			}
 			List<int> layers = new List<int>(layerSet);
 			layers.Sort();
-			StringBuilder stringBuilder = new StringBuilder();
-			stringBuilder.AppendLine("  0");
-			stringBuilder.AppendLine("TABLE");
-			stringBuilder.AppendLine("  2");
-			stringBuilder.AppendLine("LAYER");
-			stringBuilder.AppendLine("  5");
-			stringBuilder.AppendLine("2");
-			stringBuilder.AppendLine("330");
-			stringBuilder.AppendLine("0");
-			stringBuilder.AppendLine("100");
-			stringBuilder.AppendLine("AcDbSymbolTable");
-			stringBuilder.AppendLine(" 70");
-			stringBuilder.AppendLine("    " + layers.Count.ToString());
+			StringBuilder table = new StringBuilder();
+			table.AppendLine("  0");
+			table.AppendLine("TABLE");
+			table.AppendLine("  2");
+			table.AppendLine("LAYER");
+			table.AppendLine("  5");
+			table.AppendLine("2");
+			table.AppendLine("330");
+			table.AppendLine("0");
+			table.AppendLine("100");
+			table.AppendLine("AcDbSymbolTable");
+			table.AppendLine(" 70");
+			table.AppendLine("    " + layers.Count.ToString());
 			int recordHandle = 256;
 			foreach (int layer in layers)
 			{
-				stringBuilder.AppendLine("  0");
-				stringBuilder.AppendLine("LAYER");
-				stringBuilder.AppendLine("  5");
-				stringBuilder.AppendLine(recordHandle.ToString("X"));
-				stringBuilder.AppendLine("330");
-				stringBuilder.AppendLine("2");
-				stringBuilder.AppendLine("100");
-				stringBuilder.AppendLine("AcDbSymbolTableRecord");
-				stringBuilder.AppendLine("100");
-				stringBuilder.AppendLine("AcDbLayerTableRecord");
-				stringBuilder.AppendLine("  2");
-				stringBuilder.AppendLine(layer.ToString());
-				stringBuilder.AppendLine(" 70");
-				stringBuilder.AppendLine("    0");
-				stringBuilder.AppendLine(" 62");
-				stringBuilder.AppendLine("    7");
-				stringBuilder.AppendLine("  6");
-				stringBuilder.AppendLine("CONTINUOUS");
-				stringBuilder.AppendLine("370");
-				stringBuilder.AppendLine("    0");
-				stringBuilder.AppendLine("390");
-				stringBuilder.AppendLine("F");
+				table.AppendLine("  0");
+				table.AppendLine("LAYER");
+				table.AppendLine("  5");
+				table.AppendLine(recordHandle.ToString("X"));
+				table.AppendLine("330");
+				table.AppendLine("2");
+				table.AppendLine("100");
+				table.AppendLine("AcDbSymbolTableRecord");
+				table.AppendLine("100");
+				table.AppendLine("AcDbLayerTableRecord");
+				table.AppendLine("  2");
+				table.AppendLine(layer.ToString());
+				table.AppendLine(" 70");
+				table.AppendLine("    0");
+				table.AppendLine(" 62");
+				table.AppendLine("    7");
+				table.AppendLine("  6");
+				table.AppendLine("CONTINUOUS");
+				table.AppendLine("370");
+				table.AppendLine("    0");
+				table.AppendLine("390");
+				table.AppendLine("F");
 				recordHandle++;
 			}
-			stringBuilder.AppendLine("  0");
-			stringBuilder.Append("ENDTAB");
-			return stringBuilder.ToString();
+			table.AppendLine("  0");
+			table.Append("ENDTAB");
+			return table.ToString();
 		}
 
 		/// <summary>
@@ -268,10 +268,10 @@ namespace lorrira
 			header = header.Replace("$CUSTOM_ASPECT", (bounds.DeltaY() != 0 ? bounds.DeltaX() / bounds.DeltaY() : 1.0).ToString());
 			header = header.Replace("$CUSTOM_LAYER_TABLE", this.BuildLayerTable(ref db));
 			this.m_writer.WriteLine(header);
-			foreach (KeyValuePair<string, int> keyValuePair in blockHandles)
+			foreach (KeyValuePair<string, int> block in blockHandles)
 			{
-				string blockName = keyValuePair.Key;
-				int blockHandle = keyValuePair.Value;
+				string blockName = block.Key;
+				int blockHandle = block.Value;
 				this.m_writer.WriteLine("  0");
 				this.m_writer.WriteLine("BLOCK_RECORD");
 				this.m_writer.WriteLine("  5");
@@ -384,10 +384,10 @@ namespace lorrira
 		private void WriteBlocksSection(ref DBase db, ref Dictionary<string, int> blockHandles)
 		{
 			this.m_writer.WriteLine(this.m_dxfUtils.dxfR2000BlocksSectionStart);
-			foreach (KeyValuePair<string, int> keyValuePair in blockHandles)
+			foreach (KeyValuePair<string, int> block in blockHandles)
 			{
-				string blockName = keyValuePair.Key;
-				int blockHandle = keyValuePair.Value;
+				string blockName = block.Key;
+				int blockHandle = block.Value;
 				this.WriteBlock(ref db, blockName, blockHandle);
 			}
 			this.m_writer.WriteLine("  0");
