@@ -9,8 +9,8 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// DXF export R11 and R2000 read back with the reader (jobs J9, J10, J14), then the rules
-    /// and error paths of writing and reading.
+    /// DXF export R11 and R2000 read back with the reader (also as a symbol library and as a
+    /// merge), then the rules and error paths of writing and reading.
     /// </summary>
     public class DxfTests
     {
@@ -77,7 +77,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J9_R11Export_ReadsBackTheSameDrawing_EveryTextLineAnEntity()
+        public void R11Export_ReadsBackTheSameDrawing_EveryTextLineAnEntity()
         {
             DBase db = Sample();
             string path = TempFile("r11.dxf");
@@ -87,7 +87,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J10_R2000Export_ReadsBackTheSameDrawing_WithHandlesAndLayers()
+        public void R2000Export_ReadsBackTheSameDrawing_WithHandlesAndLayers()
         {
             DBase db = Sample();
             string path = TempFile("r2000.dxf");
@@ -104,7 +104,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J14_SymbolLibraryLoadsOnlyTheBlocks_MergePlacesTheDrawingAtAPoint()
+        public void SymbolLibraryLoadsOnlyTheBlocks_MergePlacesTheDrawingAtAPoint()
         {
             DBase db = Sample();
             string path = TempFile("lib.dxf");

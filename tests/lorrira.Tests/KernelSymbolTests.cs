@@ -9,8 +9,7 @@ using static lorrira.Tests.KernelTestData;
 namespace lorrira.Tests
 {
     /// <summary>
-    /// Symbol definitions, path sorting and the sorted-symbol tool: jobs J7, J8, J13, then the
-    /// rules they rest on.
+    /// Symbol definitions, path sorting and the sorted-symbol tool, then the rules they rest on.
     /// </summary>
     public class KernelSymbolTests
     {
@@ -20,7 +19,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J7_SortedSymbolFromASelection_PathFirstThenTheRest_UnusedRemoved()
+        public void SortedSymbolFromASelection_PathFirstThenTheRest_UnusedRemoved()
         {
             DBase db = new DBase();
             EntList sel = Square();
@@ -50,7 +49,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J7_RenameSymbol_RenamesItsInserts_RefusesATakenName()
+        public void RenameSymbol_RenamesItsInserts_RefusesATakenName()
         {
             DBase db = new DBase();
             EntList el = new EntList();
@@ -69,7 +68,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J8_SortChainsTheOutlineFromTheStartPoint_InTheAskedWinding()
+        public void SortChainsTheOutlineFromTheStartPoint_InTheAskedWinding()
         {
             DBase db = new DBase();
             EntList list = Square();
@@ -159,7 +158,7 @@ namespace lorrira.Tests
         }
 
         [Fact]
-        public void J13_SortedSymbolTool_ReplacesTheSelectionWithAnInsert()
+        public void SortedSymbolTool_ReplacesTheSelectionWithAnInsert()
         {
             DBase db = Add(new DBase(), Square().ToArray());
             db.m_EntList.ForEach(s => s.SetSelected(true));
