@@ -1,4 +1,0 @@
-Partial Friend Class frmPatterns
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
