@@ -6,7 +6,7 @@
 <Collection("Wizard")>
 Public Class JobTests
 
-    ' U1: on load the wizard looks for the previous install; without one it asks for the location
+    ' On load the wizard looks for the previous install; without one it asks for the location
     ' and Upgrade stays off.
     <Fact>
     Public Sub Load_WithoutPreviousInstall_AsksForTheLocationAndKeepsUpgradeOff()
@@ -21,7 +21,7 @@ Public Class JobTests
                       End Sub)
     End Sub
 
-    ' U2: Browse with a valid older folder fills the path box and turns Upgrade on.
+    ' Browse with a valid older folder fills the path box and turns Upgrade on.
     <Fact>
     Public Sub Browse_ValidFolder_FillsThePathAndEnablesUpgrade()
         Reset()
@@ -38,7 +38,7 @@ Public Class JobTests
                       End Sub)
     End Sub
 
-    ' U3: Upgrade after YES turns the v7 databases into the current ones and copies the folders.
+    ' Upgrade after YES turns the v7 databases into the current ones and copies the folders.
     <Fact>
     Public Sub Upgrade_FromV7_ConvertsTheDatabasesAndCopiesTheFolders()
         Reset()
@@ -76,7 +76,7 @@ Public Class JobTests
         Assert.True(udtGlobal.Upgraded)
     End Sub
 
-    ' U4: Help writes the help page and opens the help window.
+    ' Help writes the help page and opens the help window.
     <Fact>
     Public Sub Help_WritesTheHelpPageAndOpensTheWindow()
         Reset()
@@ -98,7 +98,7 @@ Public Class JobTests
 End Class
 
 ''' <summary>
-''' U5, Done, ends the whole process, so it runs in a child process: this test assembly started as
+''' Done ends the whole process, so it runs in a child process: this test assembly started as
 ''' a program (DoneRunner), which starts the wizard from its entry point and presses Done.
 ''' </summary>
 <Collection("Wizard")>
