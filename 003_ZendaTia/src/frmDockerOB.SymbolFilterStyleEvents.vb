@@ -184,8 +184,8 @@ Partial Public Class frmDockerOB
             lblCmd.Text = My.Resources.str1700
 
         Catch ex As Exception
-            Dim st As String = MethodBase.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = MethodBase.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
 
     End Sub

@@ -50,8 +50,8 @@ Partial Class frmPatterns
             End If
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         Finally
             'BarManager1 toolbar layout ----------------------------------------------
             sFileName = gsSystemPath & "\Contents\Toolbars\PEToolbarLayout.xml"
@@ -146,8 +146,8 @@ Partial Class frmPatterns
             UpdateSettings()
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
     End Sub
 
@@ -741,8 +741,8 @@ Partial Class frmPatterns
             gActiveCAD.RedrawTool()
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
     End Sub
 
@@ -765,8 +765,8 @@ Partial Class frmPatterns
             frmDockerMS.lblMSDist0.Text = dist.ToString & " " & udtGlobal.sUnits
             frmDockerMS.lblMSDist1.Text = TotalDist.ToString & " " & udtGlobal.sUnits
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
     End Sub
 
@@ -781,8 +781,8 @@ Partial Class frmPatterns
             frmDockerMS.lblMSDist4.Text = CStr(dAngle) & " deg"
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
     End Sub
 
@@ -795,8 +795,8 @@ Partial Class frmPatterns
             frmDockerMS.lblMSDist2.Text = x.ToString
             frmDockerMS.lblMSDist3.Text = y.ToString
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
     End Sub
 
