@@ -3,7 +3,7 @@ Imports System.IO
 Partial Friend Class frmPatterns
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private w As String
+    Private sEntryText As String
 
     Private Sub ShowSloperMenu_Click(sender As Object, e As EventArgs) Handles btnShowSloper.ItemClick
         glCurrUserTool = 1089
@@ -266,8 +266,7 @@ Partial Friend Class frmPatterns
     End Sub
 
     Private Sub btnSelect_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelectMulti.CheckedChanged
-        Dim bSelected As Boolean = btnSelectMulti.Checked
-        CAD1.SetAddToSelection(bSelected)
+        CAD1.SetAddToSelection(btnSelectMulti.Checked)
     End Sub
 
     Private Sub btnPan_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPan.ItemClick
@@ -302,10 +301,10 @@ Partial Friend Class frmPatterns
     Private Sub ProcessNumberKeys(sKey As String)
         If bDirectDistanceEntry = False Then
             ' This is the first character in a new DDE
-            w = String.Empty
+            sEntryText = String.Empty
         End If
 
-        ' Stays True for every later key, so w is emptied only on the first character.
+        ' Stays True for every later key, so sEntryText is emptied only on the first character.
         bDirectDistanceEntry = True
 
         ' After the command line has been cleared, the first key replaces the old text instead of
@@ -315,8 +314,8 @@ Partial Friend Class frmPatterns
             bCmdLineCleared = False
         End If
         ' Each key is appended to the current label text, so "12" followed by "5" gives "125".
-        w = lblCmd.Text
-        lblCmd.Text = w & sKey
+        sEntryText = lblCmd.Text
+        lblCmd.Text = sEntryText & sKey
         ' The key goes to the CAD control's command line as a typed one does, so Enter enters it.
         TypeToCAD(&H102, AscW(sKey))
     End Sub
@@ -354,64 +353,52 @@ Partial Friend Class frmPatterns
     End Sub
 
     Private Sub btn1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn1.ItemClick
-        sKey = "1"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("1")
 
     End Sub
 
     Private Sub btn2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn2.ItemClick
-        sKey = "2"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("2")
     End Sub
 
     Private Sub btn3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn3.ItemClick
-        sKey = "3"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("3")
     End Sub
 
     Private Sub btn4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn4.ItemClick
-        sKey = "4"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("4")
     End Sub
 
     Private Sub btn5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn5.ItemClick
-        sKey = "5"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("5")
     End Sub
 
     Private Sub btn6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn6.ItemClick
-        sKey = "6"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("6")
     End Sub
 
     Private Sub btn7_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn7.ItemClick
-        sKey = "7"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("7")
     End Sub
 
     Private Sub btn8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn8.ItemClick
-        sKey = "8"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("8")
     End Sub
 
     Private Sub btn9_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn9.ItemClick
-        sKey = "9"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("9")
     End Sub
 
     Private Sub btn0_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btn0.ItemClick
-        sKey = "0"
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys("0")
     End Sub
 
     Private Sub btnDec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDec.ItemClick
-        sKey = "."
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys(".")
     End Sub
 
     Private Sub btnComma_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnComma.ItemClick
-        sKey = ","
-        ProcessNumberKeys(sKey)
+        ProcessNumberKeys(",")
     End Sub
 
     ''' <summary>

@@ -132,6 +132,5 @@ Partial Friend Class frmPatterns
 
     Private sUndoFileName As String
     Private bDirectDistanceEntry As Boolean
-    Private sKey As String
 
 End Class
