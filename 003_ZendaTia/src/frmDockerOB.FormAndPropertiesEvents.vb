@@ -14,8 +14,6 @@ Partial Public Class frmDockerOB
 
     'Change Properties
 
-    Private r As Double
-
 #End Region
 
     ''' <summary>
@@ -249,14 +247,13 @@ Partial Public Class frmDockerOB
     End Sub
 
     Private Sub cmdSEButtons(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSE0.Click, cmdSE1.Click, cmdSE2.Click, cmdSE3.Click
-        Dim bSelect As Boolean
         If bIsLoading Then Exit Sub
         Dim btnPressed As CheckButton
         btnPressed = sender
         If btnPressed IsNot Nothing Then
             ' Tags 0 to 3 pick select all, crossing window, window and adjoining selection.
             Select Case CInt(btnPressed.Tag)
-                Case 0 : bSelect = gActiveCAD.SelectAll
+                Case 0 : gActiveCAD.SelectAll()
                 Case 1 : gActiveCAD.SelectCrossingTool()
                 Case 2 : gActiveCAD.SelectWindowTool()
                 Case 3 : gActiveCAD.SelectAdjoiningTool()
