@@ -200,7 +200,7 @@ Partial Public Class frmDockerOB
         CheckForSelected = True
         If gActiveCAD.IsAnythingSelected = False Then
             sMsg = "Please select objects."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             CheckForSelected = False
             Exit Function
         End If
@@ -240,7 +240,7 @@ Partial Public Class frmDockerOB
         iCHColor = cboCHColorEdit.EditValue
         'Make sure color is visible on white background
         If iCHColor = Color.White Or iCHColor.R = 255 And iCHColor.G = 255 And iCHColor.B = 255 Then
-            iResponse = CustomBox("Please choose a color other than white.", 1)
+            iResponse = CustomBox("Please choose a color other than white.", MsgBoxOk)
             iCHColor = Color.Black
             cboCHColorEdit.EditValue = Color.Black
         End If
@@ -271,7 +271,7 @@ Partial Public Class frmDockerOB
         TempColor = cboColorEdit.EditValue
         'Make sure color is visible on white background
         If TempColor = Color.White Or TempColor.R = 255 And TempColor.G = 255 And TempColor.B = 255 Then
-            iResponse = CustomBox("Please choose a color other than white.", 1)
+            iResponse = CustomBox("Please choose a color other than white.", MsgBoxOk)
             TempColor = Color.Black
             cboColorEdit.EditValue = Color.Black
         End If
@@ -302,12 +302,12 @@ Partial Public Class frmDockerOB
 
     Private Sub btnOPReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOPReset.Click
         sMsg = "This command cannot be undone.  Reset object defaults?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
         Try
             ' Only a response of 2 from the two-button box goes ahead. bIsLoading is False here,
             ' so setting the controls also runs their change handlers and refreshes TempColor,
             ' TempStyle and TempWidth before the defaults are sent to the drawing.
-            If iResponse = 2 Then
+            If iResponse = MsgYes Then
                 cboColorEdit.Color = udtObj.Color
                 cboStyle.SelectedIndex = GetLineStyle()
                 Select Case udtObj.Width

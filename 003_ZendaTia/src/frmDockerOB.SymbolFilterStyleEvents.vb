@@ -147,7 +147,7 @@ Partial Public Class frmDockerOB
             If CInt(txtYPCopies.Text) > 1 Then
                 If txtYPOffset.Text = vbNullString Then
                     sMsg = My.Resources.str902
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     txtYPOffset.Select()
                     Exit Sub
                 End If
@@ -158,7 +158,7 @@ Partial Public Class frmDockerOB
             If optYPDirection0.Enabled And optYPDirection1.Enabled = True Then
                 If iSymPlaceDirection = -1 Then
                     sMsg = "Please select vertical or horizontal direction for the symbol placement."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
@@ -223,11 +223,11 @@ Partial Public Class frmDockerOB
 
         sSymName = gsSystemPath & "\Patterns\Symbols\" & cboYP.Text & ".sym"
         sMsg = "This command cannot be undone.  Delete the symbol " & cboYP.Text & "?"
-        iResponse = CustomBox(sMsg, 2) 'yesno
+        iResponse = CustomBox(sMsg, MsgBoxYesNo) 'yesno
 
         ' CustomBox in mode 2 returns 2 for yes. The list is reloaded even when the file was
         ' already gone.
-        If iResponse = 2 Then
+        If iResponse = MsgYes Then
             If System.IO.File.Exists(sSymName) = True Then Kill(sSymName)
             LoadSymbols()
         End If
@@ -521,7 +521,7 @@ Partial Public Class frmDockerOB
         ' White is refused. Assigning black raises this handler again, and that pass is what
         ' stores black in udtStyle.Color.
         If TempColor = System.Drawing.Color.White Or (udtObj.Color.R = 255 And udtObj.Color.G = 255 And udtObj.Color.B = 255) Then
-            CustomBox("Please choose a color other than white.", 1)
+            CustomBox("Please choose a color other than white.", MsgBoxOk)
             TempColor = System.Drawing.Color.Black
             cboStyleColor.EditValue = System.Drawing.Color.Black
             Exit Sub
@@ -583,8 +583,8 @@ Partial Public Class frmDockerOB
         ' This deletes the style named in udtStyle, meaning the last one loaded or applied, not
         ' the text in txtSTName. The style lists are not reloaded here.
         sMsg = "This command CANNOT be undone. Delete style: " & udtStyle.Name & "?"
-        iResponse = CustomBox(sMsg, 2)
-        If iResponse = 2 Then
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
+        If iResponse = MsgYes Then
             DeletePEStyleRecord()
         End If
 

@@ -12,7 +12,7 @@ Partial Friend Class frmPatterns
         ' exists. glCurrUserTool is still set.
         If gbSloperExists = False Then
             sMsg = "A sloper was not saved with this pattern file."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
         If gbShowSloper = False Then
@@ -51,10 +51,10 @@ Partial Friend Class frmPatterns
 
     Private Sub DeleteGridMenu_Click(sender As Object, e As EventArgs) Handles btnDeleteGrid.ItemClick
         sMsg = "This command cannot be undone.  Remove grid from drawing?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
         ' Only a response of 2 deletes the grid. There is no undo.
-        If iResponse = 2 Then
+        If iResponse = MsgYes Then
             DeleteGrid()
         End If
     End Sub
@@ -80,7 +80,7 @@ Partial Friend Class frmPatterns
         ' named Color.White, as Color equality also compares the name. Alpha is ignored, so any
         ' fully white value is replaced with black.
         If udtObj.Color = Color.White Or (udtObj.Color.R = 255 And udtObj.Color.G = 255 And udtObj.Color.B = 255) Then
-            iResponse = CustomBox("Please choose a color other than white.", 1)
+            iResponse = CustomBox("Please choose a color other than white.", MsgBoxOk)
             udtObj.Color = Color.Black
             sbColorEdit.EditValue = Color.Black
         End If
@@ -279,7 +279,7 @@ Partial Friend Class frmPatterns
             ' blocked.
             If Not gActiveCAD.GetLayerHasData(89) Then
                 sMsg = "Please open a raster image (PNG, BMP, or JPG) to trace."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 gbTraceMode = False
                 ' Clearing Checked here raises this handler again, and that second run finds trace
                 ' mode already off below.

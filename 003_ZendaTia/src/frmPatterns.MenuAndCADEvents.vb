@@ -615,10 +615,10 @@ Partial Class frmPatterns
                 udtPrint.PrintMarkStyle = 0
             End If
             sMsg = "Printing registration marks has been turned on."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             sMsg = "Printing registration marks has been turned off."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         End If
         btnPrintMarks.Caption = "Print Registration Marks - " & GetOnOff(udtPrint.PrintMarks)
     End Sub
