@@ -14,8 +14,6 @@ Partial Public Class frmDockerOB
 
     'Change Properties
 
-    Private r As Double
-
 #End Region
 
     ''' <summary>
@@ -202,7 +200,7 @@ Partial Public Class frmDockerOB
         CheckForSelected = True
         If gActiveCAD.IsAnythingSelected = False Then
             sMsg = "Please select objects."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             CheckForSelected = False
             Exit Function
         End If
@@ -242,21 +240,20 @@ Partial Public Class frmDockerOB
         iCHColor = cboCHColorEdit.EditValue
         'Make sure color is visible on white background
         If iCHColor = Color.White Or iCHColor.R = 255 And iCHColor.G = 255 And iCHColor.B = 255 Then
-            iResponse = CustomBox("Please choose a color other than white.", 1)
+            iResponse = CustomBox("Please choose a color other than white.", MsgBoxOk)
             iCHColor = Color.Black
             cboCHColorEdit.EditValue = Color.Black
         End If
     End Sub
 
     Private Sub cmdSEButtons(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSE0.Click, cmdSE1.Click, cmdSE2.Click, cmdSE3.Click
-        Dim bSelect As Boolean
         If bIsLoading Then Exit Sub
         Dim btnPressed As CheckButton
         btnPressed = sender
         If btnPressed IsNot Nothing Then
             ' Tags 0 to 3 pick select all, crossing window, window and adjoining selection.
             Select Case CInt(btnPressed.Tag)
-                Case 0 : bSelect = gActiveCAD.SelectAll
+                Case 0 : gActiveCAD.SelectAll()
                 Case 1 : gActiveCAD.SelectCrossingTool()
                 Case 2 : gActiveCAD.SelectWindowTool()
                 Case 3 : gActiveCAD.SelectAdjoiningTool()
@@ -274,7 +271,7 @@ Partial Public Class frmDockerOB
         TempColor = cboColorEdit.EditValue
         'Make sure color is visible on white background
         If TempColor = Color.White Or TempColor.R = 255 And TempColor.G = 255 And TempColor.B = 255 Then
-            iResponse = CustomBox("Please choose a color other than white.", 1)
+            iResponse = CustomBox("Please choose a color other than white.", MsgBoxOk)
             TempColor = Color.Black
             cboColorEdit.EditValue = Color.Black
         End If
@@ -305,12 +302,12 @@ Partial Public Class frmDockerOB
 
     Private Sub btnOPReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOPReset.Click
         sMsg = "This command cannot be undone.  Reset object defaults?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
         Try
             ' Only a response of 2 from the two-button box goes ahead. bIsLoading is False here,
             ' so setting the controls also runs their change handlers and refreshes TempColor,
             ' TempStyle and TempWidth before the defaults are sent to the drawing.
-            If iResponse = 2 Then
+            If iResponse = MsgYes Then
                 cboColorEdit.Color = udtObj.Color
                 cboStyle.SelectedIndex = GetLineStyle()
                 Select Case udtObj.Width
