@@ -1,5 +1,0 @@
-Partial Public Class frmMeasure
-
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
