@@ -1,4 +1,0 @@
-Partial Class frmSettings
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
