@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test a job of the measurement charts (J2), their notes (J3) and the report editor (J10),
+''' One test a job of the measurement charts, their notes and the report editor,
 ''' each from the home screen through the program's own forms and modules.
 ''' </summary>
 Public Class ChartsJobTests
@@ -82,7 +82,7 @@ Public Class ChartsJobTests
         End Using
     End Function
 
-    ' J2a, J2n: the chart screen opens from home with every chart listed; unticking Show All
+    ' The chart screen opens from home with every chart listed; unticking Show All
     ' Charts leaves the active ones.
     <Fact>
     Public Sub ChartScreen_OpensFromHome_ListsTheCharts()
@@ -101,7 +101,7 @@ Public Class ChartsJobTests
         Assert.Equal("Lee Ann,Measurements Sample", sActive)
     End Sub
 
-    ' J2e: a chart picked in the list opens into the boxes and names the main window's status.
+    ' A chart picked in the list opens into the boxes and names the main window's status.
     <Fact>
     Public Sub OpenChart_FillsTheBoxes()
         Reset(AnnLee)
@@ -117,7 +117,7 @@ Public Class ChartsJobTests
                       End Sub)
     End Sub
 
-    ' J2f: a licensed user saves a new chart: its row and optional row are written, it is listed, and
+    ' A licensed user saves a new chart: its row and optional row are written, it is listed, and
     ' the chart document is saved as Charts\First_Last_Chart.docx and .pdf.
     <Fact>
     Public Sub SaveChart_WritesTheRecordAndTheChartDocuments()
@@ -141,7 +141,7 @@ Public Class ChartsJobTests
         Assert.Equal("%PDF", File.ReadAllText(Path.ChangeExtension(sDocx, ".pdf")).Substring(0, 4))
     End Sub
 
-    ' J2g: a licensed user deletes the chart picked in the list after confirming; it leaves the list.
+    ' A licensed user deletes the chart picked in the list after confirming; it leaves the list.
     <Fact>
     Public Sub DeleteChart_RemovesItsRecord()
         Reset(AnnLee)
@@ -159,7 +159,7 @@ Public Class ChartsJobTests
         Assert.Equal("Measurements,Ray", Sql(ChartsDB, "SELECT group_concat(LastName) FROM Charts;"))
     End Sub
 
-    ' J2h: with no names on screen, Print builds the blank chart and shows it in the print preview.
+    ' With no names on screen, Print builds the blank chart and shows it in the print preview.
     <Fact>
     Public Sub PrintBlankChart_BuildsTheBlankChartDocument()
         Reset()
@@ -179,7 +179,7 @@ Public Class ChartsJobTests
         Assert.Contains("Body Measurements", DocxText(Path.Combine(SystemPath, "Contents", "Summary", "Blank_Chart.docx")))
     End Sub
 
-    ' J2i: the Summary tab shows the current chart as its document.
+    ' The Summary tab shows the current chart as its document.
     <Fact>
     Public Sub SummaryTab_ShowsTheChartDocument()
         Reset(AnnLee)
@@ -194,7 +194,7 @@ Public Class ChartsJobTests
                       End Sub)
     End Sub
 
-    ' J2j, J10a: Editor opens the chart document in the report editor.
+    ' Editor opens the chart document in the report editor.
     <Fact>
     Public Sub EditChart_OpensItInTheReportEditor()
         Reset(AnnLee)
@@ -212,7 +212,7 @@ Public Class ChartsJobTests
         Assert.True(File.Exists(Path.Combine(SystemPath, "Charts", "Ann_Lee_Chart.docx")))
     End Sub
 
-    ' J10b: the report editor saves the document as .docx and .pdf under its report name.
+    ' The report editor saves the document as .docx and .pdf under its report name.
     <Fact>
     Public Sub ReportEditor_SavesDocxAndPdf()
         Reset()
@@ -231,7 +231,7 @@ Public Class ChartsJobTests
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
-    ' J10b: in the report editor of an own chart, a click on the end of the Weight line, a letter, Return and a
+    ' In the report editor of an own chart, a click on the end of the Weight line, a letter, Return and a
     ' letter go into the value's cell as typed and are saved (the click left the box's caret past the line's break,
     ' and Return went after the row).
     <Fact>
@@ -273,7 +273,7 @@ Public Class ChartsJobTests
         GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {Message.Create(ctl.Handle, iMsg, CType(iWParam, IntPtr), CType(iLParam, IntPtr))})
     End Sub
 
-    ' J2k: E-mail rebuilds the chart's PDF from its document and opens the e-mail dialog with it attached; sending
+    ' E-mail rebuilds the chart's PDF from its document and opens the e-mail dialog with it attached; sending
     ' says that no mail can leave this computer.
     <Fact>
     Public Sub EmailChart_AttachesThePdfAndSendsNothing()
@@ -300,7 +300,7 @@ Public Class ChartsJobTests
         Assert.EndsWith("Ann_Lee_Chart.pdf", sAttachment)
     End Sub
 
-    ' J3a, J3b: notes added for a ticked row are written to the chart record and shown on the chart.
+    ' Notes added for a ticked row are written to the chart record and shown on the chart.
     <Fact>
     Public Sub AddNotes_WritesThemToTheChart()
         Reset(AnnLee)

@@ -31,7 +31,7 @@ Public Class ChartsRuleTests
         Assert.Empty(Directory.GetFiles(Path.Combine(SystemPath, "Contents", "Summary")))
     End Sub
 
-    ' J2b, J2c: entering a box (required or optional) writes its help page; leaving it with an unlikely value warns, a
+    ' Entering a box (required or optional) writes its help page; leaving it with an unlikely value warns, a
     ' likely one does not; names keep only letters, digits, spaces and underscores.
     <Fact>
     Public Sub TypedValues_HelpPerBox_RangeWarning_CleanNames()
@@ -62,7 +62,7 @@ Public Class ChartsRuleTests
         Assert.Equal({"The measurement entered is likely incorrect.  Please check and re-enter."}, oMessages)
     End Sub
 
-    ' J2f: a chart without a last name or with a box left empty is not saved; saving an opened
+    ' A chart without a last name or with a box left empty is not saved; saving an opened
     ' chart writes over its row instead of adding one.
     <Fact>
     Public Sub SaveChart_NeedsNamesAndEveryBox_AndUpdatesAnOpenedChart()
@@ -91,7 +91,7 @@ Public Class ChartsRuleTests
         Assert.Equal("Lee 37.0,Measurements 36.0,Ray 40.0", Sql(ChartsDB, "SELECT group_concat(LastName || ' ' || ChestCir) FROM (SELECT * FROM Charts ORDER BY LastName);"))
     End Sub
 
-    ' J2d, J2p: New clears an opened chart; Done refuses to leave without a saved or opened chart
+    ' New clears an opened chart; Done refuses to leave without a saved or opened chart
     ' in retail mode, and once one is open works out the drafting measurements and goes home.
     <Fact>
     Public Sub NewClearsTheChart_DoneNeedsAChart()
@@ -122,7 +122,7 @@ Public Class ChartsRuleTests
         Assert.Equal({"Please create and save a new chart or load an existing chart."}, oMessages)
     End Sub
 
-    ' J2p: Done clicked with the mouse (pointer onto it, pressed, let go, in the program's message
+    ' Done clicked with the mouse (pointer onto it, pressed, let go, in the program's message
     ' loop) disposes the chart screen from its own click, and the program runs on at home with the
     ' chart's name. Mono writes an X error for a window destroyed too early to the console; in the
     ' program that error ended it.
@@ -191,7 +191,7 @@ Public Class ChartsRuleTests
         GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {m})
     End Sub
 
-    ' J2l: the developer's Save Photo writes the photo shown as a PNG in Contents\Customers\ChartsPhotos.
+    ' The developer's Save Photo writes the photo shown as a PNG in Contents\Customers\ChartsPhotos.
     <Fact>
     Public Sub DeveloperSavePhoto_WritesThePng()
         Reset(ChartsJobTests.AnnLee)
@@ -209,7 +209,7 @@ Public Class ChartsRuleTests
         Assert.Equal({"Lee_Ann_Photo1.png"}, Directory.GetFiles(sFolder).Select(Function(f) Path.GetFileName(f)))
     End Sub
 
-    ' J2o: the developer buttons convert the typed values between inches and centimetres (weight
+    ' The developer buttons convert the typed values between inches and centimetres (weight
     ' between pounds and whole kilograms).
     <Fact>
     Public Sub DeveloperButtons_ConvertInchesAndCentimetres()
@@ -229,7 +229,7 @@ Public Class ChartsRuleTests
                       End Sub)
     End Sub
 
-    ' J2n: ticking Save Labels keeps the custom measurement captions as the defaults.
+    ' Ticking Save Labels keeps the custom measurement captions as the defaults.
     <Fact>
     Public Sub SaveLabels_KeepsTheCaptionsAsDefaults()
         Reset()
@@ -244,7 +244,7 @@ Public Class ChartsRuleTests
         Assert.Equal("Shoulder to elbow", Sql(ChartsDB, "SELECT DMeasText1 FROM Config WHERE ID = 0;"))
     End Sub
 
-    ' J3c: Clear empties the notes of the chart after the user confirms, in the dialog and in the
+    ' Clear empties the notes of the chart after the user confirms, in the dialog and in the
     ' chart record.
     <Fact>
     Public Sub ClearNotes_EmptiesTheChartsNotes()
@@ -266,7 +266,7 @@ Public Class ChartsRuleTests
         Assert.Equal("|", Sql(ChartsDB, "SELECT ifnull(NoteText1, '') || '|' || ifnull(Notes, '') FROM Charts WHERE LastName = 'Lee';"))
     End Sub
 
-    ' J2e, J2l: a chart's saved photo (its Photo1 file in Charts\Photos) is shown when the chart is
+    ' A chart's saved photo (its Photo1 file in Charts\Photos) is shown when the chart is
     ' opened in a fresh start of the program.
     <Fact>
     Public Sub OpenChart_ShowsItsSavedPhoto()
@@ -284,7 +284,7 @@ Public Class ChartsRuleTests
                       End Sub)
     End Sub
 
-    ' J2l: clearing a photo after confirming deletes its file from Charts\Photos.
+    ' Clearing a photo after confirming deletes its file from Charts\Photos.
     <Fact>
     Public Sub ClearPhoto_DeletesItsFile()
         Reset(ChartsJobTests.AnnLee & "UPDATE Charts SET Photo1 = 'Lee_Ann_Photo1.png' WHERE LastName = 'Lee';")
@@ -302,7 +302,7 @@ Public Class ChartsRuleTests
         Assert.False(File.Exists(sPhoto))
     End Sub
 
-    ' J2h: a chart printed after another shows its own preview again (the first preview's pages are let go when it closes).
+    ' A chart printed after another shows its own preview again (the first preview's pages are let go when it closes).
     <Fact>
     Public Sub PrintChart_ThenBlankChart_PreviewsBoth()
         Reset(ChartsJobTests.AnnLee)
@@ -324,7 +324,7 @@ Public Class ChartsRuleTests
         Assert.Equal(2, iPreviews)
     End Sub
 
-    ' J10a: the evaluation edition's report editor opens the sample summary that ships with the program.
+    ' The evaluation edition's report editor opens the sample summary that ships with the program.
     <Fact>
     Public Sub EvaluationReportEditor_OpensTheShippedSample()
         Reset()
@@ -361,7 +361,7 @@ Public Class ChartsRuleTests
                       End Sub)
     End Sub
 
-    ' J10b: saving as PDF only asks whether to open it (No keeps it closed); Grid Lines shows the
+    ' Saving as PDF only asks whether to open it (No keeps it closed); Grid Lines shows the
     ' table grid lines and hides them again.
     <Fact>
     Public Sub ReportEditor_PdfAsksToOpenIt_GridLinesToggle()
@@ -385,7 +385,7 @@ Public Class ChartsRuleTests
         Assert.True(File.Exists(sReport & ".pdf"))
     End Sub
 
-    ' J2l, J11: a chart document built for the catalog carries the chart's measurement photos.
+    ' A chart document built for the catalog carries the chart's measurement photos.
     <Fact>
     Public Sub ChartDocument_ForTheCatalog_HoldsThePhotos()
         Reset(ChartsJobTests.AnnLee)
@@ -410,7 +410,7 @@ Public Class ChartsRuleTests
         End Using
     End Sub
 
-    ' J2f, J2l: a photo picked for a new chart before it had its names (stored under the names then
+    ' A photo picked for a new chart before it had its names (stored under the names then
     ' current) is moved to the chart's name when the chart is first saved.
     <Fact>
     Public Sub SaveNewChart_MovesItsPhotoToTheChartsName()
@@ -436,7 +436,7 @@ Public Class ChartsRuleTests
         Assert.Equal("Dunn_Cy_Photo1.png", Sql(ChartsDB, "SELECT Photo1 FROM Charts WHERE LastName = 'Dunn';"))
     End Sub
 
-    ' J10b: Open loads the .docx the user picks into the report editor.
+    ' Open loads the .docx the user picks into the report editor.
     <Fact>
     Public Sub ReportEditor_OpensAnotherDocument()
         Reset()

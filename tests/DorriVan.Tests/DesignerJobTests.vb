@@ -1,9 +1,9 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 9's jobs, one test each, from the home screen on the evaluation edition's chart: the
-''' designer and the drafting onto the garment screens (J4, J17), the garment screens' commands and
-''' full-screen editing (J5), the wild styles gallery (J16).
+''' The designer's and garment screens' jobs, one test each, from the home screen on the
+''' evaluation edition's chart: the designer and the drafting onto the garment screens, the
+''' garment screens' commands and full-screen editing, the wild styles gallery.
 ''' </summary>
 Public Class DesignerJobTests
 
@@ -122,7 +122,7 @@ Public Class DesignerJobTests
         Application.DoEvents()
     End Sub
 
-    ' J4/J17: each garment type's designer opens with its styles and a preview, a style and an option
+    ' Each garment type's designer opens with its styles and a preview, a style and an option
     ' page can be picked, and Draft shows the garment screen with the pieces drafted into its CAD1.
     <Fact>
     Public Sub Designer_EachGarmentTypeDraftsOntoItsScreen()
@@ -156,7 +156,7 @@ Public Class DesignerJobTests
         Assert.Equal({"Slopers", "Shirts", "Jackets", "Jumpsuits", "Pants", "Accessories"}, sDrafted)
     End Sub
 
-    ' J4/J17: each fitting garment the designer offers is drafted on the sloper screen with the pieces
+    ' Each fitting garment the designer offers is drafted on the sloper screen with the pieces
     ' of its preview.
     <Fact>
     Public Sub Designer_EachFittingGarmentDraftsItsPreviewOntoTheScreen()
@@ -187,7 +187,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J5: on the garment screen the overlay toggles, the full screen shows the drafted pieces for
+    ' On the garment screen the overlay toggles, the full screen shows the drafted pieces for
     ' editing (select all, delete), and Done goes back to the garment screen.
     <Fact>
     Public Sub GarmentScreen_OverlayFullScreenAndEditing()
@@ -223,7 +223,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J16: the wild styles gallery lists the saved wild styles by garment type; a style shows its
+    ' The wild styles gallery lists the saved wild styles by garment type; a style shows its
     ' record and sketches; Patterns opens it on its garment screen drafted.
     <Fact>
     Public Sub WildStyles_ListShowAndOpenAStyle()
@@ -251,7 +251,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J16: the wild styles shipped with the program are listed by garment type, and each one picked and
+    ' The wild styles shipped with the program are listed by garment type, and each one picked and
     ' opened with Patterns is drafted on its garment screen.
     <Fact>
     Public Sub WildStyles_ShippedStylesOpenDrafted()
@@ -279,7 +279,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J4c: Next steps through each option page the style offers, loading that page's choices, up to
+    ' Next steps through each option page the style offers, loading that page's choices, up to
     ' the last one; Back returns along the same pages.
     <Fact>
     Public Sub Designer_NextAndBackStepThroughTheOptionPages()
@@ -305,7 +305,7 @@ Public Class DesignerJobTests
         Assert.Equal({"Waistline", "Dart Style", "Pant Leg Style", "Pant Length", "Number Front Waist Darts", "Number Back Waist Darts", "Closure", "Hemline", "Integrated Pocket"}, sPages)
     End Sub
 
-    ' J4: the accessory the designer preselects (the first tile) is drafted from its factory sizes, as
+    ' The accessory the designer preselects (the first tile) is drafted from its factory sizes, as
     ' a click on its tile drafts it.
     <Fact>
     Public Sub Designer_PreselectedAccessoryHasItsFactorySizes()
@@ -326,7 +326,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J5: an option button picked on a garment screen is kept in the style and drafts it again.
+    ' An option button picked on a garment screen is kept in the style and drafts it again.
     <Fact>
     Public Sub GarmentScreen_OptionButtonRedrafts()
         Install()
@@ -348,7 +348,7 @@ Public Class DesignerJobTests
                       End Sub)
     End Sub
 
-    ' J5: once the designer's Draft has set InterfaceStyle 1, a garment screen opens from the home screen
+    ' Once the designer's Draft has set InterfaceStyle 1, a garment screen opens from the home screen
     ' without the designer: it lists its garment type's styles, drafts the first and fills its lists (the
     ' defaults screen's too); a style picked in the list is drafted.
     <Fact>

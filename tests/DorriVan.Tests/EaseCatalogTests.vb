@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 24's rules: the factory ease each garment type is drafted with, the catalog's style photos
+''' Rules for the factory ease each garment type is drafted with, the catalog's style photos
 ''' and style list, the garment screens' option captions, the pants casing.
 ''' </summary>
 Public Class EaseCatalogTests

@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class JobTests
 
-    ' J1: the main window opens with the saved state and size and, on quit, saves its state and the
+    ' The main window opens with the saved state and size and, on quit, saves its state and the
     ' settings and backs up the charts database.
     <Fact>
     Public Sub MainWindow_OpensAtSavedSize_AndQuitSavesItsState()
@@ -29,7 +29,7 @@ Public Class JobTests
         Assert.True(File.Exists(Path.Combine(SystemPath, "BackUp", "PMT8Charts.sdf")))
     End Sub
 
-    ' J1: the admin code reveals the developer buttons; x2 and x4 show the measured length doubled
+    ' The admin code reveals the developer buttons; x2 and x4 show the measured length doubled
     ' and quadrupled.
     <Fact>
     Public Sub MainWindow_AdminMode_ShowsMeasuredLengthButtons()
@@ -48,7 +48,7 @@ Public Class JobTests
                       End Sub)
     End Sub
 
-    ' J6: a folder picked in the tree lists its files, a file picked is previewed, and Delete
+    ' A folder picked in the tree lists its files, a file picked is previewed, and Delete
     ' removes it after the user confirms.
     <Fact>
     Public Sub OpenFiles_ListsPreviewsAndDeletesAFile()
@@ -81,7 +81,7 @@ Public Class JobTests
         Assert.False(File.Exists(sFile))
     End Sub
 
-    ' J12: each help page is written for its topic: an index entry, a setting of the dictionary,
+    ' Each help page is written for its topic: an index entry, a setting of the dictionary,
     ' an article and a glossary term.
     <Fact>
     Public Sub Help_WritesThePageOfEachTopic()
@@ -96,7 +96,7 @@ Public Class JobTests
         Assert.Contains("Armscye", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Glossary.htm")))
     End Sub
 
-    ' J13: with no connection the support ticket is written to TechSupport.txt with the fields the
+    ' With no connection the support ticket is written to TechSupport.txt with the fields the
     ' user filled in.
     <Fact>
     Public Sub TechSupport_WithoutConnection_WritesTheTicket()
@@ -121,7 +121,7 @@ Public Class JobTests
         Assert.Contains("The sleeve is too long.", sTicket)
     End Sub
 
-    ' J14: the settings screen shows the saved settings; a changed option is saved and read back
+    ' The settings screen shows the saved settings; a changed option is saved and read back
     ' after a restart.
     <Fact>
     Public Sub Settings_ShowsSavesAndReadsBackAfterRestart()
@@ -146,7 +146,7 @@ Public Class JobTests
         Assert.Equal("Inches", udtGlobal.sUnits)
     End Sub
 
-    ' J15: the about box shows the program and version, a message box returns the user's answer
+    ' The about box shows the program and version, a message box returns the user's answer
     ' and an error is logged to messages.txt without a dialog.
     <Fact>
     Public Sub AboutMessageBoxAndErrorLog()

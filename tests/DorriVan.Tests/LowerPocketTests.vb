@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 28's rule for the garment screens' lower pocket buttons (item 5).
+''' The rule for the garment screens' lower pocket buttons.
 ''' </summary>
 Public Class LowerPocketTests
 
@@ -35,7 +35,7 @@ Public Class LowerPocketTests
         Assert.Equal(Sql(sDesigner, "SELECT IntegratedPocket FROM PantsOptions WHERE IntegratedPocketTag IS NOT NULL ORDER BY IntegratedPocketTag;").Split({vbLf}, StringSplitOptions.None), captions)
     End Sub
 
-    ' Issue 32 (item 3): on the print screen the pocket bag (layer 159) of Classic pants with the Patch lower
+    ' On the print screen the pocket bag (layer 159) of Classic pants with the Patch lower
     ' pocket, drafted from an own chart, lies clear of every other piece of the layout.
     <Fact>
     Public Sub PocketBag_LiesClearOfThePiecesOnThePrintLayout()
@@ -69,7 +69,7 @@ Public Class LowerPocketTests
                       End Sub)
     End Sub
 
-    ' Issue 36: on the Classic shirt's screen Pocket 1 Patch with Pocket Width 1 6.5 and Pocket 5 a Round flap are stored
+    ' On the Classic shirt's screen Pocket 1 Patch with Pocket Width 1 6.5 and Pocket 5 a Round flap are stored
     ' with their list index and text, and the print layout gets Pocket 1 (layer 151) 6.5 wide inside its seam
     ' allowance and the flap (155) with rounded corners (arcs in the pocket drawing, Contents\Pocket.las).
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 24's rule for the garment screens' option captions, for the option families the caption test of
+''' The rule for the garment screens' option captions, for the option families the caption test of
 ''' EaseCatalogTests leaves: a button picked stores its caption as the style's text.
 ''' </summary>
 Public Class OptionCaptionTests

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Issue 10's jobs, one test each, on a style drafted on a garment screen: save (J7), guide sheet
-''' (J8), print and reprint (J9), catalog (J11).
+''' The jobs on a style drafted on a garment screen, one test each: save, guide sheet, print and
+''' reprint, catalog.
 ''' </summary>
 Public Class SaveJobTests
 
@@ -47,7 +47,7 @@ Public Class SaveJobTests
         Application.DoEvents()
     End Sub
 
-    ' J7: behind the evaluation gate saving is refused; licensed, the style's pattern files, its record,
+    ' Behind the evaluation gate saving is refused; licensed, the style's pattern files, its record,
     ' its tech drawings and its summary .docx/.pdf are written; the next-step screen hands the style to
     ' the yardage calculator through the settings it reads at start.
     <Fact>
@@ -74,7 +74,7 @@ Public Class SaveJobTests
         Assert.Contains("Summer_Shirt.las", Sql(ChartsDB, "SELECT Recent1 FROM YCRecentFiles WHERE ID = 0;"))
     End Sub
 
-    ' J8: the guide sheet of the drafted shirt; in evaluation mode the sample sheet is shown; licensed,
+    ' The guide sheet of the drafted shirt; in evaluation mode the sample sheet is shown; licensed,
     ' the sheet lists the shirt's pieces and its sewing steps in order, the print preview tab holds
     ' it as a document, and it is saved (developer button).
     <Fact>
@@ -132,7 +132,7 @@ Public Class SaveJobTests
         Return tmr
     End Function
 
-    ' J9: the style is named and printed at full size: in evaluation mode nothing prints; licensed, the
+    ' The style is named and printed at full size: in evaluation mode nothing prints; licensed, the
     ' pages go to the file printer and the layout is kept for reprints; the catalog's Reprint prints
     ' the kept layout again.
     <Fact>
@@ -171,7 +171,7 @@ Public Class SaveJobTests
         Assert.True(File.Exists(Path.Combine(sContents, "Reprints", "SE", "PrintShirt_page1.png")))
     End Sub
 
-    ' J11: the catalog lists the saved style; opened on it from the save, it shows the style's summary
+    ' The catalog lists the saved style; opened on it from the save, it shows the style's summary
     ' and each tab (the guide sheet, the style's saved layout); the catalog page lists it; Open
     ' Patterns brings it back on its garment screen.
     <Fact>
@@ -207,7 +207,7 @@ Public Class SaveJobTests
                       End Sub)
     End Sub
 
-    ' J11: a saved shirt opened from the catalog after pants were drafted is drafted on the shirt screen
+    ' A saved shirt opened from the catalog after pants were drafted is drafted on the shirt screen
     ' (the screen sets its own main pieces, not the pants' left by the screen before).
     <Fact>
     Public Sub Catalog_OpensAShirtAfterPants_Drafted()
