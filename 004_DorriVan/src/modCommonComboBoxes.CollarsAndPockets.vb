@@ -9,7 +9,7 @@ Partial Module modCommonComboBoxes
   Friend Sub LoadCollarComboBoxes()
 
     Try
-      Dim iVal As Double
+      Dim dVal As Double
 
       ' Out-of-range stored band sizes are reset before any list shows them. For garment type 100,
       ' the assignments further down replace these values again.
@@ -24,38 +24,38 @@ Partial Module modCommonComboBoxes
             ' for units 1. Any other unit value adds no items and leaves Text unchanged.
             Select Case udtGlobal.iUnits
               Case Is = 0
-                iVal = 0.5
+                dVal = 0.5
                 ' Do Until with ">" includes the end value when the sum lands on it exactly. This
                 ' gives 0.5 to 3 in halves, 6 items.
-                Do Until iVal > 3
-                  cmbCollar.Properties.Items.Add(iVal)
-                  iVal += 0.5
+                Do Until dVal > 3
+                  cmbCollar.Properties.Items.Add(dVal)
+                  dVal += 0.5
                 Loop
                 cmbCollar.Text = udtSetting.CollarWidth.ToString
               Case Is = 1
-                iVal = 1.3
-                Do Until iVal > 8
-                  cmbCollar.Properties.Items.Add(iVal)
-                  iVal += 1.3
+                dVal = 1.3
+                Do Until dVal > 8
+                  cmbCollar.Properties.Items.Add(dVal)
+                  dVal += 1.3
                 Loop
                 cmbCollar.Text = Math.Round(udtSetting.CollarWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
           Case Else
             Select Case udtGlobal.iUnits
               Case Is = 0
-                iVal = 0.5
+                dVal = 0.5
                 ' Steps of 0.125 are exact binary fractions, so inch items stay exact. 0.5 to 6
                 ' gives 45 items.
-                Do Until iVal > 6
-                  cmbCollar.Properties.Items.Add(iVal)
-                  iVal += 0.125
+                Do Until dVal > 6
+                  cmbCollar.Properties.Items.Add(dVal)
+                  dVal += 0.125
                 Loop
                 cmbCollar.Text = udtSetting.CollarWidth.ToString
               Case Is = 1
-                iVal = 1.3
-                Do Until iVal > 15
-                  cmbCollar.Properties.Items.Add(iVal)
-                  iVal += 0.3
+                dVal = 1.3
+                Do Until dVal > 15
+                  cmbCollar.Properties.Items.Add(dVal)
+                  dVal += 0.3
                 Loop
                 cmbCollar.Text = Math.Round(udtSetting.CollarWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
@@ -71,34 +71,34 @@ Partial Module modCommonComboBoxes
             udtSetting.CollarBandWidth = 5
             Select Case udtGlobal.iUnits
               Case Is = 0
-                iVal = 3
-                Do Until iVal > 12
-                  cmbCollarBandWidth.Properties.Items.Add(iVal)
-                  iVal += 0.5
+                dVal = 3
+                Do Until dVal > 12
+                  cmbCollarBandWidth.Properties.Items.Add(dVal)
+                  dVal += 0.5
                 Loop
                 cmbCollarBandWidth.Text = udtSetting.CollarBandWidth.ToString
               Case Is = 1
-                iVal = 8
-                Do Until iVal > 30
-                  cmbCollarBandWidth.Properties.Items.Add(iVal)
-                  iVal += 1.3
+                dVal = 8
+                Do Until dVal > 30
+                  cmbCollarBandWidth.Properties.Items.Add(dVal)
+                  dVal += 1.3
                 Loop
                 cmbCollarBandWidth.Text = Math.Round(udtSetting.CollarBandWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
           Case Else
             Select Case udtGlobal.iUnits
               Case Is = 0
-                iVal = 0.5
-                Do Until iVal > 2
-                  cmbCollarBandWidth.Properties.Items.Add(iVal)
-                  iVal += 0.125
+                dVal = 0.5
+                Do Until dVal > 2
+                  cmbCollarBandWidth.Properties.Items.Add(dVal)
+                  dVal += 0.125
                 Loop
                 cmbCollarBandWidth.Text = udtSetting.CollarBandWidth.ToString
               Case Is = 1
-                iVal = 1.3
-                Do Until iVal > 5
-                  cmbCollarBandWidth.Properties.Items.Add(iVal)
-                  iVal += 0.6
+                dVal = 1.3
+                Do Until dVal > 5
+                  cmbCollarBandWidth.Properties.Items.Add(dVal)
+                  dVal += 0.6
                 Loop
                 cmbCollarBandWidth.Text = Math.Round(udtSetting.CollarBandWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
@@ -114,17 +114,17 @@ Partial Module modCommonComboBoxes
             udtSetting.CollarBandHeight = 7
             Select Case udtGlobal.iUnits
               Case Is = 0
-                iVal = 4
-                Do Until iVal > 12
-                  cmbCollarBandHeight.Properties.Items.Add(iVal)
-                  iVal += 0.5
+                dVal = 4
+                Do Until dVal > 12
+                  cmbCollarBandHeight.Properties.Items.Add(dVal)
+                  dVal += 0.5
                 Loop
                 cmbCollarBandHeight.Text = udtSetting.CollarBandHeight.ToString
               Case Is = 1
-                iVal = 10
-                Do Until iVal > 30
-                  cmbCollarBandHeight.Properties.Items.Add(iVal)
-                  iVal += 1.3
+                dVal = 10
+                Do Until dVal > 30
+                  cmbCollarBandHeight.Properties.Items.Add(dVal)
+                  dVal += 1.3
                 Loop
                 cmbCollarBandHeight.Text = Math.Round(udtSetting.CollarBandHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
@@ -133,17 +133,17 @@ Partial Module modCommonComboBoxes
               Case Is = 0
                 ' Outside garment type 100 the band height list starts at zero, so no band height
                 ' can be chosen.
-                iVal = 0.0
-                Do Until iVal > 1
-                  cmbCollarBandHeight.Properties.Items.Add(iVal)
-                  iVal += 0.125
+                dVal = 0.0
+                Do Until dVal > 1
+                  cmbCollarBandHeight.Properties.Items.Add(dVal)
+                  dVal += 0.125
                 Loop
                 cmbCollarBandHeight.Text = udtSetting.CollarBandHeight.ToString
               Case Is = 1
-                iVal = 0.0
-                Do Until iVal > 2.3
-                  cmbCollarBandHeight.Properties.Items.Add(iVal)
-                  iVal += 0.3
+                dVal = 0.0
+                Do Until dVal > 2.3
+                  cmbCollarBandHeight.Properties.Items.Add(dVal)
+                  dVal += 0.3
                 Loop
                 cmbCollarBandHeight.Text = Math.Round(udtSetting.CollarBandHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
@@ -154,17 +154,17 @@ Partial Module modCommonComboBoxes
         cmbCollarPoints.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 1
-            Do Until iVal > 3
-              cmbCollarPoints.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 1
+            Do Until dVal > 3
+              cmbCollarPoints.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbCollarPoints.Text = udtSetting.CollarPoint.ToString
           Case Is = 1
-            iVal = 2.3
-            Do Until iVal > 8
-              cmbCollarPoints.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 2.3
+            Do Until dVal > 8
+              cmbCollarPoints.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbCollarPoints.Text = Math.Round(udtSetting.CollarPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -175,20 +175,20 @@ Partial Module modCommonComboBoxes
         cmbCollarSpread.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = -4
-            Do Until iVal > 4
-              cmbCollarSpread.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = -4
+            Do Until dVal > 4
+              cmbCollarSpread.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbCollarSpread.Text = udtSetting.CollarSpread.ToString
           Case Is = 1
-            iVal = -10.5
-            Do Until iVal > 10.5
+            dVal = -10.5
+            Do Until dVal > 10.5
               ' The running sum of 0.3 steps from -10.5 reaches zero only approximately. Snapping
               ' it to 0 keeps a tiny nonzero value out of the list.
-              If iVal > -0.1 And iVal < 0.1 Then iVal = 0
-              cmbCollarSpread.Properties.Items.Add(Math.Round(iVal, udtGlobal.RoundUnits))
-              iVal += 0.3
+              If dVal > -0.1 And dVal < 0.1 Then dVal = 0
+              cmbCollarSpread.Properties.Items.Add(Math.Round(dVal, udtGlobal.RoundUnits))
+              dVal += 0.3
             Loop
             cmbCollarSpread.Text = Math.Round(udtSetting.CollarSpread * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -198,17 +198,17 @@ Partial Module modCommonComboBoxes
         cmbNotchWidth.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 0.25
-            Do Until iVal > 4
-              cmbNotchWidth.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 0.25
+            Do Until dVal > 4
+              cmbNotchWidth.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbNotchWidth.Text = udtSetting.NotchWidth.ToString
           Case Is = 1
-            iVal = 0.6
-            Do Until iVal > 10
-              cmbNotchWidth.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 0.6
+            Do Until dVal > 10
+              cmbNotchWidth.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbNotchWidth.Text = Math.Round(udtSetting.NotchWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -218,17 +218,17 @@ Partial Module modCommonComboBoxes
         cmbNotchDepth.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 1
-            Do Until iVal > 4
-              cmbNotchDepth.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 1
+            Do Until dVal > 4
+              cmbNotchDepth.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbNotchDepth.Text = udtSetting.NotchDepth.ToString
           Case Is = 1
-            iVal = 2.3
-            Do Until iVal > 10
-              cmbNotchDepth.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 2.3
+            Do Until dVal > 10
+              cmbNotchDepth.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbNotchDepth.Text = Math.Round(udtSetting.NotchDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -237,10 +237,10 @@ Partial Module modCommonComboBoxes
       ' Angles are in degrees and ignore the unit setting: 0 to 90 by 5, 19 items.
       If Not cmbNotchAngle Is Nothing Then
         cmbNotchAngle.Properties.Items.Clear()
-        iVal = 0
-        Do Until iVal > 90
-          cmbNotchAngle.Properties.Items.Add(iVal)
-          iVal += 5
+        dVal = 0
+        Do Until dVal > 90
+          cmbNotchAngle.Properties.Items.Add(dVal)
+          dVal += 5
         Loop
         cmbNotchAngle.Text = udtSetting.NotchAngle.ToString
       End If
@@ -249,17 +249,17 @@ Partial Module modCommonComboBoxes
         cmbLapelWidth.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 0.25
-            Do Until iVal > 4
-              cmbLapelWidth.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 0.25
+            Do Until dVal > 4
+              cmbLapelWidth.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbLapelWidth.Text = udtSetting.LapelWidth.ToString
           Case Is = 1
-            iVal = 0.6
-            Do Until iVal > 10
-              cmbLapelWidth.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 0.6
+            Do Until dVal > 10
+              cmbLapelWidth.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbLapelWidth.Text = Math.Round(udtSetting.LapelWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -268,10 +268,10 @@ Partial Module modCommonComboBoxes
       If Not cmbLapelAngle Is Nothing Then
         cmbLapelAngle.Properties.Items.Clear()
         ' -30 to 30 by 5 gives 13 items, with 0 included.
-        iVal = -30
-        Do Until iVal > 30
-          cmbLapelAngle.Properties.Items.Add(iVal)
-          iVal += 5
+        dVal = -30
+        Do Until dVal > 30
+          cmbLapelAngle.Properties.Items.Add(dVal)
+          dVal += 5
         Loop
         cmbLapelAngle.Text = udtSetting.LapelAngle.ToString
       End If
@@ -280,17 +280,17 @@ Partial Module modCommonComboBoxes
         cmbNotchPoint.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 0.25
-            Do Until iVal > 4
-              cmbNotchPoint.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 0.25
+            Do Until dVal > 4
+              cmbNotchPoint.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbNotchPoint.Text = udtSetting.NotchPoint.ToString
           Case Is = 1
-            iVal = 0.6
-            Do Until iVal > 10
-              cmbNotchPoint.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 0.6
+            Do Until dVal > 10
+              cmbNotchPoint.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbNotchPoint.Text = Math.Round(udtSetting.NotchPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -300,17 +300,17 @@ Partial Module modCommonComboBoxes
         cmbPeakDepth.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 0.25
-            Do Until iVal > 4
-              cmbPeakDepth.Properties.Items.Add(iVal)
-              iVal += 0.125
+            dVal = 0.25
+            Do Until dVal > 4
+              cmbPeakDepth.Properties.Items.Add(dVal)
+              dVal += 0.125
             Loop
             cmbPeakDepth.Text = udtSetting.PeakDepth.ToString
           Case Is = 1
-            iVal = 0.6
-            Do Until iVal > 10
-              cmbPeakDepth.Properties.Items.Add(iVal)
-              iVal += 0.3
+            dVal = 0.6
+            Do Until dVal > 10
+              cmbPeakDepth.Properties.Items.Add(dVal)
+              dVal += 0.3
             Loop
             cmbPeakDepth.Text = Math.Round(udtSetting.PeakDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
         End Select
@@ -320,8 +320,8 @@ Partial Module modCommonComboBoxes
       ' An exception is reported under this method's name and the remaining lists are skipped.
       ' Lists already filled keep their items, and the failing list may be left cleared or partly
       ' filled.
-      Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
-      GeneralError(st, ex)
+      Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
     End Try
 
   End Sub
@@ -329,7 +329,7 @@ Partial Module modCommonComboBoxes
   Friend Sub LoadPocketComboBoxes()
 
     Try
-      Dim iVal As Double
+      Dim dVal As Double
       Dim i As Integer
 
       ' Entries 1 to 8 must all exist. Unlike the collar lists there is no Nothing check here, so
@@ -411,18 +411,18 @@ Partial Module modCommonComboBoxes
       For i = 1 To 4
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 1
-            Do Until iVal > 15
-              cmbPocketHeight(i).Properties.Items.Add(iVal)
-              cmbPocketWidth(i).Properties.Items.Add(iVal)
-              iVal += 0.25
+            dVal = 1
+            Do Until dVal > 15
+              cmbPocketHeight(i).Properties.Items.Add(dVal)
+              cmbPocketWidth(i).Properties.Items.Add(dVal)
+              dVal += 0.25
             Loop
           Case Is = 1
-            iVal = 5
-            Do Until iVal > 38
-              cmbPocketHeight(i).Properties.Items.Add(iVal)
-              cmbPocketWidth(i).Properties.Items.Add(iVal)
-              iVal += 0.6
+            dVal = 5
+            Do Until dVal > 38
+              cmbPocketHeight(i).Properties.Items.Add(dVal)
+              cmbPocketWidth(i).Properties.Items.Add(dVal)
+              dVal += 0.6
             Loop
         End Select
         cmbPocketHeight(i).Text = Math.Round(adHeight(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -432,18 +432,18 @@ Partial Module modCommonComboBoxes
       For i = 5 To 8
         Select Case udtGlobal.iUnits
           Case Is = 0
-            iVal = 2
-            Do Until iVal > 15
-              cmbPocketHeight(i).Properties.Items.Add(iVal)
-              cmbPocketWidth(i).Properties.Items.Add(iVal)
-              iVal += 0.5
+            dVal = 2
+            Do Until dVal > 15
+              cmbPocketHeight(i).Properties.Items.Add(dVal)
+              cmbPocketWidth(i).Properties.Items.Add(dVal)
+              dVal += 0.5
             Loop
           Case Is = 1
-            iVal = 5
-            Do Until iVal > 38
-              cmbPocketHeight(i).Properties.Items.Add(iVal)
-              cmbPocketWidth(i).Properties.Items.Add(iVal)
-              iVal += 1.3
+            dVal = 5
+            Do Until dVal > 38
+              cmbPocketHeight(i).Properties.Items.Add(dVal)
+              cmbPocketWidth(i).Properties.Items.Add(dVal)
+              dVal += 1.3
             Loop
         End Select
         cmbPocketHeight(i).Text = Math.Round(adHeight(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -452,16 +452,16 @@ Partial Module modCommonComboBoxes
 
       Select Case udtGlobal.iUnits
         Case Is = 0
-          iVal = 1
-          Do Until iVal > 15
-            cmbLPocketHeight.Properties.Items.Add(iVal)
-            iVal += 0.5
+          dVal = 1
+          Do Until dVal > 15
+            cmbLPocketHeight.Properties.Items.Add(dVal)
+            dVal += 0.5
           Loop
         Case Is = 1
-          iVal = 5
-          Do Until iVal > 38
-            cmbLPocketHeight.Properties.Items.Add(iVal)
-            iVal += 1.3
+          dVal = 5
+          Do Until dVal > 38
+            cmbLPocketHeight.Properties.Items.Add(dVal)
+            dVal += 1.3
           Loop
       End Select
       cmbLPocketHeight.Text = Math.Round(udtSetting.LPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -474,57 +474,57 @@ Partial Module modCommonComboBoxes
         Case Is = 0
           ' CInt rounds half to even. With a hip of 38 and ease of 2: 40 / 8 - 1 = 4, so the list
           ' is 1 to 4 by 0.5 (7 items). If the result is below 1, the list stays empty.
-          Dim intPktMax As Double = CInt((udtMeas.HipCir + udtSetting.HipEase) / 8 - 1)
-          iVal = 1
-          Do Until iVal > intPktMax
-            cmbPktOpen.Properties.Items.Add(iVal)
-            iVal += 0.5
+          Dim dPktMax As Double = CInt((udtMeas.HipCir + udtSetting.HipEase) / 8 - 1)
+          dVal = 1
+          Do Until dVal > dPktMax
+            cmbPktOpen.Properties.Items.Add(dVal)
+            dVal += 0.5
           Loop
           ' HipDepth is rounded to a whole number before dividing, and "/" then gives a fractional
           ' result. With a hip depth of 8.6: CInt gives 9, and 9 / 4 = 2.25 is the first item.
-          Dim intPktdepthMin As Double = CInt(udtSetting.HipDepth) / CInt(4)
+          Dim dPktDepthMin As Double = CInt(udtSetting.HipDepth) / 4
           ' Precedence makes this CInt(HipDepth) - 0.5, not half of the depth. With a hip depth of
           ' 8.6 that is 9 - 0.5 = 8.5, so the list runs 2.25 to 8.5 in quarter steps.
-          Dim intPktDepthMax As Double = CInt(udtSetting.HipDepth) - 1 / CInt(2)
-          iVal = intPktdepthMin
-          Do Until iVal > intPktDepthMax
-            cmbPktDepth.Properties.Items.Add(iVal)
-            iVal += 0.25
+          Dim dPktDepthMax As Double = CInt(udtSetting.HipDepth) - 1 / 2
+          dVal = dPktDepthMin
+          Do Until dVal > dPktDepthMax
+            cmbPktDepth.Properties.Items.Add(dVal)
+            dVal += 0.25
           Loop
           ' A hip depth of 8.6 gives CInt(5.4) = 5, so the list is 1 to 5 by 0.25 (17 items). A
           ' hip depth of 13.5 or more gives a maximum below 1 and an empty list.
-          Dim intBagMax As Double = CInt(14 - udtSetting.HipDepth)
-          iVal = 1
-          Do Until iVal > intBagMax
-            cmbPktBag.Properties.Items.Add(iVal)
-            iVal += 0.25
+          Dim dBagMax As Double = CInt(14 - udtSetting.HipDepth)
+          dVal = 1
+          Do Until dVal > dBagMax
+            cmbPktBag.Properties.Items.Add(dVal)
+            dVal += 0.25
           Loop
           cmbPktOpen.Text = udtSetting.PktOpen.ToString
           cmbPktDepth.Text = udtSetting.PktDepth.ToString
           cmbPktBag.Text = udtSetting.BagDepth.ToString
         Case Is = 1
-          Dim intPktMax As Double = CInt(((udtMeas.HipCir + udtSetting.HipEase) / CInt(8) - 1) * udtGlobal.dUnits)
-          iVal = 2.3
-          Do Until iVal > intPktMax
-            cmbPktOpen.Properties.Items.Add(iVal)
-            iVal += 1.3
+          Dim dPktMax As Double = CInt(((udtMeas.HipCir + udtSetting.HipEase) / 8 - 1) * udtGlobal.dUnits)
+          dVal = 2.3
+          Do Until dVal > dPktMax
+            cmbPktOpen.Properties.Items.Add(dVal)
+            dVal += 1.3
           Loop
           ' The minimum is rounded to a whole metric value, so the depth list starts on an
           ' integer.
-          Dim intPktdepthMin As Double = CInt(udtSetting.HipDepth / CInt(4) * udtGlobal.dUnits)
+          Dim dPktDepthMin As Double = CInt(udtSetting.HipDepth / 4 * udtGlobal.dUnits)
           ' Here the half is taken off before the unit conversion, and the result is rounded to a
           ' whole number.
-          Dim intPktDepthMax As Double = CInt((udtSetting.HipDepth - 1 / CInt(2)) * udtGlobal.dUnits)
-          iVal = intPktdepthMin
-          Do Until iVal > intPktDepthMax
-            cmbPktDepth.Properties.Items.Add(iVal)
-            iVal += 0.6
+          Dim dPktDepthMax As Double = CInt((udtSetting.HipDepth - 1 / 2) * udtGlobal.dUnits)
+          dVal = dPktDepthMin
+          Do Until dVal > dPktDepthMax
+            cmbPktDepth.Properties.Items.Add(dVal)
+            dVal += 0.6
           Loop
-          Dim intBagMax As Double = CInt((14 - udtSetting.HipDepth) * udtGlobal.dUnits)
-          iVal = 2.3
-          Do Until iVal > intBagMax
-            cmbPktBag.Properties.Items.Add(iVal)
-            iVal += 0.6
+          Dim dBagMax As Double = CInt((14 - udtSetting.HipDepth) * udtGlobal.dUnits)
+          dVal = 2.3
+          Do Until dVal > dBagMax
+            cmbPktBag.Properties.Items.Add(dVal)
+            dVal += 0.6
           Loop
           cmbPktOpen.Text = Math.Round(udtSetting.PktOpen * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
           cmbPktDepth.Text = Math.Round(udtSetting.PktDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -534,8 +534,8 @@ Partial Module modCommonComboBoxes
     Catch ex As Exception
       ' Same reporting as the collar loader. Earlier pocket lists stay filled and later ones stay
       ' as they were.
-      Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
-      GeneralError(st, ex)
+      Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
     End Try
 
   End Sub
