@@ -6,7 +6,7 @@ Partial Public Class frmMeasure
 
     Private Sub txtLastName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLastName.Leave
 
-        Dim sInput As String = CStr(txtLastName.Text)
+        Dim sInput As String = txtLastName.Text
         Dim sBuilder As System.Text.StringBuilder = New System.Text.StringBuilder
 
         'only allow alphanumeric, '_', or ' ' characters and remove all others (user entered/pasted)
@@ -15,7 +15,7 @@ Partial Public Class frmMeasure
             ' Char.IsLetterOrDigit also accepts non-ASCII letters and digits, so accented names
             ' survive. Tabs, hyphens, apostrophes and other punctuation are dropped;
             ' "O'Brien-Smith" becomes "OBrienSmith".
-            If Char.IsLetterOrDigit(c) Or CStr(c) = "_" OrElse c = Chr(32) Then
+            If Char.IsLetterOrDigit(c) Or c = "_" OrElse c = Chr(32) Then
                 sBuilder.Append(c)
             End If
 
@@ -58,7 +58,7 @@ Partial Public Class frmMeasure
 
         If bIsLoading = False Then
             udtMeas.SeatedFigure = chkSeatedFigure.Checked
-            giMeasIndex = 11     'need to force display of seated figure help info
+            giMeasIndex = mSeated     'need to force display of seated figure help info
             GenerateMeasuresHelpHTML()
             If File.Exists(gsMeasHelpHTML) Then
                 webMeasuresHelp.Navigate(gsMeasHelpHTML)

@@ -185,7 +185,7 @@ Partial Public Class frmMeasure
     End Sub
 
     Private Sub txtFirstName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtFirstName.Leave
-        Dim sInput As String = CType(txtFirstName, TextBox).Text
+        Dim sInput As String = txtFirstName.Text
         Dim sb As New StringBuilder
         For Each tc As Char In sInput
             ' Only letters, digits, underscores and spaces are kept, so "O'Neil-2" becomes
@@ -194,7 +194,7 @@ Partial Public Class frmMeasure
                 sb.Append(tc)
             End If
         Next
-        CType(txtFirstName, TextBox).Text = sb.ToString()
+        txtFirstName.Text = sb.ToString()
     End Sub
 
 End Class
