@@ -512,9 +512,9 @@ Partial Module modCommonComboBoxes
                                 ' If the half length rounds to 0, the list holds the single item
                                 ' 0.
                                 Dim dRatio As Double = CInt(-(udtMeas.ShLth - 0.25) / 2)
-                                Dim iDart As Double = CInt((udtMeas.ShLth - 0.25) / 2)
+                                Dim dStop As Double = CInt((udtMeas.ShLth - 0.25) / 2)
 
-                                Do Until dRatio > iDart
+                                Do Until dRatio > dStop
                                     cmbShoulderDartPos.Properties.Items.Add(dRatio)
                                     dRatio += 0.25
                                 Loop
@@ -526,9 +526,9 @@ Partial Module modCommonComboBoxes
                                 ' from the negative end need not hit 0 or the positive end
                                 ' exactly.
                                 Dim dRatio As Double = CInt(-((udtMeas.ShLth - 0.25) / 2) * udtGlobal.dUnits)
-                                Dim iDart As Double = CInt(((udtMeas.ShLth - 0.25) / 2) * udtGlobal.dUnits)
+                                Dim dStop As Double = CInt(((udtMeas.ShLth - 0.25) / 2) * udtGlobal.dUnits)
 
-                                Do Until dRatio > iDart
+                                Do Until dRatio > dStop
                                     cmbShoulderDartPos.Properties.Items.Add(dRatio)
                                     dRatio += 0.6
                                 Loop

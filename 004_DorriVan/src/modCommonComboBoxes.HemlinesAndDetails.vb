@@ -414,8 +414,8 @@ Partial Module modCommonComboBoxes
                         ' give 9 through 48, 40 entries. If the rounded hip depth is above that
                         ' bound the list is empty.
                         Dim kRef As Integer = CInt(udtSetting.HipDepth)
-                        Dim dStop As Integer = CInt(gdSideseam * 2.0)
-                        Do Until kRef > dStop
+                        Dim iStop As Integer = CInt(gdSideseam * 2.0)
+                        Do Until kRef > iStop
                             cmbTrainLength.Properties.Items.Add(kRef)
                             kRef = kRef + 1
                         Loop
@@ -425,8 +425,8 @@ Partial Module modCommonComboBoxes
                         ' Case 1 converts each end before rounding and steps by 3, so the top
                         ' entry can fall up to 2 below the bound.
                         Dim kRef As Integer = CInt(udtSetting.HipDepth * udtGlobal.dUnits)
-                        Dim dStop As Integer = CInt(gdSideseam * 2.0 * udtGlobal.dUnits)
-                        Do Until kRef > dStop
+                        Dim iStop As Integer = CInt(gdSideseam * 2.0 * udtGlobal.dUnits)
+                        Do Until kRef > iStop
                             cmbTrainLength.Properties.Items.Add(kRef)
                             kRef = kRef + 3
                         Loop
@@ -481,16 +481,16 @@ Partial Module modCommonComboBoxes
 
             ' pant hem circumference
             If Not cmbHemCir Is Nothing Then
-                ' dStop is half the hip circumference, rounded by CInt. A hip of 40 gives entries
+                ' iStop is half the hip circumference, rounded by CInt. A hip of 40 gives entries
                 ' 10 through 20. A hip of 41 gives 20.5, which rounds to 20. A hip under 19 leaves
                 ' the list empty.
-                Dim dStop As Integer
+                Dim iStop As Integer
                 cmbHemCir.Properties.Items.Clear()
                 Select Case udtGlobal.iUnits
                     Case 0
-                        dStop = CInt(udtMeas.HipCir / 2)
+                        iStop = CInt(udtMeas.HipCir / 2)
                         Dim kRef As Integer = 10
-                        Do Until kRef > dStop
+                        Do Until kRef > iStop
                             cmbHemCir.Properties.Items.Add(kRef)
                             kRef = kRef + 1
                         Loop
@@ -499,9 +499,9 @@ Partial Module modCommonComboBoxes
                     Case 1
                         ' Case 1 converts before halving and rounding, then starts at 24 in steps
                         ' of 3.
-                        dStop = CInt(udtMeas.HipCir * udtGlobal.dUnits / 2)
+                        iStop = CInt(udtMeas.HipCir * udtGlobal.dUnits / 2)
                         Dim kRef As Integer = 24
-                        Do Until kRef > dStop
+                        Do Until kRef > iStop
                             cmbHemCir.Properties.Items.Add(kRef)
                             kRef = kRef + 3
                         Loop
@@ -618,9 +618,9 @@ Partial Module modCommonComboBoxes
                     Case 0
                         ' The upper bound is a third of the waist, rounded: a waist of 30 gives 2
                         ' through 10, nine entries.
-                        Dim dStop As Integer = CInt(udtMeas.WaistCir / 3)
+                        Dim iStop As Integer = CInt(udtMeas.WaistCir / 3)
                         Dim kRef As Integer = 2
-                        Do Until kRef > dStop
+                        Do Until kRef > iStop
                             cmbPanelWidth.Properties.Items.Add(kRef)
                             kRef = kRef + 1
                         Loop
@@ -628,9 +628,9 @@ Partial Module modCommonComboBoxes
 
                     Case 1
                         ' Case 1 divides by 3 before converting and rounds only once, at the end.
-                        Dim dStop As Integer = CInt(udtMeas.WaistCir / 3 * udtGlobal.dUnits)
+                        Dim iStop As Integer = CInt(udtMeas.WaistCir / 3 * udtGlobal.dUnits)
                         Dim kRef As Integer = 5
-                        Do Until kRef > dStop
+                        Do Until kRef > iStop
                             cmbPanelWidth.Properties.Items.Add(kRef)
                             kRef = kRef + 3
                         Loop
