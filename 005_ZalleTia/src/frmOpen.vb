@@ -636,7 +636,7 @@ Public Class frmOpen
             bSuccess = gActiveCAD.SaveLAS(sTempFileName)
             ' The layer is read on frmYardage.CAD1, not gActiveCAD. When layer 48 holds data, the
             ' file is handled as a saved layout and the rotate option is not applied.
-            If frmYardage.CAD1.GetLayerHasData(48L) Then
+            If frmYardage.CAD1.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
                 sMsg =
                    "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"

@@ -241,7 +241,7 @@ Public Class frmYardage
 
             'If a layout is being opened and a layout exists ask to erase
             'Look on layer 48 for entities
-            If gActiveCAD.GetLayerHasData(48) Then
+            If gActiveCAD.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
                 sMsg = "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
                 iResponse = CustomBox(sMsg, 2)
@@ -257,7 +257,7 @@ Public Class frmYardage
                     gbLayoutSet = False
                 Else
                     'Lock layer if no changes are to be made to layout
-                    gActiveCAD.SetLayerLock(48, True)
+                    gActiveCAD.SetLayerLock(lyLayout, True)
                 End If
             Else
                 ' Rotate the whole drawing 90 degrees about the origin, then clear the selection.

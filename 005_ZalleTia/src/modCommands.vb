@@ -281,19 +281,19 @@ Module modCommands
 
                     '*LAYER DISPLAY MENU
                 Case 1082
-                    ' Layer 41 matches lyStripes but is written as a literal here. It is unlocked
-                    ' only while stripes are erased or drawn, then locked again.
-                    gActiveCAD.SetLayerLock(41, False)
+                    ' The stripes layer is unlocked only while stripes are erased or drawn, then
+                    ' locked again.
+                    gActiveCAD.SetLayerLock(lyStripes, False)
                     Select Case gbShowStripePlaid
                         Case False
-                            If gActiveCAD.GetLayerHasData(41) Then
+                            If gActiveCAD.GetLayerHasData(lyStripes) Then
                                 EraseStripePlaid()
                                 gActiveCAD.RedrawTool()
                             End If
                         Case True
                             ' Stripes are drawn only when the layer is empty, so turning the
                             ' display on twice does not duplicate them.
-                            If gActiveCAD.GetLayerHasData(41) = False Then
+                            If gActiveCAD.GetLayerHasData(lyStripes) = False Then
                                 If frmSelectStripe.ShowDialog() = DialogResult.OK Then
                                     ShowStripePlaidOnLayout()
                                     gActiveCAD.RedrawTool()
@@ -304,7 +304,7 @@ Module modCommands
                                 End If
                             End If
                     End Select
-                    gActiveCAD.SetLayerLock(41, True)
+                    gActiveCAD.SetLayerLock(lyStripes, True)
 
                 Case 2035     '* Copy Pattern to Active Surface
                     ' And does not short-circuit. CheckForSelected, and its prompt, run even when

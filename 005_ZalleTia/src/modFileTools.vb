@@ -137,12 +137,12 @@ Module modFileTools
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
                 ' Text is added only when layer 15 is empty, so answering 2 again does not add a
                 ' second copy. Answering 1 while layer 15 has data calls EraseText instead.
-                If frmYardage.CAD1.GetLayerHasData(15) = False Then
+                If frmYardage.CAD1.GetLayerHasData(lyText) = False Then
                     If iResponse = 2 Then
                         CurrentLength()
                         AddYardageText()
                     End If
-                ElseIf frmYardage.CAD1.GetLayerHasData(15) = True And iResponse = 1 Then
+                ElseIf frmYardage.CAD1.GetLayerHasData(lyText) = True And iResponse = 1 Then
                     EraseText()
                 End If
 

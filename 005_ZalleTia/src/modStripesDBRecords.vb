@@ -671,7 +671,7 @@ CheckStripesInputExit:
 
         Try
             ' Set layer
-            gActiveCAD.SetLayer(-1, 41)
+            gActiveCAD.SetLayer(-1, lyStripes)
 
             ' Set  line width
             gActiveCAD.SetLineWidth(-1, 1)
@@ -705,7 +705,7 @@ CheckStripesInputExit:
                         pVertLR.Y = -udtStripe.StripeFLength
 
                         ' Set Layer
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
 
                         ' Set line color
                         gActiveCAD.SetColor(-1, udtStripe.WidthColor(j))
@@ -731,7 +731,7 @@ CheckStripesInputExit:
                         pHorzLR.Y = -(CDbl(udtStripe.StripeLength(j) / udtGlobal.dUnits) + dYOffset)
 
                         ' Set Layer
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
 
                         ' Set line color
                         gActiveCAD.SetColor(-1, udtStripe.LengthColor(j))
@@ -750,7 +750,7 @@ CheckStripesInputExit:
             ' Rotate the plaid so that it follows the flag right next to the plaid
             ' Get selection filter.
             dRotateAngle = DEG2RAD(90)
-            bFilterSet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bFilterSet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             gActiveCAD.DeSelectAll()
             bFilterSet = gActiveCAD.SelectAll()
@@ -762,7 +762,7 @@ CheckStripesInputExit:
 
             ' Move the stripe plaid next to the flag
             ' Get selection filter.
-            bFilterSet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bFilterSet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             bFilterSet = gActiveCAD.SelectAll()
 
@@ -779,7 +779,7 @@ CheckStripesInputExit:
             gActiveCAD.SetLayer(-1, 0)
 
             ' Lock layer
-            gActiveCAD.SetLayerLock(41, True)
+            gActiveCAD.SetLayerLock(lyStripes, True)
 
         Catch ex As Exception
             Dim sMethodName As String
@@ -796,17 +796,17 @@ CheckStripesInputExit:
         Dim bSuccess As Boolean
 
         ' Update layer
-        gActiveCAD.SetLayerLock(41, False)
+        gActiveCAD.SetLayerLock(lyStripes, False)
 
         gActiveCAD.DeSelectAll()
 
         ' Check to makes sure that the layer exists before running the commands to erase the layer.
-        bSuccess = gActiveCAD.GetLayerHasData(41)
+        bSuccess = gActiveCAD.GetLayerHasData(lyStripes)
 
         If bSuccess Then
 
             ' Get selection filter.
-            bSuccess = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bSuccess = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             If bSuccess Then
                 gActiveCAD.SetSelectionFilterActive(True)
             End If

@@ -41,9 +41,9 @@ Module modYardage
                 ' counts as no other entity.
                 Dim lObjKind As Long = gActiveCAD.GetKind(lObjId)
                 If gActiveCAD.IsValid(lObjId) = False Then GoTo nextent
-                If lObjKind = 14 Then GoTo nextent
+                If lObjKind = eKindSymbol Then GoTo nextent
                 Dim lLayer As Long = gActiveCAD.GetLayer(lObjId)
-                If lLayer = 41 Then GoTo nextent
+                If lLayer = lyStripes Then GoTo nextent
                 bValid = True : Exit Do
 nextent:
                 bSuccess = gActiveCAD.Next(lObjId)
@@ -77,7 +77,7 @@ nextent:
                 Dim lObjKind As Long = gActiveCAD.GetKind(lObjId)
 
                 If gActiveCAD.IsValid(lObjId) = True Then
-                    If lObjKind <> 14 Then
+                    If lObjKind <> eKindSymbol Then
                         bValid = False
 
                         Return bValid
@@ -143,7 +143,7 @@ nextent:
             Do While bSuccess = True
                 lObjKind = gActiveCAD.GetKind(lObjId)
                 If gActiveCAD.IsValid(lObjId) = True Then
-                    If lObjKind = 14 Then
+                    If lObjKind = eKindSymbol Then
                         GetEntityExtentsBP(lObjId, dpMin, dpMax)
                         ' Only pieces reaching below Y=0, the top edge of the fabric drawn by
                         ' DrawRectangle, count; pieces wholly above are ignored.
@@ -186,7 +186,7 @@ nextent:
             dpP2.X = udtLayout.FLength : dpP2.Y = 0
             dpP3.X = udtLayout.FLength : dpP3.Y = -dTopSelv
             dpP4.X = 0 : dpP4.Y = -dTopSelv
-            gActiveCAD.SetLayer(-1, 48)
+            gActiveCAD.SetLayer(-1, lyLayout)
             gActiveCAD.SetColor(-1, System.Drawing.Color.Blue)
 
             'Sides, Top, Bottom
@@ -244,7 +244,7 @@ nextent:
             gActiveCAD.ZoomAllTool()
 
             ' Layer 48 stays locked until EraseWalls unlocks it.
-            gActiveCAD.SetLayerLock(48, True)
+            gActiveCAD.SetLayerLock(lyLayout, True)
 
 
         Catch ex As Exception
@@ -260,14 +260,14 @@ nextent:
     Friend Sub EraseWalls()
         Dim s As Boolean
         ' The layer is unlocked first so its entities can be erased.
-        gActiveCAD.SetLayerLock(48, False)
+        gActiveCAD.SetLayerLock(lyLayout, False)
         gActiveCAD.DeSelectAll()
-        s = gActiveCAD.GetLayerHasData(48)
+        s = gActiveCAD.GetLayerHasData(lyLayout)
 
         If s = True Then
             ' The filter limits SelectAll to layer 48; it is cleared afterwards so later
             ' selections see every layer.
-            s = gActiveCAD.SetSelectionFilter(-1, 48, -1, -1, -1)
+            s = gActiveCAD.SetSelectionFilter(-1, lyLayout, -1, -1, -1)
             If s = True Then gActiveCAD.SetSelectionFilterActive(True)
             s = gActiveCAD.SelectAll()
             If s = True Then
@@ -282,11 +282,11 @@ nextent:
     Friend Sub EraseText()
         Dim s As Boolean
         gActiveCAD.DeSelectAll()
-        s = gActiveCAD.GetLayerHasData(15)
+        s = gActiveCAD.GetLayerHasData(lyText)
 
         If s = True Then
             ' The filter limits SelectAll to the text layer 15.
-            s = gActiveCAD.SetSelectionFilter(-1, 15, -1, -1, -1)
+            s = gActiveCAD.SetSelectionFilter(-1, lyText, -1, -1, -1)
             If s = True Then gActiveCAD.SetSelectionFilterActive(True)
             s = gActiveCAD.SelectAll()
             If s = True Then
@@ -365,9 +365,9 @@ nextent:
             udtLayout.FLength = RoundNum(udtLayout.MaxX)
 
             ' Old labels are cleared so only one set of text stays on layer 15.
-            If gActiveCAD.GetLayerHasData(15) = True Then EraseText()
+            If gActiveCAD.GetLayerHasData(lyText) = True Then EraseText()
 
-            gActiveCAD.SetLayer(-1, 15)
+            gActiveCAD.SetLayer(-1, lyText)
             gActiveCAD.SetTextAngle(-1, 0)
             gActiveCAD.SetTextHeight(-1, 1)
             Select Case udtGlobal.iUnits
@@ -419,7 +419,7 @@ nextent:
                 gActiveCAD.SetTextAngle(-1, 0)
                 gActiveCAD.SetTextHeight(-1, 1)
                 ' On layer 48, so EraseWalls removes the label along with the outline.
-                gActiveCAD.SetLayer(-1, 48)
+                gActiveCAD.SetLayer(-1, lyLayout)
                 AddTextBP(pPoint, gsPieceName)
             End If
 
