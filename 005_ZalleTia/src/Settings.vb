@@ -66,7 +66,7 @@ Module Settings
             sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Errors are reported to the user and loading continues, so the defaults below still
             ' apply.
-            Dim i As Integer = CustomBox(sProcName & " " & ex.Message, vbOKCancel)
+            CustomBox(sProcName & " " & ex.Message, MsgBoxOk)
 
         Finally
             dt.Dispose()
@@ -135,7 +135,7 @@ Module Settings
         Catch ex As Exception
             Dim sProcName As String
             sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Dim i As Integer = CustomBox(sProcName & " " & ex.Message, vbOKCancel)
+            CustomBox(sProcName & " " & ex.Message, MsgBoxOk)
         Finally
             ' The connection is closed whether or not the update succeeded.
             myConnection.Close()

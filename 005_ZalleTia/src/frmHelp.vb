@@ -119,7 +119,7 @@ Public Class frmHelp
             sVideoPath = sMovieCategoryPath & sVideoName
 
             If Not IO.File.Exists(sVideoPath) Then
-                CustomBox("The selected movie could not be found.", 1)
+                CustomBox("The selected movie could not be found.", MsgBoxOk)
                 Exit Sub
             End If
 

@@ -137,14 +137,14 @@ Public Class frmLayoutDetails
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.ItemClick
         If udtStyle.StyleName = "" Then
             sMsg = "Please select a style name."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Return
         End If
 
         sMsg = "Save yardage details for " & udtStyle.StyleName & "?"
-        iResponse = CustomBox(sMsg, 2)
-        ' CustomBox returns 2 when the user confirms. Any other value cancels the save.
-        If iResponse <> 2 Then Return
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
+        ' CustomBox returns MsgYes when the user confirms. Any other value cancels the save.
+        If iResponse <> MsgYes Then Return
 
         ' Only 0 and 1 are mapped. Any other value keeps the earlier sSpread text.
         Select Case udtLayout.SpreadType
@@ -168,7 +168,7 @@ Public Class frmLayoutDetails
         udtStyle.LayoutSaved = True
         UpdateStyleRecord()
         sMsg = "Yardage details for " & udtStyle.StyleName & " have been saved."
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
         LoadLayoutDetailsStylesListBox()
         ' Setting Text can raise SelectedIndexChanged. The flag stops that handler from
         ' overwriting giGarmentType and reloading the list a second time.
@@ -218,8 +218,8 @@ Public Class frmLayoutDetails
 
         Try
             sMsg = "This command cannot be undone. Clear swatch image?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then Return
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then Return
             picSwatch.Image = Nothing
             ' When Swatch is empty the path is the folder itself, and File.Exists returns false
             ' for a folder, so nothing is deleted.
@@ -243,8 +243,8 @@ Public Class frmLayoutDetails
             Return
         Else
             sMsg = "This command CANNOT be udone.  Delete layout " & udtLayout.LayoutName & "?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then Return
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then Return
 
             ' After the delete, giGarmentType goes back to 0 but the combo text is left as it was.
             DeleteLayoutRecord()

@@ -478,8 +478,8 @@ Public Class frmOpen
     End Sub
 
     ''' <summary>
-    ''' An empty sDeleteFileName means no file has been previewed. The code treats a CustomBox
-    ''' result of 2 as the confirmation. Kill removes the file permanently, and the name is cleared
+    ''' An empty sDeleteFileName means no file has been previewed. The code treats a Yes answer
+    ''' (MsgYes) as the confirmation. Kill removes the file permanently, and the name is cleared
     ''' so a second click does nothing.
     ''' </summary>
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.ItemClick
@@ -487,8 +487,8 @@ Public Class frmOpen
             If sDeleteFileName <> String.Empty Then
                 sMsg = "This command cannot be undone.  Delete print layout " &
                        sDeleteFileName & " ?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 2 Then
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgYes Then
                     Kill(sDeleteFileName)
                     sDeleteFileName = String.Empty
                     ' The refresh depends on the active tab, since each tab lists files from a
@@ -555,7 +555,7 @@ Public Class frmOpen
             Else
                 If lvwFiles.SelectedItems.Count = 0 Then
                     sMsg = "Please select a PatternMaster .las file to open."
-                    iResponse = CustomBox(sMsg, MsgBoxStyle.OkCancel)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 Me.Hide()
@@ -574,8 +574,8 @@ Public Class frmOpen
                     ' other answer merges the file beside the existing objects instead.
                     If gActiveCAD.IsDrawingEmpty = False Then
                         sMsg = "Clear the drawing screen before opening file?"
-                        iResponse = CustomBox(sMsg, 2)
-                        If iResponse = 2 Then
+                        iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                        If iResponse = MsgYes Then
                             gActiveCAD.ClearDrawing()
                             gActiveCAD.RedrawTool()
                             ' Only .las and .lyt files are loaded. Any other extension leaves the
@@ -640,8 +640,8 @@ Public Class frmOpen
                 gbLayoutSet = True
                 sMsg =
                    "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 2 Then
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgYes Then
                     EraseWalls()
                     EraseStripePlaid()
                     EraseText()

@@ -232,8 +232,8 @@ Public Class frmYardage
     End Sub
 
     ''' <summary>
-    ''' Layer 48 holds a saved layout. A response of 2 erases the walls, stripe/plaid and text
-    ''' layers and resets the drawing name. Any other response keeps the layout and locks layer 48.
+    ''' Layer 48 holds a saved layout. A Yes answer erases the walls, stripe/plaid and text
+    ''' layers and resets the drawing name. Any other answer keeps the layout and locks layer 48.
     ''' </summary>
     Private Sub CheckForLayout()
 
@@ -244,8 +244,8 @@ Public Class frmYardage
             If gActiveCAD.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
                 sMsg = "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 2 Then
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgYes Then
                     'Erase the walls, stripe/plaid and text layers
                     EraseWalls()
                     EraseStripePlaid()
@@ -380,7 +380,7 @@ Public Class frmYardage
         ' running the command.
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  A sample file has been provided."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2086
             TrackUndo()
@@ -392,7 +392,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  A sample file has been provided."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2084
             TrackUndo()
@@ -404,7 +404,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2088
             TrackUndo()
@@ -416,7 +416,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2080
             TrackUndo()
@@ -428,7 +428,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2087
             TrackUndo()
@@ -543,11 +543,11 @@ Public Class frmYardage
                 If udtPrint.PrintMarkStyle = -1 Then udtPrint.PrintMarkStyle = 0
                 btnPrintMarks.Caption = "Print Registration Marks - ON"
                 sMsg = "Printing registration marks has been turned on"
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             Case Else
                 btnPrintMarks.Caption = "Print Registration Marks - OFF"
                 sMsg = "Printing registration marks has been turned off"
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
         End Select
 
     End Sub
@@ -685,7 +685,7 @@ Public Class frmYardage
     End Sub
 
     ''' <summary>
-    ''' Setup needs a drawing. If the current layout is unsaved, a response of 2 opens the save
+    ''' Setup needs a drawing. If the current layout is unsaved, a Yes answer opens the save
     ''' dialog and returns without setup, so the user must press Set Up again.
     ''' </summary>
     Private Sub btnSetup_ItemClick(sender As Object, e As System.EventArgs) Handles btnSetup.ItemClick
@@ -693,16 +693,16 @@ Public Class frmYardage
         ' Open Setup form
         If CAD1.IsDrawingEmpty Then
             sMsg = "Please open a file before proceeding to layout setup"
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
 
         Else
             If (gbLayoutSet = True) And (gbStyleSaved = False) Then
                 sMsg = "Current layout has not been saved.  Save layout?"
-                iResponse = CustomBox(sMsg, 3)
+                iResponse = CustomBox(sMsg, MsgBoxYesNoCancel)
 
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     sMsg = "After saving the layout, press the Set Up button again to change the layout configuration."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     frmSaveLayout.ShowDialog()
                 Else
                     'Erase the walls and stripe/plaid layers
@@ -715,7 +715,7 @@ Public Class frmYardage
                         frmSetup.ShowDialog()
                     Else
                         sMsg = "This file contains patterns that have not been grouped. Please group pattern pieces before proceeding.  See Group Patterns in the help file."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
 
@@ -727,7 +727,7 @@ Public Class frmYardage
                     frmSetup.ShowDialog()
                 Else
                     sMsg = "This file contains patterns that have not been grouped. Please group pattern pieces before proceeding.  See Group Patterns in the help file."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
@@ -778,7 +778,7 @@ Public Class frmYardage
         'Make sure a fabric rectangle has been created before calculating
         If Not gbLayoutSet Then
             sMsg = "Fabric layout setup must be created first."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2030
             TrackUndo()

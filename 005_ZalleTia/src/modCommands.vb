@@ -507,7 +507,7 @@ Module modCommands
             iCounter = CInt(plNumEntries)
         Catch ex As Exception
             Dim sRoutineName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            Dim iResult As Integer = CustomBox(sRoutineName & " " & ex.Message, MsgBoxOk)
+            CustomBox(sRoutineName & " " & ex.Message, MsgBoxOk)
         End Try
         Return iCounter
     End Function

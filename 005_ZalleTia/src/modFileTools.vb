@@ -40,11 +40,11 @@ Module modFileTools
 
             sMsg = My.Resources.str1001
             iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO_CANCEL)
-            ' Response 2 takes the save path, 1 opens without saving, and 3 abandons the open and
-            ' clears the current tool.
+            ' Yes takes the save path, No opens without saving, and MsgCancel (3) abandons the
+            ' open and clears the current tool.
             Select Case iResponse
 
-                Case 2
+                Case MsgYes
                     With gActiveCAD
                         ' Erased entities and unused symbol definitions are purged before either
                         ' save path, so they are not written to the file.
@@ -72,10 +72,10 @@ Module modFileTools
 
                     End With
 
-                Case 1
+                Case MsgNo
                     glCurrUserTool = UserTools.gUSER_TOOL_OPEN_DRAWING
                     frmOpen.ShowDialog()
-                Case 3
+                Case MsgCancel
                     ' Cancel leaves the current drawing untouched and open, with no tool active.
                     glCurrUserTool = menuID.gNO_TOOL
                     Exit Sub
@@ -124,9 +124,9 @@ Module modFileTools
             If udtPrint.PrintMarks = False Then
                 sMsg = "Registration marks and page numbering are turned off.  Turn registration marks and page numbering on before printing?"
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
-                ' Answer 2 turns marks on in udtPrint itself, so the choice stays in effect for
+                ' Yes turns marks on in udtPrint itself, so the choice stays in effect for
                 ' later prints as well.
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     udtPrint.PrintMarks = True
                 End If
             End If
@@ -135,21 +135,21 @@ Module modFileTools
                 sMsg = "Print yardage requirements on layout?"
                 ' The question is always asked, even when the yardage text (layer 15) is already there.
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
-                ' Text is added only when layer 15 is empty, so answering 2 again does not add a
-                ' second copy. Answering 1 while layer 15 has data calls EraseText instead.
+                ' Text is added only when layer 15 is empty, so answering Yes again does not add a
+                ' second copy. Answering No while layer 15 has data calls EraseText instead.
                 If frmYardage.CAD1.GetLayerHasData(lyText) = False Then
-                    If iResponse = 2 Then
+                    If iResponse = MsgYes Then
                         CurrentLength()
                         AddYardageText()
                     End If
-                ElseIf frmYardage.CAD1.GetLayerHasData(lyText) = True And iResponse = 1 Then
+                ElseIf frmYardage.CAD1.GetLayerHasData(lyText) = True And iResponse = MsgNo Then
                     EraseText()
                 End If
 
                 sMsg = "Print fabric rectangle on layout?"
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
                 ' EraseWalls runs on the active drawing, not on the temporary copy saved below.
-                If iResponse = 1 Then
+                If iResponse = MsgNo Then
                     EraseWalls()
                 End If
 
@@ -226,7 +226,7 @@ Module modFileTools
             If udtPrint.PrintMarks = False Then
                 sMsg = "Registration marks and page numbering are turned off.  Turn registration marks and page numbering on before printing?"
                 iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO)
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     udtPrint.PrintMarks = True
                 End If
             End If
@@ -295,12 +295,12 @@ Module modFileTools
             End If
 
             sMsg = "Save drawing before closing?"
-            ' Response 2 saves, 1 discards changes, and any other value, including cancel, keeps
-            ' the program open.
+            ' Yes saves, No discards changes, and any other value, including cancel, keeps the
+            ' program open.
             iResponse = CustomBox(sMsg, CustomBoxStyle.gCUSTOM_BOX_YES_NO_CANCEL)
             Select Case iResponse
 
-                Case 2
+                Case MsgYes
                     With gActiveCAD
                         ' The purge runs before both save paths, as in OpenDrawing.
                         .PurgeErased()
@@ -322,7 +322,7 @@ Module modFileTools
                         Application.Exit()
                     End With
 
-                Case 1
+                Case MsgNo
                     ' The flag is cleared so that any later check of gbDrawingHasChanged during
                     ' shutdown sees no unsaved changes.
                     gbDrawingHasChanged = False

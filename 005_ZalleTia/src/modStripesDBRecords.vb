@@ -23,7 +23,7 @@ Module modStripesDBRecords
         ' Check to make sure that valid stripe/plaid name was entered.
         If frmStripes.txtStripeName.Text = "" Then
             sMsg = "Please enter a stripe/plaid name."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             bOK = False
         Else
             ' Stored untrimmed. CheckforStripeRecord searches with this exact text, while
@@ -33,7 +33,7 @@ Module modStripesDBRecords
             ' Check to make sure repeat length is not a zero entry
             If frmStripes.txtRepeatLength.Text = "" Or frmStripes.txtRepeatLength.Text = "0" Then
                 sMsg = "Please enter a repeat length."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmStripes.txtRepeatLength.Focus()
                 bOK = False
             Else
@@ -45,7 +45,7 @@ Module modStripesDBRecords
                 ' Check to make sure repeat width is not a zero entry
                 If frmStripes.txtRepeatWidth.Text = "" Or frmStripes.txtRepeatWidth.Text = "0" Then
                     sMsg = "Please enter a repeat width."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     frmStripes.txtRepeatWidth.Focus()
                     bOK = False
                 Else
@@ -54,7 +54,7 @@ Module modStripesDBRecords
                     ' Check number of horizontal stripe designation.  Must be a minimum value of zero.
                     If frmStripes.txtNumHStripes.Text = "" OrElse (CInt(frmStripes.txtNumHStripes.Text) > 0 And frmStripes.txtNumHStripes.Text = "0") Then
                         sMsg = "Please enter the number of horizontal stripes."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         frmStripes.txtNumHStripes.Focus()
                         bOK = False
                     Else
@@ -65,7 +65,7 @@ Module modStripesDBRecords
                         ' Check number of veritcal stripe designation.  Must be a minimum value of zero.
                         If frmStripes.txtNumVStripes.Text = "" OrElse (CInt(frmStripes.txtNumVStripes.Text) > 0 And frmStripes.txtNumVStripes.Text = "0") Then
                             sMsg = "Please enter the number of vertical stripes."
-                            CustomBox(sMsg, 1)
+                            CustomBox(sMsg, MsgBoxOk)
                             frmStripes.txtNumVStripes.Focus()
                             bOK = False
                         Else
@@ -81,7 +81,7 @@ Module modStripesDBRecords
                                     udtStripe.StripeWidth(i) = CDbl(txtStripeWidth(i).Text)
                                 Else
                                     sMsg = "Please complete dimensions for vertical stripes."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     ' GoTo leaves both loops, so the horizontal rows are not
                                     ' checked after a vertical failure.
@@ -94,7 +94,7 @@ Module modStripesDBRecords
                                 ' the named Color.White. Alpha is not checked.
                                 If cboWidthColor(i).Color = Color.White Or (cboWidthColor(i).Color.R = 255 And cboWidthColor(i).Color.G = 255 And cboWidthColor(i).Color.B = 255) Then
                                     sMsg = "Please complete color selections for vertical stripes.  White cannot be selected as a color."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     GoTo CheckStripesInputExit
                                 End If
@@ -108,7 +108,7 @@ Module modStripesDBRecords
                                     udtStripe.StripeLength(i) = CDbl(txtStripeLength(i).Text)
                                 Else
                                     sMsg = "Please complete dimensions for horizontal stripes."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     ' Nothing follows this loop, so Exit For reaches the same exit
                                     ' as the GoTo above.
@@ -117,7 +117,7 @@ Module modStripesDBRecords
 
                                 If cboLengthColor(i).Color = Color.White Or (cboLengthColor(i).Color.R = 255 And cboLengthColor(i).Color.G = 255 And cboLengthColor(i).Color.B = 255) Then
                                     sMsg = "Please complete color selections for horizontal stripes.  White cannot be selected as a color."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     Exit For
                                 End If
@@ -600,7 +600,7 @@ CheckStripesInputExit:
                     AddLineBP(pVertUL, pVertLR)
                 Else
                     sMsg = "Stripe width is greater than repeat width.  Cannot create stripe."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     ' Leaving here keeps the lines already drawn and skips the zoom and the
                     ' line-width reset.
                     Exit Sub
@@ -628,7 +628,7 @@ CheckStripesInputExit:
                     AddLineBP(pHorzUL, pHorzLR)
                 Else
                     sMsg = "Stripe length is greater than repeat length.  Cannot create stripe."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
@@ -833,17 +833,17 @@ CheckStripesInputExit:
     End Sub
 
     ''' <summary>
-    ''' A response of 2 continues. Any other response returns without saving. The pattern is
+    ''' A Yes answer continues. Any other answer returns without saving. The pattern is
     ''' previewed before it is written.
     ''' </summary>
     Friend Sub SaveStripe()
         With frmStripes
             sMsg = "Save stripe/plaid record?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
 
             Select Case iResponse
-                Case 2
+                Case MsgYes
                     ' Update drawing record with flag specifications
                     PreviewStripe()
 
@@ -854,17 +854,17 @@ CheckStripesInputExit:
                         Call AddStripeRecord()
                     Else
                         sMsg = "Stripe/Plaid record already exists.  Save changes to record?"
-                        iResponse = CustomBox(sMsg, 2)
+                        iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
                         Select Case iResponse
-                            Case 2
+                            Case MsgYes
                                 Call UpdateStripeRecord()
                         End Select
                     End If
                     ' This message is shown after either branch, including when the overwrite is
                     ' declined.
                     sMsg = "Stripe/plaid record has been saved."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 Case Else
                     Exit Sub
             End Select

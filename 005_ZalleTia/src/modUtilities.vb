@@ -103,7 +103,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -112,7 +112,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -121,7 +121,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -288,17 +288,17 @@ Module modUtilities
     ''' </summary>
     Friend Function CustomBox(ByVal sInfo As String, ByVal bStyle As Integer) As Integer
         Select Case bStyle
-            Case 1
+            Case MsgBoxOk
                 frmDialog.btn0.Visible = True
                 frmDialog.btn1.Visible = False
                 frmDialog.btn2.Visible = False
                 frmDialog.btn3.Visible = False
-            Case 2
+            Case MsgBoxYesNo
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
                 frmDialog.btn3.Visible = False
-            Case 3
+            Case MsgBoxYesNoCancel
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
