@@ -93,7 +93,7 @@ Module Settings
         Call GetScreenResolution()
 
         'set units here
-        If udtGlobal.iUnits = 1 Then
+        If udtGlobal.iUnits = unCM Then
             udtGlobal.dUnits = 2.54
             udtGlobal.RoundUnits = 1
             udtGlobal.sUnits = "cm"

@@ -33,11 +33,10 @@ Public Class frmLayoutDetails
         ' layout's text showing.
         txtFabrics.Text = ""
         Dim sYDSLength As String
-        ' When iUnits is 1, the yards row shows the display length scaled by 0.01, so a display
+        ' In centimetres, the yards row shows the display length scaled by 0.01, so a display
         ' length of 250 shows 2.5. Otherwise FLength is divided by 36, so 72 shows 2.
-        Dim iUnits As Integer = udtGlobal.iUnits
-        Select Case iUnits
-            Case 1
+        Select Case udtGlobal.iUnits
+            Case unCM
                 sYDSLength = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01).ToString
             Case Else
                 sYDSLength = RoundNum(udtLayout.FLength / 36).ToString
@@ -148,9 +147,9 @@ Public Class frmLayoutDetails
 
         ' Only 0 and 1 are mapped. Any other value keeps the earlier sSpread text.
         Select Case udtLayout.SpreadType
-            Case 0
+            Case spreadFlat
                 udtLayout.sSpread = "Flat"
-            Case 1
+            Case spreadFolded
                 udtLayout.sSpread = "Folded"
         End Select
         ' An empty box leaves the stored description unchanged, so clearing the text does not

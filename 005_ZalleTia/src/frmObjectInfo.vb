@@ -43,7 +43,7 @@ Public Class frmObjectInfo
 
         'do appropriate action based upon requested measurement units
         Select Case udtGlobal.iUnits
-            Case 1 'CADMATE units = “Inches”, “Feets”, etc.
+            Case unCM 'CADMATE units = “Inches”, “Feets”, etc.
                 GetCMObjectInfo()
             Case Else
                 GetObjectInfo()

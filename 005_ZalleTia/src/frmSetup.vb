@@ -82,7 +82,7 @@ Public Class frmSetup
             frmYardage.btnShowStripes.Enabled = True
             EnableToolbox(True)
             Dim dShownWidth As Double = RoundNum(udtLayout.FWidth * udtGlobal.dUnits)
-            If udtGlobal.iUnits = 1 Then
+            If udtGlobal.iUnits = unCM Then
                 frmYardage.lblCurrLengthIns.Caption = "Current Length: " & RoundNum(udtLayout.FLength * udtGlobal.dUnits) & " " & udtGlobal.sUnits & " / " & RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01) & " " & udtGlobal.sYdUnits
             Else
                 frmYardage.lblCurrLengthIns.Caption = "Current Length: " & RoundNum(udtLayout.FLength) & " " & udtGlobal.sUnits & " / " & RoundNum(udtLayout.FLength / 36) & " " & udtGlobal.sYdUnits

@@ -77,7 +77,7 @@ Public Class frmYardage
 
             'Set Units Button
             Select Case udtGlobal.iUnits
-                Case 1
+                Case unCM
                     Me.btnUnits.Caption = "Units: CM"
                 Case Else
                     Me.btnUnits.Caption = "Units: IN"
@@ -315,15 +315,15 @@ Public Class frmYardage
 
         Try
 
-            If udtGlobal.iUnits = 0 Then
-                udtGlobal.iUnits = 1
+            If udtGlobal.iUnits = unInch Then
+                udtGlobal.iUnits = unCM
                 udtGlobal.dUnits = 2.54
                 udtGlobal.RoundUnits = 1
                 udtGlobal.sUnits = "cm"
                 udtGlobal.sYdUnits = "m"
                 Me.btnUnits.Caption = "Units: CM"
             Else
-                udtGlobal.iUnits = 0
+                udtGlobal.iUnits = unInch
                 udtGlobal.dUnits = 1
                 udtGlobal.RoundUnits = 3
                 udtGlobal.sUnits = "in"
@@ -336,7 +336,7 @@ Public Class frmYardage
             sLLenIns = RoundNum(udtLayout.FLength * udtGlobal.dUnits) & " " & udtGlobal.sUnits
 
             Select Case udtGlobal.iUnits
-                Case 1
+                Case unCM
                     ' Centimetres times 0.01 gives metres.
                     sLLenYds = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01) & " " & udtGlobal.sYdUnits
 
@@ -348,7 +348,7 @@ Public Class frmYardage
 
             'Set Width to be shown
             dTWidthIns = RoundNum(udtLayout.FWidth * udtGlobal.dUnits)
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 dTWidthIns *= 2
             End If
             'Make sure shown in various units

@@ -682,7 +682,7 @@ CheckStripesInputExit:
             ' length.
             udtStripe.StripeFLength = udtLayout.FLength
             ' Top spread uses half the layout width
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 dLayoutWidth = udtLayout.FWidth / 2
             End If
 

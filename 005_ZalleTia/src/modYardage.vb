@@ -175,7 +175,7 @@ nextent:
         Dim dTopSelv As Double
 
         ' A foldline spread draws half the fabric width, e.g. width 60 gives a fabric depth of 30.
-        If udtLayout.SpreadType = 1 Then
+        If udtLayout.SpreadType = spreadFolded Then
             dTopSelv = udtLayout.FWidth / 2
         Else
             dTopSelv = udtLayout.FWidth
@@ -199,7 +199,7 @@ nextent:
 
             'Selvage
             'Cuts/Yards
-            If udtLayout.SpreadType = 0 Then
+            If udtLayout.SpreadType = spreadFlat Then
                 ' Spread type 0 places the bottom selvage from the far edge, e.g. width 60, bottom
                 ' selvage 1 gives a line at Y=-59.
                 If udtLayout.TopSelvage > 0 Or udtLayout.TopSelvage > udtLayout.BottomSelvage Then
@@ -317,10 +317,10 @@ nextent:
 
             CurLength = CStr(RoundNum(udtLayout.FLength * udtGlobal.dUnits)) & " " & udtGlobal.sUnits
             Select Case udtGlobal.iUnits
-                Case 0 '  imperial
+                Case unInch '  imperial
                     ' FLength is in inches here, e.g. 90 / 36 gives 2.5.
                     CurSQYd = CStr(RoundNum(udtLayout.FLength / 36)) & " " & udtGlobal.sYdUnits
-                Case 1 ' metric
+                Case unCM ' metric
                     ' The length is converted by dUnits and then divided by 100.
                     CurSQYd = CStr(RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01)) & " " & udtGlobal.sYdUnits
             End Select
@@ -352,7 +352,7 @@ nextent:
         Try
 
             Select Case udtLayout.SpreadType
-                Case 0  ' Cut Yard
+                Case spreadFlat  ' Cut Yard
                     ' The text sits 2 units below the fabric's bottom edge, e.g. width 60 gives
                     ' Y=-62 for a cut spread and -32 for a foldline spread.
                     dLenOffset = -(udtLayout.FWidth + 2)
@@ -371,14 +371,14 @@ nextent:
             gActiveCAD.SetTextAngle(-1, 0)
             gActiveCAD.SetTextHeight(-1, 1)
             Select Case udtGlobal.iUnits
-                Case 0
+                Case unInch
                     sMsg = "Fabric Length: "
                     TextString = sMsg & CStr(udtLayout.FLength) & " " & udtGlobal.sUnits
                     sMsg = "Fabric Length: "
                     TempLength = udtLayout.FLength / 36
                     TextString = TextString & "    " & sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sYdUnits
 
-                Case 1
+                Case unCM
                     sMsg = "Fabric Length: "
                     TempLength = udtLayout.FLength * 2.54
                     TextString = sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sUnits
@@ -409,7 +409,7 @@ nextent:
     Friend Sub AddSpreadText()
         Try
 
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 'SpreadType - foldline
                 Dim pPoint As Point2d
                 ' The label goes just above the fabric's top edge at Y=0.
