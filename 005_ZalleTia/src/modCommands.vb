@@ -429,15 +429,14 @@ Module modCommands
             bFound = gActiveCAD.FirstSelected(ehandle)
             Do While bFound = True
                 lKind = gActiveCAD.GetKind(ehandle)
-                ' VB names are case-insensitive, so OBJTEXT is objText (7).
-                If lKind = OBJTEXT Then iTempCount = iTempCount + 1
+                If lKind = objText Then iTempCount = iTempCount + 1
                 bFound = gActiveCAD.NextSelected(ehandle)
             Loop
             If iTempCount = 1 Then
                 bFound = gActiveCAD.FirstSelected(ehandle)
                 Do While bFound = True
                     lKind = gActiveCAD.GetKind(ehandle)
-                    If lKind = OBJTEXT Then
+                    If lKind = objText Then
                         glEHandle0 = ehandle
                         GetPointBP(ehandle, 0, gdpP0)
                         Exit Do
@@ -496,11 +495,11 @@ Module modCommands
         Try
             count = gActiveCAD.GetSelectionCount()
             ReDim gTempEHandles(CInt(count))
-            Dim array1 As ArrayList
-            array1 = gActiveCAD.SortSelected(plNumEntries)
+            Dim sortedHandles As ArrayList
+            sortedHandles = gActiveCAD.SortSelected(plNumEntries)
             If plNumEntries > 0 Then
                 For i = 0 To plNumEntries - 1
-                    gTempEHandles(CInt(i)) = CLng(array1.Item(CInt(i)))
+                    gTempEHandles(CInt(i)) = CLng(sortedHandles.Item(CInt(i)))
                 Next
             End If
             giEntityCount = CInt(plNumEntries)
