@@ -28,7 +28,7 @@ Module modStripesDBRecords
         Else
             ' Stored untrimmed. CheckforStripeRecord searches with this exact text, while
             ' SaveStripe trims the name before adding a new record.
-            udtStripe.StripePlaidName = frmStripes.txtStripeName.Text.ToString
+            udtStripe.StripePlaidName = frmStripes.txtStripeName.Text
 
             ' Check to make sure repeat length is not a zero entry
             If frmStripes.txtRepeatLength.Text = "" Or frmStripes.txtRepeatLength.Text = "0" Then
@@ -98,7 +98,7 @@ Module modStripesDBRecords
                                     bOK = False
                                     GoTo CheckStripesInputExit
                                 End If
-                                udtStripe.WidthColor(i) = CType(cboWidthColor(i).Color, Color)
+                                udtStripe.WidthColor(i) = cboWidthColor(i).Color
                             Next
 
                             'Check horizontal stripes
@@ -121,7 +121,7 @@ Module modStripesDBRecords
                                     bOK = False
                                     Exit For
                                 End If
-                                udtStripe.LengthColor(i) = CType(cboLengthColor(i).Color, Color)
+                                udtStripe.LengthColor(i) = cboLengthColor(i).Color
                             Next
                         End If
                     End If
@@ -326,34 +326,34 @@ CheckStripesInputExit:
                     ' but a loaded white does not equal Color.White, because Color equality also
                     ' compares the known-color name. That is why the white check in
                     ' CheckStripesInput also compares R, G and B.
-                    udtStripe.WidthColor(0) = CType(Color.FromArgb(CInt(drStripes("WidthColor0"))), Color)
+                    udtStripe.WidthColor(0) = Color.FromArgb(CInt(drStripes("WidthColor0")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor1")) Then
-                    udtStripe.WidthColor(1) = CType(Color.FromArgb(CInt(drStripes("WidthColor1"))), Color)
+                    udtStripe.WidthColor(1) = Color.FromArgb(CInt(drStripes("WidthColor1")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor2")) Then
-                    udtStripe.WidthColor(2) = CType(Color.FromArgb(CInt(drStripes("WidthColor2"))), Color)
+                    udtStripe.WidthColor(2) = Color.FromArgb(CInt(drStripes("WidthColor2")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor3")) Then
-                    udtStripe.WidthColor(3) = CType(Color.FromArgb(CInt(drStripes("WidthColor3"))), Color)
+                    udtStripe.WidthColor(3) = Color.FromArgb(CInt(drStripes("WidthColor3")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor4")) Then
-                    udtStripe.WidthColor(4) = CType(Color.FromArgb(CInt(drStripes("WidthColor4"))), Color)
+                    udtStripe.WidthColor(4) = Color.FromArgb(CInt(drStripes("WidthColor4")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor5")) Then
-                    udtStripe.WidthColor(5) = CType(Color.FromArgb(CInt(drStripes("WidthColor5"))), Color)
+                    udtStripe.WidthColor(5) = Color.FromArgb(CInt(drStripes("WidthColor5")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor6")) Then
-                    udtStripe.WidthColor(6) = CType(Color.FromArgb(CInt(drStripes("WidthColor6"))), Color)
+                    udtStripe.WidthColor(6) = Color.FromArgb(CInt(drStripes("WidthColor6")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor7")) Then
-                    udtStripe.WidthColor(7) = CType(Color.FromArgb(CInt(drStripes("WidthColor7"))), Color)
+                    udtStripe.WidthColor(7) = Color.FromArgb(CInt(drStripes("WidthColor7")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor8")) Then
-                    udtStripe.WidthColor(8) = CType(Color.FromArgb(CInt(drStripes("WidthColor8"))), Color)
+                    udtStripe.WidthColor(8) = Color.FromArgb(CInt(drStripes("WidthColor8")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor9")) Then
-                    udtStripe.WidthColor(9) = CType(Color.FromArgb(CInt(drStripes("WidthColor9"))), Color)
+                    udtStripe.WidthColor(9) = Color.FromArgb(CInt(drStripes("WidthColor9")))
                 End If
                 ' Stripe length fields
                 If Not IsDBNull(drStripes("Length0")) Then
@@ -388,34 +388,34 @@ CheckStripesInputExit:
                 End If
                 ' Length color fields
                 If Not IsDBNull(drStripes("LengthColor0")) Then
-                    udtStripe.LengthColor(0) = CType(Color.FromArgb(CInt(drStripes("LengthColor0"))), Color)
+                    udtStripe.LengthColor(0) = Color.FromArgb(CInt(drStripes("LengthColor0")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor1")) Then
-                    udtStripe.LengthColor(1) = CType(Color.FromArgb(CInt(drStripes("LengthColor1"))), Color)
+                    udtStripe.LengthColor(1) = Color.FromArgb(CInt(drStripes("LengthColor1")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor2")) Then
-                    udtStripe.LengthColor(2) = CType(Color.FromArgb(CInt(drStripes("LengthColor2"))), Color)
+                    udtStripe.LengthColor(2) = Color.FromArgb(CInt(drStripes("LengthColor2")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor3")) Then
-                    udtStripe.LengthColor(3) = CType(Color.FromArgb(CInt(drStripes("LengthColor3"))), Color)
+                    udtStripe.LengthColor(3) = Color.FromArgb(CInt(drStripes("LengthColor3")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor4")) Then
-                    udtStripe.LengthColor(4) = CType(Color.FromArgb(CInt(drStripes("LengthColor4"))), Color)
+                    udtStripe.LengthColor(4) = Color.FromArgb(CInt(drStripes("LengthColor4")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor5")) Then
-                    udtStripe.LengthColor(5) = CType(Color.FromArgb(CInt(drStripes("LengthColor5"))), Color)
+                    udtStripe.LengthColor(5) = Color.FromArgb(CInt(drStripes("LengthColor5")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor6")) Then
-                    udtStripe.LengthColor(6) = CType(Color.FromArgb(CInt(drStripes("LengthColor6"))), Color)
+                    udtStripe.LengthColor(6) = Color.FromArgb(CInt(drStripes("LengthColor6")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor7")) Then
-                    udtStripe.LengthColor(7) = CType(Color.FromArgb(CInt(drStripes("LengthColor7"))), Color)
+                    udtStripe.LengthColor(7) = Color.FromArgb(CInt(drStripes("LengthColor7")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor8")) Then
-                    udtStripe.LengthColor(8) = CType(Color.FromArgb(CInt(drStripes("LengthColor8"))), Color)
+                    udtStripe.LengthColor(8) = Color.FromArgb(CInt(drStripes("LengthColor8")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor9")) Then
-                    udtStripe.LengthColor(9) = CType(Color.FromArgb(CInt(drStripes("LengthColor9"))), Color)
+                    udtStripe.LengthColor(9) = Color.FromArgb(CInt(drStripes("LengthColor9")))
                 End If
             End If
         Catch ex As Exception
@@ -587,11 +587,11 @@ CheckStripesInputExit:
                 If udtStripe.StripeWidth(i) <= udtStripe.StripeRepeatWidth Then
 
                     ' Draw verticle stripes
-                    pVertUL.X = CDbl(udtStripe.StripeWidth(i) / udtGlobal.dUnits)
+                    pVertUL.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
                     pVertUL.Y = 0
 
-                    pVertLR.X = CDbl(udtStripe.StripeWidth(i) / udtGlobal.dUnits)
-                    pVertLR.Y = -CDbl(udtStripe.StripeRepeatLength / udtGlobal.dUnits)
+                    pVertLR.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
+                    pVertLR.Y = -(udtStripe.StripeRepeatLength / udtGlobal.dUnits)
 
                     ' Set line color
                     gActiveCAD.SetColor(-1, udtStripe.WidthColor(i))
@@ -616,10 +616,10 @@ CheckStripesInputExit:
 
                     ' Draw horizontal stripes
                     pHorzUL.X = 0
-                    pHorzUL.Y = -CDbl(udtStripe.StripeLength(i) / udtGlobal.dUnits)
+                    pHorzUL.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
-                    pHorzLR.X = CDbl(udtStripe.StripeRepeatWidth / udtGlobal.dUnits)
-                    pHorzLR.Y = -CDbl(udtStripe.StripeLength(i) / udtGlobal.dUnits)
+                    pHorzLR.X = udtStripe.StripeRepeatWidth / udtGlobal.dUnits
+                    pHorzLR.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
                     ' Set line color
                     gActiveCAD.SetColor(-1, udtStripe.LengthColor(i))
@@ -698,9 +698,9 @@ CheckStripesInputExit:
                 For j = 0 To udtStripe.NumVertStripes
                     If udtStripe.StripeWidth(j) <> 0 Then
                         ' Draw verticle stripes
-                        pVertUL.X = CDbl(udtStripe.StripeWidth(j) / udtGlobal.dUnits) + dXOffset
+                        pVertUL.X = udtStripe.StripeWidth(j) / udtGlobal.dUnits + dXOffset
                         pVertUL.Y = 0
-                        pVertLR.X = CDbl(udtStripe.StripeWidth(j) / udtGlobal.dUnits) + dXOffset
+                        pVertLR.X = udtStripe.StripeWidth(j) / udtGlobal.dUnits + dXOffset
                         ' Vertical lines run the full fabric length, not one repeat.
                         pVertLR.Y = -udtStripe.StripeFLength
 
@@ -724,11 +724,11 @@ CheckStripesInputExit:
                     If udtStripe.StripeLength(j) <> 0 Then
                         ' Draw horizontal stripes
                         pHorzUL.X = 0
-                        pHorzUL.Y = -(CDbl(udtStripe.StripeLength(j) / udtGlobal.dUnits) + dYOffset)
+                        pHorzUL.Y = -(udtStripe.StripeLength(j) / udtGlobal.dUnits + dYOffset)
                         ' Horizontal lines span the whole layout width, which is half of FWidth
                         ' for a top spread.
                         pHorzLR.X = dLayoutWidth
-                        pHorzLR.Y = -(CDbl(udtStripe.StripeLength(j) / udtGlobal.dUnits) + dYOffset)
+                        pHorzLR.Y = -(udtStripe.StripeLength(j) / udtGlobal.dUnits + dYOffset)
 
                         ' Set Layer
                         gActiveCAD.SetLayer(-1, lyStripes)
