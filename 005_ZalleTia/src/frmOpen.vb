@@ -57,7 +57,7 @@ Public Class frmOpen
     ''' The page index is tied to tab order. btnFolder and btnDelete branch on 2 for the backup page
     ''' and 1 for the recent page.
     ''' </summary>
-    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabOpen.SelectedPageChanged
+    Private Sub tabOpen_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabOpen.SelectedPageChanged
         Try
             If e.Page Is tabOpen.TabPages(0) Then
                 iTabSelected = 0
@@ -76,7 +76,7 @@ Public Class frmOpen
     ''' The node's children are rebuilt on every selection, so the tree follows the disk but loses
     ''' any deeper expansion.
     ''' </summary>
-    Private Sub folderTree_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tvOpenFiles.AfterSelect
+    Private Sub tvOpenFiles_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tvOpenFiles.AfterSelect
         Try
             Dim sPath = tvOpenFiles.SelectedNode.Tag.ToString
             If sPath IsNot Nothing Then
@@ -128,38 +128,38 @@ Public Class frmOpen
         Dim j As Integer
         Dim i As Integer
         Dim x As Integer = 0
-        Dim folderInfo As TreeNode = Nothing
-        Dim driveList As TreeNode = Nothing
+        Dim folderNode As TreeNode = Nothing
+        Dim computerNode As TreeNode = Nothing
         Static sPath As String
         ' Errors are skipped and execution continues, so a failing drive or folder does not stop
         ' the rest of the tree from loading.
         On Error Resume Next
         tvOpenFiles.Nodes.Clear()
         Dim TheDrives As String() = Directory.GetLogicalDrives()
-        folderInfo = tvOpenFiles.Nodes.Add("Desktop")
-        folderInfo.Tag = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-        folderInfo.ImageIndex = 8
-        folderInfo.SelectedImageIndex = 8
-        folderInfo = tvOpenFiles.Nodes.Add("Documents")
-        folderInfo.Tag = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        folderInfo.ImageIndex = 5
-        folderInfo.SelectedImageIndex = 6
-        folderInfo = tvOpenFiles.Nodes.Add("Downloads")
-        folderInfo.Tag = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        folderInfo.ImageIndex = 2
-        folderInfo.SelectedImageIndex = 2
-        driveList = tvOpenFiles.Nodes.Add("Computer")
-        driveList.Tag = "Computer"
-        driveList.ImageIndex = 9
-        driveList.SelectedImageIndex = 9
+        folderNode = tvOpenFiles.Nodes.Add("Desktop")
+        folderNode.Tag = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+        folderNode.ImageIndex = 8
+        folderNode.SelectedImageIndex = 8
+        folderNode = tvOpenFiles.Nodes.Add("Documents")
+        folderNode.Tag = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        folderNode.ImageIndex = 5
+        folderNode.SelectedImageIndex = 6
+        folderNode = tvOpenFiles.Nodes.Add("Downloads")
+        folderNode.Tag = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        folderNode.ImageIndex = 2
+        folderNode.SelectedImageIndex = 2
+        computerNode = tvOpenFiles.Nodes.Add("Computer")
+        computerNode.Tag = "Computer"
+        computerNode.ImageIndex = 9
+        computerNode.SelectedImageIndex = 9
         For i = TheDrives.GetLowerBound(0) To TheDrives.GetUpperBound(0)
-            folderInfo = driveList.Nodes.Add(TheDrives(i))
-            folderInfo.Tag = TheDrives(i)
-            SetTVIcon(folderInfo)
+            folderNode = computerNode.Nodes.Add(TheDrives(i))
+            folderNode.Tag = TheDrives(i)
+            SetTVIcon(folderNode)
             ' C:\ (the root "/" where there are no drive letters) is selected by default. Selecting
             ' it raises AfterSelect, which fills its subfolders and the file list.
-            If LCase(folderInfo.Tag) = "c:\" OrElse folderInfo.Tag = "/" Then
-                tvOpenFiles.SelectedNode = folderInfo
+            If LCase(folderNode.Tag) = "c:\" OrElse folderNode.Tag = "/" Then
+                tvOpenFiles.SelectedNode = folderNode
                 tvOpenFiles.SelectedNode.EnsureVisible()
                 tvOpenFiles.SelectedNode.Expand()
             End If
@@ -211,13 +211,13 @@ Public Class frmOpen
     ''' </summary>
     Private Sub LoadBackUpFilesTree(Path As String)
 
-        Dim sFileNames As String
+        Dim sFilePath As String
         Try
             Dim arrfiles As String() = Directory.GetFiles(Path)
             lstBackUpFiles.Items.Clear()
-            For Each sFileNames In arrfiles
-                Dim file2 As System.IO.FileInfo = New System.IO.FileInfo(sFileNames)
-                Dim sName As String = file2.Name
+            For Each sFilePath In arrfiles
+                Dim backUpFile As System.IO.FileInfo = New System.IO.FileInfo(sFilePath)
+                Dim sName As String = backUpFile.Name
                 lstBackUpFiles.Items.Add(sName)
             Next
             lstBackUpFiles.SelectedIndex = -1
@@ -296,8 +296,7 @@ Public Class frmOpen
     ''' </summary>
     Private Function DriveImageIndex(ByVal driveName As String) As Integer
 
-        Dim imGIndex As Integer = 3
-        Return imGIndex
+        Return 3
 
     End Function
 
@@ -368,12 +367,11 @@ Public Class frmOpen
         'current select folder
         Try
             Dim arrSubDirs As String() = Directory.GetDirectories(Path)
-            Dim intSelNode As Integer = tvOpenFiles.SelectedNode.Index
             Dim tempNode As TreeNode = Nothing
             For Each dirName As String In arrSubDirs
                 Dim subDir As New DirectoryInfo(dirName)
-                Dim sFileNames As String = subDir.Name
-                tempNode = Me.tvOpenFiles.SelectedNode.Nodes.Add(sFileNames)
+                Dim sDirName As String = subDir.Name
+                tempNode = Me.tvOpenFiles.SelectedNode.Nodes.Add(sDirName)
                 tempNode.ImageIndex = 5
                 tempNode.Tag = dirName
             Next
@@ -403,11 +401,11 @@ Public Class frmOpen
             sPathName = Path
             For Each sItem In arrFiles
                 Dim objItem As New System.Windows.Forms.ListViewItem()
-                Dim fileN As System.IO.FileInfo
-                fileN = New System.IO.FileInfo(sItem)
-                Dim sFileName As String = fileN.Name
-                If IsFileExtensionValid(fileN.Name) Then
-                    Dim sLastMod = fileN.LastWriteTime.Date.ToShortDateString()
+                Dim fileInfo As System.IO.FileInfo
+                fileInfo = New System.IO.FileInfo(sItem)
+                Dim sFileName As String = fileInfo.Name
+                If IsFileExtensionValid(fileInfo.Name) Then
+                    Dim sLastMod = fileInfo.LastWriteTime.Date.ToShortDateString()
                     objItem.Text = sFileName
                     objItem.SubItems.Add(sLastMod)
                     lvwFiles.Items.Add(objItem).Tag = sItem
@@ -424,7 +422,7 @@ Public Class frmOpen
     ''' The sorter is Static, so InvertSortOrder toggles direction across clicks. The first click
     ''' assigns the sorter, which sorts the list. Later clicks call Sort.
     ''' </summary>
-    Private Sub ListView1_ColumnClick(sender As Object,
+    Private Sub lvwFiles_ColumnClick(sender As Object,
                     ByVal e As ColumnClickEventArgs) _
             Handles lvwFiles.ColumnClick
         ' Create an instance of a ListView column sorter and assign it 
@@ -454,7 +452,7 @@ Public Class frmOpen
     ''' The global flag is updated right away, so the setting persists even if the form is
     ''' cancelled.
     ''' </summary>
-    Private Sub btnUngroup_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkRotate.CheckedChanged
+    Private Sub chkRotate_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkRotate.CheckedChanged
         udtGlobal.RotateOnOpenFlag = chkRotate.Checked
     End Sub
 
