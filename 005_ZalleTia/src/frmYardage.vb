@@ -601,8 +601,6 @@ Public Class frmYardage
 
     Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey
 
-        Dim returnVal As Boolean
-
         'End commands and clear commandline
         Select Case glCurrUserTool
             ' The text tool (2241) needs its operation aborted before the tool is cleared.
@@ -610,7 +608,7 @@ Public Class frmYardage
                 CAD1.AbortOperation()
         End Select
 
-        returnVal = CAD1.DeSelectAll()
+        CAD1.DeSelectAll()
 
         CAD1.ClearCommand()
         CAD1.AbortTool()
@@ -745,8 +743,6 @@ Public Class frmYardage
     End Sub
 
     Private Sub btnShowStripes_ItemClick(sender As Object, e As System.EventArgs) Handles btnShowStripes.ItemClick
-        Dim bValue As Boolean = True
-
         'Change the gbShowStripePlaid value
         gbShowStripePlaid = Not gbShowStripePlaid
 
@@ -758,7 +754,7 @@ Public Class frmYardage
         Select Case gbShowStripePlaid
             Case False
                 btnShowStripes.Glyph = My.Resources.HideStripe
-            Case bValue
+            Case True
                 btnShowStripes.Glyph = My.Resources.ShowStripe
         End Select
 
@@ -811,12 +807,10 @@ Public Class frmYardage
 
     End Sub
 
-    Private Sub btnSelect_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelectMult.CheckedChanged
-
-        Dim sel As Boolean = btnSelectMult.Checked
+    Private Sub btnSelectMult_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelectMult.CheckedChanged
 
         ' While checked, new picks are added to the selection instead of replacing it.
-        gActiveCAD.SetAddToSelection(sel)
+        gActiveCAD.SetAddToSelection(btnSelectMult.Checked)
 
     End Sub
 

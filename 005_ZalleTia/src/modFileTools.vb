@@ -423,10 +423,10 @@ Module modFileTools
     Friend Sub SaveCADFile(ByVal sFileName As String, ByVal sPathName As String)
 
         Dim bReturn As Boolean
-        Dim plGrid As Boolean
+        Dim bConstructionPoints As Boolean
 
-        Dim minX As Long = 0
-        Dim minY As Long = 0
+        Dim lWidth As Long = 0
+        Dim lHeight As Long = 0
         ' Layouts are saved with the "lyt" extension, while the print path writes ".las" copies.
         Dim sExt As String = "lyt"
 
@@ -434,11 +434,11 @@ Module modFileTools
             ' Pending window messages are processed before the drawing is changed and saved.
             Application.DoEvents()
 
-            plGrid = gActiveCAD.GetConstructionPoint()
+            bConstructionPoints = gActiveCAD.GetConstructionPoint()
 
             ' When construction points are shown, they and the handle points are turned off while
             ' the file and thumbnail are written. They are turned back on afterwards.
-            If plGrid Then
+            If bConstructionPoints Then
                 gActiveCAD.SetConstructionPoint(False)
                 gActiveCAD.SetHandlePoint(False)
                 gActiveCAD.RedrawTool()
@@ -450,7 +450,7 @@ Module modFileTools
 
             'get thumbnail image stored at PM_DESIGNER\Layouts\images SF#
             ' The thumbnail is a .png with the same base name, written to Layouts\Images.
-            gActiveCAD.SaveBitmap(gsSystemPath & "\Layouts\Images\" & sFileName & ".png", minX, minY)
+            gActiveCAD.SaveBitmap(gsSystemPath & "\Layouts\Images\" & sFileName & ".png", lWidth, lHeight)
 
             ' The undo index restarts at 0 after saving, as in OpenDrawing.
             giUndoLevel = 0
@@ -466,7 +466,7 @@ Module modFileTools
                 gbLayoutSaved = True
             End If
 
-            If plGrid Then
+            If bConstructionPoints Then
                 gActiveCAD.SetConstructionPoint(True)
                 gActiveCAD.SetHandlePoint(True)
                 gActiveCAD.RedrawTool()
