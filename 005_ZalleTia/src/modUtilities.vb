@@ -234,21 +234,21 @@ Module modUtilities
     ''' </summary>
     Friend Function GetLineStyle() As Integer
         Select Case Obj.Style
-            Case Is = 0
+            Case Is = LineStyle0
                 Return 0
-            Case Is = 18
+            Case Is = LineStyle1
                 Return 1
-            Case Is = 38
+            Case Is = LineStyle2
                 Return 2
-            Case Is = 41
+            Case Is = LineStyle3
                 Return 3
-            Case Is = 44
+            Case Is = LineStyle4
                 Return 4
-            Case Is = 47
+            Case Is = LineStyle5
                 Return 5
-            Case Is = 37
+            Case Is = LineStyle6
                 Return 6
-            Case Is = 26
+            Case Is = LineStyle7
                 Return 7
             Case Else
                 Return 0
