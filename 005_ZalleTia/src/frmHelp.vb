@@ -17,7 +17,7 @@ Public Class frmHelp
     ReadOnly sHelpCenterPath As String = gsSystemPath & "\Help\HelpCenter\"
     Dim iTabSelected As Integer
 
-    Private Sub frmHelpView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHelp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' This stays True until the Finally below, so the AfterSelect and CheckedChanged
             ' handlers ignore events raised while the trees are filled. The Finally clears it even
@@ -63,7 +63,7 @@ Public Class frmHelp
         End Try
     End Sub
 
-    Private Sub frmHelpView_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmHelp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         gbShowHelp = False
         Me.Dispose()
     End Sub

@@ -7,7 +7,7 @@ Public Class frmLayoutDetails
     Dim iResponse As Integer = 0
     Dim bIsSaving As Boolean = False
 
-    Private Sub frmYCSave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLayoutDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' While this flag is set, the tree and combo handlers return early. This stops the list
         ' fill and the forced "All" selection from loading a layout or reloading the list.
         bIsLoading = True

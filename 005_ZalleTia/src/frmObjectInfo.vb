@@ -32,7 +32,7 @@ Public Class frmObjectInfo
     Dim sSymName As String
     Dim sTextString As String
 
-    Private Sub frmObjects_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmObjectInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The skin comes from udtGlobal.SkinName so this window matches the rest of the
         ' application.
         LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
