@@ -38,7 +38,7 @@ Module modFunctionCalls
             ' An error is shown to the user and not rethrown. The caller gets no failure signal,
             ' and ReturnPt may hold stale values.
             Dim strProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Dim iResponse As Integer = CustomBox(strProcedureName & " " & ex.Message, CustomBoxStyle.gCUSTOM_BOX_OKAY)
+            CustomBox(strProcedureName & " " & ex.Message, CustomBoxStyle.gCUSTOM_BOX_OKAY)
         End Try
     End Sub
 
@@ -85,7 +85,7 @@ Module modFunctionCalls
             ' If the call throws, iReturnVal keeps the value the caller passed in. A caller that
             ' treats 0 as "no intersection" must set it to 0 before calling.
             Dim strProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Dim iResponse As Integer = CustomBox(strProcedureName & " " & ex.Message, CustomBoxStyle.gCUSTOM_BOX_OKAY)
+            CustomBox(strProcedureName & " " & ex.Message, CustomBoxStyle.gCUSTOM_BOX_OKAY)
         End Try
 
     End Sub
