@@ -190,8 +190,8 @@ namespace DevExpress.XtraRichEdit.UI
         {
             string name = value.ToString().Trim();
             if (name.Length == 0 || !FontFamily.Families.Any(f => string.Equals(f.Name, name, StringComparison.OrdinalIgnoreCase))) return;
-            var f0 = c.SelectionFont ?? c.Font;
-            c.ApplyToSelection(r => r.FontName = name, () => c.SelectionFont = new Font(name, f0.Size, f0.Style));
+            var font = c.SelectionFont ?? c.Font;
+            c.ApplyToSelection(r => r.FontName = name, () => c.SelectionFont = new Font(name, font.Size, font.Style));
         }
     }
 
@@ -200,8 +200,8 @@ namespace DevExpress.XtraRichEdit.UI
         internal override void Apply(RichEditControl c, object value)
         {
             if (!float.TryParse(value.ToString(), NumberStyles.Float, CultureInfo.CurrentCulture, out float size) || size < 1 || size > 1638) return;
-            var f0 = c.SelectionFont ?? c.Font;
-            c.ApplyToSelection(r => r.FontSize = size, () => c.SelectionFont = new Font(f0.FontFamily, size, f0.Style));
+            var font = c.SelectionFont ?? c.Font;
+            c.ApplyToSelection(r => r.FontSize = size, () => c.SelectionFont = new Font(font.FontFamily, size, font.Style));
         }
     }
 
