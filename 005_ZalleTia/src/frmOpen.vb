@@ -565,7 +565,7 @@ Public Class frmOpen
             End If
             udtGlobal.RotateOnOpenFlag = chkRotate.Checked
             ' Zero means no tool is set, and it is handled as the open command 2086.
-            If glCurrUserTool = 0 Then glCurrUserTool = 2086
+            If glCurrUserTool = menuID.gNO_TOOL Then glCurrUserTool = UserTools.gUSER_TOOL_OPEN_DRAWING
             Select Case glCurrUserTool
                 Case 2086
                     ' With a non-empty drawing, a yes answer clears it and loads the file. Any
@@ -663,7 +663,7 @@ Public Class frmOpen
             gActiveCAD.PurgeErased()
             gActiveCAD.UnloadUnusedSymbolDefinitions()
             ' The tool code is reset, so the next time the form is shown it starts in open mode.
-            glCurrUserTool = 0
+            glCurrUserTool = menuID.gNO_TOOL
             bSuccess = gActiveCAD.DeSelectAll()
             DeleteInvalidObjects()
             gActiveCAD.ZoomAllTool()

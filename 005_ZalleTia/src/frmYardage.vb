@@ -382,7 +382,7 @@ Public Class frmYardage
             sMsg = "This program is running in evaluation mode.  A sample file has been provided."
             CustomBox(sMsg, MsgBoxOk)
         Else
-            glCurrUserTool = 2086
+            glCurrUserTool = UserTools.gUSER_TOOL_OPEN_DRAWING
             TrackUndo()
         End If
 
@@ -615,7 +615,7 @@ Public Class frmYardage
         CAD1.RedrawTool()
 
         ' Zero means no user tool, so later mouse clicks on the drawing are ignored.
-        glCurrUserTool = 0
+        glCurrUserTool = menuID.gNO_TOOL
 
     End Sub
 
@@ -676,7 +676,7 @@ Public Class frmYardage
 
     Private Sub CAD1_UserToolLButtonDown(ByVal x As Double, ByVal y As Double) Handles CAD1.UserToolLButtonDown
 
-        If glCurrUserTool <> 0 Then
+        If glCurrUserTool <> menuID.gNO_TOOL Then
             CADMouseDown(x, y)
         End If
 

@@ -25,7 +25,7 @@ Module modCommands
 
         Try
             ' With no active tool, nothing is snapshotted or dispatched.
-            If glCurrUserTool <> 0 Then
+            If glCurrUserTool <> menuID.gNO_TOOL Then
                 Select Case glCurrUserTool
                     ' These ids are the zoom commands handled by ProcessZoomCommands, and they
                     ' change no geometry.
@@ -56,7 +56,7 @@ Module modCommands
                 Select Case glCurrUserTool
                     ' Tool 2139 only clears the active tool and never reaches ProcessCommands.
                     Case 2139
-                        glCurrUserTool = 0
+                        glCurrUserTool = menuID.gNO_TOOL
                     Case Else
                         ProcessCommands()
                 End Select
@@ -96,14 +96,14 @@ Module modCommands
                         gActiveCAD.SetHandlePoint(False)
                     End If
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2005
                     gActiveCAD.AutoPanTool()
                 Case 2070
                     gActiveCAD.EraseTool()
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2241          '* Layout Menu - Layout Text
                     sMsg = "Click to place the text insertion point"
@@ -258,12 +258,12 @@ Module modCommands
                             gActiveCAD.ZoomPreviousTool()
                         End If
                     End If
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
                 Case 2210
                     '* Edit Menu - Select All
                     bReturnValue = gActiveCAD.SelectAll()
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 1069
                     '* Edit Menu - Color Select: select every object with the color of the
@@ -277,7 +277,7 @@ Module modCommands
                         gActiveCAD.RedrawTool()
                         gActiveCAD.SetSelectionFilterActive(False)
                     End If
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                     '*LAYER DISPLAY MENU
                 Case 1082
@@ -322,7 +322,7 @@ Module modCommands
 
                 Case 2191
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2100
                     ' A pattern that is already grouped is not grouped again, and the user is told
@@ -395,7 +395,7 @@ Module modCommands
                     bContinue = False
                     sMsg = "Please select object(s) first and then choose the tool."
                     CustomBox(sMsg, MsgBoxOk)
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
             End Select
         Else
             Select Case glCurrUserTool
