@@ -86,22 +86,22 @@ Module modLayoutTools
     ''' </summary>
     Friend Sub CopyPattern()
         'this procedure will copy the selected items beside their originals
-        Dim ldID As Long = -1
+        Dim Id As Long = -1
         Dim lKind As Long
         Dim bMore As Boolean
-        Dim bpNewCenter As modStructures.Point2d
-        Dim bpNewScale As modStructures.Point2d
+        Dim bpCenter As modStructures.Point2d
+        Dim bpOffsetPoint As modStructures.Point2d
 
         Try
-            bMore = gActiveCAD.First(ldID)
-            bMore = gActiveCAD.FirstSelected(ldID)
+            bMore = gActiveCAD.First(Id)
+            bMore = gActiveCAD.FirstSelected(Id)
             Do While bMore = True
-                lKind = gActiveCAD.GetKind(ldID)
-                bMore = gActiveCAD.ComputeCenter(ldID, bpNewCenter.X, bpNewCenter.Y)
-                bpNewScale.X = bpNewCenter.X + 5
-                bpNewScale.Y = bpNewCenter.Y
-                If lKind = eKindSymbol Then Call CopySelectedBP(bpNewCenter, bpNewScale, 1)
-                bMore = gActiveCAD.NextSelected(ldID)
+                lKind = gActiveCAD.GetKind(Id)
+                bMore = gActiveCAD.ComputeCenter(Id, bpCenter.X, bpCenter.Y)
+                bpOffsetPoint.X = bpCenter.X + 5
+                bpOffsetPoint.Y = bpCenter.Y
+                If lKind = eKindSymbol Then Call CopySelectedBP(bpCenter, bpOffsetPoint, 1)
+                bMore = gActiveCAD.NextSelected(Id)
             Loop
             gActiveCAD.RedrawTool()
             ' Leaves the user on the select tool after copying.
@@ -121,22 +121,22 @@ Module modLayoutTools
     ''' </summary>
     Friend Sub RotatePattern(ByVal dAngle As Double)
         'this procedure will rotate the selected items by the given angle in degrees
-        Dim ldID As Long = -1
+        Dim Id As Long = -1
         Dim lKind As Long
         Dim bMore As Boolean
         Dim dSymAngle As Double
 
         Try
-            bMore = gActiveCAD.First(ldID)
-            bMore = gActiveCAD.FirstSelected(ldID)
+            bMore = gActiveCAD.First(Id)
+            bMore = gActiveCAD.FirstSelected(Id)
             Do While bMore = True
-                lKind = gActiveCAD.GetKind(ldID)
+                lKind = gActiveCAD.GetKind(Id)
                 If lKind = eKindSymbol Then
-                    dSymAngle = gActiveCAD.GetSymAngle(ldID)
+                    dSymAngle = gActiveCAD.GetSymAngle(Id)
                     dSymAngle += DEG2RAD(dAngle)
-                    bMore = gActiveCAD.SetSymAngle(ldID, dSymAngle)
+                    bMore = gActiveCAD.SetSymAngle(Id, dSymAngle)
                 End If
-                bMore = gActiveCAD.NextSelected(ldID)
+                bMore = gActiveCAD.NextSelected(Id)
             Loop
             gActiveCAD.RedrawTool()
             glCurrUserTool = eSELECTTOOL
