@@ -421,7 +421,7 @@ Module Settings
         'return the display name of the garment type
 
         Select Case iGarmentType
-            Case 2
+            Case gtTop
                 Select Case udtGlobal.Program
                     Case "PMC8", "PMK8"
                         GetGarmentTypeName = "Tops"
@@ -432,23 +432,23 @@ Module Settings
                 End Select
                 Exit Function
 
-            Case 1
+            Case gtSloper
                 GetGarmentTypeName = "Fit Garments"
                 Exit Function
 
-            Case 3
+            Case gtDress
                 GetGarmentTypeName = "Dresses"
                 Exit Function
 
-            Case 4
+            Case gtJacket
                 GetGarmentTypeName = "Jackets"
                 Exit Function
 
-            Case 5
+            Case gtJumpsuit
                 GetGarmentTypeName = "Jumpsuits"
                 Exit Function
 
-            Case 6
+            Case gtPants
                 Select Case udtGlobal.Program
                     Case "PMV8"
                         GetGarmentTypeName = "Pants/Skirts"
@@ -457,31 +457,31 @@ Module Settings
                 End Select
                 Exit Function
 
-            Case 7
+            Case gtSheath
                 GetGarmentTypeName = "Sheaths"
                 Exit Function
 
-            Case 8
+            Case gtSkirt
                 GetGarmentTypeName = "Skirts"
                 Exit Function
 
-            Case 10
+            Case gtFoundation
                 GetGarmentTypeName = "Foundation"
                 Exit Function
 
-            Case 11
+            Case gtActivewear
                 GetGarmentTypeName = "Activewear"
                 Exit Function
 
-            Case 13
+            Case gtInfants
                 GetGarmentTypeName = "Infants"
                 Exit Function
 
-            Case 12
+            Case gtSwimwear
                 GetGarmentTypeName = "Swimwear"
                 Exit Function
 
-            Case 9
+            Case gtAccessories
                 GetGarmentTypeName = "Accessories"
                 Exit Function
 

@@ -327,54 +327,52 @@ Public Class frmLayoutDetails
     ''' </summary>
     Friend Sub ConvertGarmentType(ByVal iGarmentType As Integer)
         Dim iNewGarmentType As Integer = iGarmentType
-        Dim sProg As String
-        sProg = udtGlobal.Program
-        Select Case sProg
+        Select Case udtGlobal.Program
             Case "PMC8"
                 Select Case iGarmentType
                     Case 7
-                        iNewGarmentType = 8
+                        iNewGarmentType = gtSkirt
                     Case 8
-                        iNewGarmentType = 12
+                        iNewGarmentType = gtSwimwear
                     Case 9
-                        iNewGarmentType = 13
+                        iNewGarmentType = gtInfants
                     Case 10
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMK8"
                 Select Case iGarmentType
                     Case 4
-                        iNewGarmentType = 5
+                        iNewGarmentType = gtJumpsuit
                     Case 5
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 6
-                        iNewGarmentType = 8
+                        iNewGarmentType = gtSkirt
                     Case 7
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMT8"
                 Select Case iGarmentType
                     Case 3
-                        iNewGarmentType = 4
+                        iNewGarmentType = gtJacket
                     Case 4
-                        iNewGarmentType = 5
+                        iNewGarmentType = gtJumpsuit
                     Case 5
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 6
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMV8"
                 Select Case iGarmentType
                     Case 2
-                        iNewGarmentType = 10
+                        iNewGarmentType = gtFoundation
                     Case 3
-                        iNewGarmentType = 11
+                        iNewGarmentType = gtActivewear
                     Case 4
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 5
-                        iNewGarmentType = 12
+                        iNewGarmentType = gtSwimwear
                     Case 6
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
         End Select
         giGarmentType = iNewGarmentType
