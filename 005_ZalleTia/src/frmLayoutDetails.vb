@@ -7,7 +7,7 @@ Public Class frmLayoutDetails
     Dim iResponse As Integer = 0
     Dim bIsSaving As Boolean = False
 
-    Private Sub frmYCSave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLayoutDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' While this flag is set, the tree and combo handlers return early. This stops the list
         ' fill and the forced "All" selection from loading a layout or reloading the list.
         bIsLoading = True
@@ -33,11 +33,10 @@ Public Class frmLayoutDetails
         ' layout's text showing.
         txtFabrics.Text = ""
         Dim sYDSLength As String
-        ' When iUnits is 1, the yards row shows the display length scaled by 0.01, so a display
+        ' In centimetres, the yards row shows the display length scaled by 0.01, so a display
         ' length of 250 shows 2.5. Otherwise FLength is divided by 36, so 72 shows 2.
-        Dim iUnits As Integer = udtGlobal.iUnits
-        Select Case iUnits
-            Case 1
+        Select Case udtGlobal.iUnits
+            Case unCM
                 sYDSLength = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01).ToString
             Case Else
                 sYDSLength = RoundNum(udtLayout.FLength / 36).ToString
@@ -137,20 +136,20 @@ Public Class frmLayoutDetails
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.ItemClick
         If udtStyle.StyleName = "" Then
             sMsg = "Please select a style name."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Return
         End If
 
         sMsg = "Save yardage details for " & udtStyle.StyleName & "?"
-        iResponse = CustomBox(sMsg, 2)
-        ' CustomBox returns 2 when the user confirms. Any other value cancels the save.
-        If iResponse <> 2 Then Return
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
+        ' CustomBox returns MsgYes when the user confirms. Any other value cancels the save.
+        If iResponse <> MsgYes Then Return
 
         ' Only 0 and 1 are mapped. Any other value keeps the earlier sSpread text.
         Select Case udtLayout.SpreadType
-            Case 0
+            Case spreadFlat
                 udtLayout.sSpread = "Flat"
-            Case 1
+            Case spreadFolded
                 udtLayout.sSpread = "Folded"
         End Select
         ' An empty box leaves the stored description unchanged, so clearing the text does not
@@ -168,7 +167,7 @@ Public Class frmLayoutDetails
         udtStyle.LayoutSaved = True
         UpdateStyleRecord()
         sMsg = "Yardage details for " & udtStyle.StyleName & " have been saved."
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
         LoadLayoutDetailsStylesListBox()
         ' Setting Text can raise SelectedIndexChanged. The flag stops that handler from
         ' overwriting giGarmentType and reloading the list a second time.
@@ -218,8 +217,8 @@ Public Class frmLayoutDetails
 
         Try
             sMsg = "This command cannot be undone. Clear swatch image?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then Return
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then Return
             picSwatch.Image = Nothing
             ' When Swatch is empty the path is the folder itself, and File.Exists returns false
             ' for a folder, so nothing is deleted.
@@ -243,8 +242,8 @@ Public Class frmLayoutDetails
             Return
         Else
             sMsg = "This command CANNOT be udone.  Delete layout " & udtLayout.LayoutName & "?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then Return
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then Return
 
             ' After the delete, giGarmentType goes back to 0 but the combo text is left as it was.
             DeleteLayoutRecord()
@@ -328,54 +327,52 @@ Public Class frmLayoutDetails
     ''' </summary>
     Friend Sub ConvertGarmentType(ByVal iGarmentType As Integer)
         Dim iNewGarmentType As Integer = iGarmentType
-        Dim sProg As String
-        sProg = udtGlobal.Program
-        Select Case sProg
+        Select Case udtGlobal.Program
             Case "PMC8"
                 Select Case iGarmentType
                     Case 7
-                        iNewGarmentType = 8
+                        iNewGarmentType = gtSkirt
                     Case 8
-                        iNewGarmentType = 12
+                        iNewGarmentType = gtSwimwear
                     Case 9
-                        iNewGarmentType = 13
+                        iNewGarmentType = gtInfants
                     Case 10
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMK8"
                 Select Case iGarmentType
                     Case 4
-                        iNewGarmentType = 5
+                        iNewGarmentType = gtJumpsuit
                     Case 5
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 6
-                        iNewGarmentType = 8
+                        iNewGarmentType = gtSkirt
                     Case 7
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMT8"
                 Select Case iGarmentType
                     Case 3
-                        iNewGarmentType = 4
+                        iNewGarmentType = gtJacket
                     Case 4
-                        iNewGarmentType = 5
+                        iNewGarmentType = gtJumpsuit
                     Case 5
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 6
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
             Case "PMV8"
                 Select Case iGarmentType
                     Case 2
-                        iNewGarmentType = 10
+                        iNewGarmentType = gtFoundation
                     Case 3
-                        iNewGarmentType = 11
+                        iNewGarmentType = gtActivewear
                     Case 4
-                        iNewGarmentType = 6
+                        iNewGarmentType = gtPants
                     Case 5
-                        iNewGarmentType = 12
+                        iNewGarmentType = gtSwimwear
                     Case 6
-                        iNewGarmentType = 9
+                        iNewGarmentType = gtAccessories
                 End Select
         End Select
         giGarmentType = iNewGarmentType

@@ -32,7 +32,7 @@ Public Class frmObjectInfo
     Dim sSymName As String
     Dim sTextString As String
 
-    Private Sub frmObjects_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmObjectInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The skin comes from udtGlobal.SkinName so this window matches the rest of the
         ' application.
         LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
@@ -43,7 +43,7 @@ Public Class frmObjectInfo
 
         'do appropriate action based upon requested measurement units
         Select Case udtGlobal.iUnits
-            Case 1 'CADMATE units = “Inches”, “Feets”, etc.
+            Case unCM 'CADMATE units = “Inches”, “Feets”, etc.
                 GetCMObjectInfo()
             Case Else
                 GetObjectInfo()

@@ -77,7 +77,7 @@ Public Class frmYardage
 
             'Set Units Button
             Select Case udtGlobal.iUnits
-                Case 1
+                Case unCM
                     Me.btnUnits.Caption = "Units: CM"
                 Case Else
                     Me.btnUnits.Caption = "Units: IN"
@@ -232,8 +232,8 @@ Public Class frmYardage
     End Sub
 
     ''' <summary>
-    ''' Layer 48 holds a saved layout. A response of 2 erases the walls, stripe/plaid and text
-    ''' layers and resets the drawing name. Any other response keeps the layout and locks layer 48.
+    ''' Layer 48 holds a saved layout. A Yes answer erases the walls, stripe/plaid and text
+    ''' layers and resets the drawing name. Any other answer keeps the layout and locks layer 48.
     ''' </summary>
     Private Sub CheckForLayout()
 
@@ -241,11 +241,11 @@ Public Class frmYardage
 
             'If a layout is being opened and a layout exists ask to erase
             'Look on layer 48 for entities
-            If gActiveCAD.GetLayerHasData(48) Then
+            If gActiveCAD.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
                 sMsg = "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 2 Then
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgYes Then
                     'Erase the walls, stripe/plaid and text layers
                     EraseWalls()
                     EraseStripePlaid()
@@ -257,7 +257,7 @@ Public Class frmYardage
                     gbLayoutSet = False
                 Else
                     'Lock layer if no changes are to be made to layout
-                    gActiveCAD.SetLayerLock(48, True)
+                    gActiveCAD.SetLayerLock(lyLayout, True)
                 End If
             Else
                 ' Rotate the whole drawing 90 degrees about the origin, then clear the selection.
@@ -315,15 +315,15 @@ Public Class frmYardage
 
         Try
 
-            If udtGlobal.iUnits = 0 Then
-                udtGlobal.iUnits = 1
+            If udtGlobal.iUnits = unInch Then
+                udtGlobal.iUnits = unCM
                 udtGlobal.dUnits = 2.54
                 udtGlobal.RoundUnits = 1
                 udtGlobal.sUnits = "cm"
                 udtGlobal.sYdUnits = "m"
                 Me.btnUnits.Caption = "Units: CM"
             Else
-                udtGlobal.iUnits = 0
+                udtGlobal.iUnits = unInch
                 udtGlobal.dUnits = 1
                 udtGlobal.RoundUnits = 3
                 udtGlobal.sUnits = "in"
@@ -336,7 +336,7 @@ Public Class frmYardage
             sLLenIns = RoundNum(udtLayout.FLength * udtGlobal.dUnits) & " " & udtGlobal.sUnits
 
             Select Case udtGlobal.iUnits
-                Case 1
+                Case unCM
                     ' Centimetres times 0.01 gives metres.
                     sLLenYds = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01) & " " & udtGlobal.sYdUnits
 
@@ -348,7 +348,7 @@ Public Class frmYardage
 
             'Set Width to be shown
             dTWidthIns = RoundNum(udtLayout.FWidth * udtGlobal.dUnits)
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 dTWidthIns *= 2
             End If
             'Make sure shown in various units
@@ -380,9 +380,9 @@ Public Class frmYardage
         ' running the command.
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  A sample file has been provided."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
-            glCurrUserTool = 2086
+            glCurrUserTool = UserTools.gUSER_TOOL_OPEN_DRAWING
             TrackUndo()
         End If
 
@@ -392,7 +392,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  A sample file has been provided."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2084
             TrackUndo()
@@ -404,7 +404,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2088
             TrackUndo()
@@ -416,7 +416,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2080
             TrackUndo()
@@ -428,7 +428,7 @@ Public Class frmYardage
 
         If gbRetailMode = False Then
             sMsg = "This program is running in evaluation mode.  This feature has been disabled."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2087
             TrackUndo()
@@ -543,11 +543,11 @@ Public Class frmYardage
                 If udtPrint.PrintMarkStyle = -1 Then udtPrint.PrintMarkStyle = 0
                 btnPrintMarks.Caption = "Print Registration Marks - ON"
                 sMsg = "Printing registration marks has been turned on"
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             Case Else
                 btnPrintMarks.Caption = "Print Registration Marks - OFF"
                 sMsg = "Printing registration marks has been turned off"
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
         End Select
 
     End Sub
@@ -601,8 +601,6 @@ Public Class frmYardage
 
     Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey
 
-        Dim returnVal As Boolean
-
         'End commands and clear commandline
         Select Case glCurrUserTool
             ' The text tool (2241) needs its operation aborted before the tool is cleared.
@@ -610,14 +608,14 @@ Public Class frmYardage
                 CAD1.AbortOperation()
         End Select
 
-        returnVal = CAD1.DeSelectAll()
+        CAD1.DeSelectAll()
 
         CAD1.ClearCommand()
         CAD1.AbortTool()
         CAD1.RedrawTool()
 
         ' Zero means no user tool, so later mouse clicks on the drawing are ignored.
-        glCurrUserTool = 0
+        glCurrUserTool = menuID.gNO_TOOL
 
     End Sub
 
@@ -678,14 +676,14 @@ Public Class frmYardage
 
     Private Sub CAD1_UserToolLButtonDown(ByVal x As Double, ByVal y As Double) Handles CAD1.UserToolLButtonDown
 
-        If glCurrUserTool <> 0 Then
+        If glCurrUserTool <> menuID.gNO_TOOL Then
             CADMouseDown(x, y)
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Setup needs a drawing. If the current layout is unsaved, a response of 2 opens the save
+    ''' Setup needs a drawing. If the current layout is unsaved, a Yes answer opens the save
     ''' dialog and returns without setup, so the user must press Set Up again.
     ''' </summary>
     Private Sub btnSetup_ItemClick(sender As Object, e As System.EventArgs) Handles btnSetup.ItemClick
@@ -693,16 +691,16 @@ Public Class frmYardage
         ' Open Setup form
         If CAD1.IsDrawingEmpty Then
             sMsg = "Please open a file before proceeding to layout setup"
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
 
         Else
             If (gbLayoutSet = True) And (gbStyleSaved = False) Then
                 sMsg = "Current layout has not been saved.  Save layout?"
-                iResponse = CustomBox(sMsg, 3)
+                iResponse = CustomBox(sMsg, MsgBoxYesNoCancel)
 
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     sMsg = "After saving the layout, press the Set Up button again to change the layout configuration."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     frmSaveLayout.ShowDialog()
                 Else
                     'Erase the walls and stripe/plaid layers
@@ -715,7 +713,7 @@ Public Class frmYardage
                         frmSetup.ShowDialog()
                     Else
                         sMsg = "This file contains patterns that have not been grouped. Please group pattern pieces before proceeding.  See Group Patterns in the help file."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
 
@@ -727,7 +725,7 @@ Public Class frmYardage
                     frmSetup.ShowDialog()
                 Else
                     sMsg = "This file contains patterns that have not been grouped. Please group pattern pieces before proceeding.  See Group Patterns in the help file."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
@@ -745,8 +743,6 @@ Public Class frmYardage
     End Sub
 
     Private Sub btnShowStripes_ItemClick(sender As Object, e As System.EventArgs) Handles btnShowStripes.ItemClick
-        Dim bValue As Boolean = True
-
         'Change the gbShowStripePlaid value
         gbShowStripePlaid = Not gbShowStripePlaid
 
@@ -758,7 +754,7 @@ Public Class frmYardage
         Select Case gbShowStripePlaid
             Case False
                 btnShowStripes.Glyph = My.Resources.HideStripe
-            Case bValue
+            Case True
                 btnShowStripes.Glyph = My.Resources.ShowStripe
         End Select
 
@@ -778,7 +774,7 @@ Public Class frmYardage
         'Make sure a fabric rectangle has been created before calculating
         If Not gbLayoutSet Then
             sMsg = "Fabric layout setup must be created first."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         Else
             glCurrUserTool = 2030
             TrackUndo()
@@ -811,12 +807,10 @@ Public Class frmYardage
 
     End Sub
 
-    Private Sub btnSelect_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelectMult.CheckedChanged
-
-        Dim sel As Boolean = btnSelectMult.Checked
+    Private Sub btnSelectMult_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelectMult.CheckedChanged
 
         ' While checked, new picks are added to the selection instead of replacing it.
-        gActiveCAD.SetAddToSelection(sel)
+        gActiveCAD.SetAddToSelection(btnSelectMult.Checked)
 
     End Sub
 

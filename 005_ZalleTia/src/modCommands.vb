@@ -25,7 +25,7 @@ Module modCommands
 
         Try
             ' With no active tool, nothing is snapshotted or dispatched.
-            If glCurrUserTool <> 0 Then
+            If glCurrUserTool <> menuID.gNO_TOOL Then
                 Select Case glCurrUserTool
                     ' These ids are the zoom commands handled by ProcessZoomCommands, and they
                     ' change no geometry.
@@ -56,7 +56,7 @@ Module modCommands
                 Select Case glCurrUserTool
                     ' Tool 2139 only clears the active tool and never reaches ProcessCommands.
                     Case 2139
-                        glCurrUserTool = 0
+                        glCurrUserTool = menuID.gNO_TOOL
                     Case Else
                         ProcessCommands()
                 End Select
@@ -96,14 +96,14 @@ Module modCommands
                         gActiveCAD.SetHandlePoint(False)
                     End If
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2005
                     gActiveCAD.AutoPanTool()
                 Case 2070
                     gActiveCAD.EraseTool()
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2241          '* Layout Menu - Layout Text
                     sMsg = "Click to place the text insertion point"
@@ -258,12 +258,12 @@ Module modCommands
                             gActiveCAD.ZoomPreviousTool()
                         End If
                     End If
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
                 Case 2210
                     '* Edit Menu - Select All
                     bReturnValue = gActiveCAD.SelectAll()
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 1069
                     '* Edit Menu - Color Select: select every object with the color of the
@@ -277,23 +277,23 @@ Module modCommands
                         gActiveCAD.RedrawTool()
                         gActiveCAD.SetSelectionFilterActive(False)
                     End If
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                     '*LAYER DISPLAY MENU
                 Case 1082
-                    ' Layer 41 matches lyStripes but is written as a literal here. It is unlocked
-                    ' only while stripes are erased or drawn, then locked again.
-                    gActiveCAD.SetLayerLock(41, False)
+                    ' The stripes layer is unlocked only while stripes are erased or drawn, then
+                    ' locked again.
+                    gActiveCAD.SetLayerLock(lyStripes, False)
                     Select Case gbShowStripePlaid
                         Case False
-                            If gActiveCAD.GetLayerHasData(41) Then
+                            If gActiveCAD.GetLayerHasData(lyStripes) Then
                                 EraseStripePlaid()
                                 gActiveCAD.RedrawTool()
                             End If
                         Case True
                             ' Stripes are drawn only when the layer is empty, so turning the
                             ' display on twice does not duplicate them.
-                            If gActiveCAD.GetLayerHasData(41) = False Then
+                            If gActiveCAD.GetLayerHasData(lyStripes) = False Then
                                 If frmSelectStripe.ShowDialog() = DialogResult.OK Then
                                     ShowStripePlaidOnLayout()
                                     gActiveCAD.RedrawTool()
@@ -304,7 +304,7 @@ Module modCommands
                                 End If
                             End If
                     End Select
-                    gActiveCAD.SetLayerLock(41, True)
+                    gActiveCAD.SetLayerLock(lyStripes, True)
 
                 Case 2035     '* Copy Pattern to Active Surface
                     ' And does not short-circuit. CheckForSelected, and its prompt, run even when
@@ -322,7 +322,7 @@ Module modCommands
 
                 Case 2191
                     gActiveCAD.RedrawTool()
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
 
                 Case 2100
                     ' A pattern that is already grouped is not grouped again, and the user is told
@@ -395,7 +395,7 @@ Module modCommands
                     bContinue = False
                     sMsg = "Please select object(s) first and then choose the tool."
                     CustomBox(sMsg, MsgBoxOk)
-                    glCurrUserTool = 0
+                    glCurrUserTool = menuID.gNO_TOOL
             End Select
         Else
             Select Case glCurrUserTool
@@ -429,15 +429,14 @@ Module modCommands
             bFound = gActiveCAD.FirstSelected(ehandle)
             Do While bFound = True
                 lKind = gActiveCAD.GetKind(ehandle)
-                ' VB names are case-insensitive, so OBJTEXT is objText (7).
-                If lKind = OBJTEXT Then iTempCount = iTempCount + 1
+                If lKind = objText Then iTempCount = iTempCount + 1
                 bFound = gActiveCAD.NextSelected(ehandle)
             Loop
             If iTempCount = 1 Then
                 bFound = gActiveCAD.FirstSelected(ehandle)
                 Do While bFound = True
                     lKind = gActiveCAD.GetKind(ehandle)
-                    If lKind = OBJTEXT Then
+                    If lKind = objText Then
                         glEHandle0 = ehandle
                         GetPointBP(ehandle, 0, gdpP0)
                         Exit Do
@@ -496,18 +495,18 @@ Module modCommands
         Try
             count = gActiveCAD.GetSelectionCount()
             ReDim gTempEHandles(CInt(count))
-            Dim array1 As ArrayList
-            array1 = gActiveCAD.SortSelected(plNumEntries)
+            Dim sortedHandles As ArrayList
+            sortedHandles = gActiveCAD.SortSelected(plNumEntries)
             If plNumEntries > 0 Then
                 For i = 0 To plNumEntries - 1
-                    gTempEHandles(CInt(i)) = CLng(array1.Item(CInt(i)))
+                    gTempEHandles(CInt(i)) = CLng(sortedHandles.Item(CInt(i)))
                 Next
             End If
             giEntityCount = CInt(plNumEntries)
             iCounter = CInt(plNumEntries)
         Catch ex As Exception
             Dim sRoutineName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            Dim iResult As Integer = CustomBox(sRoutineName & " " & ex.Message, MsgBoxOk)
+            CustomBox(sRoutineName & " " & ex.Message, MsgBoxOk)
         End Try
         Return iCounter
     End Function

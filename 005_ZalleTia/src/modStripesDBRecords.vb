@@ -23,17 +23,17 @@ Module modStripesDBRecords
         ' Check to make sure that valid stripe/plaid name was entered.
         If frmStripes.txtStripeName.Text = "" Then
             sMsg = "Please enter a stripe/plaid name."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             bOK = False
         Else
             ' Stored untrimmed. CheckforStripeRecord searches with this exact text, while
             ' SaveStripe trims the name before adding a new record.
-            udtStripe.StripePlaidName = frmStripes.txtStripeName.Text.ToString
+            udtStripe.StripePlaidName = frmStripes.txtStripeName.Text
 
             ' Check to make sure repeat length is not a zero entry
             If frmStripes.txtRepeatLength.Text = "" Or frmStripes.txtRepeatLength.Text = "0" Then
                 sMsg = "Please enter a repeat length."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmStripes.txtRepeatLength.Focus()
                 bOK = False
             Else
@@ -45,7 +45,7 @@ Module modStripesDBRecords
                 ' Check to make sure repeat width is not a zero entry
                 If frmStripes.txtRepeatWidth.Text = "" Or frmStripes.txtRepeatWidth.Text = "0" Then
                     sMsg = "Please enter a repeat width."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     frmStripes.txtRepeatWidth.Focus()
                     bOK = False
                 Else
@@ -54,7 +54,7 @@ Module modStripesDBRecords
                     ' Check number of horizontal stripe designation.  Must be a minimum value of zero.
                     If frmStripes.txtNumHStripes.Text = "" OrElse (CInt(frmStripes.txtNumHStripes.Text) > 0 And frmStripes.txtNumHStripes.Text = "0") Then
                         sMsg = "Please enter the number of horizontal stripes."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         frmStripes.txtNumHStripes.Focus()
                         bOK = False
                     Else
@@ -65,7 +65,7 @@ Module modStripesDBRecords
                         ' Check number of veritcal stripe designation.  Must be a minimum value of zero.
                         If frmStripes.txtNumVStripes.Text = "" OrElse (CInt(frmStripes.txtNumVStripes.Text) > 0 And frmStripes.txtNumVStripes.Text = "0") Then
                             sMsg = "Please enter the number of vertical stripes."
-                            CustomBox(sMsg, 1)
+                            CustomBox(sMsg, MsgBoxOk)
                             frmStripes.txtNumVStripes.Focus()
                             bOK = False
                         Else
@@ -81,7 +81,7 @@ Module modStripesDBRecords
                                     udtStripe.StripeWidth(i) = CDbl(txtStripeWidth(i).Text)
                                 Else
                                     sMsg = "Please complete dimensions for vertical stripes."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     ' GoTo leaves both loops, so the horizontal rows are not
                                     ' checked after a vertical failure.
@@ -94,11 +94,11 @@ Module modStripesDBRecords
                                 ' the named Color.White. Alpha is not checked.
                                 If cboWidthColor(i).Color = Color.White Or (cboWidthColor(i).Color.R = 255 And cboWidthColor(i).Color.G = 255 And cboWidthColor(i).Color.B = 255) Then
                                     sMsg = "Please complete color selections for vertical stripes.  White cannot be selected as a color."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     GoTo CheckStripesInputExit
                                 End If
-                                udtStripe.WidthColor(i) = CType(cboWidthColor(i).Color, Color)
+                                udtStripe.WidthColor(i) = cboWidthColor(i).Color
                             Next
 
                             'Check horizontal stripes
@@ -108,7 +108,7 @@ Module modStripesDBRecords
                                     udtStripe.StripeLength(i) = CDbl(txtStripeLength(i).Text)
                                 Else
                                     sMsg = "Please complete dimensions for horizontal stripes."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     ' Nothing follows this loop, so Exit For reaches the same exit
                                     ' as the GoTo above.
@@ -117,11 +117,11 @@ Module modStripesDBRecords
 
                                 If cboLengthColor(i).Color = Color.White Or (cboLengthColor(i).Color.R = 255 And cboLengthColor(i).Color.G = 255 And cboLengthColor(i).Color.B = 255) Then
                                     sMsg = "Please complete color selections for horizontal stripes.  White cannot be selected as a color."
-                                    CustomBox(sMsg, 1)
+                                    CustomBox(sMsg, MsgBoxOk)
                                     bOK = False
                                     Exit For
                                 End If
-                                udtStripe.LengthColor(i) = CType(cboLengthColor(i).Color, Color)
+                                udtStripe.LengthColor(i) = cboLengthColor(i).Color
                             Next
                         End If
                     End If
@@ -326,34 +326,34 @@ CheckStripesInputExit:
                     ' but a loaded white does not equal Color.White, because Color equality also
                     ' compares the known-color name. That is why the white check in
                     ' CheckStripesInput also compares R, G and B.
-                    udtStripe.WidthColor(0) = CType(Color.FromArgb(CInt(drStripes("WidthColor0"))), Color)
+                    udtStripe.WidthColor(0) = Color.FromArgb(CInt(drStripes("WidthColor0")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor1")) Then
-                    udtStripe.WidthColor(1) = CType(Color.FromArgb(CInt(drStripes("WidthColor1"))), Color)
+                    udtStripe.WidthColor(1) = Color.FromArgb(CInt(drStripes("WidthColor1")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor2")) Then
-                    udtStripe.WidthColor(2) = CType(Color.FromArgb(CInt(drStripes("WidthColor2"))), Color)
+                    udtStripe.WidthColor(2) = Color.FromArgb(CInt(drStripes("WidthColor2")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor3")) Then
-                    udtStripe.WidthColor(3) = CType(Color.FromArgb(CInt(drStripes("WidthColor3"))), Color)
+                    udtStripe.WidthColor(3) = Color.FromArgb(CInt(drStripes("WidthColor3")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor4")) Then
-                    udtStripe.WidthColor(4) = CType(Color.FromArgb(CInt(drStripes("WidthColor4"))), Color)
+                    udtStripe.WidthColor(4) = Color.FromArgb(CInt(drStripes("WidthColor4")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor5")) Then
-                    udtStripe.WidthColor(5) = CType(Color.FromArgb(CInt(drStripes("WidthColor5"))), Color)
+                    udtStripe.WidthColor(5) = Color.FromArgb(CInt(drStripes("WidthColor5")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor6")) Then
-                    udtStripe.WidthColor(6) = CType(Color.FromArgb(CInt(drStripes("WidthColor6"))), Color)
+                    udtStripe.WidthColor(6) = Color.FromArgb(CInt(drStripes("WidthColor6")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor7")) Then
-                    udtStripe.WidthColor(7) = CType(Color.FromArgb(CInt(drStripes("WidthColor7"))), Color)
+                    udtStripe.WidthColor(7) = Color.FromArgb(CInt(drStripes("WidthColor7")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor8")) Then
-                    udtStripe.WidthColor(8) = CType(Color.FromArgb(CInt(drStripes("WidthColor8"))), Color)
+                    udtStripe.WidthColor(8) = Color.FromArgb(CInt(drStripes("WidthColor8")))
                 End If
                 If Not IsDBNull(drStripes("WidthColor9")) Then
-                    udtStripe.WidthColor(9) = CType(Color.FromArgb(CInt(drStripes("WidthColor9"))), Color)
+                    udtStripe.WidthColor(9) = Color.FromArgb(CInt(drStripes("WidthColor9")))
                 End If
                 ' Stripe length fields
                 If Not IsDBNull(drStripes("Length0")) Then
@@ -388,34 +388,34 @@ CheckStripesInputExit:
                 End If
                 ' Length color fields
                 If Not IsDBNull(drStripes("LengthColor0")) Then
-                    udtStripe.LengthColor(0) = CType(Color.FromArgb(CInt(drStripes("LengthColor0"))), Color)
+                    udtStripe.LengthColor(0) = Color.FromArgb(CInt(drStripes("LengthColor0")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor1")) Then
-                    udtStripe.LengthColor(1) = CType(Color.FromArgb(CInt(drStripes("LengthColor1"))), Color)
+                    udtStripe.LengthColor(1) = Color.FromArgb(CInt(drStripes("LengthColor1")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor2")) Then
-                    udtStripe.LengthColor(2) = CType(Color.FromArgb(CInt(drStripes("LengthColor2"))), Color)
+                    udtStripe.LengthColor(2) = Color.FromArgb(CInt(drStripes("LengthColor2")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor3")) Then
-                    udtStripe.LengthColor(3) = CType(Color.FromArgb(CInt(drStripes("LengthColor3"))), Color)
+                    udtStripe.LengthColor(3) = Color.FromArgb(CInt(drStripes("LengthColor3")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor4")) Then
-                    udtStripe.LengthColor(4) = CType(Color.FromArgb(CInt(drStripes("LengthColor4"))), Color)
+                    udtStripe.LengthColor(4) = Color.FromArgb(CInt(drStripes("LengthColor4")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor5")) Then
-                    udtStripe.LengthColor(5) = CType(Color.FromArgb(CInt(drStripes("LengthColor5"))), Color)
+                    udtStripe.LengthColor(5) = Color.FromArgb(CInt(drStripes("LengthColor5")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor6")) Then
-                    udtStripe.LengthColor(6) = CType(Color.FromArgb(CInt(drStripes("LengthColor6"))), Color)
+                    udtStripe.LengthColor(6) = Color.FromArgb(CInt(drStripes("LengthColor6")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor7")) Then
-                    udtStripe.LengthColor(7) = CType(Color.FromArgb(CInt(drStripes("LengthColor7"))), Color)
+                    udtStripe.LengthColor(7) = Color.FromArgb(CInt(drStripes("LengthColor7")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor8")) Then
-                    udtStripe.LengthColor(8) = CType(Color.FromArgb(CInt(drStripes("LengthColor8"))), Color)
+                    udtStripe.LengthColor(8) = Color.FromArgb(CInt(drStripes("LengthColor8")))
                 End If
                 If Not IsDBNull(drStripes("LengthColor9")) Then
-                    udtStripe.LengthColor(9) = CType(Color.FromArgb(CInt(drStripes("LengthColor9"))), Color)
+                    udtStripe.LengthColor(9) = Color.FromArgb(CInt(drStripes("LengthColor9")))
                 End If
             End If
         Catch ex As Exception
@@ -587,11 +587,11 @@ CheckStripesInputExit:
                 If udtStripe.StripeWidth(i) <= udtStripe.StripeRepeatWidth Then
 
                     ' Draw verticle stripes
-                    pVertUL.X = CDbl(udtStripe.StripeWidth(i) / udtGlobal.dUnits)
+                    pVertUL.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
                     pVertUL.Y = 0
 
-                    pVertLR.X = CDbl(udtStripe.StripeWidth(i) / udtGlobal.dUnits)
-                    pVertLR.Y = -CDbl(udtStripe.StripeRepeatLength / udtGlobal.dUnits)
+                    pVertLR.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
+                    pVertLR.Y = -(udtStripe.StripeRepeatLength / udtGlobal.dUnits)
 
                     ' Set line color
                     gActiveCAD.SetColor(-1, udtStripe.WidthColor(i))
@@ -600,7 +600,7 @@ CheckStripesInputExit:
                     AddLineBP(pVertUL, pVertLR)
                 Else
                     sMsg = "Stripe width is greater than repeat width.  Cannot create stripe."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     ' Leaving here keeps the lines already drawn and skips the zoom and the
                     ' line-width reset.
                     Exit Sub
@@ -616,10 +616,10 @@ CheckStripesInputExit:
 
                     ' Draw horizontal stripes
                     pHorzUL.X = 0
-                    pHorzUL.Y = -CDbl(udtStripe.StripeLength(i) / udtGlobal.dUnits)
+                    pHorzUL.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
-                    pHorzLR.X = CDbl(udtStripe.StripeRepeatWidth / udtGlobal.dUnits)
-                    pHorzLR.Y = -CDbl(udtStripe.StripeLength(i) / udtGlobal.dUnits)
+                    pHorzLR.X = udtStripe.StripeRepeatWidth / udtGlobal.dUnits
+                    pHorzLR.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
                     ' Set line color
                     gActiveCAD.SetColor(-1, udtStripe.LengthColor(i))
@@ -628,7 +628,7 @@ CheckStripesInputExit:
                     AddLineBP(pHorzUL, pHorzLR)
                 Else
                     sMsg = "Stripe length is greater than repeat length.  Cannot create stripe."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
@@ -671,7 +671,7 @@ CheckStripesInputExit:
 
         Try
             ' Set layer
-            gActiveCAD.SetLayer(-1, 41)
+            gActiveCAD.SetLayer(-1, lyStripes)
 
             ' Set  line width
             gActiveCAD.SetLineWidth(-1, 1)
@@ -682,7 +682,7 @@ CheckStripesInputExit:
             ' length.
             udtStripe.StripeFLength = udtLayout.FLength
             ' Top spread uses half the layout width
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 dLayoutWidth = udtLayout.FWidth / 2
             End If
 
@@ -698,14 +698,14 @@ CheckStripesInputExit:
                 For j = 0 To udtStripe.NumVertStripes
                     If udtStripe.StripeWidth(j) <> 0 Then
                         ' Draw verticle stripes
-                        pVertUL.X = CDbl(udtStripe.StripeWidth(j) / udtGlobal.dUnits) + dXOffset
+                        pVertUL.X = udtStripe.StripeWidth(j) / udtGlobal.dUnits + dXOffset
                         pVertUL.Y = 0
-                        pVertLR.X = CDbl(udtStripe.StripeWidth(j) / udtGlobal.dUnits) + dXOffset
+                        pVertLR.X = udtStripe.StripeWidth(j) / udtGlobal.dUnits + dXOffset
                         ' Vertical lines run the full fabric length, not one repeat.
                         pVertLR.Y = -udtStripe.StripeFLength
 
                         ' Set Layer
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
 
                         ' Set line color
                         gActiveCAD.SetColor(-1, udtStripe.WidthColor(j))
@@ -724,14 +724,14 @@ CheckStripesInputExit:
                     If udtStripe.StripeLength(j) <> 0 Then
                         ' Draw horizontal stripes
                         pHorzUL.X = 0
-                        pHorzUL.Y = -(CDbl(udtStripe.StripeLength(j) / udtGlobal.dUnits) + dYOffset)
+                        pHorzUL.Y = -(udtStripe.StripeLength(j) / udtGlobal.dUnits + dYOffset)
                         ' Horizontal lines span the whole layout width, which is half of FWidth
                         ' for a top spread.
                         pHorzLR.X = dLayoutWidth
-                        pHorzLR.Y = -(CDbl(udtStripe.StripeLength(j) / udtGlobal.dUnits) + dYOffset)
+                        pHorzLR.Y = -(udtStripe.StripeLength(j) / udtGlobal.dUnits + dYOffset)
 
                         ' Set Layer
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
 
                         ' Set line color
                         gActiveCAD.SetColor(-1, udtStripe.LengthColor(j))
@@ -750,7 +750,7 @@ CheckStripesInputExit:
             ' Rotate the plaid so that it follows the flag right next to the plaid
             ' Get selection filter.
             dRotateAngle = DEG2RAD(90)
-            bFilterSet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bFilterSet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             gActiveCAD.DeSelectAll()
             bFilterSet = gActiveCAD.SelectAll()
@@ -762,7 +762,7 @@ CheckStripesInputExit:
 
             ' Move the stripe plaid next to the flag
             ' Get selection filter.
-            bFilterSet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bFilterSet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             bFilterSet = gActiveCAD.SelectAll()
 
@@ -779,7 +779,7 @@ CheckStripesInputExit:
             gActiveCAD.SetLayer(-1, 0)
 
             ' Lock layer
-            gActiveCAD.SetLayerLock(41, True)
+            gActiveCAD.SetLayerLock(lyStripes, True)
 
         Catch ex As Exception
             Dim sMethodName As String
@@ -796,17 +796,17 @@ CheckStripesInputExit:
         Dim bSuccess As Boolean
 
         ' Update layer
-        gActiveCAD.SetLayerLock(41, False)
+        gActiveCAD.SetLayerLock(lyStripes, False)
 
         gActiveCAD.DeSelectAll()
 
         ' Check to makes sure that the layer exists before running the commands to erase the layer.
-        bSuccess = gActiveCAD.GetLayerHasData(41)
+        bSuccess = gActiveCAD.GetLayerHasData(lyStripes)
 
         If bSuccess Then
 
             ' Get selection filter.
-            bSuccess = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bSuccess = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             If bSuccess Then
                 gActiveCAD.SetSelectionFilterActive(True)
             End If
@@ -833,17 +833,17 @@ CheckStripesInputExit:
     End Sub
 
     ''' <summary>
-    ''' A response of 2 continues. Any other response returns without saving. The pattern is
+    ''' A Yes answer continues. Any other answer returns without saving. The pattern is
     ''' previewed before it is written.
     ''' </summary>
     Friend Sub SaveStripe()
         With frmStripes
             sMsg = "Save stripe/plaid record?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
 
             Select Case iResponse
-                Case 2
+                Case MsgYes
                     ' Update drawing record with flag specifications
                     PreviewStripe()
 
@@ -854,17 +854,17 @@ CheckStripesInputExit:
                         Call AddStripeRecord()
                     Else
                         sMsg = "Stripe/Plaid record already exists.  Save changes to record?"
-                        iResponse = CustomBox(sMsg, 2)
+                        iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
                         Select Case iResponse
-                            Case 2
+                            Case MsgYes
                                 Call UpdateStripeRecord()
                         End Select
                     End If
                     ' This message is shown after either branch, including when the overwrite is
                     ' declined.
                     sMsg = "Stripe/plaid record has been saved."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 Case Else
                     Exit Sub
             End Select

@@ -103,7 +103,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -112,7 +112,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -121,7 +121,7 @@ Module modUtilities
             'Locate any character and trap it
             iCount = modUtilities.InstrCount(sPathText, sSearch)
             If iCount > 0 Then
-                CustomBox("The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding.", 1)
+                CustomBox("The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding.", MsgBoxOk)
                 'Return a true value back so that process aborts
                 CheckIllegalChars = True
                 Exit Function
@@ -234,21 +234,21 @@ Module modUtilities
     ''' </summary>
     Friend Function GetLineStyle() As Integer
         Select Case Obj.Style
-            Case Is = 0
+            Case Is = LineStyle0
                 Return 0
-            Case Is = 18
+            Case Is = LineStyle1
                 Return 1
-            Case Is = 38
+            Case Is = LineStyle2
                 Return 2
-            Case Is = 41
+            Case Is = LineStyle3
                 Return 3
-            Case Is = 44
+            Case Is = LineStyle4
                 Return 4
-            Case Is = 47
+            Case Is = LineStyle5
                 Return 5
-            Case Is = 37
+            Case Is = LineStyle6
                 Return 6
-            Case Is = 26
+            Case Is = LineStyle7
                 Return 7
             Case Else
                 Return 0
@@ -288,17 +288,17 @@ Module modUtilities
     ''' </summary>
     Friend Function CustomBox(ByVal sInfo As String, ByVal bStyle As Integer) As Integer
         Select Case bStyle
-            Case 1
+            Case MsgBoxOk
                 frmDialog.btn0.Visible = True
                 frmDialog.btn1.Visible = False
                 frmDialog.btn2.Visible = False
                 frmDialog.btn3.Visible = False
-            Case 2
+            Case MsgBoxYesNo
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
                 frmDialog.btn3.Visible = False
-            Case 3
+            Case MsgBoxYesNoCancel
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True

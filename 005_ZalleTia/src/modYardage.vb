@@ -41,9 +41,9 @@ Module modYardage
                 ' counts as no other entity.
                 Dim lObjKind As Long = gActiveCAD.GetKind(lObjId)
                 If gActiveCAD.IsValid(lObjId) = False Then GoTo nextent
-                If lObjKind = 14 Then GoTo nextent
+                If lObjKind = eKindSymbol Then GoTo nextent
                 Dim lLayer As Long = gActiveCAD.GetLayer(lObjId)
-                If lLayer = 41 Then GoTo nextent
+                If lLayer = lyStripes Then GoTo nextent
                 bValid = True : Exit Do
 nextent:
                 bSuccess = gActiveCAD.Next(lObjId)
@@ -77,7 +77,7 @@ nextent:
                 Dim lObjKind As Long = gActiveCAD.GetKind(lObjId)
 
                 If gActiveCAD.IsValid(lObjId) = True Then
-                    If lObjKind <> 14 Then
+                    If lObjKind <> eKindSymbol Then
                         bValid = False
 
                         Return bValid
@@ -143,7 +143,7 @@ nextent:
             Do While bSuccess = True
                 lObjKind = gActiveCAD.GetKind(lObjId)
                 If gActiveCAD.IsValid(lObjId) = True Then
-                    If lObjKind = 14 Then
+                    If lObjKind = eKindSymbol Then
                         GetEntityExtentsBP(lObjId, dpMin, dpMax)
                         ' Only pieces reaching below Y=0, the top edge of the fabric drawn by
                         ' DrawRectangle, count; pieces wholly above are ignored.
@@ -175,7 +175,7 @@ nextent:
         Dim dTopSelv As Double
 
         ' A foldline spread draws half the fabric width, e.g. width 60 gives a fabric depth of 30.
-        If udtLayout.SpreadType = 1 Then
+        If udtLayout.SpreadType = spreadFolded Then
             dTopSelv = udtLayout.FWidth / 2
         Else
             dTopSelv = udtLayout.FWidth
@@ -186,7 +186,7 @@ nextent:
             dpP2.X = udtLayout.FLength : dpP2.Y = 0
             dpP3.X = udtLayout.FLength : dpP3.Y = -dTopSelv
             dpP4.X = 0 : dpP4.Y = -dTopSelv
-            gActiveCAD.SetLayer(-1, 48)
+            gActiveCAD.SetLayer(-1, lyLayout)
             gActiveCAD.SetColor(-1, System.Drawing.Color.Blue)
 
             'Sides, Top, Bottom
@@ -199,7 +199,7 @@ nextent:
 
             'Selvage
             'Cuts/Yards
-            If udtLayout.SpreadType = 0 Then
+            If udtLayout.SpreadType = spreadFlat Then
                 ' Spread type 0 places the bottom selvage from the far edge, e.g. width 60, bottom
                 ' selvage 1 gives a line at Y=-59.
                 If udtLayout.TopSelvage > 0 Or udtLayout.TopSelvage > udtLayout.BottomSelvage Then
@@ -244,7 +244,7 @@ nextent:
             gActiveCAD.ZoomAllTool()
 
             ' Layer 48 stays locked until EraseWalls unlocks it.
-            gActiveCAD.SetLayerLock(48, True)
+            gActiveCAD.SetLayerLock(lyLayout, True)
 
 
         Catch ex As Exception
@@ -260,14 +260,14 @@ nextent:
     Friend Sub EraseWalls()
         Dim s As Boolean
         ' The layer is unlocked first so its entities can be erased.
-        gActiveCAD.SetLayerLock(48, False)
+        gActiveCAD.SetLayerLock(lyLayout, False)
         gActiveCAD.DeSelectAll()
-        s = gActiveCAD.GetLayerHasData(48)
+        s = gActiveCAD.GetLayerHasData(lyLayout)
 
         If s = True Then
             ' The filter limits SelectAll to layer 48; it is cleared afterwards so later
             ' selections see every layer.
-            s = gActiveCAD.SetSelectionFilter(-1, 48, -1, -1, -1)
+            s = gActiveCAD.SetSelectionFilter(-1, lyLayout, -1, -1, -1)
             If s = True Then gActiveCAD.SetSelectionFilterActive(True)
             s = gActiveCAD.SelectAll()
             If s = True Then
@@ -282,11 +282,11 @@ nextent:
     Friend Sub EraseText()
         Dim s As Boolean
         gActiveCAD.DeSelectAll()
-        s = gActiveCAD.GetLayerHasData(15)
+        s = gActiveCAD.GetLayerHasData(lyText)
 
         If s = True Then
             ' The filter limits SelectAll to the text layer 15.
-            s = gActiveCAD.SetSelectionFilter(-1, 15, -1, -1, -1)
+            s = gActiveCAD.SetSelectionFilter(-1, lyText, -1, -1, -1)
             If s = True Then gActiveCAD.SetSelectionFilterActive(True)
             s = gActiveCAD.SelectAll()
             If s = True Then
@@ -317,10 +317,10 @@ nextent:
 
             CurLength = CStr(RoundNum(udtLayout.FLength * udtGlobal.dUnits)) & " " & udtGlobal.sUnits
             Select Case udtGlobal.iUnits
-                Case 0 '  imperial
+                Case unInch '  imperial
                     ' FLength is in inches here, e.g. 90 / 36 gives 2.5.
                     CurSQYd = CStr(RoundNum(udtLayout.FLength / 36)) & " " & udtGlobal.sYdUnits
-                Case 1 ' metric
+                Case unCM ' metric
                     ' The length is converted by dUnits and then divided by 100.
                     CurSQYd = CStr(RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01)) & " " & udtGlobal.sYdUnits
             End Select
@@ -352,7 +352,7 @@ nextent:
         Try
 
             Select Case udtLayout.SpreadType
-                Case 0  ' Cut Yard
+                Case spreadFlat  ' Cut Yard
                     ' The text sits 2 units below the fabric's bottom edge, e.g. width 60 gives
                     ' Y=-62 for a cut spread and -32 for a foldline spread.
                     dLenOffset = -(udtLayout.FWidth + 2)
@@ -365,20 +365,20 @@ nextent:
             udtLayout.FLength = RoundNum(udtLayout.MaxX)
 
             ' Old labels are cleared so only one set of text stays on layer 15.
-            If gActiveCAD.GetLayerHasData(15) = True Then EraseText()
+            If gActiveCAD.GetLayerHasData(lyText) = True Then EraseText()
 
-            gActiveCAD.SetLayer(-1, 15)
+            gActiveCAD.SetLayer(-1, lyText)
             gActiveCAD.SetTextAngle(-1, 0)
             gActiveCAD.SetTextHeight(-1, 1)
             Select Case udtGlobal.iUnits
-                Case 0
+                Case unInch
                     sMsg = "Fabric Length: "
                     TextString = sMsg & CStr(udtLayout.FLength) & " " & udtGlobal.sUnits
                     sMsg = "Fabric Length: "
                     TempLength = udtLayout.FLength / 36
                     TextString = TextString & "    " & sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sYdUnits
 
-                Case 1
+                Case unCM
                     sMsg = "Fabric Length: "
                     TempLength = udtLayout.FLength * 2.54
                     TextString = sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sUnits
@@ -409,7 +409,7 @@ nextent:
     Friend Sub AddSpreadText()
         Try
 
-            If udtLayout.SpreadType = 1 Then
+            If udtLayout.SpreadType = spreadFolded Then
                 'SpreadType - foldline
                 Dim pPoint As Point2d
                 ' The label goes just above the fabric's top edge at Y=0.
@@ -419,7 +419,7 @@ nextent:
                 gActiveCAD.SetTextAngle(-1, 0)
                 gActiveCAD.SetTextHeight(-1, 1)
                 ' On layer 48, so EraseWalls removes the label along with the outline.
-                gActiveCAD.SetLayer(-1, 48)
+                gActiveCAD.SetLayer(-1, lyLayout)
                 AddTextBP(pPoint, gsPieceName)
             End If
 
