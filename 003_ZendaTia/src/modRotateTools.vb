@@ -40,8 +40,8 @@ Module modRotateTools
             frmPatterns.lblCmd.Text = String.Empty
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Sub

@@ -87,8 +87,8 @@ Module modSymbolTools
             Next
 
         Catch e As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralErrorNoDialog(st, e)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralErrorNoDialog(sProcName, e)
         End Try
 
 
@@ -313,8 +313,8 @@ Module modSymbolTools
             End Select
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -395,8 +395,8 @@ Module modSymbolTools
                 Next i
             End With
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -624,8 +624,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -718,8 +718,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -791,8 +791,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
     End Sub
 
@@ -835,8 +835,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -876,8 +876,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -928,8 +928,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -980,8 +980,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -1140,8 +1140,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -1183,8 +1183,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
 
         End Try
 
@@ -1241,8 +1241,8 @@ Module modSymbolTools
             End With
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
         End Try
 
     End Sub

@@ -59,8 +59,8 @@ Module modUtilities
         Catch ex As Exception
             ' After the error is reported the function ends without a Return, so the caller gets
             ' 0.
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Function
@@ -329,8 +329,8 @@ Module modUtilities
             End If
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Function
@@ -366,9 +366,9 @@ Module modUtilities
             Return sOldText
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' On error the result is String.Empty, set at the top, not the input.
-            GeneralError(st, ex)
+            GeneralError(sProcName, ex)
         End Try
 
     End Function
@@ -399,8 +399,8 @@ Module modUtilities
             Return sOldText
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Function
@@ -535,8 +535,8 @@ Module modUtilities
             Next
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralErrorNoDialog(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
         End Try
 
     End Sub
@@ -570,8 +570,8 @@ Module modUtilities
             End Select
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Sub
@@ -610,8 +610,8 @@ Module modUtilities
             End If
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Function

@@ -130,8 +130,8 @@ Module modClassicGoredStyles
             SeparatePieces(102, dpP0)
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
     End Sub
 
@@ -342,8 +342,8 @@ Module modClassicGoredStyles
             SeparatePieces(102, dpP0)
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
     End Sub
 
@@ -542,8 +542,8 @@ Label30:
             SeparatePieces(102, dpP0)
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
     End Sub
 
@@ -647,8 +647,8 @@ Label30:
             SeparatePieces(102, dpP0)
 
         Catch ex As Exception
-            Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
         End Try
     End Sub
 

@@ -30,8 +30,8 @@ Module modDesignerForm
         Catch ex As Exception
             ' Any exception from the steps above is passed to GeneralError under this method's
             ' name. Settings applied before the failure are not rolled back.
-            Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
-            GeneralError(st, ex)
+            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+            GeneralError(sProcName, ex)
         End Try
 
     End Sub

@@ -126,8 +126,8 @@ Module modYardageTables
 
     Catch ex As Exception
       ' The method name is passed so the error report shows where the exception happened.
-      Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-      GeneralError(st, ex)
+      Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
 
     End Try
 
@@ -207,8 +207,8 @@ Module modYardageTables
       doc.Unit = DevExpress.Office.DocumentUnit.Document
 
     Catch ex As Exception
-      Dim st = System.Reflection.MethodBase.GetCurrentMethod().Name
-      GeneralError(st, ex)
+      Dim sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
 
     End Try
 
@@ -326,8 +326,8 @@ Module modYardageTables
       doc.Unit = DevExpress.Office.DocumentUnit.Document
 
     Catch ex As Exception
-      Dim st = System.Reflection.MethodBase.GetCurrentMethod().Name
-      GeneralError(st, ex)
+      Dim sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
 
     End Try
 
