@@ -37,7 +37,7 @@ Public Class frmDefaults
 
     Private Sub btnReset_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReset.ItemClick
         ' CustomBox style 2 returns 2 for Yes.
-        If CustomBox("Reset all defaults to the factory settings?", 2) = 2 Then
+        If CustomBox("Reset all defaults to the factory settings?", MsgBoxYesNo) = MsgYes Then
             ResetDefaults()
         End If
     End Sub

@@ -453,9 +453,9 @@ Public Class frmDesigner
 
     Private Sub btnReset_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReset.ItemClick
         sMsg = "Reset all style options?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
         ' Only a response of 2 from CustomBox resets the style options.
-        If iResponse = 2 Then
+        If iResponse = MsgYes Then
             ResetStyles()
         End If
     End Sub

@@ -40,7 +40,7 @@ Public Class frmEmail
 
     Private Sub btnSend_Click(sender As Object, e As EventArgs) Handles btnSend.Click
         If txtTo.Text.Trim = String.Empty Then
-            CustomBox("Please enter the address to send to.", 1)
+            CustomBox("Please enter the address to send to.", MsgBoxOk)
             Exit Sub
         End If
         ' No mail leaves this computer: there is no mail service here.
@@ -48,7 +48,7 @@ Public Class frmEmail
         If txtAttachment.Text <> String.Empty Then
             sMsg = sMsg & "  The file to attach is " & txtAttachment.Text
         End If
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click

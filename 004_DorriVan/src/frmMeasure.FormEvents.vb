@@ -176,7 +176,7 @@ Partial Public Class frmMeasure
             ElseIf lstCharts.SelectedItems.Count = 0 Then
                 ' *** no item selected from listbox
                 sMsg = "Please select a measurement chart from the list box."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name

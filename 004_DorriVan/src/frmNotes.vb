@@ -101,8 +101,8 @@ Public Class frmNotes
     ''' </summary>
     Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.ItemClick
         sMsg = "This command cannot be undone.  Clear the notes fields?"
-        iResponse = CustomBox(sMsg, 2)
-        If iResponse = 2 Then
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
+        If iResponse = MsgYes Then
             txtNote1.Text = String.Empty
             txtNote2.Text = String.Empty
             txtNote3.Text = String.Empty
@@ -142,8 +142,8 @@ Public Class frmNotes
         ' leaving the defaults untouched.
         If udtGlobal.LabelDefaults Then
             sMsg = "This command cannot be undone.  Clear as default labels?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse = 2 Then
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse = MsgYes Then
                 lblNote1.Text = String.Empty
                 lblNote2.Text = String.Empty
                 lblNote3.Text = String.Empty
@@ -289,7 +289,7 @@ Public Class frmNotes
                 Me.Dispose()
             Else
                 sMsg = "Please enter notes to add or press Cancel to close the Notes screen."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
         Catch ex As Exception
             ' The current method name is passed to GeneralError so the error can be traced to this

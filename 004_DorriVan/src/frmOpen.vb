@@ -401,10 +401,10 @@ Public Class frmOpen
 
             If sDeleteFileName <> String.Empty Then
                 sMsg = "This command cannot be undone.  Delete print layout " & sDeleteFileName & " ?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
                 ' Only a response of 2 deletes the file. Any other answer leaves everything as it
                 ' is.
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     Kill(sDeleteFileName)
                     ' The name is cleared so that a second Delete cannot target the file that was
                     ' just removed.

@@ -82,9 +82,9 @@ Partial Public Class frmReport
                 rtfEdit.ExportToPdf(gsReportName & ".pdf")
                 sMsg = "The document has been saved as a PDF file to " & gsReportName & vbCrLf & vbCrLf
                 sMsg1 = "Open Report in Acrobat Reader?"
-                iResponse = CustomBox(sMsg & sMsg1, 2)
+                iResponse = CustomBox(sMsg & sMsg1, MsgBoxYesNo)
                 ' A response of 2 from the prompt opens the PDF with the default viewer.
-                If iResponse = 2 Then
+                If iResponse = MsgYes Then
                     Start(gsReportName & ".pdf")
                 End If
             End If
@@ -108,7 +108,7 @@ Partial Public Class frmReport
                 ' files in step.
                 rtfEdit.ExportToPdf(gsReportName & ".pdf")
                 sMsg = gsReportName & " has been saved to a DOCX and PDF file."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
         Catch ex As Exception
             Dim _msg As String = Reflection.MethodInfo.GetCurrentMethod.Name

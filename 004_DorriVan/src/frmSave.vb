@@ -282,9 +282,9 @@ Public Class frmSave
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.ItemClick
         If bStyleSaved = False Then
             sMsg = "This style has not been saved.  Do you want to save it?"
-            iResponse = CustomBox(sMsg, 3)
+            iResponse = CustomBox(sMsg, MsgBoxYesNoCancel)
             ' Responses 2 and 3 keep the form open; any other response closes it without saving.
-            If iResponse = 2 Or iResponse = 3 Then
+            If iResponse = MsgYes Or iResponse = 3 Then
                 Exit Sub
             End If
         End If

@@ -170,11 +170,11 @@ Partial Public Class frmSettings
             Case 1 ' Reminder # 1
                 If cmbReminder1.SelectedIndex = -1 Then
                     sMsg = "Please select when to show the reminder."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 ElseIf txtReminder1.Text = String.Empty Then
                     sMsg = "Please enter reminder text."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 Else
                     udtReminders.RemText1 = txtReminder1.Text
@@ -188,11 +188,11 @@ Partial Public Class frmSettings
             Case 2 ' Reminder # 2
                 If cmbReminder2.SelectedIndex = -1 Then
                     sMsg = "Please select when to show the reminder."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 ElseIf txtReminder2.Text = String.Empty Then
                     sMsg = "Please enter reminder text."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 Else
                     udtReminders.RemText2 = txtReminder2.Text
@@ -204,11 +204,11 @@ Partial Public Class frmSettings
             Case 3 ' Reminder # 3
                 If cmbReminder3.SelectedIndex = -1 Then
                     sMsg = "Please select when to show the reminder."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 ElseIf txtReminder3.Text = String.Empty Then
                     sMsg = "Please enter reminder text."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 Else
                     udtReminders.RemText3 = txtReminder3.Text
@@ -220,11 +220,11 @@ Partial Public Class frmSettings
             Case 4 ' Reminder # 4
                 If cmbReminder4.SelectedIndex = -1 Then
                     sMsg = "Please select when to show the reminder."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 ElseIf txtReminder4.Text = String.Empty Then
                     sMsg = "Please enter reminder text."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 Else
                     udtReminders.RemText4 = txtReminder4.Text
@@ -236,11 +236,11 @@ Partial Public Class frmSettings
             Case 5 ' Reminder # 5
                 If cmbReminder5.SelectedIndex = -1 Then
                     sMsg = "Please select when to show the reminder."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 ElseIf txtReminder5.Text = String.Empty Then
                     sMsg = "Please enter reminder text."
-                    Call CustomBox(sMsg, 1)
+                    Call CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 Else
                     udtReminders.RemText5 = txtReminder5.Text
@@ -258,13 +258,13 @@ Partial Public Class frmSettings
     Private Sub btnDelete1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete1.Click, btnDelete2.Click, btnDelete3.Click, btnDelete4.Click, btnDelete5.Click
         ' Verify deletion.
         sMsg = "This command cannot be undone.  Delete custom reminder?"
-        iResponse = CustomBox(sMsg, 2)
+        iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
         ' See which button was clicked.
         srcBtn = CType(sender, SimpleButton)
 
         ' If the user confirmed, clear the reminder.
-        If iResponse = 2 Then
+        If iResponse = MsgYes Then
             ' The Tag must hold 1 to 5, just like the Add buttons.
             Select Case CInt(srcBtn.Tag)
                 Case 1 ' Reminder # 1
@@ -404,7 +404,7 @@ Partial Public Class frmSettings
                 End If
             Else
                 sMsg = "An internet connection could not be found to check for updates."
-                Call CustomBox(sMsg, 1)
+                Call CustomBox(sMsg, MsgBoxOk)
             End If
 
         ElseIf e.Page Is tabAll.TabPages(3) Then ' Reminders.
@@ -526,7 +526,7 @@ Partial Public Class frmSettings
         If Not gbInternetConnection Then
             sMsg = "An internet connection is required to access release notes.  " _
             & "Please connect to the internet and try again."
-            Call CustomBox(sMsg, 1)
+            Call CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 

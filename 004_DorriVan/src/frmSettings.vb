@@ -383,7 +383,7 @@ Partial Public Class frmSettings
             sMsg = "This program uses inches to calculate and draft patterns.  " & vbCrLf & vbCrLf
             sMsg = sMsg & "Use of centimeters is for display purposes only." & vbCrLf & vbCrLf
             sMsg = sMsg & "There will be some rounding  and measuring differences when using centimeters."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             udtGlobal.RoundUnits = 1
             ' Re-checked after the message box so the centimetre option stays selected.
             optUnits1.Checked = True

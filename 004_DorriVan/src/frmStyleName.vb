@@ -30,7 +30,7 @@ Public Class frmStyleName
         Try
             Dim sName As String = txtStyleName.Text.Trim
             If sName = String.Empty Then
-                CustomBox("Please enter a style name.", 1)
+                CustomBox("Please enter a style name.", MsgBoxOk)
                 Exit Sub
             End If
             ' The name becomes a file name when the patterns are printed; CheckIllegalChars says

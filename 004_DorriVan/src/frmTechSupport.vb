@@ -20,7 +20,7 @@ Public Class frmTechSupport
         If gbInternetConnection Then
         Else
             sMsg = "An internet connection was not found.  If this computer can be connected to the internet, you need to connect first and then try sending this report."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
         End If
 
         If Not udtGlobal.Name = "" Then txtName.Text = udtGlobal.Name
@@ -76,20 +76,20 @@ Public Class frmTechSupport
         If gbInternetConnection Then
             If txtEmail.Text = "" Then
                 sMsg = "Please enter your email address."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             Else
                 'Check if valid email format
                 sEmail = txtEmail.Text
                 If IsValidEmailFormat(sEmail) = False Then
                     sMsg = "Please enter a valid email address."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
             End If
             If txtTelephone.Text = "" Then
                 sMsg = "Please enter your telephone number."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
         End If
@@ -181,7 +181,7 @@ Public Class frmTechSupport
                 sMsg = "Your support ticket has been sent to Example Software Technical Support." & vbNewLine _
                     & vbNewLine & " A copy of this email has also been sent to your email address listed on this form.  If you do not receive this email, then your email address is likely incorrect." _
                 & vbNewLine & vbNewLine & " Please allow 24 hours for a reply."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             Catch ex As Exception
                 ' Any failure while building or sending the mail falls back to writing the ticket
                 ' as a text file, so the user can still send it by hand.
@@ -214,20 +214,20 @@ Public Class frmTechSupport
 
         If txtEmail.Text = "" Then
             sMsg = "Please enter your email address."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         Else
             'Check if valid email format
             sEmail = txtEmail.Text.Trim
             If IsValidEmailFormat(sEmail) = False Then
                 sMsg = "Please enter a valid email address."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
         End If
         If txtTelephone.Text = "" Then
             sMsg = "Please enter your telephone number."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 
@@ -292,7 +292,7 @@ Public Class frmTechSupport
             sMsg = sMsg & "If you are receiving any error messages, please also attach the error.txt file." & vbNewLine & vbNewLine
             sMsg = sMsg & "Please allow 24 hours for a reply.  If you do not receive a reply within 24 hours, please contact us again." & vbNewLine & vbNewLine
             sMsg = sMsg & "Check your Task Bar at the bottom of your screen for the Notepad file."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             If System.IO.File.Exists(gsSystemPath & "\TechSupport.txt") Then
                 System.Diagnostics.Process.Start(gsSystemPath & "\TechSupport.txt")
             End If

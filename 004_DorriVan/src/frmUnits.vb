@@ -35,7 +35,7 @@ Public Class frmUnits
                 udtGuideText.marginBottom = 19
                 CustomBox("This program uses inches to calculate and draft patterns.  " & vbCrLf & vbCrLf &
                           "Use of centimeters is for display purposes only." & vbCrLf & vbCrLf &
-                          "There will be some rounding  and measuring differences when using centimeters.", 1)
+                          "There will be some rounding  and measuring differences when using centimeters.", MsgBoxOk)
             Else
                 'Inches - set rounding to fractions
                 udtGlobal.iUnits = 0

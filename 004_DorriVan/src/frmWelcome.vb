@@ -55,7 +55,7 @@ Public Class frmWelcome
             Dim sProgram As String = CStr(DirectCast(sender, Control).Tag)
 
             If CheckIfRunning(sProgram) Then
-                CustomBox(DirectCast(sender, Control).Text & " is already open.", 1)
+                CustomBox(DirectCast(sender, Control).Text & " is already open.", MsgBoxOk)
                 Exit Sub
             End If
 
@@ -68,7 +68,7 @@ Public Class frmWelcome
             If File.Exists(sExe) Then
                 Process.Start(sExe.Replace("\"c, Path.DirectorySeparatorChar))
             Else
-                CustomBox(sExe & " was not found.", 1)
+                CustomBox(sExe & " was not found.", MsgBoxOk)
             End If
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
