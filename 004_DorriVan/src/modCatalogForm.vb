@@ -439,7 +439,7 @@ Module modCatalogForm
 
         If udtStyle.StyleName = String.Empty Then
             sMsg = "Please select a style to open."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 
@@ -470,10 +470,10 @@ Module modCatalogForm
                 sMsg = "All pattern files, summaries, and images associated with this style will be deleted.  This command CANNOT be undone. Delete style: " &
                     udtStyle.StyleName & "?"
 
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
                 ' Only a response of 2 goes ahead. Any other answer leaves every file and the
                 ' record untouched.
-                If iResponse <> 2 Then
+                If iResponse <> MsgYes Then
                     Exit Sub
                 End If
 
@@ -734,9 +734,9 @@ Module modCatalogForm
 
             sMsg = "Update " & udtStyle.StyleName & "?"
 
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
-            If iResponse = 2 Then
+            If iResponse = MsgYes Then
 
                 udtStyle.Notes = frmCatalog.txtNotes.Text
                 udtStyle.Description = frmCatalog.txtStyleDescription.Text
@@ -766,7 +766,7 @@ Module modCatalogForm
                 bSummaryLoaded = True
 
                 sMsg = "This style has been updated."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 ' This restores the name captured on entry, in case the record update or the nav
                 ' bar reload changed udtStyle.StyleName.
                 udtStyle.StyleName = sCurrStyleName
@@ -837,7 +837,7 @@ Module modCatalogForm
         'Make sure there are files in the re-prints directory
         If IsFolderEmpty(gsReprintsPath) Then
             sMsg = "There are no saved print layouts to reprint."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 
@@ -867,7 +867,7 @@ Module modCatalogForm
 
         If udtStyle.StyleName = String.Empty Then
             sMsg = "Please select a style summary to edit."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 
@@ -921,7 +921,7 @@ Module modCatalogForm
                     sMsg = "The file size for this image is " & CInt(iSize) & " KB.  This image file is too large." & vbCrLf & vbCrLf
                     sMsg &= "File sizes for images should be no larger than 1000 KB (10 MB) for best performance." & vbCrLf & vbCrLf
                     sMsg &= "Please see the article Editing Digital Photographs on the Home screen Article tab for how to resize (scale) images."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
 
@@ -983,9 +983,9 @@ Module modCatalogForm
         Try
 
             sMsg = "This command cannot be undone. Clear photo?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
-            If iResponse <> 2 Then
+            If iResponse <> MsgYes Then
                 Exit Sub
             End If
 
@@ -1083,7 +1083,7 @@ Module modCatalogForm
         End Select
 
         sMsg = "Photos have been saved to \Contents\Customers\SummaryPhotos\"
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
 
     End Sub
 
@@ -1101,8 +1101,8 @@ Module modCatalogForm
 
             sMsg = "Update yardage details for " & udtLayout.LayoutName & "?"
 
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then
                 Exit Sub
             End If
 

@@ -131,8 +131,8 @@ Module modMeasuresForm
             ' clears it, and any other reply keeps both the chart and the summary.
             If gbChartLoadedFlag And bChartSaved = False Then
                 sMsg = "The current measurement chart has not been saved.  Save the measurement chart?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 1 Then
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgNo Then
                     ClearChart()
                     rtfSummary.Document.Delete(rtfSummary.Document.Range)
                 End If
@@ -173,10 +173,10 @@ Module modMeasuresForm
                 End If
             ElseIf frmMeasure.lstCharts.SelectedItems.Count > 1 Then
                 sMsg = "Please select only one measurement chart from the list box."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             ElseIf frmMeasure.lstCharts.SelectedItems.Count = 0 Then
                 sMsg = "Please select a measurement chart from the list box."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
         Catch excp As Exception
             Dim sMethodName As String
@@ -212,13 +212,13 @@ Module modMeasuresForm
 
             If frmMeasure.txtLastName.Text = String.Empty Then
                 sMsg = "Please enter last name."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
             If frmMeasure.txtFirstName.Text = String.Empty Then
                 sMsg = "Please enter first name."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
@@ -232,7 +232,7 @@ Module modMeasuresForm
             'warning before saving changes to sample measurement chart
             If InstrCount(gsFirstName, "Sample") > 0 And gbReleaseMode Then
                 sMsg = "The Sample Measurements chart cannot be changed."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
@@ -284,7 +284,7 @@ Module modMeasuresForm
                         CreateMeasurements()
                     Else
                         sMsg = "Uncheck the box next to the optional custom measurements that you want the program to calculate."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                     End If
                 End If
             End If
@@ -329,7 +329,7 @@ Module modMeasuresForm
                 End If
             Else
                 sMsg = "A measurement must be entered in every text box."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
@@ -369,7 +369,7 @@ Module modMeasuresForm
         Try
             If frmMeasure.lstCharts.SelectedItems.Count <> 1 Then
                 sMsg = "Please select one chart to delete."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
@@ -379,15 +379,15 @@ Module modMeasuresForm
             ' be deleted.
             If InstrCount(sCustomerName, "Sample") > 0 Then
                 sMsg = "The sample measurement chart cannot be deleted."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
             sMsg = "Delete selected chart?"
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
             ' In this dialog a reply of 2 confirms. Any other reply leaves the chart untouched.
-            If iResponse = 2 Then
+            If iResponse = MsgYes Then
                 If GetFirstLastName(sCustomerName, gsFirstName, gsLastName) = True Then
                     ' Both the regular and the optional records are removed, then both screen
                     ' sections are cleared to match.
@@ -460,9 +460,9 @@ Module modMeasuresForm
                 frmMeasure.txtLastName.Text = String.Empty Then
 
                 sMsg = "Edit blank measurement chart?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
                 ' Here a reply of 1 cancels.
-                If iResponse = 1 Then
+                If iResponse = MsgNo Then
                     Exit Sub
                 End If
 
@@ -508,7 +508,7 @@ Module modMeasuresForm
         Try
             If gbChartLoadedFlag = False Then
                 sMsg = "Please open a measurement chart."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
 
@@ -596,7 +596,7 @@ Module modMeasuresForm
                     sMsg = "The file size for this image is " & CInt(dSize) & " KB.  This image file is too large." & vbCrLf & vbCrLf
                     sMsg = sMsg & "File sizes for images should be no larger than 1000 KB (10 MB) for best performance." & vbCrLf & vbCrLf
                     sMsg = sMsg & "Please see the article Editing Digital Photographs on the Home screen Article tab for how to resize (scale) images."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
 
@@ -631,8 +631,8 @@ Module modMeasuresForm
 
         Try
             sMsg = "This command cannot be undone. Clear photo?"
-            iResponse = CustomBox(sMsg, 2)
-            If iResponse <> 2 Then
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
+            If iResponse <> MsgYes Then
                 Exit Sub
             End If
 
@@ -709,7 +709,7 @@ Module modMeasuresForm
             End Select
 
             sMsg = "Photos have been saved to Contents\Customers\ChartsPhotos\"
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
 
         Catch excp As Exception
             Dim sMethodName As String

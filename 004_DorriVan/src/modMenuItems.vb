@@ -92,7 +92,7 @@ Module modMenuItems
                     ' bundled sample chart.
                     If modUtilties.InstrCount(gsFirstName, "Sample") > 0 Then
                         sMsg = "A sample measurement chart is currently loaded.  Patterns drafted from sample measurements cannot be saved.  Please load another measurement chart."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
 
@@ -127,7 +127,7 @@ Module modMenuItems
                             ShowForm()
                         Else
                             sMsg1 = "The style of sleeve determines the size and shape of the armhole. You must choose a sleeve for this style prior to saving the style."
-                            iResponse = CustomBox(sMsg1, 1)
+                            iResponse = CustomBox(sMsg1, MsgBoxOk)
                         End If
                     Catch ex As Exception
                         Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -147,7 +147,7 @@ Module modMenuItems
                         If giGarmentType <> 9 Then
                             If Not CheckForSleeve() Then
                                 sMsg1 = "The style of sleeve determines the size and shape of the armhole. You must choose a sleeve for this style prior to printing the style."
-                                iResponse = CustomBox(sMsg1, 1)
+                                iResponse = CustomBox(sMsg1, MsgBoxOk)
                                 Exit Sub
                             End If
                         End If

@@ -76,7 +76,7 @@ Module modWildStylesForm
         ' An empty style name only prompts, and the form stays open.
         If udtStyle.StyleName = String.Empty Then
             Dim s As String = "Please select a style to open."
-            CustomBox(s, 1)
+            CustomBox(s, MsgBoxOk)
 
         Else
             gbLoadStyle = True
