@@ -308,7 +308,7 @@ Module modCADCommands
             Result = CADAll.SymbolCreateAutoRefPoint(NewName)
             If Not Result Then
                 ErrMessage = "Objects were not grouped.  Please try again."
-                CustomBox(ErrMessage, 1)
+                CustomBox(ErrMessage, MsgBoxOk)
                 glCurrUserTool = UserTool.None
             Else
                 CADAll.RedrawTool()

@@ -127,39 +127,39 @@ Module modMeasures
                     ' are stored-unit limits scaled to display units and rounded by CInt. For
                     ' example, with dUnits 2.54 the chest range becomes 71 to 203.
                     If txtMeasure(1).Text < CInt(28 * udtGlobal.dUnits) Or txtMeasure(1).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 2
                     If txtMeasure(2).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(2).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 3
                     If txtMeasure(3).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(3).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 4
                     If txtMeasure(4).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(4).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 5
                     If txtMeasure(5).Text < CInt(20 * udtGlobal.dUnits) Or txtMeasure(5).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 6
                     If txtMeasure(6).Text < CInt(28 * udtGlobal.dUnits) Or txtMeasure(6).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 7
                     If txtMeasure(7).Text < CInt(15 * udtGlobal.dUnits) Or txtMeasure(7).Text > CInt(35 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 8
                     If txtMeasure(8).Text < CInt(8 * udtGlobal.dUnits) Or txtMeasure(8).Text > CInt(25 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 9
                     If txtMeasure(9).Text < CInt(30 * udtGlobal.dUnits) Or txtMeasure(9).Text > CInt(75 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
             End Select
         Catch ex As Exception

@@ -731,7 +731,7 @@ Module modShowAllPatterns
             '*** determine if sample measurement chart loaded
             If gsLastName = "Measurements" And gsFirstName = "Sample" Then
                 sMsg = "The Sample Measurement chart is currently loaded.  " & "Patterns drafted from the Sample Measurements cannot be printed." & "  Please load another measurement chart."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
             If gbRetailMode Then

@@ -96,7 +96,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If
@@ -108,7 +108,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If
@@ -120,7 +120,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If

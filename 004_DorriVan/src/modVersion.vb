@@ -88,7 +88,7 @@ Module modVersion
                             "An active internet connection could not be found."
 
                 ' Display error message
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             Else
                 GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
             End If
