@@ -55,7 +55,7 @@ Module modMeasures
                 udtMeas.Weight = txtMeasure(10).Text
             End If
 
-            Dim sDateVal As String = CType(frmMeasure.DTPicker1.Value.ToShortDateString(), String)
+            Dim sDateVal As String = frmMeasure.DTPicker1.Value.ToShortDateString()
             ' String.ToString with a format provider returns the same text, so DateEntered keeps
             ' the current culture's short date format from the line above.
             udtMeas.DateEntered = sDateVal.ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -436,7 +436,7 @@ Module modMeasures
                         Else
                             ' Ease is stored in base units and shown multiplied by dUnits, as the
                             ' measures are.
-                            If cmbChestEase IsNot Nothing Then cmbChestEase.Text = RoundNum(CDbl(udtSetting.ChestEase * udtGlobal.dUnits)).ToString()
+                            If cmbChestEase IsNot Nothing Then cmbChestEase.Text = RoundNum(udtSetting.ChestEase * udtGlobal.dUnits).ToString()
                         End If
                     Case Else
                 End Select
@@ -444,13 +444,13 @@ Module modMeasures
                 If udtSetting.WaistEase = 0 Then
                     If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = "0"
                 Else
-                    If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = RoundNum(CDbl(udtSetting.WaistEase * udtGlobal.dUnits)).ToString()
+                    If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = RoundNum(udtSetting.WaistEase * udtGlobal.dUnits).ToString()
                 End If
 
                 If udtSetting.HipEase = 0 Then
                     If cmbHipEase IsNot Nothing Then cmbHipEase.Text = "0"
                 Else
-                    If cmbHipEase IsNot Nothing Then cmbHipEase.Text = RoundNum(CDbl(udtSetting.HipEase * udtGlobal.dUnits)).ToString()
+                    If cmbHipEase IsNot Nothing Then cmbHipEase.Text = RoundNum(udtSetting.HipEase * udtGlobal.dUnits).ToString()
                 End If
             ElseIf udtSetting.StretchType > 2 Then
                 If udtDefault.ZeroEase Then

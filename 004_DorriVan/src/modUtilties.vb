@@ -793,8 +793,8 @@ Module modUtilties
             ' Halfway products round to the even whole number, so 1.125 in quarters is 4.5, rounds
             ' to 4, and gives 1.0.
             x = Math.Round((number * iFaction), MidpointRounding.ToEven)
-            Dim dValue As Double = CDbl(x) / iFaction
-            Return CDbl(dValue)
+            Dim dValue As Double = x / iFaction
+            Return dValue
 
         Catch ex As Exception
             Dim sProcedure As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
