@@ -55,7 +55,7 @@ Module modMeasures
                 udtMeas.Weight = txtMeasure(10).Text
             End If
 
-            Dim sDateVal As String = CType(frmMeasure.DTPicker1.Value.ToShortDateString(), String)
+            Dim sDateVal As String = frmMeasure.DTPicker1.Value.ToShortDateString()
             ' String.ToString with a format provider returns the same text, so DateEntered keeps
             ' the current culture's short date format from the line above.
             udtMeas.DateEntered = sDateVal.ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -127,39 +127,39 @@ Module modMeasures
                     ' are stored-unit limits scaled to display units and rounded by CInt. For
                     ' example, with dUnits 2.54 the chest range becomes 71 to 203.
                     If txtMeasure(1).Text < CInt(28 * udtGlobal.dUnits) Or txtMeasure(1).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 2
                     If txtMeasure(2).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(2).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 3
                     If txtMeasure(3).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(3).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 4
                     If txtMeasure(4).Text < CInt(10 * udtGlobal.dUnits) Or txtMeasure(4).Text > CInt(20 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 5
                     If txtMeasure(5).Text < CInt(20 * udtGlobal.dUnits) Or txtMeasure(5).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 6
                     If txtMeasure(6).Text < CInt(28 * udtGlobal.dUnits) Or txtMeasure(6).Text > CInt(80 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 7
                     If txtMeasure(7).Text < CInt(15 * udtGlobal.dUnits) Or txtMeasure(7).Text > CInt(35 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 8
                     If txtMeasure(8).Text < CInt(8 * udtGlobal.dUnits) Or txtMeasure(8).Text > CInt(25 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 Case 9
                     If txtMeasure(9).Text < CInt(30 * udtGlobal.dUnits) Or txtMeasure(9).Text > CInt(75 * udtGlobal.dUnits) Then
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
             End Select
         Catch ex As Exception
@@ -436,7 +436,7 @@ Module modMeasures
                         Else
                             ' Ease is stored in base units and shown multiplied by dUnits, as the
                             ' measures are.
-                            If cmbChestEase IsNot Nothing Then cmbChestEase.Text = RoundNum(CDbl(udtSetting.ChestEase * udtGlobal.dUnits)).ToString()
+                            If cmbChestEase IsNot Nothing Then cmbChestEase.Text = RoundNum(udtSetting.ChestEase * udtGlobal.dUnits).ToString()
                         End If
                     Case Else
                 End Select
@@ -444,13 +444,13 @@ Module modMeasures
                 If udtSetting.WaistEase = 0 Then
                     If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = "0"
                 Else
-                    If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = RoundNum(CDbl(udtSetting.WaistEase * udtGlobal.dUnits)).ToString()
+                    If cmbWaistEase IsNot Nothing Then cmbWaistEase.Text = RoundNum(udtSetting.WaistEase * udtGlobal.dUnits).ToString()
                 End If
 
                 If udtSetting.HipEase = 0 Then
                     If cmbHipEase IsNot Nothing Then cmbHipEase.Text = "0"
                 Else
-                    If cmbHipEase IsNot Nothing Then cmbHipEase.Text = RoundNum(CDbl(udtSetting.HipEase * udtGlobal.dUnits)).ToString()
+                    If cmbHipEase IsNot Nothing Then cmbHipEase.Text = RoundNum(udtSetting.HipEase * udtGlobal.dUnits).ToString()
                 End If
             ElseIf udtSetting.StretchType > 2 Then
                 If udtDefault.ZeroEase Then

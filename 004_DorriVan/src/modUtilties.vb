@@ -96,7 +96,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If
@@ -108,7 +108,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If
@@ -120,7 +120,7 @@ Module modUtilties
             If iFound > 0 Then
                 Dim sMsg As String
                 sMsg = "The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 CheckIllegalChars = True
                 Exit Try
             End If
@@ -793,8 +793,8 @@ Module modUtilties
             ' Halfway products round to the even whole number, so 1.125 in quarters is 4.5, rounds
             ' to 4, and gives 1.0.
             x = Math.Round((number * iFaction), MidpointRounding.ToEven)
-            Dim dValue As Double = CDbl(x) / iFaction
-            Return CDbl(dValue)
+            Dim dValue As Double = x / iFaction
+            Return dValue
 
         Catch ex As Exception
             Dim sProcedure As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
