@@ -83,7 +83,7 @@ Module modErrorCodes
                     n = vbCrLf & "This program has generated an error message.  To contact us, click on Support Ticket on the Program Help screen and follow the instructions.  Please DO NOT uninstall your program unless instructed by our support staff."
 
                     ' The button pressed is not used, so the error is logged either way.
-                    CustomBox(s & n, MsgBoxStyle.OkCancel)
+                    CustomBox(s & n, MsgBoxOk)
 
                     ' The separator is added after the dialog, so only the log shows it.
                     s = s & vbCrLf & "*****************************************"
@@ -216,7 +216,7 @@ Module modErrorCodes
 
         End Select
 
-        Call CustomBox(s, MsgBoxStyle.OkCancel)
+        Call CustomBox(s, MsgBoxOk)
 
     End Sub
 
