@@ -306,7 +306,7 @@ Module modUtilities
 
             If Result > 0 Then
                 Dim str1 As String = "The folder name contains an apostrophe which is an illegal character.  Please remove all apostrophes in the folder name before proceeding."
-                Dim int1 As Integer = CustomBox(str1, 1)
+                Dim int1 As Integer = CustomBox(str1, MsgBoxOk)
                 Return True
             End If
 
@@ -315,7 +315,7 @@ Module modUtilities
 
             If Result > 0 Then
                 Dim str2 As String = "The folder name contains ? character which is an illegal character.  Please remove the ? in the folder name before proceeding."
-                Dim int2 As Integer = CustomBox(str2, 1)
+                Dim int2 As Integer = CustomBox(str2, MsgBoxOk)
                 Return True
             End If
 
@@ -324,7 +324,7 @@ Module modUtilities
 
             If Result > 0 Then
                 Dim str3 As String = "The folder name contains # character which is an illegal character.  Please remove the # in the folder name before proceeding."
-                Dim int3 As Integer = CustomBox(str3, 1)
+                Dim int3 As Integer = CustomBox(str3, MsgBoxOk)
                 Return True
             End If
 
@@ -410,17 +410,17 @@ Module modUtilities
     Friend Function CustomBox(ByVal sInfo As String, bStyle As Integer) As Integer
 
         Select Case bStyle
-            Case 1
+            Case MsgBoxOk
                 frmDialog.btn0.Visible = True
                 frmDialog.btn1.Visible = False
                 frmDialog.btn2.Visible = False
 
-            Case 2
+            Case MsgBoxYesNo
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
 
-            Case 3
+            Case MsgBoxYesNoCancel
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
