@@ -29,7 +29,7 @@ Friend Module modDockerEvents
 
         If gActiveCAD.IsAnythingSelected = False Then
             sMsg = "Please select objects to change."
-            CustomBox(sMsg, 1)
+            CustomBox(sMsg, MsgBoxOk)
             Exit Sub
         End If
 
@@ -259,7 +259,7 @@ SkipGradeRef:
             gActiveCAD.RedrawTool()
             If bDeSelect = True Then
                 sMsg = "Some objects selected could not be changed.  These objects were deselected."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
             iCHLayer = -1
             iCHColor = Color.Empty
@@ -342,7 +342,7 @@ SkipGradeRef:
         Exit Sub
 
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub DartTransferEvent(ByVal iRotateDirection As Integer)
@@ -378,7 +378,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub LocatePointsEvent(ByVal iLocatePointType As Integer)
@@ -417,7 +417,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub MitreEvent()
@@ -427,14 +427,14 @@ CustomBox1:
         Try
             If frmDocker.txtMT0.Text = vbNullString Then
                 sMsg = My.Resources.str833
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtMT0.Focus()
                 Exit Sub
             End If
 
             If frmDocker.txtMT1.Text = vbNullString Then
                 sMsg = My.Resources.str833
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtMT1.Focus()
                 Exit Sub
             End If
@@ -475,7 +475,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub OffsetEvent()
@@ -486,7 +486,7 @@ CustomBox1:
         Try
             If frmDocker.txtOF.Text = vbNullString Then
                 sMsg = My.Resources.str902
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtOF.Focus()
                 Exit Sub
             End If
@@ -542,7 +542,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub RotateByAngleEvent(ByVal iRotateDirection As Integer)
@@ -593,7 +593,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub RotateByUnitsEvent(ByVal iRotateDirection As Integer)
@@ -630,7 +630,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub SeamAllowanceEvent(ByVal bSeamMitre As Boolean)
@@ -641,7 +641,7 @@ CustomBox1:
         Try
             If frmDocker.txtSL.Text = vbNullString Then
                 sMsg = My.Resources.str902
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtSL.Focus()
                 Exit Sub
             End If
@@ -684,7 +684,7 @@ CustomBox1:
             Loop
             If bDeselect = True Then
                 sMsg = "Seam allowances can only be added to sew lines.  Some objects were deselected."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
             End If
 
         Catch excep As Exception
@@ -715,7 +715,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub FlipSquareLine()
@@ -747,7 +747,7 @@ CustomBox1:
             iRotateDirection = 0
             If frmDocker.txtSQ.Text = vbNullString Then
                 sMsg = My.Resources.str1303
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
             dAngle = DEG2RAD(90)
@@ -894,7 +894,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub SlashPivotEvent(ByVal iSlashDirection As Integer)
@@ -921,7 +921,7 @@ CustomBox1:
 
         Exit Sub
 CustomBox1:
-        CustomBox(sMsg, 1)
+        CustomBox(sMsg, MsgBoxOk)
     End Sub
 
     Friend Sub TextChangeEvent()
@@ -1058,12 +1058,12 @@ CustomBox1:
         Try
             If frmDocker.txtFD.Text = vbNullString Then
                 sMsg = My.Resources.str454
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtFD.Focus()
                 Exit Sub
             ElseIf iFoldDirection = -1 Then
                 sMsg = "Please select fold out direction"
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
             dFoldOutD = CDbl(frmDocker.txtFD.Text) / udtGlobal.dUnits
@@ -1085,7 +1085,7 @@ CustomBox1:
         Try
             If frmDocker.txtRN.Text = vbNullString Then
                 sMsg = My.Resources.str1124
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtRN.Focus()
                 Exit Sub
             End If
@@ -1111,14 +1111,14 @@ CustomBox1:
         Try
             If frmDocker.txtSK.Text = vbNullString Then
                 sMsg = "Please enter measurement."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtSK.Focus()
                 Exit Sub
             End If
 
             If frmDocker.txtSKTextHeight.Text = vbNullString Then
                 sMsg = "Please enter text height."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 frmDocker.txtSKTextHeight.Focus()
                 Exit Sub
             End If
