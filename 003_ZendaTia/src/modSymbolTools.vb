@@ -118,7 +118,7 @@ Module modSymbolTools
 
                     If frmDockerOB.txtYPLength.Text = "" Then
                         sMsg = "Please enter length."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     ' Entries are divided by udtGlobal.dUnits to give drawing units, so with
@@ -138,7 +138,7 @@ Module modSymbolTools
                     i = 2
                     If frmDockerOB.txtYPLength.Text = "" Then
                         sMsg = "Please enter length."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymLength = CDbl(frmDockerOB.txtYPLength.Text) / udtGlobal.dUnits
@@ -153,7 +153,7 @@ Module modSymbolTools
                     'check length and copies and offset
                     If frmDockerOB.txtYPLength.Text = "" Then
                         sMsg = "Please enter length."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymLength = CDbl(frmDockerOB.txtYPLength.Text) / udtGlobal.dUnits
@@ -168,7 +168,7 @@ Module modSymbolTools
                         'if there are copies then check for offset
                         If frmDockerOB.txtYPOffset.Text = "" Then
                             sMsg = "Please enter an offset distance."
-                            iResponse = CustomBox(sMsg, 1)
+                            iResponse = CustomBox(sMsg, MsgBoxOk)
                             Exit Sub
                         End If
                         dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
@@ -184,7 +184,7 @@ Module modSymbolTools
                     'check length and copies and offset
                     If frmDockerOB.txtYPLength.Text = "" Then
                         sMsg = "Please enter length."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymLength = CDbl(frmDockerOB.txtYPLength.Text) / udtGlobal.dUnits
@@ -195,7 +195,7 @@ Module modSymbolTools
                         'if there are copies then check for offset
                         If frmDockerOB.txtYPOffset.Text = "" Then
                             sMsg = "Please enter an offset distance."
-                            iResponse = CustomBox(sMsg, 1)
+                            iResponse = CustomBox(sMsg, MsgBoxOk)
                             Exit Sub
                         End If
                         dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
@@ -216,14 +216,14 @@ Module modSymbolTools
                         'if there are copies then check for offset
                         If frmDockerOB.txtYPOffset.Text = "" Then
                             sMsg = "Please enter an offset distance."
-                            iResponse = CustomBox(sMsg, 1)
+                            iResponse = CustomBox(sMsg, MsgBoxOk)
                             Exit Sub
                         End If
                         dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                     End If
                     If frmDockerOB.txtYPDiam.Text = "" Then
                         sMsg = "Please enter the diameter."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymDiameter = CDbl(frmDockerOB.txtYPDiam.Text) / udtGlobal.dUnits
@@ -244,14 +244,14 @@ Module modSymbolTools
                         'if there are multiple copies then check for offset
                         If frmDockerOB.txtYPOffset.Text = "" Then
                             sMsg = "Please enter an offset distance."
-                            iResponse = CustomBox(sMsg, 1)
+                            iResponse = CustomBox(sMsg, MsgBoxOk)
                             Exit Sub
                         End If
                         dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                     End If
                     If frmDockerOB.txtYPDiam.Text = "" Then
                         sMsg = "Please enter the diameter."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymDiameter = CDbl(frmDockerOB.txtYPDiam.Text) / udtGlobal.dUnits
@@ -267,7 +267,7 @@ Module modSymbolTools
                     'check length
                     If frmDockerOB.txtYPLength.Text = "" Then
                         sMsg = "Please enter length."
-                        iResponse = CustomBox(sMsg, 1)
+                        iResponse = CustomBox(sMsg, MsgBoxOk)
                         Exit Sub
                     End If
                     dSymLength = CDbl(frmDockerOB.txtYPLength.Text) / udtGlobal.dUnits
@@ -730,7 +730,7 @@ Module modSymbolTools
         With gActiveCAD
             If gActiveCAD.IsAnythingSelected = False Then
                 sMsg = "Please select a symbol to align."
-                iResponse = CustomBox(sMsg, 1)
+                iResponse = CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
             Dim more As Boolean
@@ -759,7 +759,7 @@ Module modSymbolTools
             With gActiveCAD
                 If gActiveCAD.IsAnythingSelected = False Then
                     sMsg = "Please select a symbol to flip."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 Dim more As Boolean
@@ -804,7 +804,7 @@ Module modSymbolTools
             With gActiveCAD
                 If gActiveCAD.IsAnythingSelected = False Then
                     sMsg = "Please select a symbol to flip."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 Dim more As Boolean
@@ -851,7 +851,7 @@ Module modSymbolTools
             With gActiveCAD
                 If gActiveCAD.IsAnythingSelected = False Then
                     sMsg = "Please select a symbol to rotate."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 'rotate 45 degrees everytime the button is clicked
@@ -896,7 +896,7 @@ Module modSymbolTools
             With gActiveCAD
                 If gActiveCAD.IsAnythingSelected = False Then
                     sMsg = "Please select a symbol to scale."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 Dim more As Boolean
@@ -945,7 +945,7 @@ Module modSymbolTools
             With gActiveCAD
                 If gActiveCAD.IsAnythingSelected = False Then
                     sMsg = "Please select a symbol to tilt."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
                 Dim more As Boolean
@@ -1176,7 +1176,7 @@ Module modSymbolTools
                     Call gActiveCAD.RedrawTool()
                 Else
                     sMsg = "Please select a symbol to fill."
-                    iResponse = CustomBox(sMsg, 1)
+                    iResponse = CustomBox(sMsg, MsgBoxOk)
                     Exit Sub
                 End If
 
