@@ -651,7 +651,7 @@ Friend Module modCommands
                     Dim lCount As Long = gActiveCAD.GetSelectionCount
                     If lCount < 2 Then
                         sMsg = "Please select two or more adjoining objects."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         bResult = False
                     End If
 
@@ -1108,7 +1108,7 @@ Friend Module modCommands
                     If bReturnVal = True Then
                         ' The count is reported only if EraseSelected succeeded.
                         sMsg = Counter & " invalid objects erased."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 End If
                 gActiveCAD.DeSelectAll()
@@ -1116,7 +1116,7 @@ Friend Module modCommands
             Else
                 If glCurrUserTool = 1071 Then
                     sMsg = "No invalid objects were found."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 End If
             End If
 
@@ -1163,7 +1163,7 @@ NextLine:
                     ' Unlike DeleteInvalidObjects, this message is shown whichever command called
                     ' it.
                     sMsg = Counter & " empty symbols were erased."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 End If
                 gActiveCAD.PurgeErased()
                 gActiveCAD.DeSelectAll()
@@ -1266,9 +1266,9 @@ NextLine:
         If gActiveCAD.GetLayerHasData(89) Then
 
             sMsg = "Delete the image?"
-            Dim iVal As Integer = CustomBox(sMsg, 2)
+            Dim iVal As Integer = CustomBox(sMsg, MsgBoxYesNo)
 
-            If iVal = 2 Then 'yes was clicked
+            If iVal = MsgYes Then 'yes was clicked
 
                 ' With the filter active, SelectAll picks only objects on layer 89.
                 bReturnVal = gActiveCAD.SetSelectionFilter(-1, 89, -1, -1, -1)
