@@ -19,14 +19,14 @@ Module modFileTools
                 frmOpen.ShowDialog()
             Else
                 sMsg = My.Resources.str11083
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
                 ' 1 opens without saving, 2 saves first and then opens, 3 cancels and resets the
                 ' tool.
                 Select Case iResponse
-                    Case 1
+                    Case MsgNo
                         glCurrUserTool = modEnumeratedTypes.Tool.OPEN
                         frmOpen.ShowDialog()
-                    Case 2
+                    Case MsgYes
                         ' Erased items and unused symbol definitions are dropped before the save.
                         gActiveCAD.PurgeErased()
                         gActiveCAD.UnloadUnusedSymbolDefinitions()
@@ -43,7 +43,7 @@ Module modFileTools
                             glCurrUserTool = modEnumeratedTypes.Tool.OPEN
                             frmOpen.ShowDialog()
                         End If
-                    Case 3
+                    Case MsgCancel
                         glCurrUserTool = 0
                 End Select
             End If
@@ -64,9 +64,9 @@ Module modFileTools
                 If gbDrawingHasChanged Then
                     'message
                     sMsg = My.Resources.str410
-                    iResponse = CustomBox(sMsg, 2)
+                    iResponse = CustomBox(sMsg, MsgBoxYesNo)
                     Select Case iResponse
-                        Case 2
+                        Case MsgYes
                             gActiveCAD.ClearDrawing()
                             gActiveCAD.PurgeErased()
                             gActiveCAD.UnloadUnusedSymbolDefinitions()
@@ -77,7 +77,7 @@ Module modFileTools
                             frmPatterns.sbDrawingName.Caption = "Drawing Name:  " & gsDrawingName
                             giUndoLevel = 0
                             KillTempFiles()
-                        Case 1
+                        Case MsgNo
                             Exit Sub
                     End Select
                 Else
@@ -112,25 +112,25 @@ Module modFileTools
             'make sure registration marks are turned on before printing
             If udtPrint.PrintMarks = False Then
                 sMsg = "Registration marks and page numbering are turned off.  Turn registration marks and page numbering on before printing?"
-                iResponse = CustomBox(sMsg, 2)
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
                 ' Response 2 turns marks on in udtPrint, so they stay on for later prints.
-                If iResponse = 2 Then udtPrint.PrintMarks = True
+                If iResponse = MsgYes Then udtPrint.PrintMarks = True
             End If
             Dim sFileName As String
             If CheckBlocks() = False Then
                 'Add message before printing
                 sMsg = My.Resources.str10040
                 Dim sMsgb As String = "  " & My.Resources.str10041
-                iResponse = CustomBox(sMsg & sMsgb, 2)
+                iResponse = CustomBox(sMsg & sMsgb, MsgBoxYesNo)
                 Select Case iResponse
-                    Case 2
+                    Case MsgYes
                         ' Layer 18 is treated as the grid. Response 1 unlocks and hides it, and it
                         ' stays hidden after printing.
                         If gActiveCAD.GetLayerHasData(18) And gActiveCAD.GetLayerDisplay(18) Then
                             sMsg = "The grid is currently visible.  Print the grid?"
-                            iResponse = CustomBox(sMsg, 2)
+                            iResponse = CustomBox(sMsg, MsgBoxYesNo)
                             Select Case iResponse
-                                Case 1
+                                Case MsgNo
                                     gActiveCAD.SetLayerLock(18, False)
                                     gActiveCAD.SetLayerDisplay(18, False)
                                     gActiveCAD.RedrawTool()
@@ -158,7 +158,7 @@ Module modFileTools
                         gActiveCAD.SetPrintReferenceMarkStyle(udtPrint.PrintMarkStyle)
                         gActiveCAD.PrintFile(sPrintFileName)
 
-                    Case 1
+                    Case MsgNo
                         glCurrUserTool = 0
                         Exit Sub
                 End Select
@@ -166,9 +166,9 @@ Module modFileTools
                 'has blocks - so set the blocks settings
                 If gActiveCAD.GetLayerHasData(18) And gActiveCAD.GetLayerDisplay(18) Then
                     sMsg = "The grid is currently visible.  Print the grid?"
-                    iResponse = CustomBox(sMsg, 2)
+                    iResponse = CustomBox(sMsg, MsgBoxYesNo)
                     Select Case iResponse
-                        Case 1
+                        Case MsgNo
                             gActiveCAD.SetLayerLock(18, False)
                             gActiveCAD.SetLayerDisplay(18, False)
                             gActiveCAD.RedrawTool()
@@ -217,9 +217,9 @@ Module modFileTools
             If gActiveCAD.IsDrawingEmpty = True Or gbDrawingHasChanged = False Then Application.Exit()
             sMsg = My.Resources.str11083
             ' 2 saves before exiting, 1 discards changes, and any other response cancels.
-            iResponse = CustomBox(sMsg, 3)
+            iResponse = CustomBox(sMsg, MsgBoxYesNoCancel)
             Select Case iResponse
-                Case 2
+                Case MsgYes
                     gActiveCAD.PurgeErased()
                     gActiveCAD.UnloadUnusedSymbolDefinitions()
                     ' An unnamed drawing goes through Save As with the tool set to EXIT_PGM.
@@ -232,7 +232,7 @@ Module modFileTools
                         If bReturnVal Then gbDrawingHasChanged = False
                     End If
                     Application.Exit()
-                Case 1
+                Case MsgNo
                     gbDrawingHasChanged = False
                     Application.Exit()
                 Case Else
@@ -293,7 +293,7 @@ Module modFileTools
                 bReturn = gActiveCAD.SymbolCreateAutoRefPoint(sBlockName)
                 If bReturn = False Then
                     Dim msg As String = "Objects were not grouped.  Please try again."
-                    CustomBox(msg, 1)
+                    CustomBox(msg, MsgBoxOk)
                     glCurrUserTool = 0
                 Else
                     gActiveCAD.RedrawTool()
@@ -437,8 +437,8 @@ Module modFileTools
             'make sure registration marks are turned on before printing
             If udtPrint.PrintMarks = False Then
                 sMsg = "Registration marks and page numbering are turned off.  Turn registration marks and page numbering on before printing?"
-                iResponse = CustomBox(sMsg, 2)
-                If iResponse = 2 Then udtPrint.PrintMarks = True
+                iResponse = CustomBox(sMsg, MsgBoxYesNo)
+                If iResponse = MsgYes Then udtPrint.PrintMarks = True
             End If
 
             udtPrint.PrintScale = 0
