@@ -318,7 +318,7 @@ Module CADMouseEvents
                     ' is read and nothing is erased.
                     If lKind = 14 Then
                         sMsg = "Please ungroup selected objects before mirroring."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
 
                         glClickCount = 0
                         glToolID = 0

@@ -16,7 +16,7 @@ Friend Class frmCalcScale
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
         Try
             If txtCurrent.Text = vbNullString Or txtWanted.Text = vbNullString OrElse CDbl(txtCurrent.Text) = 0 Then
-                CustomBox("Please enter the current and the new length.", 1)
+                CustomBox("Please enter the current and the new length.", MsgBoxOk)
                 Exit Sub
             End If
             dFactor = CDbl(txtWanted.Text) / CDbl(txtCurrent.Text)

@@ -111,7 +111,7 @@ Friend Class frmDocker
     Private Sub cmdGRApply_Click(sender As Object, e As EventArgs) Handles cmdGRApply.Click
         Try
             If txtGR0.Text = vbNullString Or txtGR1.Text = vbNullString Or txtGR2.Text = vbNullString Or txtGR3.Text = vbNullString Then
-                CustomBox("Please enter the cell size and the number of rows and columns.", 1)
+                CustomBox("Please enter the cell size and the number of rows and columns.", MsgBoxOk)
                 Exit Sub
             End If
             GridEvent(CDbl(txtGR0.Text) / udtGlobal.dUnits, CDbl(txtGR1.Text) / udtGlobal.dUnits, CInt(txtGR2.Text), CInt(txtGR3.Text))

@@ -133,7 +133,7 @@ Public Class frmHelp
                 sMovie = CInt(tvVideos.SelectedNode.Tag)
                 sMovieName = sMoviePath & GetVideoName(sMovie)
                 If Not File.Exists(sMovieName) Then
-                    CustomBox("The selected movie could not be found.", 1)
+                    CustomBox("The selected movie could not be found.", MsgBoxOk)
                     Exit Sub
                 End If
 

@@ -85,7 +85,7 @@ Friend Class frmOpen
                 sFileName = lstFiles.SelectedItem.ToString
             Else
                 sMsg = "Please select a file."
-                CustomBox(sMsg, 1)
+                CustomBox(sMsg, MsgBoxOk)
                 Exit Sub
             End If
             Dim sFullName As String = sPathName & sFileName

@@ -24,7 +24,7 @@ Friend Class frmReprint
 
     Private Sub btnReprint_Click(sender As Object, e As EventArgs) Handles btnReprint.Click
         If lstFiles.SelectedItem Is Nothing Then
-            CustomBox("Please select a file to reprint.", 1)
+            CustomBox("Please select a file to reprint.", MsgBoxOk)
             Exit Sub
         End If
         RePrintStyle(gsReprintsPath & lstFiles.SelectedItem.ToString)

@@ -35,7 +35,7 @@ Friend Class frmTextEditor
         Dim lEntity As Long
         Try
             If txtText.Text = vbNullString Then
-                CustomBox("Please enter the text.", 1)
+                CustomBox("Please enter the text.", MsgBoxOk)
                 Exit Sub
             End If
             If cboFont.Text <> vbNullString Then udtText.FontName = cboFont.Text

@@ -24,7 +24,7 @@ Module modErrorCode
 
         Dim msga As String = vbCrLf & "This program has generated an error message.  To contact us, click on Support Ticket on the Program Help screen and follow the instructions.  Please DO NOT uninstall your program unless instructed by our support staff."
 
-        CustomBox(msg & msga, 1)
+        CustomBox(msg & msga, MsgBoxOk)
 
         Dim msg1 As String = msg & vbCrLf & "*****************************************"
         ErrorLog(msg1, False)
