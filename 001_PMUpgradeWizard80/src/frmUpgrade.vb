@@ -24,9 +24,9 @@ Public Class frmUpgrade
     Private Sub btnUpgrade_Click(sender As Object, e As EventArgs) Handles btnUpgrade.Click
         Try
             sMsg = "This process may take several minutes.  Press YES to continue."
-            iResponse = CustomBox(sMsg, 2)
+            iResponse = CustomBox(sMsg, MsgBoxYesNo)
             ' Only a response of 2 starts the upgrade; any other answer leaves the form unchanged.
-            If iResponse = 2 Then
+            If iResponse = MsgYes Then
                 ProgressBar1.Visible = True
                 Me.Cursor = Cursors.WaitCursor
                 BeginUpgrade()
