@@ -224,12 +224,12 @@ Module CADMouseEvents
                     ' This step sizes and shows the fraSE frame directly instead of going through
                     ' ShowDocker. Width padding here is 15 (40 under Metropolis), against
                     ' ShowDocker's 25 (40).
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
+                    frmDocker.fraSE.Location = ptP
 
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
 
                     glClickCount = 4
 
@@ -513,12 +513,12 @@ Module CADMouseEvents
                     ' Any other kind skips the breaking but still reaches the panel below.
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1251
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
+                    frmDocker.fraSE.Location = ptP
                     frmDocker.Text = My.Resources.str11104
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
                     glClickCount = 1
                 ElseIf glClickCount = 1 Then
                     glClickCount = 0
@@ -577,12 +577,12 @@ Module CADMouseEvents
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1242
 
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
+                    frmDocker.fraSE.Location = ptP
                     frmDocker.Text = My.Resources.str11104
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
                     glClickCount = 2
                 ElseIf glClickCount = 2 Then
                     glClickCount = 0
@@ -765,250 +765,250 @@ Module CADMouseEvents
             ' Each case sizes the form to its frame, moves the frame to (4, 4) and makes it
             ' visible. A tool with no case here gets a form with every frame hidden.
             Case 2050
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraDC.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraDC.Width + iAddPixelsWidth
+                frmDockerMS.fraDC.Location = ptP
+                frmDockerMS.fraDC.Visible = True
 
 
             Case 2130
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMA.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMA.Width + iAddPixelsWidth
+                frmDockerMS.fraMA.Location = ptP
+                frmDockerMS.fraMA.Visible = True
 
 
             Case 2136
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMS.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMS.Width + iAddPixelsWidth
+                frmDockerMS.fraMS.Location = ptP
+                frmDockerMS.fraMS.Visible = True
 
 
             Case 2138
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMX.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMX.Width + iAddPixelsWidth
+                frmDockerMS.fraMX.Location = ptP
+                frmDockerMS.fraMX.Visible = True
 
 
             Case 2260
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraUA.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraUA.Width + iAddPixelsWidth
+                frmDockerMS.fraUA.Location = ptP
+                frmDockerMS.fraUA.Visible = True
 
 
             Case 4004
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraBF.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraBF.Width + iAddPixelsWidth
+                frmDockerOB.fraBF.Location = ptP
+                frmDockerOB.fraBF.Visible = True
 
             Case 2032
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraCH.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraCH.Width + iAddPixelsWidth
+                frmDockerOB.fraCH.Location = ptP
+                frmDockerOB.fraCH.Visible = True
 
 
             Case 2164
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraOP.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraOP.Width + iAddPixelsWidth
+                frmDockerOB.fraOP.Location = ptP
+                frmDockerOB.fraOP.Visible = True
 
 
             Case 2182
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraPS.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraPS.Width + iAddPixelsWidth
+                frmDockerOB.fraPS.Location = ptP
+                frmDockerOB.fraPS.Visible = True
                 ' LoadSymbols runs after the frame is visible.
                 LoadSymbols()
 
             Case 1091
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraStyleTool.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraStyleTool.Width + iAddPixelsWidth
+                frmDockerOB.fraStyleTool.Location = ptP
+                frmDockerOB.fraStyleTool.Visible = True
 
             Case 2214
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraSF.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraSF.Width + iAddPixelsWidth
+                frmDockerOB.fraSF.Location = ptP
+                frmDockerOB.fraSF.Visible = True
 
 
             Case 2035
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraCO, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraCO, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraCO, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraCO, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraCO.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraCO.Width + iAddPixelsWidth
+                frmDocker.fraCO.Location = ptP
+                frmDocker.fraCO.Visible = True
 
 
             Case 2053
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraDT, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraDT, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraDT, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraDT, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraDT.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraDT.Width + iAddPixelsWidth
+                frmDocker.fraDT.Location = ptP
+                frmDocker.fraDT.Visible = True
 
 
             Case 2082
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraFD, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraFD, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraFD, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraFD, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraFD.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraFD.Width + iAddPixelsWidth
+                frmDocker.fraFD.Location = ptP
+                frmDocker.fraFD.Visible = True
 
 
             Case 1062
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraFI, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraFI, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraFI, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraFI, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraFI.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraFI.Width + iAddPixelsWidth
+                frmDocker.fraFI.Location = ptP
+                frmDocker.fraFI.Visible = True
 
 
             Case 1063
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraGR, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraGR, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraGR, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraGR, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraGR.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraGR.Width + iAddPixelsWidth
+                frmDocker.fraGR.Location = ptP
+                frmDocker.fraGR.Visible = True
 
 
             Case 2121
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraLP, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraLP, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraLP, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraLP, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraLP.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraLP.Width + iAddPixelsWidth
+                frmDocker.fraLP.Location = ptP
+                frmDocker.fraLP.Visible = True
                 'place value in box
                 frmDocker.txtLP0.Text = gdPrevLocateDist
             Case 2131
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraMD, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraMD, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraMD, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraMD, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraMD.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraMD.Width + iAddPixelsWidth
+                frmDocker.fraMD.Location = ptP
+                frmDocker.fraMD.Visible = True
 
 
             Case 2137
 
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraMT, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraMT, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraMT, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraMT, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraMT.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraMT.Width + iAddPixelsWidth
+                frmDocker.fraMT.Location = ptP
+                frmDocker.fraMT.Visible = True
 
 
             Case 2160
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraOF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraOF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraOF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraOF, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraOF.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraOF.Width + iAddPixelsWidth
+                frmDocker.fraOF.Location = ptP
+                frmDocker.fraOF.Visible = True
                 'place value in box
                 frmDocker.txtOF.Text = gdPrevOffsetDist
 
             Case 2190
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRA, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRA.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRA.Width + iAddPixelsWidth
+                frmDocker.fraRA.Location = ptP
+                frmDocker.fraRA.Visible = True
 
 
             Case 2041
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRC, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRC, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRC, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRC, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRC.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRC.Width + iAddPixelsWidth
+                frmDocker.fraRC.Location = ptP
+                frmDocker.fraRC.Visible = True
 
             Case 2195
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRN, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRN, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRN, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRN, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRN.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRN.Width + iAddPixelsWidth
+                frmDocker.fraRN.Location = ptP
+                frmDocker.fraRN.Visible = True
 
             Case 2198
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRU, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRU, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRU, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRU, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRU.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRU.Width + iAddPixelsWidth
+                frmDocker.fraRU.Location = ptP
+                frmDocker.fraRU.Visible = True
 
             Case 2215
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSG, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSG, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSG, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSG, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSG.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSG.Width + iAddPixelsWidth
+                frmDocker.fraSG.Location = ptP
+                frmDocker.fraSG.Visible = True
 
 
             Case 2218
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSK, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSK, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSK, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSK, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSK.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSK.Width + iAddPixelsWidth
+                frmDocker.fraSK.Location = ptP
+                frmDocker.fraSK.Visible = True
 
 
             Case 2219
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSL, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSL, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSL, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSL, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSL.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSL.Width + iAddPixelsWidth
+                frmDocker.fraSL.Location = ptP
+                frmDocker.fraSL.Visible = True
 
 
             Case 2223
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSS, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSS.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSS.Width + iAddPixelsWidth
+                frmDocker.fraSS.Location = ptP
+                frmDocker.fraSS.Visible = True
 
 
             Case 2226
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSV, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSV, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSV, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSV, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSV.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSV.Width + iAddPixelsWidth
+                frmDocker.fraSV.Location = ptP
+                frmDocker.fraSV.Visible = True
 
 
             Case 2230
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSQ, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSQ, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSQ, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSQ, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSQ.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSQ.Width + iAddPixelsWidth
+                frmDocker.fraSQ.Location = ptP
+                frmDocker.fraSQ.Visible = True
 
 
             Case 2229
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSZ, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSZ, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSZ, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSZ, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSZ.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSZ.Width + iAddPixelsWidth
+                frmDocker.fraSZ.Location = ptP
+                frmDocker.fraSZ.Visible = True
 
 
             Case 1048
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraTEChange.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraTEChange.Width + iAddPixelsWidth
+                frmDocker.fraTEChange.Location = ptP
+                frmDocker.fraTEChange.Visible = True
 
 
         End Select
