@@ -34,30 +34,30 @@ Module CADMouseEvents
     ''' </summary>
     Friend Sub CADMouseDown(ByVal X As Double, ByVal Y As Double)
 
-        Dim gdpLeft As Point2d
-        Dim gdpRight As Point2d
-        Dim ptP As System.Drawing.Point
-        Dim ptD As Point2d
-        Dim ptE As Point2d
-        Dim bls As Boolean
+        Dim dpStart As Point2d
+        Dim dpEnd As Point2d
+        Dim ptFrame As System.Drawing.Point
+        Dim dpBoxMin As Point2d
+        Dim dpBoxMax As Point2d
+        Dim bResult As Boolean
         Dim bRet As Boolean
 
         ' This padding is added to the frame size when frmDocker is sized by hand below. Under
         ' Metropolis it grows by 40 in height and 25 in width, so a 200 by 300 frame gives 235 by
         ' 315, or 275 by 340.
-        Dim iAddPixelsDocker As Integer = 35
-        Dim iAddPixelsMouse As Integer = 15
+        Dim iAddPixels As Integer = 35
+        Dim iAddPixelsWidth As Integer = 15
         Select Case udtGlobal.SkinName
             Case "Metropolis"
-                iAddPixelsDocker += 40
-                iAddPixelsMouse += 25
+                iAddPixels += 40
+                iAddPixelsWidth += 25
             Case Else
 
         End Select
 
         ' Frames are placed 4 pixels in from the docker's top-left corner.
-        ptP.X = 4
-        ptP.Y = 4
+        ptFrame.X = 4
+        ptFrame.Y = 4
 
         ' glClickCount is the step counter for the active tool. Each click stores a point and
         ' advances it, and the closing click resets it (and usually glToolID) to 0 and leaves.
@@ -180,22 +180,22 @@ Module CADMouseEvents
                     If lKind = 1 Or lKind = 8 Then
                         ' The crossing box reaches one unit each side of the click. A click at
                         ' (10, 5) selects across (9, 4) to (11, 6).
-                        ptD.X = gdpP0.X - 1 : ptD.Y = gdpP0.Y - 1
-                        ptE.X = gdpP0.X + 1 : ptE.Y = gdpP0.Y + 1
-                        SelectCrossingBP(ptD, ptE)
+                        dpBoxMin.X = gdpP0.X - 1 : dpBoxMin.Y = gdpP0.Y - 1
+                        dpBoxMax.X = gdpP0.X + 1 : dpBoxMax.Y = gdpP0.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
 
                     End If
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         ' Each selected kind 1 or 8 entity is broken at the click point, and other
                         ' kinds in the selection are left alone.
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP0, gdpP0)
+                            bResult = BreakEntityBP(lEHandle, gdpP0, gdpP0)
                         End If
 
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
                     Loop
                     ' The selection made for breaking is dropped, so it does not carry into the
                     ' next step.
@@ -224,9 +224,9 @@ Module CADMouseEvents
                     ' This step sizes and shows the fraSE frame directly instead of going through
                     ' ShowDocker. Width padding here is 15 (40 under Metropolis), against
                     ' ShowDocker's 25 (40).
-                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
-                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
-                    frmDocker.fraSE.Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
 
                     frmDocker.fraSE.Visible = True
                     frmDocker.Show()
@@ -270,7 +270,7 @@ Module CADMouseEvents
                 If glClickCount = 0 Then
                     gdpP0.X = X
                     gdpP0.Y = Y
-                    bls = gActiveCAD.FirstSelected(glEHandle0)
+                    bResult = gActiveCAD.FirstSelected(glEHandle0)
                     glClickCount = 1
                     frmPatterns.lblCmd.Text = My.Resources.str712
                     ShowDocker()
@@ -326,12 +326,12 @@ Module CADMouseEvents
                     Else
                         ' Both end points are read before the entity is erased, and they then
                         ' serve as the mirror line.
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 1, gdpRight)
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 1, dpEnd)
 
-                        bls = gActiveCAD.SetErased(glEHandle0, True)
+                        bResult = gActiveCAD.SetErased(glEHandle0, True)
 
-                        MirrorSelectedBP(gdpLeft, gdpRight, True)
+                        MirrorSelectedBP(dpStart, dpEnd, True)
 
                         glClickCount = 1
                         gActiveCAD.DeSelectAll()
@@ -349,7 +349,7 @@ Module CADMouseEvents
                 If glClickCount = 0 Then
                     gdpP0.X = X
                     gdpP0.Y = Y
-                    bls = gActiveCAD.FirstSelected(glEHandle0)
+                    bResult = gActiveCAD.FirstSelected(glEHandle0)
                     glClickCount = 1
                     frmPatterns.lblCmd.Text = My.Resources.str910
                     ShowDocker()
@@ -447,75 +447,75 @@ Module CADMouseEvents
                     ' points 0 and 2.
                     If lKind = 1 Then
 
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 1, gdpRight)
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 1, dpEnd)
                         ' Each end gets its own crossing box one unit to each side. Every kind 1
                         ' or 8 entity touching that box is broken at that end.
-                        ptD.X = gdpLeft.X - 1 : ptD.Y = gdpLeft.Y - 1
-                        ptE.X = gdpLeft.X + 1 : ptE.Y = gdpLeft.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpStart.X - 1 : dpBoxMin.Y = dpStart.Y - 1
+                        dpBoxMax.X = dpStart.X + 1 : dpBoxMax.Y = dpStart.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpLeft, gdpLeft)
+                                bResult = BreakEntityBP(lEHandle, dpStart, dpStart)
                             End If
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
-                        ptD.X = gdpRight.X - 1 : ptD.Y = gdpRight.Y - 1
-                        ptE.X = gdpRight.X + 1 : ptE.Y = gdpRight.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpEnd.X - 1 : dpBoxMin.Y = dpEnd.Y - 1
+                        dpBoxMax.X = dpEnd.X + 1 : dpBoxMax.Y = dpEnd.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpRight, gdpRight)
+                                bResult = BreakEntityBP(lEHandle, dpEnd, dpEnd)
                             End If
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
                     ElseIf lKind = 8 Then
 
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 2, gdpRight)
-                        ptD.X = gdpLeft.X - 1 : ptD.Y = gdpLeft.Y - 1
-                        ptE.X = gdpLeft.X + 1 : ptE.Y = gdpLeft.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 2, dpEnd)
+                        dpBoxMin.X = dpStart.X - 1 : dpBoxMin.Y = dpStart.Y - 1
+                        dpBoxMax.X = dpStart.X + 1 : dpBoxMax.Y = dpStart.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpLeft, gdpLeft)
+                                bResult = BreakEntityBP(lEHandle, dpStart, dpStart)
                             End If
 
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
-                        ptD.X = gdpRight.X - 1 : ptD.Y = gdpRight.Y - 1
-                        ptE.X = gdpRight.X + 1 : ptE.Y = gdpRight.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpEnd.X - 1 : dpBoxMin.Y = dpEnd.Y - 1
+                        dpBoxMax.X = dpEnd.X + 1 : dpBoxMax.Y = dpEnd.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpRight, gdpRight)
+                                bResult = BreakEntityBP(lEHandle, dpEnd, dpEnd)
                             End If
 
 
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
                     End If
                     ' Any other kind skips the breaking but still reaches the panel below.
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1251
-                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
-                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
-                    frmDocker.fraSE.Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
                     frmDocker.Text = My.Resources.str11104
                     frmDocker.fraSE.Visible = True
                     frmDocker.Show()
@@ -536,17 +536,17 @@ Module CADMouseEvents
                     ' This box is 0.25 to each side, half a unit across, smaller than the two-unit
                     ' box the other split tools use. A click at (10, 5) selects across (9.75,
                     ' 4.75) to (10.25, 5.25).
-                    ptD.X = gdpP0.X - 0.25 : ptD.Y = gdpP0.Y - 0.25
-                    ptE.X = gdpP0.X + 0.25 : ptE.Y = gdpP0.Y + 0.25
-                    SelectCrossingBP(ptD, ptE)
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    dpBoxMin.X = gdpP0.X - 0.25 : dpBoxMin.Y = gdpP0.Y - 0.25
+                    dpBoxMax.X = gdpP0.X + 0.25 : dpBoxMax.Y = gdpP0.Y + 0.25
+                    SelectCrossingBP(dpBoxMin, dpBoxMax)
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP0, gdpP0)
+                            bResult = BreakEntityBP(lEHandle, gdpP0, gdpP0)
                         End If
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
 
                     Loop
 
@@ -561,25 +561,25 @@ Module CADMouseEvents
 
                     ' The second pick gets the same half-unit box, and entities are broken at that
                     ' point too before the panel opens.
-                    ptD.X = gdpP1.X - 0.25 : ptD.Y = gdpP1.Y - 0.25
-                    ptE.X = gdpP1.X + 0.25 : ptE.Y = gdpP1.Y + 0.25
-                    SelectCrossingBP(ptD, ptE)
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    dpBoxMin.X = gdpP1.X - 0.25 : dpBoxMin.Y = gdpP1.Y - 0.25
+                    dpBoxMax.X = gdpP1.X + 0.25 : dpBoxMax.Y = gdpP1.Y + 0.25
+                    SelectCrossingBP(dpBoxMin, dpBoxMax)
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP1, gdpP1)
+                            bResult = BreakEntityBP(lEHandle, gdpP1, gdpP1)
                         End If
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
 
                     Loop
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1242
 
-                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixelsDocker
-                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsMouse
-                    frmDocker.fraSE.Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
                     frmDocker.Text = My.Resources.str11104
                     frmDocker.fraSE.Visible = True
                     frmDocker.Show()
@@ -627,7 +627,7 @@ Module CADMouseEvents
                         If Math.Round(gdpP0.X, 3) = Math.Round(gdpP1.X, 3) And Math.Round(gdpP0.Y, 3) = Math.Round(gdpP1.Y, 3) Then
                             GetPointBP(glEHandle0, 1, gdpP0)
                         End If
-                        bls = gActiveCAD.SetSelected(glEHandle0, True)
+                        bResult = gActiveCAD.SetSelected(glEHandle0, True)
                         TrueDart()
                     End If
                     glClickCount = 0
@@ -711,9 +711,9 @@ Module CADMouseEvents
             Case Else
 
         End Select
-        Dim ptP As System.Drawing.Point
-        ptP.X = 4
-        ptP.Y = 4
+        Dim ptFrame As System.Drawing.Point
+        ptFrame.X = 4
+        ptFrame.Y = 4
 
         ' All frames on the chosen form are hidden first, so only the tool's own frame stays
         ' visible.
@@ -767,14 +767,14 @@ Module CADMouseEvents
             Case 2050
                 frmDockerMS.Height = frmDockerMS.fraDC.Height + iAddPixels
                 frmDockerMS.Width = frmDockerMS.fraDC.Width + iAddPixelsWidth
-                frmDockerMS.fraDC.Location = ptP
+                frmDockerMS.fraDC.Location = ptFrame
                 frmDockerMS.fraDC.Visible = True
 
 
             Case 2130
                 frmDockerMS.Height = frmDockerMS.fraMA.Height + iAddPixels
                 frmDockerMS.Width = frmDockerMS.fraMA.Width + iAddPixelsWidth
-                frmDockerMS.fraMA.Location = ptP
+                frmDockerMS.fraMA.Location = ptFrame
                 frmDockerMS.fraMA.Visible = True
 
 
@@ -782,7 +782,7 @@ Module CADMouseEvents
 
                 frmDockerMS.Height = frmDockerMS.fraMS.Height + iAddPixels
                 frmDockerMS.Width = frmDockerMS.fraMS.Width + iAddPixelsWidth
-                frmDockerMS.fraMS.Location = ptP
+                frmDockerMS.fraMS.Location = ptFrame
                 frmDockerMS.fraMS.Visible = True
 
 
@@ -790,7 +790,7 @@ Module CADMouseEvents
 
                 frmDockerMS.Height = frmDockerMS.fraMX.Height + iAddPixels
                 frmDockerMS.Width = frmDockerMS.fraMX.Width + iAddPixelsWidth
-                frmDockerMS.fraMX.Location = ptP
+                frmDockerMS.fraMX.Location = ptFrame
                 frmDockerMS.fraMX.Visible = True
 
 
@@ -798,20 +798,20 @@ Module CADMouseEvents
 
                 frmDockerMS.Height = frmDockerMS.fraUA.Height + iAddPixels
                 frmDockerMS.Width = frmDockerMS.fraUA.Width + iAddPixelsWidth
-                frmDockerMS.fraUA.Location = ptP
+                frmDockerMS.fraUA.Location = ptFrame
                 frmDockerMS.fraUA.Visible = True
 
 
             Case 4004
                 frmDockerOB.Height = frmDockerOB.fraBF.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraBF.Width + iAddPixelsWidth
-                frmDockerOB.fraBF.Location = ptP
+                frmDockerOB.fraBF.Location = ptFrame
                 frmDockerOB.fraBF.Visible = True
 
             Case 2032
                 frmDockerOB.Height = frmDockerOB.fraCH.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraCH.Width + iAddPixelsWidth
-                frmDockerOB.fraCH.Location = ptP
+                frmDockerOB.fraCH.Location = ptFrame
                 frmDockerOB.fraCH.Visible = True
 
 
@@ -819,7 +819,7 @@ Module CADMouseEvents
 
                 frmDockerOB.Height = frmDockerOB.fraOP.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraOP.Width + iAddPixelsWidth
-                frmDockerOB.fraOP.Location = ptP
+                frmDockerOB.fraOP.Location = ptFrame
                 frmDockerOB.fraOP.Visible = True
 
 
@@ -827,7 +827,7 @@ Module CADMouseEvents
 
                 frmDockerOB.Height = frmDockerOB.fraPS.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraPS.Width + iAddPixelsWidth
-                frmDockerOB.fraPS.Location = ptP
+                frmDockerOB.fraPS.Location = ptFrame
                 frmDockerOB.fraPS.Visible = True
                 ' LoadSymbols runs after the frame is visible.
                 LoadSymbols()
@@ -836,28 +836,28 @@ Module CADMouseEvents
 
                 frmDockerOB.Height = frmDockerOB.fraStyleTool.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraStyleTool.Width + iAddPixelsWidth
-                frmDockerOB.fraStyleTool.Location = ptP
+                frmDockerOB.fraStyleTool.Location = ptFrame
                 frmDockerOB.fraStyleTool.Visible = True
 
             Case 2214
 
                 frmDockerOB.Height = frmDockerOB.fraSF.Height + iAddPixels
                 frmDockerOB.Width = frmDockerOB.fraSF.Width + iAddPixelsWidth
-                frmDockerOB.fraSF.Location = ptP
+                frmDockerOB.fraSF.Location = ptFrame
                 frmDockerOB.fraSF.Visible = True
 
 
             Case 2035
                 frmDocker.Height = frmDocker.fraCO.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraCO.Width + iAddPixelsWidth
-                frmDocker.fraCO.Location = ptP
+                frmDocker.fraCO.Location = ptFrame
                 frmDocker.fraCO.Visible = True
 
 
             Case 2053
                 frmDocker.Height = frmDocker.fraDT.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraDT.Width + iAddPixelsWidth
-                frmDocker.fraDT.Location = ptP
+                frmDocker.fraDT.Location = ptFrame
                 frmDocker.fraDT.Visible = True
 
 
@@ -865,14 +865,14 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraFD.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraFD.Width + iAddPixelsWidth
-                frmDocker.fraFD.Location = ptP
+                frmDocker.fraFD.Location = ptFrame
                 frmDocker.fraFD.Visible = True
 
 
             Case 1062
                 frmDocker.Height = frmDocker.fraFI.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraFI.Width + iAddPixelsWidth
-                frmDocker.fraFI.Location = ptP
+                frmDocker.fraFI.Location = ptFrame
                 frmDocker.fraFI.Visible = True
 
 
@@ -880,7 +880,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraGR.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraGR.Width + iAddPixelsWidth
-                frmDocker.fraGR.Location = ptP
+                frmDocker.fraGR.Location = ptFrame
                 frmDocker.fraGR.Visible = True
 
 
@@ -888,7 +888,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraLP.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraLP.Width + iAddPixelsWidth
-                frmDocker.fraLP.Location = ptP
+                frmDocker.fraLP.Location = ptFrame
                 frmDocker.fraLP.Visible = True
                 'place value in box
                 frmDocker.txtLP0.Text = gdPrevLocateDist
@@ -896,7 +896,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraMD.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraMD.Width + iAddPixelsWidth
-                frmDocker.fraMD.Location = ptP
+                frmDocker.fraMD.Location = ptFrame
                 frmDocker.fraMD.Visible = True
 
 
@@ -905,7 +905,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraMT.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraMT.Width + iAddPixelsWidth
-                frmDocker.fraMT.Location = ptP
+                frmDocker.fraMT.Location = ptFrame
                 frmDocker.fraMT.Visible = True
 
 
@@ -913,7 +913,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraOF.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraOF.Width + iAddPixelsWidth
-                frmDocker.fraOF.Location = ptP
+                frmDocker.fraOF.Location = ptFrame
                 frmDocker.fraOF.Visible = True
                 'place value in box
                 frmDocker.txtOF.Text = gdPrevOffsetDist
@@ -922,7 +922,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraRA.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraRA.Width + iAddPixelsWidth
-                frmDocker.fraRA.Location = ptP
+                frmDocker.fraRA.Location = ptFrame
                 frmDocker.fraRA.Visible = True
 
 
@@ -930,28 +930,28 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraRC.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraRC.Width + iAddPixelsWidth
-                frmDocker.fraRC.Location = ptP
+                frmDocker.fraRC.Location = ptFrame
                 frmDocker.fraRC.Visible = True
 
             Case 2195
 
                 frmDocker.Height = frmDocker.fraRN.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraRN.Width + iAddPixelsWidth
-                frmDocker.fraRN.Location = ptP
+                frmDocker.fraRN.Location = ptFrame
                 frmDocker.fraRN.Visible = True
 
             Case 2198
 
                 frmDocker.Height = frmDocker.fraRU.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraRU.Width + iAddPixelsWidth
-                frmDocker.fraRU.Location = ptP
+                frmDocker.fraRU.Location = ptFrame
                 frmDocker.fraRU.Visible = True
 
             Case 2215
 
                 frmDocker.Height = frmDocker.fraSG.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSG.Width + iAddPixelsWidth
-                frmDocker.fraSG.Location = ptP
+                frmDocker.fraSG.Location = ptFrame
                 frmDocker.fraSG.Visible = True
 
 
@@ -959,7 +959,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSK.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSK.Width + iAddPixelsWidth
-                frmDocker.fraSK.Location = ptP
+                frmDocker.fraSK.Location = ptFrame
                 frmDocker.fraSK.Visible = True
 
 
@@ -967,7 +967,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSL.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSL.Width + iAddPixelsWidth
-                frmDocker.fraSL.Location = ptP
+                frmDocker.fraSL.Location = ptFrame
                 frmDocker.fraSL.Visible = True
 
 
@@ -975,7 +975,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSS.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSS.Width + iAddPixelsWidth
-                frmDocker.fraSS.Location = ptP
+                frmDocker.fraSS.Location = ptFrame
                 frmDocker.fraSS.Visible = True
 
 
@@ -983,7 +983,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSV.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSV.Width + iAddPixelsWidth
-                frmDocker.fraSV.Location = ptP
+                frmDocker.fraSV.Location = ptFrame
                 frmDocker.fraSV.Visible = True
 
 
@@ -991,7 +991,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSQ.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSQ.Width + iAddPixelsWidth
-                frmDocker.fraSQ.Location = ptP
+                frmDocker.fraSQ.Location = ptFrame
                 frmDocker.fraSQ.Visible = True
 
 
@@ -999,7 +999,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraSZ.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraSZ.Width + iAddPixelsWidth
-                frmDocker.fraSZ.Location = ptP
+                frmDocker.fraSZ.Location = ptFrame
                 frmDocker.fraSZ.Visible = True
 
 
@@ -1007,7 +1007,7 @@ Module CADMouseEvents
 
                 frmDocker.Height = frmDocker.fraTEChange.Height + iAddPixels
                 frmDocker.Width = frmDocker.fraTEChange.Width + iAddPixelsWidth
-                frmDocker.fraTEChange.Location = ptP
+                frmDocker.fraTEChange.Location = ptFrame
                 frmDocker.fraTEChange.Visible = True
 
 
