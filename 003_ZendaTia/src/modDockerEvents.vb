@@ -19,7 +19,7 @@ Friend Module modDockerEvents
                                      ByVal iCHLayer As Integer, ByVal iCHColor As Color, _
                                      ByVal bChangeColor As Boolean, ByVal bChangeWidth As Boolean, _
                                      ByVal bChangeStyle As Boolean, ByVal bChangeType As Boolean)
-        Dim iContinue As Boolean
+        Dim bContinue As Boolean
         Dim lObjectID As Long = -1
         Dim lKind As Long
         Dim bDeSelect As Boolean
@@ -38,19 +38,19 @@ Friend Module modDockerEvents
             If bChangeType = True Then
                 Select Case iCHLayer
                     Case 1
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
                         ' The loop test only sees the value from FirstSelected or NextSelected.
-                        ' Whatever SetSelected and SetXData store in iContinue is overwritten
+                        ' Whatever SetSelected and SetXData store in bContinue is overwritten
                         ' before the next test.
-                        Do While iContinue = True
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             ' Only kinds 1 and 8 can take this layer. Anything else is deselected
                             ' and flagged for the closing message. The GoTo skips the color and
                             ' layer change but still advances to the next object.
                             If lKind <> 1 Then
                                 If lKind <> 8 Then
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                                     GoTo SkipBoundary
                                 End If
@@ -60,19 +60,19 @@ Friend Module modDockerEvents
                             gActiveCAD.SetColor(lObjectID, iCHColor)
                             gActiveCAD.SetLayer(lObjectID, iCHLayer)
                             ' Set XData DataLayer
-                            iContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
+                            bContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
 SkipBoundary:
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 14
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             If lKind <> 1 Then
                                 If lKind <> 8 Then
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                                     GoTo SkipSewLine
                                 End If
@@ -82,20 +82,20 @@ SkipBoundary:
                             gActiveCAD.SetColor(lObjectID, iCHColor)
                             gActiveCAD.SetLayer(lObjectID, iCHLayer)
                             ' Set XData DataLayer
-                            iContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
+                            bContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
 SkipSewLine:
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 8
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             ' This layer accepts kinds 1 to 3 and kind 8.
                             If lKind < 1 Or lKind > 3 Then
                                 If lKind <> 8 Then
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                                     GoTo SkipGradeLine
                                 End If
@@ -105,21 +105,21 @@ SkipSewLine:
                             gActiveCAD.SetColor(lObjectID, iCHColor)
                             gActiveCAD.SetLayer(lObjectID, iCHLayer)
                             ' Set XData DataLayer
-                            iContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
+                            bContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
 SkipGradeLine:
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 11
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             ' This layer accepts kinds 1, 3 and 8.
                             If lKind <> 1 Then
                                 If lKind <> 3 Then
                                     If lKind <> 8 Then
-                                        iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                        bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                         bDeSelect = True
                                         GoTo SkipGradeRef
                                     End If
@@ -130,70 +130,70 @@ SkipGradeLine:
                             gActiveCAD.SetColor(lObjectID, iCHColor)
                             gActiveCAD.SetLayer(lObjectID, iCHLayer)
                             ' Set XData DataLayer
-                            iContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
+                            bContinue = gActiveCAD.SetXData(lObjectID, 5, iXDataValue)
 SkipGradeRef:
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 40
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             ' Kinds 1 and 8 are replaced by a DartLeg symbol. The grainline and
                             ' foldline cases below accept kind 1 only.
                             Select Case lKind
                                 Case 1
                                     ' Change the refline to a dart leg
-                                    iContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
+                                    bContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
                                     sSymbolName = "DartLeg"
                                     Call ChangeRefLines(sSymbolName, lObjectID)
                                 Case 8
                                     ' Change the object to a dart leg
-                                    iContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
+                                    bContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
                                     sSymbolName = "DartLeg"
                                     Call ChangeRefLines(sSymbolName, lObjectID)
                                 Case Else
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                             End Select
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 7
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             Select Case lKind
                                 Case 1
                                     ' Change the refline to a grainline
-                                    iContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
+                                    bContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
                                     sSymbolName = "Grainline"
                                     Call ChangeRefLines(sSymbolName, lObjectID)
                                 Case Else
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                             End Select
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
 
                     Case 49
-                        iContinue = gActiveCAD.First(lObjectID)
-                        iContinue = gActiveCAD.FirstSelected(lObjectID)
-                        Do While iContinue = True
+                        bContinue = gActiveCAD.First(lObjectID)
+                        bContinue = gActiveCAD.FirstSelected(lObjectID)
+                        Do While bContinue = True
                             lKind = gActiveCAD.GetKind(lObjectID)
                             Select Case lKind
                                 Case 1
                                     ' Change the refline to a foldline
-                                    iContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
+                                    bContinue = gActiveCAD.GetPoint(lObjectID, 0, dpP0.X, dpP0.Y)
                                     sSymbolName = "FoldLine"
                                     Call ChangeRefLines(sSymbolName, lObjectID)
                                 Case Else
-                                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                                     bDeSelect = True
                             End Select
-                            iContinue = gActiveCAD.NextSelected(lObjectID)
+                            bContinue = gActiveCAD.NextSelected(lObjectID)
                         Loop
                 End Select
                 gActiveCAD.RedrawTool()
@@ -203,8 +203,8 @@ SkipGradeRef:
                 ' The type pass may have deselected every object, so the selection is checked
                 ' again.
                 If gActiveCAD.IsAnythingSelected = True Then
-                    iContinue = gActiveCAD.FirstSelected(lObjectID)
-                    Do While iContinue = True
+                    bContinue = gActiveCAD.FirstSelected(lObjectID)
+                    Do While bContinue = True
                         lKind = gActiveCAD.GetKind(lObjectID)
                         ' Kind 14 objects are changed through their symbol definitions.
                         ' ChangeSymbolProperties walks the whole selection itself and applies
@@ -217,15 +217,15 @@ SkipGradeRef:
                                 gActiveCAD.SetLineWidth(lObjectID, iCHWidth)
                             End If
                         End If
-                        iContinue = gActiveCAD.NextSelected(lObjectID)
+                        bContinue = gActiveCAD.NextSelected(lObjectID)
                     Loop
                 End If
             End If
 
             If bChangeStyle = True Then
                 If gActiveCAD.IsAnythingSelected = True Then
-                    iContinue = gActiveCAD.FirstSelected(lObjectID)
-                    Do While iContinue = True
+                    bContinue = gActiveCAD.FirstSelected(lObjectID)
+                    Do While bContinue = True
                         lKind = gActiveCAD.GetKind(lObjectID)
                         If lKind = 14 Then
                             ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
@@ -235,21 +235,21 @@ SkipGradeRef:
                                 gActiveCAD.SetLineType(lObjectID, iCHStyle)
                             End If
                         End If
-                        iContinue = gActiveCAD.NextSelected(lObjectID)
+                        bContinue = gActiveCAD.NextSelected(lObjectID)
                     Loop
                 End If
             End If
 
             If bChangeColor = True Then
-                iContinue = gActiveCAD.FirstSelected(lObjectID)
-                Do While iContinue = True
+                bContinue = gActiveCAD.FirstSelected(lObjectID)
+                Do While bContinue = True
                     lKind = gActiveCAD.GetKind(lObjectID)
                     If lKind = 14 Then
                         ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
                     Else
                         gActiveCAD.SetColor(lObjectID, iCHColor)
                     End If
-                    iContinue = gActiveCAD.NextSelected(lObjectID)
+                    bContinue = gActiveCAD.NextSelected(lObjectID)
                 Loop
             End If
 
@@ -276,22 +276,22 @@ SkipGradeRef:
     ''' </summary>
     Friend Sub ChangeSymbolProperties(ByVal iCHWidth As Integer, ByVal iCHStyle As Integer, ByVal iCHColor As Color, _
                                       ByVal bChangeColor As Boolean, ByVal bChangeWidth As Boolean, ByVal bChangeStyle As Boolean)
-        Dim iContinue As Boolean
+        Dim bContinue As Boolean
         Dim lObjectID As Long
-        Dim iResult As Boolean
+        Dim bResult As Boolean
         Dim sSymbolName As String
-        Dim iContinue2 As Boolean
+        Dim bContinueInSymbol As Boolean
         Dim lSelected As Long
 
         ' Symbols must be edited in the Symbol definition section
         Try
-            iContinue = gActiveCAD.FirstSelected(lSelected)
-            Do While iContinue = True
+            bContinue = gActiveCAD.FirstSelected(lSelected)
+            Do While bContinue = True
                 sSymbolName = gActiveCAD.GetSymbolName(lSelected)
-                iResult = gActiveCAD.SetDefSection(sSymbolName)
+                bResult = gActiveCAD.SetDefSection(sSymbolName)
                 ' Change all objects in the symbol
-                iContinue2 = gActiveCAD.First(lObjectID)
-                Do While iContinue2 = True
+                bContinueInSymbol = gActiveCAD.First(lObjectID)
+                Do While bContinueInSymbol = True
                     If bChangeColor = True Then
                         gActiveCAD.SetColor(lObjectID, iCHColor)
                     End If
@@ -301,12 +301,12 @@ SkipGradeRef:
                     If bChangeWidth = True Then
                         gActiveCAD.SetLineWidth(lObjectID, iCHWidth)
                     End If
-                    iContinue2 = gActiveCAD.Next(lObjectID)
+                    bContinueInSymbol = gActiveCAD.Next(lObjectID)
                 Loop
                 ' The entity section is restored before NextSelected, because the selection walk
                 ' began there.
-                iResult = gActiveCAD.SetEntitySection()
-                iContinue = gActiveCAD.NextSelected(lSelected)
+                bResult = gActiveCAD.SetEntitySection()
+                bContinue = gActiveCAD.NextSelected(lSelected)
             Loop
         Catch excep As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -665,22 +665,22 @@ CustomBox1:
     End Sub
 
     Friend Sub DeselectInvalidObjects()
-        Dim iContinue As Boolean
+        Dim bContinue As Boolean
         Dim lObjectID As Long = -1
         Dim lLayer As Long
         Dim bDeselect As Boolean
 
         Try
-            iContinue = gActiveCAD.First(lObjectID)
-            iContinue = gActiveCAD.FirstSelected(lObjectID)
-            Do While iContinue = True
+            bContinue = gActiveCAD.First(lObjectID)
+            bContinue = gActiveCAD.FirstSelected(lObjectID)
+            Do While bContinue = True
                 lLayer = gActiveCAD.GetLayer(lObjectID)
                 ' Only layer 14 objects stay selected, which matches the sew-line message below.
                 If lLayer <> 14 Then
-                    iContinue = gActiveCAD.SetSelected(lObjectID, False)
+                    bContinue = gActiveCAD.SetSelected(lObjectID, False)
                     bDeselect = True
                 End If
-                iContinue = gActiveCAD.NextSelected(lObjectID)
+                bContinue = gActiveCAD.NextSelected(lObjectID)
             Loop
             If bDeselect = True Then
                 sMsg = "Seam allowances can only be added to sew lines.  Some objects were deselected."
@@ -925,7 +925,7 @@ CustomBox1:
     End Sub
 
     Friend Sub TextChangeEvent()
-        Dim iContinue As Boolean
+        Dim bContinue As Boolean
         Dim lObject As Long = -1
         Dim lKind As Long
         Dim bChangeColor As Boolean
@@ -957,9 +957,9 @@ CustomBox1:
                 bChangeAngle = True
             End If
 
-            iContinue = gActiveCAD.First(lObject)
-            iContinue = gActiveCAD.FirstSelected(lObject)
-            Do While iContinue = True
+            bContinue = gActiveCAD.First(lObject)
+            bContinue = gActiveCAD.FirstSelected(lObject)
+            Do While bContinue = True
                 lKind = gActiveCAD.GetKind(lObject)
                 ' Only kind 7 objects are changed. Other kinds stay selected and untouched, and no
                 ' message is shown.
@@ -980,7 +980,7 @@ CustomBox1:
                     ' field was filled in.
                     gActiveCAD.SetLayer(lObject, 15)
                 End If
-                iContinue = gActiveCAD.NextSelected(lObject)
+                bContinue = gActiveCAD.NextSelected(lObject)
             Loop
 
             glToolID = 0
@@ -1022,28 +1022,28 @@ CustomBox1:
     ''' </summary>
     Friend Sub ChangeSymbolWidth(ByVal lCHWidth As Integer)
         Dim lObjectID As Long = -1
-        Dim iResult As Boolean
+        Dim bResult As Boolean
         Dim sSymbolName As String
-        Dim iContinue2 As Boolean
+        Dim bContinueInSymbol As Boolean
         Dim lSelected As Long = -1
-        Dim iContinue As Boolean
+        Dim bContinue As Boolean
 
         ' Symbols must be edited in the Symbol definition section
         Try
-            iContinue = gActiveCAD.FirstSelected(lSelected)
+            bContinue = gActiveCAD.FirstSelected(lSelected)
 
-            Do While iContinue = True
+            Do While bContinue = True
                 sSymbolName = gActiveCAD.GetSymbolName(lSelected)
-                iResult = gActiveCAD.SetDefSection(sSymbolName)
-                iContinue2 = gActiveCAD.First(lObjectID)
+                bResult = gActiveCAD.SetDefSection(sSymbolName)
+                bContinueInSymbol = gActiveCAD.First(lObjectID)
 
-                Do While iContinue2 = True
+                Do While bContinueInSymbol = True
                     gActiveCAD.SetLineWidth(lObjectID, lCHWidth)
-                    iContinue2 = gActiveCAD.Next(lObjectID)
+                    bContinueInSymbol = gActiveCAD.Next(lObjectID)
                 Loop
 
-                iResult = gActiveCAD.SetEntitySection()
-                iContinue = gActiveCAD.NextSelected(lSelected)
+                bResult = gActiveCAD.SetEntitySection()
+                bContinue = gActiveCAD.NextSelected(lSelected)
             Loop
 
         Catch excep As Exception
