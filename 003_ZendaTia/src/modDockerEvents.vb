@@ -421,8 +421,8 @@ CustomBox1:
     End Sub
 
     Friend Sub MitreEvent()
-        Dim dA0 As Double
-        Dim dA1 As Double
+        Dim dChamferDist1 As Double
+        Dim dChamferDist2 As Double
 
         Try
             If frmDocker.txtMT0.Text = vbNullString Then
@@ -439,12 +439,12 @@ CustomBox1:
                 Exit Sub
             End If
             ' Both distances are checked above, so neither reaches the chamfer tool empty.
-            dA0 = CDbl(frmDocker.txtMT0.Text) / udtGlobal.dUnits
-            dA1 = CDbl(frmDocker.txtMT1.Text) / udtGlobal.dUnits
+            dChamferDist1 = CDbl(frmDocker.txtMT0.Text) / udtGlobal.dUnits
+            dChamferDist2 = CDbl(frmDocker.txtMT1.Text) / udtGlobal.dUnits
 
             frmPatterns.lblCmd.Text = My.Resources.str831
-            gActiveCAD.SetChamferDist1(dA0)
-            gActiveCAD.SetChamferDist2(dA1)
+            gActiveCAD.SetChamferDist1(dChamferDist1)
+            gActiveCAD.SetChamferDist2(dChamferDist2)
             gActiveCAD.ChamferTool()
 
         Catch excep As Exception
@@ -480,8 +480,8 @@ CustomBox1:
 
     Friend Sub OffsetEvent()
         Dim dOffsetD As Double = 0
-        Dim lValue As Long = -1
-        Dim iCurrentState As Long = -1
+        Dim lToolID As Long = -1
+        Dim lToolState As Long = -1
 
         Try
             If frmDocker.txtOF.Text = vbNullString Then
@@ -497,8 +497,8 @@ CustomBox1:
             frmPatterns.lblCmd.Text = My.Resources.str901
             gActiveCAD.FixedDistOffsetTool(dOffsetD)
 
-            lValue = gActiveCAD.GetCurrentToolId
-            iCurrentState = gActiveCAD.GetCurrentToolState
+            lToolID = gActiveCAD.GetCurrentToolId
+            lToolState = gActiveCAD.GetCurrentToolState
 
         Catch excep As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -635,8 +635,8 @@ CustomBox1:
 
     Friend Sub SeamAllowanceEvent(ByVal bSeamMitre As Boolean)
         Dim dSeamAllowance As Double = 0
-        Dim lValue As Long = -1
-        Dim iCurrentState As Long = -1
+        Dim lToolID As Long = -1
+        Dim lToolState As Long = -1
 
         Try
             If frmDocker.txtSL.Text = vbNullString Then
@@ -651,8 +651,8 @@ CustomBox1:
             gActiveCAD.SetSeamAllowanceColor(colBoundary)
             gActiveCAD.CreateSeamAllowanceFromSelected(dSeamAllowance, bSeamMitre)
             gActiveCAD.RedrawTool()
-            lValue = gActiveCAD.GetCurrentToolId
-            iCurrentState = gActiveCAD.GetCurrentToolState
+            lToolID = gActiveCAD.GetCurrentToolId
+            lToolState = gActiveCAD.GetCurrentToolState
             gActiveCAD.DeSelectAll()
             Call CADMouseEvents.CloseDocker()
             frmPatterns.lblCmd.Text = vbNullString
@@ -694,7 +694,7 @@ CustomBox1:
     End Sub
 
     Friend Sub SegmentEvent()
-        Dim lSegments As Integer
+        Dim iSegments As Integer
 
         Try
             If frmDocker.txtSG.Text = vbNullString Then
@@ -702,8 +702,8 @@ CustomBox1:
                 GoTo CustomBox1
             End If
 
-            lSegments = CInt(frmDocker.txtSG.Text)
-            Call SegmentObjects(lSegments)
+            iSegments = CInt(frmDocker.txtSG.Text)
+            Call SegmentObjects(iSegments)
             Call CADMouseEvents.CloseDocker()
             frmPatterns.lblCmd.Text = vbNullString
 
