@@ -1138,7 +1138,7 @@ Friend Module modCommands
             Dim lID As Long = -1
             Dim lType As Long
             Dim Counter As Integer = 0
-            Dim p0 As Point2d, p1 As Point2d
+            Dim dpExtMin As Point2d, dpExtMax As Point2d
 
             bReturnVal = gActiveCAD.First(lID)
             gActiveCAD.DeSelectAll()
@@ -1146,10 +1146,10 @@ Friend Module modCommands
                 lType = gActiveCAD.GetKind(lID)
                 ' Only symbols (kind 14) are checked; other kinds skip to the next entity.
                 If lType <> 14 Then GoTo NextLine
-                gActiveCAD.GetEntityExtents(lID, p0.X, p0.Y, p1.X, p1.Y)
+                gActiveCAD.GetEntityExtents(lID, dpExtMin.X, dpExtMin.Y, dpExtMax.X, dpExtMax.Y)
                 ' A symbol is marked when both of its extent corners agree by absolute value, as
                 ' with a zero-size extent.
-                If Math.Abs(p0.X) = Math.Abs(p1.X) And Math.Abs(p0.Y) = Math.Abs(p1.Y) Then
+                If Math.Abs(dpExtMin.X) = Math.Abs(dpExtMax.X) And Math.Abs(dpExtMin.Y) = Math.Abs(dpExtMax.Y) Then
                     bReturnVal = gActiveCAD.SetSelected(lID, True)
                     Counter += 1
                 End If
@@ -1266,9 +1266,9 @@ NextLine:
         If gActiveCAD.GetLayerHasData(89) Then
 
             sMsg = "Delete the image?"
-            Dim iVal As Integer = CustomBox(sMsg, MsgBoxYesNo)
+            Dim iResponse As Integer = CustomBox(sMsg, MsgBoxYesNo)
 
-            If iVal = MsgYes Then 'yes was clicked
+            If iResponse = MsgYes Then 'yes was clicked
 
                 ' With the filter active, SelectAll picks only objects on layer 89.
                 bReturnVal = gActiveCAD.SetSelectionFilter(-1, 89, -1, -1, -1)
