@@ -43,7 +43,7 @@ Module modFileTools
                             glCurrUserTool = modEnumeratedTypes.Tool.OPEN
                             frmOpen.ShowDialog()
                         End If
-                    Case MsgCancel
+                    Case 3
                         glCurrUserTool = 0
                 End Select
             End If
