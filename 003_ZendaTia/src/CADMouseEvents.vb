@@ -34,30 +34,30 @@ Module CADMouseEvents
     ''' </summary>
     Friend Sub CADMouseDown(ByVal X As Double, ByVal Y As Double)
 
-        Dim gdpLeft As Point2d
-        Dim gdpRight As Point2d
-        Dim ptP As System.Drawing.Point
-        Dim ptD As Point2d
-        Dim ptE As Point2d
-        Dim bls As Boolean
+        Dim dpStart As Point2d
+        Dim dpEnd As Point2d
+        Dim ptFrame As System.Drawing.Point
+        Dim dpBoxMin As Point2d
+        Dim dpBoxMax As Point2d
+        Dim bResult As Boolean
         Dim bRet As Boolean
 
         ' This padding is added to the frame size when frmDocker is sized by hand below. Under
         ' Metropolis it grows by 40 in height and 25 in width, so a 200 by 300 frame gives 235 by
         ' 315, or 275 by 340.
-        Dim iAddPixelsDocker As Integer = 35
-        Dim iAddPixelsMouse As Integer = 15
+        Dim iAddPixels As Integer = 35
+        Dim iAddPixelsWidth As Integer = 15
         Select Case udtGlobal.SkinName
             Case "Metropolis"
-                iAddPixelsDocker += 40
-                iAddPixelsMouse += 25
+                iAddPixels += 40
+                iAddPixelsWidth += 25
             Case Else
 
         End Select
 
         ' Frames are placed 4 pixels in from the docker's top-left corner.
-        ptP.X = 4
-        ptP.Y = 4
+        ptFrame.X = 4
+        ptFrame.Y = 4
 
         ' glClickCount is the step counter for the active tool. Each click stores a point and
         ' advances it, and the closing click resets it (and usually glToolID) to 0 and leaves.
@@ -180,22 +180,22 @@ Module CADMouseEvents
                     If lKind = 1 Or lKind = 8 Then
                         ' The crossing box reaches one unit each side of the click. A click at
                         ' (10, 5) selects across (9, 4) to (11, 6).
-                        ptD.X = gdpP0.X - 1 : ptD.Y = gdpP0.Y - 1
-                        ptE.X = gdpP0.X + 1 : ptE.Y = gdpP0.Y + 1
-                        SelectCrossingBP(ptD, ptE)
+                        dpBoxMin.X = gdpP0.X - 1 : dpBoxMin.Y = gdpP0.Y - 1
+                        dpBoxMax.X = gdpP0.X + 1 : dpBoxMax.Y = gdpP0.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
 
                     End If
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         ' Each selected kind 1 or 8 entity is broken at the click point, and other
                         ' kinds in the selection are left alone.
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP0, gdpP0)
+                            bResult = BreakEntityBP(lEHandle, gdpP0, gdpP0)
                         End If
 
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
                     Loop
                     ' The selection made for breaking is dropped, so it does not carry into the
                     ' next step.
@@ -224,12 +224,12 @@ Module CADMouseEvents
                     ' This step sizes and shows the fraSE frame directly instead of going through
                     ' ShowDocker. Width padding here is 15 (40 under Metropolis), against
                     ' ShowDocker's 25 (40).
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
 
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
 
                     glClickCount = 4
 
@@ -270,7 +270,7 @@ Module CADMouseEvents
                 If glClickCount = 0 Then
                     gdpP0.X = X
                     gdpP0.Y = Y
-                    bls = gActiveCAD.FirstSelected(glEHandle0)
+                    bResult = gActiveCAD.FirstSelected(glEHandle0)
                     glClickCount = 1
                     frmPatterns.lblCmd.Text = My.Resources.str712
                     ShowDocker()
@@ -318,7 +318,7 @@ Module CADMouseEvents
                     ' is read and nothing is erased.
                     If lKind = 14 Then
                         sMsg = "Please ungroup selected objects before mirroring."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
 
                         glClickCount = 0
                         glToolID = 0
@@ -326,12 +326,12 @@ Module CADMouseEvents
                     Else
                         ' Both end points are read before the entity is erased, and they then
                         ' serve as the mirror line.
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 1, gdpRight)
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 1, dpEnd)
 
-                        bls = gActiveCAD.SetErased(glEHandle0, True)
+                        bResult = gActiveCAD.SetErased(glEHandle0, True)
 
-                        MirrorSelectedBP(gdpLeft, gdpRight, True)
+                        MirrorSelectedBP(dpStart, dpEnd, True)
 
                         glClickCount = 1
                         gActiveCAD.DeSelectAll()
@@ -349,7 +349,7 @@ Module CADMouseEvents
                 If glClickCount = 0 Then
                     gdpP0.X = X
                     gdpP0.Y = Y
-                    bls = gActiveCAD.FirstSelected(glEHandle0)
+                    bResult = gActiveCAD.FirstSelected(glEHandle0)
                     glClickCount = 1
                     frmPatterns.lblCmd.Text = My.Resources.str910
                     ShowDocker()
@@ -447,78 +447,78 @@ Module CADMouseEvents
                     ' points 0 and 2.
                     If lKind = 1 Then
 
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 1, gdpRight)
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 1, dpEnd)
                         ' Each end gets its own crossing box one unit to each side. Every kind 1
                         ' or 8 entity touching that box is broken at that end.
-                        ptD.X = gdpLeft.X - 1 : ptD.Y = gdpLeft.Y - 1
-                        ptE.X = gdpLeft.X + 1 : ptE.Y = gdpLeft.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpStart.X - 1 : dpBoxMin.Y = dpStart.Y - 1
+                        dpBoxMax.X = dpStart.X + 1 : dpBoxMax.Y = dpStart.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpLeft, gdpLeft)
+                                bResult = BreakEntityBP(lEHandle, dpStart, dpStart)
                             End If
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
-                        ptD.X = gdpRight.X - 1 : ptD.Y = gdpRight.Y - 1
-                        ptE.X = gdpRight.X + 1 : ptE.Y = gdpRight.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpEnd.X - 1 : dpBoxMin.Y = dpEnd.Y - 1
+                        dpBoxMax.X = dpEnd.X + 1 : dpBoxMax.Y = dpEnd.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpRight, gdpRight)
+                                bResult = BreakEntityBP(lEHandle, dpEnd, dpEnd)
                             End If
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
                     ElseIf lKind = 8 Then
 
-                        Call GetPointBP(glEHandle0, 0, gdpLeft)
-                        Call GetPointBP(glEHandle0, 2, gdpRight)
-                        ptD.X = gdpLeft.X - 1 : ptD.Y = gdpLeft.Y - 1
-                        ptE.X = gdpLeft.X + 1 : ptE.Y = gdpLeft.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        Call GetPointBP(glEHandle0, 0, dpStart)
+                        Call GetPointBP(glEHandle0, 2, dpEnd)
+                        dpBoxMin.X = dpStart.X - 1 : dpBoxMin.Y = dpStart.Y - 1
+                        dpBoxMax.X = dpStart.X + 1 : dpBoxMax.Y = dpStart.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpLeft, gdpLeft)
+                                bResult = BreakEntityBP(lEHandle, dpStart, dpStart)
                             End If
 
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
 
-                        ptD.X = gdpRight.X - 1 : ptD.Y = gdpRight.Y - 1
-                        ptE.X = gdpRight.X + 1 : ptE.Y = gdpRight.Y + 1
-                        SelectCrossingBP(ptD, ptE)
-                        bls = gActiveCAD.First(lEHandle)
-                        bls = gActiveCAD.FirstSelected(lEHandle)
-                        Do While bls
+                        dpBoxMin.X = dpEnd.X - 1 : dpBoxMin.Y = dpEnd.Y - 1
+                        dpBoxMax.X = dpEnd.X + 1 : dpBoxMax.Y = dpEnd.Y + 1
+                        SelectCrossingBP(dpBoxMin, dpBoxMax)
+                        bResult = gActiveCAD.First(lEHandle)
+                        bResult = gActiveCAD.FirstSelected(lEHandle)
+                        Do While bResult
                             lKind = gActiveCAD.GetKind(lEHandle)
                             If lKind = 1 Or lKind = 8 Then
-                                bls = BreakEntityBP(lEHandle, gdpRight, gdpRight)
+                                bResult = BreakEntityBP(lEHandle, dpEnd, dpEnd)
                             End If
 
 
-                            bls = gActiveCAD.NextSelected(lEHandle)
+                            bResult = gActiveCAD.NextSelected(lEHandle)
                         Loop
                     End If
                     ' Any other kind skips the breaking but still reaches the panel below.
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1251
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
                     frmDocker.Text = My.Resources.str11104
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
                     glClickCount = 1
                 ElseIf glClickCount = 1 Then
                     glClickCount = 0
@@ -536,17 +536,17 @@ Module CADMouseEvents
                     ' This box is 0.25 to each side, half a unit across, smaller than the two-unit
                     ' box the other split tools use. A click at (10, 5) selects across (9.75,
                     ' 4.75) to (10.25, 5.25).
-                    ptD.X = gdpP0.X - 0.25 : ptD.Y = gdpP0.Y - 0.25
-                    ptE.X = gdpP0.X + 0.25 : ptE.Y = gdpP0.Y + 0.25
-                    SelectCrossingBP(ptD, ptE)
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    dpBoxMin.X = gdpP0.X - 0.25 : dpBoxMin.Y = gdpP0.Y - 0.25
+                    dpBoxMax.X = gdpP0.X + 0.25 : dpBoxMax.Y = gdpP0.Y + 0.25
+                    SelectCrossingBP(dpBoxMin, dpBoxMax)
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP0, gdpP0)
+                            bResult = BreakEntityBP(lEHandle, gdpP0, gdpP0)
                         End If
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
 
                     Loop
 
@@ -561,28 +561,28 @@ Module CADMouseEvents
 
                     ' The second pick gets the same half-unit box, and entities are broken at that
                     ' point too before the panel opens.
-                    ptD.X = gdpP1.X - 0.25 : ptD.Y = gdpP1.Y - 0.25
-                    ptE.X = gdpP1.X + 0.25 : ptE.Y = gdpP1.Y + 0.25
-                    SelectCrossingBP(ptD, ptE)
-                    bls = gActiveCAD.First(lEHandle)
-                    bls = gActiveCAD.FirstSelected(lEHandle)
-                    Do While bls
+                    dpBoxMin.X = gdpP1.X - 0.25 : dpBoxMin.Y = gdpP1.Y - 0.25
+                    dpBoxMax.X = gdpP1.X + 0.25 : dpBoxMax.Y = gdpP1.Y + 0.25
+                    SelectCrossingBP(dpBoxMin, dpBoxMax)
+                    bResult = gActiveCAD.First(lEHandle)
+                    bResult = gActiveCAD.FirstSelected(lEHandle)
+                    Do While bResult
                         lKind = gActiveCAD.GetKind(lEHandle)
                         If lKind = 1 Or lKind = 8 Then
-                            bls = BreakEntityBP(lEHandle, gdpP1, gdpP1)
+                            bResult = BreakEntityBP(lEHandle, gdpP1, gdpP1)
                         End If
-                        bls = gActiveCAD.NextSelected(lEHandle)
+                        bResult = gActiveCAD.NextSelected(lEHandle)
 
                     Loop
                     gActiveCAD.DeSelectAll()
                     frmPatterns.lblCmd.Text = My.Resources.str1242
 
-                    CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSE, System.Windows.Forms.Control).Height + iAddPixelsDocker
-                    CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSE, System.Windows.Forms.Control).Width + iAddPixelsMouse
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Location = ptP
+                    frmDocker.Height = frmDocker.fraSE.Height + iAddPixels
+                    frmDocker.Width = frmDocker.fraSE.Width + iAddPixelsWidth
+                    frmDocker.fraSE.Location = ptFrame
                     frmDocker.Text = My.Resources.str11104
-                    CType(frmDocker.fraSE, System.Windows.Forms.Control).Visible = True
-                    CType(frmDocker, System.Windows.Forms.Control).Show()
+                    frmDocker.fraSE.Visible = True
+                    frmDocker.Show()
                     glClickCount = 2
                 ElseIf glClickCount = 2 Then
                     glClickCount = 0
@@ -627,7 +627,7 @@ Module CADMouseEvents
                         If Math.Round(gdpP0.X, 3) = Math.Round(gdpP1.X, 3) And Math.Round(gdpP0.Y, 3) = Math.Round(gdpP1.Y, 3) Then
                             GetPointBP(glEHandle0, 1, gdpP0)
                         End If
-                        bls = gActiveCAD.SetSelected(glEHandle0, True)
+                        bResult = gActiveCAD.SetSelected(glEHandle0, True)
                         TrueDart()
                     End If
                     glClickCount = 0
@@ -711,9 +711,9 @@ Module CADMouseEvents
             Case Else
 
         End Select
-        Dim ptP As System.Drawing.Point
-        ptP.X = 4
-        ptP.Y = 4
+        Dim ptFrame As System.Drawing.Point
+        ptFrame.X = 4
+        ptFrame.Y = 4
 
         ' All frames on the chosen form are hidden first, so only the tool's own frame stays
         ' visible.
@@ -765,250 +765,250 @@ Module CADMouseEvents
             ' Each case sizes the form to its frame, moves the frame to (4, 4) and makes it
             ' visible. A tool with no case here gets a form with every frame hidden.
             Case 2050
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraDC, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraDC.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraDC.Width + iAddPixelsWidth
+                frmDockerMS.fraDC.Location = ptFrame
+                frmDockerMS.fraDC.Visible = True
 
 
             Case 2130
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMA, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMA.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMA.Width + iAddPixelsWidth
+                frmDockerMS.fraMA.Location = ptFrame
+                frmDockerMS.fraMA.Visible = True
 
 
             Case 2136
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMS, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMS.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMS.Width + iAddPixelsWidth
+                frmDockerMS.fraMS.Location = ptFrame
+                frmDockerMS.fraMS.Visible = True
 
 
             Case 2138
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraMX, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraMX.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraMX.Width + iAddPixelsWidth
+                frmDockerMS.fraMX.Location = ptFrame
+                frmDockerMS.fraMX.Visible = True
 
 
             Case 2260
 
-                CType(frmDockerMS, System.Windows.Forms.Control).Height = CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerMS, System.Windows.Forms.Control).Width = CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerMS.fraUA, System.Windows.Forms.Control).Visible = True
+                frmDockerMS.Height = frmDockerMS.fraUA.Height + iAddPixels
+                frmDockerMS.Width = frmDockerMS.fraUA.Width + iAddPixelsWidth
+                frmDockerMS.fraUA.Location = ptFrame
+                frmDockerMS.fraUA.Visible = True
 
 
             Case 4004
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraBF, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraBF.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraBF.Width + iAddPixelsWidth
+                frmDockerOB.fraBF.Location = ptFrame
+                frmDockerOB.fraBF.Visible = True
 
             Case 2032
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraCH, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraCH.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraCH.Width + iAddPixelsWidth
+                frmDockerOB.fraCH.Location = ptFrame
+                frmDockerOB.fraCH.Visible = True
 
 
             Case 2164
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraOP, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraOP.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraOP.Width + iAddPixelsWidth
+                frmDockerOB.fraOP.Location = ptFrame
+                frmDockerOB.fraOP.Visible = True
 
 
             Case 2182
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraPS, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraPS.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraPS.Width + iAddPixelsWidth
+                frmDockerOB.fraPS.Location = ptFrame
+                frmDockerOB.fraPS.Visible = True
                 ' LoadSymbols runs after the frame is visible.
                 LoadSymbols()
 
             Case 1091
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraStyleTool, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraStyleTool.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraStyleTool.Width + iAddPixelsWidth
+                frmDockerOB.fraStyleTool.Location = ptFrame
+                frmDockerOB.fraStyleTool.Visible = True
 
             Case 2214
 
-                CType(frmDockerOB, System.Windows.Forms.Control).Height = CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDockerOB, System.Windows.Forms.Control).Width = CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDockerOB.fraSF, System.Windows.Forms.Control).Visible = True
+                frmDockerOB.Height = frmDockerOB.fraSF.Height + iAddPixels
+                frmDockerOB.Width = frmDockerOB.fraSF.Width + iAddPixelsWidth
+                frmDockerOB.fraSF.Location = ptFrame
+                frmDockerOB.fraSF.Visible = True
 
 
             Case 2035
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraCO, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraCO, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraCO, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraCO, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraCO.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraCO.Width + iAddPixelsWidth
+                frmDocker.fraCO.Location = ptFrame
+                frmDocker.fraCO.Visible = True
 
 
             Case 2053
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraDT, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraDT, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraDT, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraDT, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraDT.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraDT.Width + iAddPixelsWidth
+                frmDocker.fraDT.Location = ptFrame
+                frmDocker.fraDT.Visible = True
 
 
             Case 2082
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraFD, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraFD, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraFD, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraFD, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraFD.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraFD.Width + iAddPixelsWidth
+                frmDocker.fraFD.Location = ptFrame
+                frmDocker.fraFD.Visible = True
 
 
             Case 1062
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraFI, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraFI, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraFI, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraFI, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraFI.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraFI.Width + iAddPixelsWidth
+                frmDocker.fraFI.Location = ptFrame
+                frmDocker.fraFI.Visible = True
 
 
             Case 1063
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraGR, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraGR, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraGR, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraGR, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraGR.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraGR.Width + iAddPixelsWidth
+                frmDocker.fraGR.Location = ptFrame
+                frmDocker.fraGR.Visible = True
 
 
             Case 2121
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraLP, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraLP, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraLP, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraLP, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraLP.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraLP.Width + iAddPixelsWidth
+                frmDocker.fraLP.Location = ptFrame
+                frmDocker.fraLP.Visible = True
                 'place value in box
                 frmDocker.txtLP0.Text = gdPrevLocateDist
             Case 2131
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraMD, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraMD, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraMD, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraMD, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraMD.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraMD.Width + iAddPixelsWidth
+                frmDocker.fraMD.Location = ptFrame
+                frmDocker.fraMD.Visible = True
 
 
             Case 2137
 
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraMT, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraMT, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraMT, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraMT, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraMT.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraMT.Width + iAddPixelsWidth
+                frmDocker.fraMT.Location = ptFrame
+                frmDocker.fraMT.Visible = True
 
 
             Case 2160
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraOF, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraOF, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraOF, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraOF, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraOF.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraOF.Width + iAddPixelsWidth
+                frmDocker.fraOF.Location = ptFrame
+                frmDocker.fraOF.Visible = True
                 'place value in box
                 frmDocker.txtOF.Text = gdPrevOffsetDist
 
             Case 2190
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRA, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRA, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRA, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRA, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRA.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRA.Width + iAddPixelsWidth
+                frmDocker.fraRA.Location = ptFrame
+                frmDocker.fraRA.Visible = True
 
 
             Case 2041
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRC, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRC, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRC, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRC, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRC.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRC.Width + iAddPixelsWidth
+                frmDocker.fraRC.Location = ptFrame
+                frmDocker.fraRC.Visible = True
 
             Case 2195
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRN, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRN, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRN, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRN, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRN.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRN.Width + iAddPixelsWidth
+                frmDocker.fraRN.Location = ptFrame
+                frmDocker.fraRN.Visible = True
 
             Case 2198
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraRU, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraRU, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraRU, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraRU, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraRU.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraRU.Width + iAddPixelsWidth
+                frmDocker.fraRU.Location = ptFrame
+                frmDocker.fraRU.Visible = True
 
             Case 2215
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSG, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSG, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSG, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSG, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSG.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSG.Width + iAddPixelsWidth
+                frmDocker.fraSG.Location = ptFrame
+                frmDocker.fraSG.Visible = True
 
 
             Case 2218
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSK, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSK, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSK, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSK, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSK.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSK.Width + iAddPixelsWidth
+                frmDocker.fraSK.Location = ptFrame
+                frmDocker.fraSK.Visible = True
 
 
             Case 2219
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSL, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSL, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSL, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSL, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSL.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSL.Width + iAddPixelsWidth
+                frmDocker.fraSL.Location = ptFrame
+                frmDocker.fraSL.Visible = True
 
 
             Case 2223
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSS, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSS, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSS, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSS, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSS.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSS.Width + iAddPixelsWidth
+                frmDocker.fraSS.Location = ptFrame
+                frmDocker.fraSS.Visible = True
 
 
             Case 2226
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSV, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSV, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSV, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSV, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSV.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSV.Width + iAddPixelsWidth
+                frmDocker.fraSV.Location = ptFrame
+                frmDocker.fraSV.Visible = True
 
 
             Case 2230
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSQ, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSQ, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSQ, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSQ, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSQ.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSQ.Width + iAddPixelsWidth
+                frmDocker.fraSQ.Location = ptFrame
+                frmDocker.fraSQ.Visible = True
 
 
             Case 2229
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraSZ, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraSZ, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraSZ, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraSZ, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraSZ.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraSZ.Width + iAddPixelsWidth
+                frmDocker.fraSZ.Location = ptFrame
+                frmDocker.fraSZ.Visible = True
 
 
             Case 1048
 
-                CType(frmDocker, System.Windows.Forms.Control).Height = CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Height + iAddPixels
-                CType(frmDocker, System.Windows.Forms.Control).Width = CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Width + iAddPixelsWidth
-                CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Location = ptP
-                CType(frmDocker.fraTEChange, System.Windows.Forms.Control).Visible = True
+                frmDocker.Height = frmDocker.fraTEChange.Height + iAddPixels
+                frmDocker.Width = frmDocker.fraTEChange.Width + iAddPixelsWidth
+                frmDocker.fraTEChange.Location = ptFrame
+                frmDocker.fraTEChange.Visible = True
 
 
         End Select

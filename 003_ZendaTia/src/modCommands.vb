@@ -651,7 +651,7 @@ Friend Module modCommands
                     Dim lCount As Long = gActiveCAD.GetSelectionCount
                     If lCount < 2 Then
                         sMsg = "Please select two or more adjoining objects."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                         bResult = False
                     End If
 
@@ -1108,7 +1108,7 @@ Friend Module modCommands
                     If bReturnVal = True Then
                         ' The count is reported only if EraseSelected succeeded.
                         sMsg = Counter & " invalid objects erased."
-                        CustomBox(sMsg, 1)
+                        CustomBox(sMsg, MsgBoxOk)
                     End If
                 End If
                 gActiveCAD.DeSelectAll()
@@ -1116,7 +1116,7 @@ Friend Module modCommands
             Else
                 If glCurrUserTool = 1071 Then
                     sMsg = "No invalid objects were found."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 End If
             End If
 
@@ -1138,7 +1138,7 @@ Friend Module modCommands
             Dim lID As Long = -1
             Dim lType As Long
             Dim Counter As Integer = 0
-            Dim p0 As Point2d, p1 As Point2d
+            Dim dpExtMin As Point2d, dpExtMax As Point2d
 
             bReturnVal = gActiveCAD.First(lID)
             gActiveCAD.DeSelectAll()
@@ -1146,10 +1146,10 @@ Friend Module modCommands
                 lType = gActiveCAD.GetKind(lID)
                 ' Only symbols (kind 14) are checked; other kinds skip to the next entity.
                 If lType <> 14 Then GoTo NextLine
-                gActiveCAD.GetEntityExtents(lID, p0.X, p0.Y, p1.X, p1.Y)
+                gActiveCAD.GetEntityExtents(lID, dpExtMin.X, dpExtMin.Y, dpExtMax.X, dpExtMax.Y)
                 ' A symbol is marked when both of its extent corners agree by absolute value, as
                 ' with a zero-size extent.
-                If Math.Abs(p0.X) = Math.Abs(p1.X) And Math.Abs(p0.Y) = Math.Abs(p1.Y) Then
+                If Math.Abs(dpExtMin.X) = Math.Abs(dpExtMax.X) And Math.Abs(dpExtMin.Y) = Math.Abs(dpExtMax.Y) Then
                     bReturnVal = gActiveCAD.SetSelected(lID, True)
                     Counter += 1
                 End If
@@ -1163,7 +1163,7 @@ NextLine:
                     ' Unlike DeleteInvalidObjects, this message is shown whichever command called
                     ' it.
                     sMsg = Counter & " empty symbols were erased."
-                    CustomBox(sMsg, 1)
+                    CustomBox(sMsg, MsgBoxOk)
                 End If
                 gActiveCAD.PurgeErased()
                 gActiveCAD.DeSelectAll()
@@ -1266,9 +1266,9 @@ NextLine:
         If gActiveCAD.GetLayerHasData(89) Then
 
             sMsg = "Delete the image?"
-            Dim iVal As Integer = CustomBox(sMsg, 2)
+            Dim iResponse As Integer = CustomBox(sMsg, MsgBoxYesNo)
 
-            If iVal = 2 Then 'yes was clicked
+            If iResponse = MsgYes Then 'yes was clicked
 
                 ' With the filter active, SelectAll picks only objects on layer 89.
                 bReturnVal = gActiveCAD.SetSelectionFilter(-1, 89, -1, -1, -1)
