@@ -115,6 +115,7 @@ Module modHelp
                          "alt="""" " & _
                          "width=""" & CInt(bitMap.Width / dDIV) & """ " & _
                          "height=""" & CInt(bitMap.Height / dDIV) & """ /></div>" & vbNewLine
+            bitMap.Dispose()
 
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
