@@ -88,6 +88,7 @@ Module modUpgrade
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodInfo.GetCurrentMethod.Name
             Call GeneralError(sProcName, ex)
+            Throw
 
         End Try
     End Sub
