@@ -1229,6 +1229,10 @@ Module Settings
             Dim methodName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(methodName, ex)
 
+        Finally
+
+            newConnection.Close()
+
         End Try
 
     End Sub
