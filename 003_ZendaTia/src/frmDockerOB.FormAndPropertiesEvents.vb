@@ -109,11 +109,11 @@ Partial Public Class frmDockerOB
 
                 Case 2032 'Change Properties
                     Select Case udtObj.Width
-                        Case 0 : chbtnCHWidth0.Checked = True
-                        Case 1 : chbtnCHWidth1.Checked = True
-                        Case 2 : chbtnCHWidth2.Checked = True
-                        Case 3 : chbtnCHWidth3.Checked = True
-                        Case 4 : chbtnCHWidth4.Checked = True
+                        Case 0 : chbtnCHWidth0.Checked = True : iCHWidth = 0
+                        Case 1 : chbtnCHWidth1.Checked = True : iCHWidth = 1
+                        Case 2 : chbtnCHWidth2.Checked = True : iCHWidth = 2
+                        Case 3 : chbtnCHWidth3.Checked = True : iCHWidth = 3
+                        Case 4 : chbtnCHWidth4.Checked = True : iCHWidth = 4
                     End Select
                     cboCHStyle.Properties.Items.Add("_____________________________")
                     cboCHStyle.Properties.Items.Add(gActiveCAD.GetLineTypeDescription(18))
@@ -124,6 +124,7 @@ Partial Public Class frmDockerOB
                     cboCHStyle.Properties.Items.Add(gActiveCAD.GetLineTypeDescription(37))
                     cboCHStyle.Properties.Items.Add(gActiveCAD.GetLineTypeDescription(26))
                     cboCHStyle.SelectedIndex = GetLineStyle()
+                    iCHStyle = Constants.LineStyleArray(cboCHStyle.SelectedIndex)
                     cboCHColorEdit.Color = udtObj.Color
                     ' The layer comes from the object type rather than from a control on this
                     ' panel.
@@ -165,6 +166,7 @@ Partial Public Class frmDockerOB
             gActiveCAD.RedrawTool()
             gActiveCAD.SelectionTool()
             lblCmd.Text = String.Empty
+            CADMouseEvents.CloseDocker()
             Me.Dispose()
         End If
     End Sub
