@@ -394,7 +394,7 @@ Partial Public Class frmDockerOB
         If bIsLoading = True Then Exit Sub
 
         cb = DirectCast(sender, DevExpress.XtraEditors.CheckButton)
-        If cb IsNot Nothing Then
+        If cb IsNot Nothing AndAlso cb.Checked Then
             ' The button's Tag holds the width code. This handler runs on uncheck as well as
             ' check.
             udtSelFilter.Width = CInt(cb.Tag)
@@ -486,7 +486,7 @@ Partial Public Class frmDockerOB
 
         If bIsLoading = True Then Exit Sub
 
-        udtStyle.Name = cboSTStyles.SelectedText
+        udtStyle.Name = cboSTStyles.Text
         LoadPEStyleRecord()
         txtSTName.Text = udtStyle.Name
         cboStyleColor.Color = udtStyle.Color
@@ -520,7 +520,7 @@ Partial Public Class frmDockerOB
         TempColor = CType(Me.cboStyleColor.EditValue, System.Drawing.Color)
         ' White is refused. Assigning black raises this handler again, and that pass is what
         ' stores black in udtStyle.Color.
-        If TempColor = System.Drawing.Color.White Or (udtObj.Color.R = 255 And udtObj.Color.G = 255 And udtObj.Color.B = 255) Then
+        If TempColor = System.Drawing.Color.White Or (TempColor.R = 255 And TempColor.G = 255 And TempColor.B = 255) Then
             CustomBox("Please choose a color other than white.", MsgBoxOk)
             TempColor = System.Drawing.Color.Black
             cboStyleColor.EditValue = System.Drawing.Color.Black
@@ -548,7 +548,7 @@ Partial Public Class frmDockerOB
         If bIsLoading = True Then Exit Sub
 
         cb = DirectCast(sender, DevExpress.XtraEditors.CheckButton)
-        If cb IsNot Nothing Then
+        If cb IsNot Nothing AndAlso cb.Checked Then
             udtStyle.Width = CInt(cb.Tag)
         End If
 
@@ -556,8 +556,8 @@ Partial Public Class frmDockerOB
 
     Private Sub btnSTApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSTApply.Click
 
-        ' Only a completely empty box is refused. The name is trimmed after this check.
-        If txtSTName.Text = "" Then
+        ' A box that is empty or holds only spaces is refused. The name is trimmed after this check.
+        If Trim(txtSTName.Text) = "" Then
             sMsg = "Please enter or select a style name."
             TimedDialog(sMsg, 2000)
             Exit Sub
