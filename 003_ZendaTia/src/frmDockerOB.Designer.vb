@@ -894,7 +894,7 @@ Partial Class frmDockerOB
         Me.optYPDirection0.Properties.Appearance.Options.UseFont = True
         Me.optYPDirection0.Properties.Caption = "Vertical"
         Me.optYPDirection0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        Me.optYPDirection0.Properties.RadioGroupIndex = 1
+        Me.optYPDirection0.Properties.RadioGroupIndex = 2
         Me.optYPDirection0.Size = New System.Drawing.Size(83, 20)
         Me.optYPDirection0.TabIndex = 269
         Me.optYPDirection0.TabStop = False
@@ -943,7 +943,7 @@ Partial Class frmDockerOB
         Me.optYPDirection1.Properties.Appearance.Options.UseFont = True
         Me.optYPDirection1.Properties.Caption = "Horizontal"
         Me.optYPDirection1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        Me.optYPDirection1.Properties.RadioGroupIndex = 1
+        Me.optYPDirection1.Properties.RadioGroupIndex = 2
         Me.optYPDirection1.Size = New System.Drawing.Size(102, 20)
         Me.optYPDirection1.TabIndex = 270
         Me.optYPDirection1.TabStop = False
