@@ -173,6 +173,7 @@ Public Class frmHelp
     End Sub
 
     Private Sub tbSupport_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbSupport.ItemClick
+        gbShowHelp = False
         Me.Dispose()
         frmTechSupport.ShowDialog()
     End Sub
