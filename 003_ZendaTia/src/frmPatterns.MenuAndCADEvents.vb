@@ -18,11 +18,8 @@ Partial Class frmPatterns
 
             If gbShowHelp = True Then frmHelp.Dispose()
 
-            'Erases the temp undo las files from the undo folder
-            KillTempFiles()
-
-            ' Evaluation mode closes without a save prompt. The temp undo files were already
-            ' erased above, whatever the user chooses next.
+            ' Evaluation mode closes without a save prompt. The temp undo files are erased below
+            ' only when the close is not cancelled.
             If gbRetailMode = False Then
                 gbProgramClosing = True
             End If
@@ -48,6 +45,9 @@ Partial Class frmPatterns
                     End If
                 End If
             End If
+
+            'Erases the temp undo las files from the undo folder
+            If gbCancelExit = False Then KillTempFiles()
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -132,6 +132,7 @@ Partial Class frmPatterns
                     If gActiveCAD.GetLayerHasData(i) = True Then
                         gbSloperExists = True
                         gbShowSloper = True
+                        btnShowSloper.Enabled = True
                         btnShowSloper.Glyph = My.Resources.HideSloper
                         Exit For
                     Else
@@ -788,10 +789,10 @@ Partial Class frmPatterns
 
     Private Sub CAD1_ToolMeasureXYComplete(x As Double, y As Double) Handles CAD1.ToolMeasureXYComplete
         Try
-            ' The value is rounded to the decimal count of the current unit but is not multiplied
-            ' by dUnits, unlike the distance handler.
-            x = Math.Round(x, udtGlobal.RoundUnits)
-            y = Math.Round(y, udtGlobal.RoundUnits)
+            ' The value is multiplied by dUnits and rounded to the decimal count of the current
+            ' unit, like the distance handler.
+            x = Math.Round(x * udtGlobal.dUnits, udtGlobal.RoundUnits)
+            y = Math.Round(y * udtGlobal.dUnits, udtGlobal.RoundUnits)
             frmDockerMS.lblMSDist2.Text = x.ToString
             frmDockerMS.lblMSDist3.Text = y.ToString
         Catch ex As Exception
