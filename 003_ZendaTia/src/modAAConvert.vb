@@ -117,7 +117,12 @@ Module modAAConvert
 
                 bRet = gCAD.GetLayerHasData(iLayer)
                 If bRet = True Then
+                    bRet = gCAD.SetSelectionFilter(-1, iLayer, -1, -1, -1)
+                    gCAD.SetSelectionFilterActive(True)
+                    bRet = gCAD.SelectAll()
                     bRet = gCAD.EraseSelected()
+                    gCAD.ClearSelectionFilter()
+                    gCAD.SetSelectionFilterActive(False)
                     gCAD.PurgeErased()
                 End If
 
@@ -191,11 +196,18 @@ Module modAAConvert
 
             lNumLayers = 300
 
+            ' Only layers that held data before any copying are visited, so copies are not
+            ' copied again.
+            Dim bHadData(300) As Boolean
+            For iLayer = 100 To lNumLayers
+                bHadData(iLayer) = gCAD.GetLayerHasData(iLayer)
+            Next
+
             For iLayer = 100 To lNumLayers
 
                 bRet = gCAD.DeSelectAll
 
-                bCheck = gCAD.GetLayerHasData(iLayer)
+                bCheck = bHadData(iLayer)
 
                 If bCheck = True Then
 
@@ -244,11 +256,18 @@ Module modAAConvert
 
             lNumLayers = 300
 
+            ' Only layers that held data before any copying are visited, so copies are not
+            ' copied again.
+            Dim bHadData(300) As Boolean
+            For iLayer = 100 To lNumLayers
+                bHadData(iLayer) = gCAD.GetLayerHasData(iLayer)
+            Next
+
             For iLayer = 100 To lNumLayers
 
                 bRet = gCAD.DeSelectAll
 
-                bRet = gCAD.GetLayerHasData(iLayer)
+                bRet = bHadData(iLayer)
 
                 If bRet = True Then
 
