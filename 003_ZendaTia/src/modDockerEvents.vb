@@ -207,10 +207,9 @@ SkipGradeRef:
                     Do While bContinue = True
                         lKind = gActiveCAD.GetKind(lObjectID)
                         ' Kind 14 objects are changed through their symbol definitions.
-                        ' ChangeSymbolProperties walks the whole selection itself and applies
-                        ' every requested change at once, not only the width.
+                        ' Only the definition of the current symbol is changed, and only its width.
                         If lKind = 14 Then
-                            ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                            ChangeSymbolDefinition(lObjectID, iCHWidth, iCHStyle, iCHColor, False, True, False)
                         Else
                             ' A width of -1 leaves non-symbol objects as they are.
                             If iCHWidth <> -1 Then
@@ -228,7 +227,7 @@ SkipGradeRef:
                     Do While bContinue = True
                         lKind = gActiveCAD.GetKind(lObjectID)
                         If lKind = 14 Then
-                            ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                            ChangeSymbolDefinition(lObjectID, iCHWidth, iCHStyle, iCHColor, False, False, True)
                         Else
                             ' A style of -1 leaves non-symbol objects as they are.
                             If iCHStyle <> -1 Then
@@ -245,7 +244,7 @@ SkipGradeRef:
                 Do While bContinue = True
                     lKind = gActiveCAD.GetKind(lObjectID)
                     If lKind = 14 Then
-                        ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                        ChangeSymbolDefinition(lObjectID, iCHWidth, iCHStyle, iCHColor, True, False, False)
                     Else
                         gActiveCAD.SetColor(lObjectID, iCHColor)
                     End If
@@ -312,6 +311,34 @@ SkipGradeRef:
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, excep)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Applies the flagged changes to every object inside the definition of one symbol, then
+    ''' returns to the entity section at that symbol, so a walk over the selection goes on after it.
+    ''' </summary>
+    Private Sub ChangeSymbolDefinition(ByVal lSymbolID As Long, ByVal iCHWidth As Integer, ByVal iCHStyle As Integer, _
+                                       ByVal iCHColor As Color, ByVal bChangeColor As Boolean, _
+                                       ByVal bChangeWidth As Boolean, ByVal bChangeStyle As Boolean)
+        Dim lObjectID As Long
+        Dim bContinueInSymbol As Boolean
+
+        gActiveCAD.SetDefSection(gActiveCAD.GetSymbolName(lSymbolID))
+        bContinueInSymbol = gActiveCAD.First(lObjectID)
+        Do While bContinueInSymbol = True
+            If bChangeColor = True Then
+                gActiveCAD.SetColor(lObjectID, iCHColor)
+            End If
+            If bChangeStyle = True Then
+                gActiveCAD.SetLineType(lObjectID, iCHStyle)
+            End If
+            If bChangeWidth = True Then
+                gActiveCAD.SetLineWidth(lObjectID, iCHWidth)
+            End If
+            bContinueInSymbol = gActiveCAD.Next(lObjectID)
+        Loop
+        gActiveCAD.SetEntitySection()
+        gActiveCAD.SetCurrentEntity(lSymbolID)
     End Sub
 
     Friend Sub CopyObjectsEvent()
