@@ -37,6 +37,10 @@ Module modFileTools
                             SaveFileAs()
                         Else
                             bReturnVal = gActiveCAD.SaveLAS(udtGlobal.CurrPath & gsDrawingName)
+                            If bReturnVal = False Then
+                                glCurrUserTool = 0
+                                Exit Sub
+                            End If
                             ' A save discards the undo history and its temp files.
                             giUndoLevel = 0
                             KillTempFiles()
@@ -155,7 +159,11 @@ Module modFileTools
                         gActiveCAD.EnablePrintScale(True)
                         gActiveCAD.EnableTileSelect(True)
                         gActiveCAD.EnablePieceSelect(True)
-                        gActiveCAD.SetPrintReferenceMarkStyle(udtPrint.PrintMarkStyle)
+                        If udtPrint.PrintMarks Then
+                            gActiveCAD.SetPrintReferenceMarkStyle(udtPrint.PrintMarkStyle)
+                        Else
+                            gActiveCAD.SetPrintReferenceMarkStyle(-1)
+                        End If
                         gActiveCAD.PrintFile(sPrintFileName)
 
                     Case MsgNo
@@ -213,8 +221,8 @@ Module modFileTools
 
         Try
             ' Outside retail mode, exit proceeds without asking about unsaved work.
-            If gbRetailMode = False Then Application.Exit()
-            If gActiveCAD.IsDrawingEmpty = True Or gbDrawingHasChanged = False Then Application.Exit()
+            If gbRetailMode = False Then Application.Exit() : Exit Sub
+            If gActiveCAD.IsDrawingEmpty = True Or gbDrawingHasChanged = False Then Application.Exit() : Exit Sub
             sMsg = My.Resources.str11083
             ' 2 saves before exiting, 1 discards changes, and any other response cancels.
             iResponse = CustomBox(sMsg, MsgBoxYesNoCancel)
@@ -230,6 +238,12 @@ Module modFileTools
                         Dim bReturnVal As Boolean = gActiveCAD.SaveLAS(udtGlobal.CurrPath & gsDrawingName)
                         ' The change flag is cleared only when the save reports success.
                         If bReturnVal Then gbDrawingHasChanged = False
+                    End If
+                    If gbDrawingHasChanged Then
+                        gbCancelExit = True
+                        gbProgramClosing = False
+                        glCurrUserTool = 0
+                        Exit Sub
                     End If
                     Application.Exit()
                 Case MsgNo
@@ -420,7 +434,7 @@ Module modFileTools
 
             glCurrUserTool = 0
             frmPatterns.lblCmd.Text = String.Empty
-            gbDrawingHasChanged = False
+            If bReturn Then gbDrawingHasChanged = False
         Catch ex As Exception
             Dim sFunctionName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralError(sFunctionName, ex)
