@@ -162,7 +162,7 @@ Module modFunctionCalls
     End Sub
 
     ''' <summary>
-    ''' Exceptions are discarded without a report. dpReturn is left as the control left it, and
+    ''' Exceptions go to GeneralError. dpReturn is left as the control left it, and
     ''' callers cannot tell that a locate failed.
     ''' </summary>
     Friend Sub LocatePt(ByVal EHandle As Long, ByVal StartPt As Point2d, ByVal dDistance As Double, ByRef dpReturn As Point2d)
@@ -171,7 +171,8 @@ Module modFunctionCalls
         Try
             bReturn = gActiveCAD.LocatePointAlongAnEntity(EHandle, StartPt.X, StartPt.Y, dDistance, dpReturn.X, dpReturn.Y)
         Catch ex As Exception
-
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)    'Call TEngine Error Handling function
         End Try
 
     End Sub
@@ -185,7 +186,8 @@ Module modFunctionCalls
             lReturn = CADEngine.NET.CADControl.LocatePointAlongALine(StartPt.X, StartPt.Y, EndPoint.X, EndPoint.Y,
                                                                      StartPt.X, StartPt.Y, dDistance, dpReturn.X, dpReturn.Y)
         Catch ex As Exception
-
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)    'Call TEngine Error Handling function
         End Try
     End Sub
 
