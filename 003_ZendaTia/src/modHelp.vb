@@ -1890,6 +1890,7 @@ Module modHelp
 
         iWidth = bm.Width
         iHeight = bm.Height
+        bm.Dispose()
         ' dScale simplifies to width / 700, so any image wider than 700 pixels is shrunk to
         ' exactly 700 wide with its aspect ratio kept. Example: 1400 x 1000 gives dScale 2, so the
         ' image shows at 700 x 500. Images 700 wide or narrower stay at dScale 1 and are never
@@ -1943,6 +1944,7 @@ Module modHelp
 
         iWidth = bm.Width
         iHeight = bm.Height
+        bm.Dispose()
         ' dScale simplifies to width / 650. Example: 1300 x 900 gives dScale 2, so the image shows
         ' at 650 x 450. Images 650 wide or narrower are left at their own size.
         If iWidth > 650 Then dScale = (iWidth - 650) / 650 + 1
