@@ -38,7 +38,7 @@ Friend Module modLocateTools
 
             ' Ends the tool: the current tool id is kept as the previous one and the command
             ' prompt is cleared.
-            glPrevUserTool = glCurrUserTool
+            If glCurrUserTool <> cZero Then glPrevUserTool = glCurrUserTool
             glCurrUserTool = cZero
             frmPatterns.lblCmd.Text = sEmpty
         Catch ex As Exception
@@ -308,7 +308,7 @@ Friend Module modLocateTools
                     ' length. An equal distance stops here, at the entity's far end. For example,
                     ' lengths 4 and 6 with distance 7 skip the first entity, leaving dAcc = 3
                     ' along the second.
-                    If dAcc > dDistToEnd Then
+                    If dAcc > dDistToEnd And iLoop < iCount - 1 Then
                         ' The new start is whichever endpoint does not match the current start, so
                         ' entities may run in either direction along the chain.
                         If Math.Round((dpTemp1.X), 3) = Math.Round(dpT0.X, 3) And Math.Round(dpTemp1.Y, 3) = Math.Round(dpT0.Y, 3) Then
@@ -340,7 +340,7 @@ Friend Module modLocateTools
                     End If
 
                     dDistToEnd = dLength
-                    If dAcc > dDistToEnd Then
+                    If dAcc > dDistToEnd And iLoop > 0 Then
                         If Math.Round((dpTemp1.X), 3) = Math.Round(dpT0.X, 3) And Math.Round(dpTemp1.Y, 3) = Math.Round(dpT0.Y, 3) Then
                             dpT0.X = dpTemp2.X
                             dpT0.Y = dpTemp2.Y
