@@ -43,7 +43,7 @@ Module modSymbolTools
                     .lstSymbolFiles.SelectedIndex = j
                     sSymbol = .lstSymbolFiles.SelectedItem.ToString
                     'strip file extension off
-                    iLenString = InStr(1, sSymbol, ".")
+                    iLenString = InStrRev(sSymbol, ".")
                     iNumExt = iLenString - 1
                     sSymbol = Mid(sSymbol, 1, iNumExt)
                     ' File names are added after the fixed entries. A file whose stripped name
@@ -374,6 +374,7 @@ Module modSymbolTools
                     ReDim fileName(symDefTotal)
                     Dim defName_S As String
                     defName_S = .GetFirstSymbolDefName()
+                    CounterResult = 0
                     For j = 0 To symDefTotal - 1
                         ' Counts existing definitions whose name contains the picked text,
                         ' ignoring case, and appends that count to make the new name. With
@@ -584,7 +585,7 @@ Module modSymbolTools
                                     Call gActiveCAD.Last(long_count)
                                     ok = gActiveCAD.SetCurrentEntity(long_count)
                                     ok = gActiveCAD.SetSelected(long_count, True)
-                                    dpCenter.X = dpEnd.X + dSymOffset 'x only
+                                    dpCenter.X = dpCenter.X + (dSymLength + dSymOffset) 'x only
                                     dpEnd.X = dpEnd.X + (dSymLength + dSymOffset) 'x only
 
                             End Select
@@ -595,6 +596,7 @@ Module modSymbolTools
                     ReDim fileName(symDefTotal)
                     Dim defName_S As String
                     defName_S = gActiveCAD.GetFirstSymbolDefName()
+                    CounterResult = 0
                     For j = 0 To symDefTotal - 1
                         ' Vertical and horizontal buttonholes share one counter because both names
                         ' contain "Buttonhole". With "VButtonhole0" already defined, the next
@@ -773,12 +775,12 @@ Module modSymbolTools
                     If knd = 14 Then
 
                         more = gActiveCAD.GetSymScale(ent, dNewScale.X, dNewScale.Y)
-                        ' Only exactly -1 becomes 1. Any other X scale, such as 0.9 from
-                        ' ScaleSymbols, becomes -1, and Y is written back as it was read.
-                        If dNewScale.X = -1 Then
-                            dNewScale.X = 1
+                        ' The sign of the X scale is reversed and its size kept, so 0.9 from
+                        ' ScaleSymbols becomes -0.9, and Y is written back as it was read.
+                        If dNewScale.X < 0 Then
+                            dNewScale.X = Math.Abs(dNewScale.X)
                         Else
-                            dNewScale.X = -1
+                            dNewScale.X = -Math.Abs(dNewScale.X)
                         End If
 
                         Call SetSymbolScaleBP(ent, dNewScale)
@@ -816,12 +818,12 @@ Module modSymbolTools
                     If knd = 14 Then
 
                         more = gActiveCAD.GetSymScale(ent, dNewScale.X, dNewScale.Y)
-                        ' Only exactly -1 becomes 1. Any other Y scale becomes -1, and X is
+                        ' The sign of the Y scale is reversed and its size kept, and X is
                         ' written back as it was read.
-                        If dNewScale.Y = -1 Then
-                            dNewScale.Y = 1
+                        If dNewScale.Y < 0 Then
+                            dNewScale.Y = Math.Abs(dNewScale.Y)
                         Else
-                            dNewScale.Y = -1
+                            dNewScale.Y = -Math.Abs(dNewScale.Y)
                         End If
 
                         Call SetSymbolScaleBP(ent, dNewScale)
