@@ -152,7 +152,7 @@ Module PEHelp
         InsertHelpRow("<span class=""txt-dkbluebold"">CLICKING</span> is indicated when the program needs input but finding an exact point is not critical.", sBodyText)
         InsertHelpRow("<span class=""txt-dkgreenbold"">SNAPPING</span> is indicated when an exact location or point is required to execute the command correctly.", sBodyText)
         CreateBulletListRowHTML(sColSpan, sBodyText)
-        AppendBulletItemHTMLArrow(GetArrowColor(), "To <span class=""txt-dkbluebold""><span class=""txt-dkbluebold"">CLICK</span>, press down on the <span class=""txt-dkbluebold"">LEFT</span> mouse button and then, without dragging the mouse, let up the <span class=""txt-dkbluebold"">LEFT</span> mouse button.", sBodyText)
+        AppendBulletItemHTMLArrow(GetArrowColor(), "To <span class=""txt-dkbluebold"">CLICK</span>, press down on the <span class=""txt-dkbluebold"">LEFT</span> mouse button and then, without dragging the mouse, let up the <span class=""txt-dkbluebold"">LEFT</span> mouse button.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "To <span class=""txt-dkgreenbold"">SNAP</span>, move the cursor near the object or point and press down on the <span class=""txt-dkgreenbold"">RIGHT</span> mouse button and then let up the <span class=""txt-dkgreenbold"">RIGHT</span> mouse button.  The <span class=""txt-dkgreenbold"">RIGHT</span> mouse button has been programmed with the Snap to Nearest Point command.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "Watch the <span class=""txt-dkbluebold"">COMMAND LINE</span> for instructions on when to <span class=""txt-dkbluebold"">CLICK</span> and when to <span class=""txt-dkgreenbold"">SNAP</span>.", sBodyText)
         EndBulletListRowHTML(sBodyText)
@@ -221,6 +221,7 @@ Module PEHelp
         AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkbluebold"">ESCAPE KEY:</span> Press the <span class=""txt-dkbluebold"">ESCAPE</span> key to indicate completion of a task or to abort a command.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkbluebold"">DELETE KEY:</span> Select objects to be erased and press the <span class=""txt-dkbluebold"">DELETE</span> key to remove them from the drawing.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkbluebold"">ALT KEY:</span> To PAN the screen, press the <span class=""txt-dkbluebold"">ALT</span> key, <span class=""txt-dkbluebold"">CLICK</span> and hold the <span class=""txt-dkbluebold"">LEFT</span> mouse button down, and drag the mouse in the direction you wish to move the screen.  Press the <span class=""txt-dkbluebold"">ESCAPE</span> key to end Pan.", sBodyText)
+        EndBulletListRowHTML(sBodyText)
 
         sImageName = sImagePath & "concepts\" & "keyboard.png"
         PlaceArticleImageBelow(sBodyText, sImageName, "Special Keys")
@@ -245,7 +246,6 @@ Module PEHelp
         AppendBulletItemHTMLArrow(GetArrowColor(), "In addition, you can use the built in ""trap angle"" to draw orthogonal lines.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "As the cursor gets close to 0, 90,180, or 270 degrees, it will ""<span class=""txt-dkgreenbold"">SNAP</span>"" exactly horizontal or vertical.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "Release the <span class=""txt-dkbluebold"">CTRL</span> key to <span class=""txt-dkbluebold"">CLICK</span> to place a point or <span class=""txt-dkbluebold"">ENTER</span> a distance.", sBodyText)
-        EndBulletListRowHTML(sBodyText)
         EndBulletListRowHTML(sBodyText)
 
         sImageName = sImagePath & "concepts\" & "controlkey.png"
@@ -986,7 +986,7 @@ Module PEHelp
         ' each list give the fallback tools to use when objects do not break.
         InsertHelpRow("<span class=""txt-dkbluebold"">SLASH/PIVOT (SV)</span> is used in the creation of styles where one section of a pattern piece is rotated around a pivot point, such as for an A-line skirt. This tool assumes that the slash lines have been drawn prior to launching the tool.  Use the Intersect (IN) command to trim or extend the slash line to the lines being broken.", sBodyText)
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-        AppendNumberedListItemHTML("Choose <span class=""txt-dkbluebold"">SLASH/PIVOT (SP)</span>.", sBodyText)
+        AppendNumberedListItemHTML("Choose <span class=""txt-dkbluebold"">SLASH/PIVOT (SV)</span>.", sBodyText)
         AppendNumberedListItemHTML("<span class=""txt-dkgreenbold"">SNAP</span> to the pivot point.", sBodyText)
         AppendNumberedListItemHTML("<span class=""txt-dkgreenbold"">SNAP</span> to the other end of the pivot line.", sBodyText)
         AppendNumberedListItemHTML("Select the objects to pivot and press the Apply button. The Slash/Pivot box appears.", sBodyText)
