@@ -23,7 +23,8 @@ Public Class Photo
         isourcePhoto.SetResolution(96, 96)
 
         g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        g.DrawImage(tmpPhoto, 0, 0, newSize.Width, newSize.Height)
+        g.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        g.Dispose()
 
         Return tmpPhoto
 
