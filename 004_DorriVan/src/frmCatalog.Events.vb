@@ -385,8 +385,15 @@ Partial Public Class frmCatalog
             giGarmentType = GetGarmentTypeForWildStyles(sNavGroupName)
             ' Is the selection a nav bar group?
             If navRightClick.HitTest = DevExpress.XtraNavBar.NavBarHitTest.GroupCaption Then
-                ' Yes so expand the nav bar
-                ExpandNavBar()
+                ' Yes so expand the nav bar, keeping the clicked group's garment type; the catalog
+                ' page is generated once below
+                Dim bOpenWithStyle As Boolean = gbOpenWithStyle
+                gbOpenWithStyle = True
+                Try
+                    ExpandNavBar()
+                Finally
+                    gbOpenWithStyle = bOpenWithStyle
+                End Try
                 ' Generate the HTML Catalog
                 GenerateCatalogHTML()
                 ' Navigate to styles catalog HTML page
