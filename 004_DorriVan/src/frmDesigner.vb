@@ -370,7 +370,7 @@ Public Class frmDesigner
             gsPreviousNav = String.Empty
             giNavFlag = 0
 
-            navNext.Enabled = True
+            navNext.Enabled = (giGarmentType <> 9)
             navBack.Enabled = False
 
             '****************************************************
