@@ -238,7 +238,7 @@ Public Class frmHelp
 
     Dim iTabSelected As Integer
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
-        Dim iFit As Integer
+        Static iFit As Integer
         Try
             ' Every page change starts with printing and zoom disabled. Each branch turns back on
             ' only what its page supports, and printing follows gbRetailMode.
