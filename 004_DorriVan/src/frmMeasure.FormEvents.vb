@@ -108,7 +108,7 @@ Partial Public Class frmMeasure
     End Sub
 
     Private Sub TextBoxesLeave(ByVal sender As Object, ByVal e As EventArgs) Handles txtBWidth.Leave, txtBicep.Leave, txtCb.Leave,
-                                 txtChest.Leave, txtCrotchLength.Leave, txtHeight.Leave, txtHip.Leave, txtNeck.Leave, txtWaist.Leave
+                                 txtChest.Leave, txtCrotchLength.Leave, txtHeight.Leave, txtHip.Leave, txtNeck.Leave, txtWaist.Leave, txtWeight.Leave
         Dim iIndex As Integer, bEmpty As Boolean = False
 
         Try
@@ -130,7 +130,7 @@ Partial Public Class frmMeasure
     End Sub
 
     Private Sub TextBoxesChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtBWidth.TextChanged, txtBicep.TextChanged, txtCb.TextChanged,
-                                 txtChest.TextChanged, txtCrotchLength.TextChanged, txtHeight.TextChanged, txtHip.TextChanged, txtNeck.TextChanged, txtWaist.TextChanged
+                                 txtChest.TextChanged, txtCrotchLength.TextChanged, txtHeight.TextChanged, txtHip.TextChanged, txtNeck.TextChanged, txtWaist.TextChanged, txtWeight.TextChanged
         ' Changes mark the chart unsaved only in retail mode.
         If Not bIsLoading And gbRetailMode Then
             bChartSaved = False
