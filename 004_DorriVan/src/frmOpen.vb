@@ -127,7 +127,7 @@ Public Class frmOpen
         nodX.SelectedImageIndex = 6
 
         nodX = tvOpenFiles.Nodes.Add("Downloads")
-        nodX.Tag = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        nodX.Tag = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")
         nodX.ImageIndex = 2
         nodX.SelectedImageIndex = 2
 
@@ -322,12 +322,12 @@ Public Class frmOpen
 
 
         Try
-            ' If the folder cannot be read, GetFiles throws before the list is cleared, so the
+            ' The list is cleared first, so if the folder cannot be read and GetFiles throws, no
             ' files from the previous folder stay on screen.
+            lvwFiles.Items.Clear()
             Dim subdirectoryEntries As String() = System.IO.Directory.GetFiles(Path)
             Dim xLvItem As ListViewItem
 
-            lvwFiles.Items.Clear()
             sPathName = Path
 
             For Each subDirectory As String In subdirectoryEntries
@@ -497,6 +497,9 @@ Public Class frmOpen
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+            If Not Me.IsDisposed Then
+                Me.Show()
+            End If
         End Try
 
     End Sub
