@@ -247,7 +247,7 @@ Public Class frmSave
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Dim s As String = System.Reflection.MethodBase.GetCurrentMethod().Name()
-            Call GeneralErrorNoDialog(s, ex)
+            Call GeneralError(s, ex)
         Finally
             Me.Cursor = Cursors.Default
 
@@ -309,6 +309,7 @@ Public Class frmSave
             If chkFlip.Checked Then
                 FlipVerticalForPrint()
             End If
+            If chkSquare.Checked Then PrintRectangle()
         End If
     End Sub
 
