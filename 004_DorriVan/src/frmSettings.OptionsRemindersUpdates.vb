@@ -379,7 +379,7 @@ Partial Public Class frmSettings
         ElseIf e.Page Is tabAll.TabPages(1) Then ' Updates.
             btnSave.Enabled = False
             btnLock.Enabled = False
-            btnDownload.Enabled = True
+            btnDownload.Enabled = False
 
             lblProgram.Text = "PatternMaster " & udtGlobal.ProgramShortName
             lblPK1.Text = udtGlobal.LicenseID.ToString
