@@ -46,7 +46,6 @@ Partial Public Class frmSettings
 
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = (udtText.TextHeight * udtGlobal.dUnits).ToString
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 'If effectively new user set the default text sizes to .2" and .5 cm
                 Select Case udtGlobal.iUnits
@@ -93,7 +92,6 @@ Partial Public Class frmSettings
             'Set the text height
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = (udtText.TextHeight * udtGlobal.dUnits).ToString
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 'If effectively new user set the default text sizes to .2" and .5 cm
                 Select Case udtGlobal.iUnits
@@ -162,8 +160,8 @@ Partial Public Class frmSettings
         ' Cleared first so calling this again does not add duplicate entries.
         cboHeight.Properties.Items.Clear()
 
-        ' The centimetre list is 0.5, 1, 1.5, 2 and 2.5. The inch list holds 0.1 and 0.6, because
-        ' the next step past 0.6 would be 1.1.
+        ' The centimetre list is 0.5, 1, 1.5, 2 and 2.5. The inch list runs from 0.1 to 1 in steps
+        ' of 0.1.
         Select Case udtGlobal.iUnits
             Case 1
                 'centimeters
@@ -172,8 +170,8 @@ Partial Public Class frmSettings
                 Next dTemp
             Case Else
                 'inches
-                For dTemp As Double = 0.1 To 1 Step 0.5
-                    cboHeight.Properties.Items.Add(dTemp)
+                For dTemp As Double = 0.1 To 1 Step 0.1
+                    cboHeight.Properties.Items.Add(Math.Round(dTemp, 1))
                 Next dTemp
         End Select
 
