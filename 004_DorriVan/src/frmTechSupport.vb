@@ -65,8 +65,8 @@ Public Class frmTechSupport
         Dim sFullPath As String
         Dim sErrorFile As String = ""
         Dim sEmail As String
-        Dim eEmail As MailMessage
-        Dim sSmtp As SmtpClient
+        Dim eEmail As MailMessage = Nothing
+        Dim sSmtp As SmtpClient = Nothing
         Dim aAttachment As Attachment
 
         ' Lets pending UI messages finish before the blocking send.
@@ -105,7 +105,7 @@ Public Class frmTechSupport
         'Create a copy of error.txt file - named after the registered user
         sFullPath = gsSystemPath & "\error.txt"
         If System.IO.File.Exists(sFullPath) Then
-            sCheck = gsSystemPath & "\error_" & txtName.Text & ".txt"
+            sCheck = gsSystemPath & "\error_" & String.Join("_", txtName.Text.Split(IO.Path.GetInvalidFileNameChars())) & ".txt"
         End If
         ' sCheck stays empty when error.txt does not exist, so the delete, the copy and the
         ' attachment below are all skipped.
@@ -122,7 +122,7 @@ Public Class frmTechSupport
         'This is a record of the users modeling
         sFullPath = gsSystemPath & "\messages.txt"
         If System.IO.File.Exists(sFullPath) Then
-            sErrorFile = gsSystemPath & "\messages_" & txtName.Text & ".txt"
+            sErrorFile = gsSystemPath & "\messages_" & String.Join("_", txtName.Text.Split(IO.Path.GetInvalidFileNameChars())) & ".txt"
         End If
         If System.IO.File.Exists(sErrorFile) Then
             System.IO.File.Delete(sErrorFile)
@@ -152,10 +152,10 @@ Public Class frmTechSupport
                     sMsgBody = sMsgBody & "  Decimal Separator: Comma<br />"
                 End If
                 If sErrors.Length > 0 Then
-                    sMsgBody = sMsgBody & "  Error Messages: " & sErrors & "<br /><br />"
+                    sMsgBody = sMsgBody & "  Error Messages: " & System.Net.WebUtility.HtmlEncode(sErrors) & "<br /><br />"
                 End If
                 If sComments.Length > 0 Then
-                    sMsgBody = sMsgBody & "  Comments: " & sComments & "<br /><br />"
+                    sMsgBody = sMsgBody & "  Comments: " & System.Net.WebUtility.HtmlEncode(sComments) & "<br /><br />"
                 End If
                 sMsgBody = sMsgBody & "<div>&nbsp;</div>"
                 sMsgBody = sMsgBody & "<div>&nbsp;</div>"
@@ -188,6 +188,8 @@ Public Class frmTechSupport
                 CreateSupportEmail()
             Finally
                 Me.Cursor = Cursors.Default
+                If eEmail IsNot Nothing Then eEmail.Dispose()
+                If sSmtp IsNot Nothing Then sSmtp.Dispose()
                 ' Runs after the catch has called CreateSupportEmail, which still reads the text
                 ' boxes, so the form closes here whether sending worked or fell back to the text
                 ' file.
