@@ -209,6 +209,7 @@ Public Class frmWildStyles
 
                 If hitInfo.HitTest = DevExpress.XtraNavBar.NavBarHitTest.GroupCaption Then
                     ExpandNavBar()
+                    giGarmentType = GetGarmentTypeForWildStyles(sGroupName)
                     GenerateWildStylesHTML()
                     If File.Exists(gsWildStylesHTML) = True Then
                         webCatalog.Navigate(gsWildStylesHTML)
