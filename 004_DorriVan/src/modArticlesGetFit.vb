@@ -1210,7 +1210,7 @@ Module modArticlesGetFit
 
         Call modHTML.EndBulletListRowHTML(sBodyText)
 
-        sImageName = sImagePath & "articles\draftfitgarments\.png"
+        sImageName = sImageSubPath & "PhotosTop.png"
         Call PlaceArticleImageBelow(sBodyText, sImageName, "Fit Garment Photos")
 
 
@@ -1730,7 +1730,7 @@ Module modArticlesGetFit
 
         Call modHTML.EndBulletListRowHTML(sBodyText)
 
-        sImageName = sImagePath & "articles\draftfitgarments\.png"
+        sImageName = sImageSubPath & "PhotosPants.png"
         Call PlaceArticleImageBelow(sBodyText, sImageName, "Fit Garment Photos")
 
     End Sub
