@@ -699,7 +699,6 @@ Module modArticlesLearning
         InsertHelpRow(
             "Fit and Design settings are settings that will change how your patterns fit and your styles look.",
             sBodyText)
-        EndBulletListRowHTML(sBodyText)
         sImageName = sImagePath & "Terms\designfitsettings.png"
         PlaceArticleImageBelow(sBodyText, sImageName, "Fit and Design Settings")
         InsertHelpImageDivider(sBodyText)
