@@ -499,8 +499,8 @@ Module modCasualShirtStyles
 		ShoulderPt.Y = gdpBShldPt.Y
 
 		DrawBackShoulderLine(BTapeRef, ShoulderPt)
-		' NeckPt still holds the front neck point set by BikeShirtFront.
-		DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
+		' BTapeRef holds the back neck point.
+		DrawBackArmhole(BTapeRef, ShoulderPt, BArmDepth)
 		dpP1.X = BArmDepth.X - 0.5
 		dpP1.Y = 0
 		dpP2.X = BArmDepth.X + 0.25
