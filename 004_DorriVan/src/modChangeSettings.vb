@@ -177,6 +177,7 @@ Module modChangeSettings
                             For i = CInt(CDbl(udtMeas.Cb + udtSetting.HipDepth / 3) * udtGlobal.dUnits) To CInt(CDbl(udtMeas.Cb + gdSideseam) * udtGlobal.dUnits) Step 3
                                 cmbLength.Properties.Items.Add(i)
                             Next i
+                            cmbLength.Text = CInt((udtMeas.Cb + udtSetting.FinLength) * udtGlobal.dUnits).ToString
 
                     End Select
 
@@ -360,6 +361,10 @@ Module modChangeSettings
 
                 Case 3 'pointed
 
+                    ' This runs before the Text is set, so the box shows the width of 1
+                    ' that udtSetting.CollarWidth now holds.
+                    udtSetting.CollarWidth = 1
+
                     Select Case udtGlobal.iUnits
 
                         Case 0
@@ -380,10 +385,6 @@ Module modChangeSettings
                             cmbCollar.Text = Math.Round(udtSetting.CollarWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                     End Select
-
-                    ' This runs after the Text is set, so the box shows the width stored
-                    ' before this call, while udtSetting.CollarWidth becomes 1.
-                    udtSetting.CollarWidth = 1
 
                 Case Else
 
