@@ -293,7 +293,7 @@ Module modClassicGoredStyles
             UArmMid.X = ShoulderPt.X + 0.125
             UArmMid.Y = ShoulderPt.Y - 0.75
             ArmscyeTop.X = UArmMid.X + 0.25 - udtSetting.FChestWidth
-            ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel - udtSetting.Armdrop
+            ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel
 
             ' The lower armhole leaves ArmscyeTop downward, as in the peplum's armscye princess, so the
             ' side front's princess seam meets it at an angle and not along it.
@@ -516,6 +516,8 @@ Label20:
 
             AddArcBP(gdpMidFNeckPt, P0, WaistLeftDart)
 Label30:
+            ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
+            ArmscyeTop.Y = (udtMeas.Cf - Depth) / 2 + Depth + udtSetting.FChestLevel
             DrawFrontShoulderLine(NeckPt, ShoulderPt, MidShlth, MidShlth)
 
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth)
@@ -617,6 +619,9 @@ Label30:
             DrawFrontShoulderLine(NeckPt, ShoulderPt, MidShlth, MidShlth)
 
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth)
+
+            ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
+            ArmscyeTop.Y = (udtMeas.Cf - Depth) / 2 + Depth + udtSetting.FChestLevel
 
             ' This reuses P0 and P1 from the front panel. Only the final leg to the waist differs,
             ' going to the left dart point instead of the right.
