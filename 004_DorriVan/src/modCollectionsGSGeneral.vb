@@ -337,6 +337,10 @@ Module modCollectionsGSGeneral
 
                 sImageName = udtImagePath.GuideSheets & "COLLECTIONS\" & sCollection & "\Kaftan23.png"
 
+            Case Else
+
+                sImageName = String.Empty
+
         End Select
 
         ' Closed after the image Select because that Select can still add an item.
