@@ -271,7 +271,7 @@ Partial Module modCommonComboBoxes
                             For nIndex As Double = 2 To CInt(gdCrotchDepth) Step 0.25
                                 cmbHipDepth.Properties.Items.Add(nIndex)
                             Next
-                            cmbHipDepth.Text = Math.Round(udtSetting.HipDepth).ToString
+                            cmbHipDepth.Text = udtSetting.HipDepth.ToString
                         Case MeasureType.Inches
                             For nIndex As Double = 5 To CInt(gdCrotchDepth * udtGlobal.dUnits) Step 0.6
                                 cmbHipDepth.Properties.Items.Add(Math.Round(nIndex, udtGlobal.RoundUnits))
