@@ -569,7 +569,7 @@ Partial Module modCommonComboBoxes
                             cmbBeltWidth.Properties.Items.Add(kRef)
                             kRef = kRef + 0.6
                         Loop
-                        cmbBeltWidth.Text = CInt(udtSetting.BeltWidth * udtGlobal.dUnits).ToString
+                        cmbBeltWidth.Text = Math.Round(udtSetting.BeltWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                 End Select
             End If
 
