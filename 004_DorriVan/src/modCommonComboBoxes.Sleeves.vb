@@ -103,10 +103,9 @@ Sleeve_Hem_Cir:
                                 For SngVal = 5 To CDbl(CInt(udtMeas.Bicep + 10)) Step 0.5
                                     cmbSleeveHemCir.Properties.Items.Add(SngVal)
                                 Next
-                                ' Only here is the inch setting shown rounded to a whole number.
-                                ' Math.Round rounds halves to even, so 10.5 shows as 10 and 11.5
-                                ' as 12.
-                                cmbSleeveHemCir.Text = Math.Round(udtSetting.SleeveHemCir).ToString
+                                ' The inch setting is shown as stored, so a half-inch value such
+                                ' as 10.5 shows as 10.5.
+                                cmbSleeveHemCir.Text = udtSetting.SleeveHemCir.ToString
                             Case 1
                                 For SngVal = 13 To CDbl(CInt((udtMeas.Bicep + 10) * udtGlobal.dUnits)) Step 1.3
                                     cmbSleeveHemCir.Properties.Items.Add(Math.Round(SngVal, udtGlobal.RoundUnits))
