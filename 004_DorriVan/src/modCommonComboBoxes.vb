@@ -369,11 +369,10 @@ Module modCommonComboBoxes
 
                         Loop
 
-                        ' Unlike the other fields, this value is converted to Integer, which
-                        ' rounds to the nearest whole number (halves go to even). The preselected
-                        ' text is therefore never fractional.
-                        cmbCfLength.Text = CType(udtSetting.CfLength *
-                                                 udtGlobal.dUnits, Integer).ToString
+                        ' Like the other fields, this value is converted and rounded to
+                        ' RoundUnits places, so the preselected text keeps its fraction.
+                        cmbCfLength.Text = Math.Round(udtSetting.CfLength *
+                                                 udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                 End Select
             End If
@@ -491,9 +490,8 @@ Module modCommonComboBoxes
                                 cmbHipDepth.Properties.Items.Add(dIndex)
                             Next
 
-                            ' Math.Round with no digit count shows a whole number, rounding halves
-                            ' to even, so 7.5 shows 8 and 8.5 shows 8.
-                            cmbHipDepth.Text = Math.Round(udtSetting.HipDepth).ToString
+                            ' The saved hip depth is shown as stored, like the other inch fields.
+                            cmbHipDepth.Text = udtSetting.HipDepth.ToString
 
                         Case Is = giCENT
                             ' Both ends are in centimetres here: a fixed start of 5 and the crotch
