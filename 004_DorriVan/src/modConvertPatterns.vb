@@ -525,8 +525,8 @@ Module modConvertPatterns
                     gActiveCAD.GetEntityExtents(lHandle, PtP0.X, PtP0.Y, _
                      PtP1.X, PtP1.Y)
 
-                    If Math.Abs(PtP0.X) = Math.Abs(PtP1.X) And _
-                     Math.Abs(PtP0.Y) = Math.Abs(PtP1.Y) Then
+                    If Math.Abs(PtP0.X) = Math.Abs(PtP1.X) And PtP0.X >= PtP1.X And _
+                     Math.Abs(PtP0.Y) = Math.Abs(PtP1.Y) And PtP0.Y >= PtP1.Y Then
 
                         bSuccess = gActiveCAD.SetSelected(lHandle, True)
 
