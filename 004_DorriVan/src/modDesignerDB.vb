@@ -173,6 +173,8 @@ Module modDesignerDB
                     'Check if an image name is present
                     If Not IsDBNull(recData(sColumn & "Image")) Then
                         sImageFile = CStr(recData(sColumn & "Image"))
+                    Else
+                        sImageFile = ""
                     End If
 
                     Select Case giGarmentType
@@ -260,7 +262,7 @@ Module modDesignerDB
                     Select Case giGarmentType
                         Case 2, 4
                             'Change captions function
-                            ChangePleatCaptions(GalleryGrp, 1)
+                            ChangePleatCaptions(GalleryGrp, 5)
                             ChangePleatCaptions(GalleryGrp, 2)
                     End Select
                 Case "Yokes"
@@ -516,14 +518,14 @@ Module modDesignerDB
     ''' Only the first item carrying the tag is changed; duplicates after it are left alone.
     ''' </summary>
     Friend Sub SetGalleryItemSelected(ByVal GalleryGrp As DevExpress.XtraBars.Ribbon.GalleryItemGroup, ByVal iItemTag As Integer, ByVal bSelected As Boolean)
-        'Set the specified items visibility in a gallery group given its tag value
+        'Set the specified items checked state in a gallery group given its tag value
 
         Dim iItem As Integer
         Dim iLastIdx As Integer = GalleryGrp.Items.Count - 1
 
         For iItem = 0 To iLastIdx
             If CInt(GalleryGrp.Items(iItem).Tag) = iItemTag Then
-                GalleryGrp.Items(iItem).Visible = bSelected
+                GalleryGrp.Items(iItem).Checked = bSelected
                 Exit For
             End If
         Next
@@ -581,7 +583,9 @@ Module modDesignerDB
 
             If System.IO.File.Exists(sFilePath & sImageName) Then
                 With GalleryGrp.Items(iItemIdx)
+                    Dim imgOldImage As Image = .ImageOptions.Image
                     .ImageOptions.Image = imgListImage
+                    If imgOldImage IsNot Nothing Then imgOldImage.Dispose()
                 End With
             End If
         End If
