@@ -75,7 +75,7 @@ Module modErrorCodes
                     s = s & "Error: " & theError.Message & vbCrLf
 
                     If theError.InnerException IsNot Nothing Then
-                        s = s & "Error - Inner: " & theError.InnerException.Message
+                        s = s & "Error - Inner: " & theError.InnerException.Message & vbCrLf
                     End If
 
                     s = s & "Source: " & theError.Source & vbCrLf
@@ -193,19 +193,19 @@ Module modErrorCodes
 
         Dim s As String = ""
 
-        Select Case sError
+        Select Case sError.TrimEnd("."c).ToLowerInvariant()
             Case "parsing the query"
 
                 s = "An error was generated when trying to save this record.  Please remove all apostrophes and then press Save again."
                 s = s & "If you are still unable to save, please contact technical support."
 
-            Case "Attempted to divide by zero"
+            Case "attempted to divide by zero"
 
                 s = "The paper margins for your printer are set to 0.  Printer margins must be " & _
                     "0.25 inches (6 mm) on all sides.  If you are unable to change your printer margins, " & _
                     "try printing to PDF as described in our documentation."
 
-            Case "Input String was Not in a correct format"
+            Case "input string was not in a correct format"
 
                 If gbCommaSep Then
                     s = "The data you entered is not in a correct format.  Likely you entered a period " & _
