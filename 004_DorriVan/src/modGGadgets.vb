@@ -104,7 +104,7 @@ Module modGGadgets
         AppendNumberedListItemHTML("Stitch 1 Garment Bag Upper to the Garment Bag Front, taking care not to catch zipper in seam. Repeat with remaining Garment Bag Upper and the Garment Bag Back.", sBodyText)
         AppendNumberedListItemHTML("Hem 1 short end of each Garment Bag Top piece. Stitch remaining short end of Garment Bag Top to 1 short end of 1 Garment Bag Side. Repeat with remaining Garment Bag Top and Garment Bag Side pieces.", sBodyText)
         AppendNumberedListItemHTML("With rights sides together and raw edges even, stitch 1 completed Garment Bag Side/Top piece to the completed Garment Bag Front, beginning at bottom of Garment Bag. Repeat with remaining Garment Bag Side/Top piece. The Garment Bag Top pieces will just meet at the top of the Garment Bag Upper point.", sBodyText)
-        AppendNumberedListItemHTML("Stitch the Garment Bag Side/Top to the Garment Bag Back as in Step 6.", sBodyText)
+        AppendNumberedListItemHTML("Stitch the Garment Bag Side/Top to the Garment Bag Back as in Step 5.", sBodyText)
         AppendNumberedListItemHTML("Open zipper. With right sides together and Garment Bag Side sections extending on each side, stitch bottom of Garment Bag closed. Turn Garment Bag right sides out thru zipper.", sBodyText)
         AppendNumberedListItemHTML("If desired, make a loop of ribbon and stitch in place at top of Garment Bag.", sBodyText)
         AppendNumberedListItemHTML("If desired, tie short piece of ribbon to zipper pull.", sBodyText)
