@@ -347,11 +347,11 @@ Module modGSBras
                 EndNumberedListRowHTML(sBodyText)
                 ' With back style "Scoop" this gives "FOUNDATION\BackHooksScoopClosure.png".
                 sImageName = udtImagePath.GuideSheets + "FOUNDATION\BackHooks" & sBackStyle & "Closure.png"
+                PlaceImageWithCaptionAboveHTML(sImageName, String.Empty)
 
             Case Else
 
         End Select
-        PlaceImageWithCaptionAboveHTML(sImageName, String.Empty)
 
     End Sub
 
@@ -467,7 +467,7 @@ Module modGSBras
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the bra cups to the bra bands and bra center piece matching the marking symbols.", sBodyText)
             Case Else
                 Select Case sClosureType
-                    Case "Clasp"
+                    Case "Hooks"
                         AppendNumberedListItemHTML("With RIGHT sides together, stitch the bra cups to the bra bands.", sBodyText)
                         AppendNumberedListItemHTML("With RIGHT sides together, baste the front clasp assembly to the bra cups at center front.", sBodyText)
 
