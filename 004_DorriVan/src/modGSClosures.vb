@@ -707,7 +707,7 @@ Module modGSClosures
         'Determine where the zipper should be installed.
         'Determine which garment type was set.
         Select Case giGarmentType
-            Case enumPMType.gtPants, enumPMType.gtSkirt, gtPMB06
+            Case enumPMType.gtPants, enumPMType.gtClassicPants, enumPMType.gtSkirt, gtPMB06
                 If udtStyle.LClosure = enumClosures.Centered Then
                     'Sew the zipper opening using an invisible zipper in the center front seam.
                     sZipLoc = "center front"
@@ -1727,7 +1727,7 @@ Module modGSClosures
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         'Leave the left front pinned as it was done above.
 
-        AppendNumberedListItemHTML("On the LEFT front, clip in " & CStr(sStitch) & "&nbsp;" & udtGlobal.sUnitsAbr & " at the marked zipper location.  The RIGHT front will overlap the RIGHT front by " & SetUnitTextPositions("1/4", "0.6") & ".", sBodyText)
+        AppendNumberedListItemHTML("On the LEFT front, clip in " & CStr(sStitch) & "&nbsp;" & udtGlobal.sUnitsAbr & " at the marked zipper location.  The RIGHT front will overlap the LEFT front by " & SetUnitTextPositions("1/4", "0.6") & ".", sBodyText)
 
         ' &nbsp; keeps the number and the unit abbreviation together on one line in the HTML
         ' output.
@@ -1976,13 +1976,13 @@ Module modGSClosures
                 End Select
         End Select
 
-        ' Only Halter, Sundress and Strapped get an opening style. For every other style
+        ' Only Halter, Off Shoulder, Sundress and Strapped get an opening style. For every other style
         ' sOpenStyle stays empty and the picture is FO plus the style alone, e.g. FOClassic.png. A
-        ' Halter gives FOHalterStraightVee.png, a Strapped style gives FOStrappedScoop.png, and a
-        ' Sundress appends its front neckline text with the spaces removed.
+        ' Halter gives FOHalterStraightVee.png, a Strapped style gives FOStrappedScoop.png, and an
+        ' Off Shoulder or Sundress style appends its front neckline text with the spaces removed.
         Select Case sGarmentStyle
             Case "Halter" : sOpenStyle = "StraightVee"
-            Case "Off Shoulder", "Sundress" : sOpenStyle = Replace(udtStyleText.FNeckline, " ", String.Empty)
+            Case "OffShoulder", "Sundress" : sOpenStyle = Replace(udtStyleText.FNeckline, " ", String.Empty)
             Case "Strapped" : sOpenStyle = "Scoop"
             Case Else
         End Select
