@@ -53,7 +53,6 @@ Module modGSCollectionsNumToCut
 
             Case "Diamond Insets"
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 1 on fold", sBodyText)
-                AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 2", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front Inset: Cut 1", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Side Inset: Cut 2", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Back Inset: Cut 1", sBodyText)
@@ -115,7 +114,6 @@ Module modGSCollectionsNumToCut
 
             Case "Teardrop Insets"
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 1 on fold", sBodyText)
-                AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 2", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front Inset: Cut 1", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Side Inset: Cut 2", sBodyText)
 
@@ -219,14 +217,6 @@ Module modGSCollectionsNumToCut
                         Select Case udtStyleText.UStyle ' Lining Pattern
                             Case "Camisole"
                                 AppendBulletItemHTMLArrow(GetArrowColor(), "Side Back Lining: Cut 2 - Optional", sBodyText)
-                        End Select
-                End Select
-
-                Select Case udtStyleText.UStyle
-                    Case "Camisole"
-                        Select Case udtStyle.FDarts
-                            Case 100
-                                AppendNumberedListItemHTML("Side Back Lining: Cut 2 - Optional", sBodyText)
                         End Select
                 End Select
         End Select
@@ -1031,7 +1021,7 @@ Module modGSCollectionsNumToCut
         Select Case udtStyleText.UStyle
             ' The front-neckline test comes first, as in the dress collection. Open and straight
             ' necklines (19, 100) always give two fronts before the closure is checked.
-            Case "Sari Blouse Classic", "Anarkali",
+            Case "Sari Blouse Classic", "Sari Blouse Off Shoulder", "Anarkali",
                  "Sari Blouse Halter", "Sari Blouse Overlapped", "Sari Blouse Sundress", "Kaftan 1"
                 ' Front neckline with Side cut
                 Select Case udtStyle.FNeckline
@@ -1136,7 +1126,7 @@ Module modGSCollectionsNumToCut
 
         ' Back neckline with Side Cut
         Select Case udtStyleText.UStyle
-            Case "Sari Blouse Classic", "Sari Blouse Halter", "Sari Blouse Off Shoulder", "Sari Blouse Overlapped",
+            Case "Sari Blouse Classic", "Anarkali", "Sari Blouse Halter", "Sari Blouse Off Shoulder", "Sari Blouse Overlapped",
                  "Sari Blouse Sundress", "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center", "Kaftan 1"
                 ' A straight back neckline (100) always gives two backs. Otherwise the back
                 ' closure decides.
