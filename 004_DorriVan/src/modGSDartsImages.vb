@@ -163,7 +163,7 @@ Module modGSDartsImages
 
                 ' Both pictures come from the BandeauPrincessWaist name, one from the FRONT folder
                 ' and one from the BACK folder.
-                PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Back", "Back")
+                PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Front", "Back")
 
             Case "15th Kirtle"
                 sImageName1 = udtImagePath.GuideSheets & "DARTS\REINFORCE\Reinforce15thKirtle.png"
@@ -212,7 +212,7 @@ Module modGSDartsImages
                 sImageName1 = udtImagePath.GuideSheets & "DARTS\REINFORCE\Reinforce19thMidGown2.png"
                 sImageName2 = udtImagePath.GuideSheets & "DARTS\DRESS\FRONT\19thMidGown2.png"
 
-                PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Back", "Back")
+                PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Front", "Front")
 
             Case "19th Late Gown"
                 sImageName1 = udtImagePath.GuideSheets & "DARTS\REINFORCE\Reinforce19thLateGown.png"
