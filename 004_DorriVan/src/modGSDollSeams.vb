@@ -382,7 +382,7 @@ Module modGSDollSeams
                 PlaceImagesThreeWithCaptionHTML(sImageName1, sImageName2, sImageName3, "Front", "Back Placket", "Back Zipper")
             Case 3
                 sImageName1 = sFImagePath & "ZIP" & sFStyle & sFNeck & "CF.png"
-                sImageName2 = sFImagePath & "CP" & sBStyle & "CF.png"
+                sImageName2 = sFImagePath & "CP" & sFStyle & "CF.png"
                 sImageName3 = sBImagePath & "NC" & sBStyle & sBNeck & "CB.png"
                 PlaceImagesThreeWithCaptionHTML(sImageName1, sImageName2, sImageName3, "Front Zipper", "Front Placket", "Back")
             Case Else
@@ -812,7 +812,6 @@ Module modGSDollSeams
             Case Else
                 InsertStepLabelHTML("Sew Center Front Seam", sBodyText)
 
-                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                 ' LClosure 3 is a center front zipper; every other value writes a plain
                 ' crotch-point-to-waist seam.
                 Select Case udtStyle.LClosure
@@ -835,18 +834,19 @@ Module modGSDollSeams
                         AppendNumberedListItemHTML("With RIGHT sides together, pin the front together at center front seam, stitch along the seamline to the zipper marking, and then baste the seam line from the zipper marking to the waistline.", sBodyText)
                         AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve to the zipper marking and trim and clip the crotch curve.", sBodyText)
                         AppendNumberedListItemHTML("Press the center front seam open.", sBodyText)
+                        EndNumberedListRowHTML(sBodyText)
                     Case Else
+                        CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                         AppendNumberedListItemHTML("With RIGHT sides together, stitch the center front seam from the crotch point to the waistline.", sBodyText)
                         AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                         AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
                         AppendNumberedListItemHTML("Press the center front seam.", sBodyText)
+                        EndNumberedListRowHTML(sBodyText)
                 End Select
-                EndNumberedListRowHTML(sBodyText)
         End Select
 
         InsertStepLabelHTML("Sew Center Back Seam", sBodyText)
 
-        CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         ' The back section is always written. LClosure 6 is a center back zipper.
         Select Case udtStyle.LClosure
             Case 6 'Zipper
@@ -868,14 +868,16 @@ Module modGSDollSeams
                 AppendNumberedListItemHTML("With RIGHT sides together, pin the backs together at center back seam, stitch along the seamline to the zipper marking, and then baste the seam line from the zipper marking to the waistline.", sBodyText)
                 AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve to the zipper marking and trim and clip the crotch curve.", sBodyText)
                 AppendNumberedListItemHTML("Press the center back seam open.", sBodyText)
+                EndNumberedListRowHTML(sBodyText)
             Case Else
+                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the center back seam from the crotch point to the waistline.", sBodyText)
                 AppendNumberedListItemHTML("Stitch along the seamline from the crotch point to the waistline.", sBodyText)
                 AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
                 AppendNumberedListItemHTML("Press the center back seam.", sBodyText)
+                EndNumberedListRowHTML(sBodyText)
         End Select
-        EndNumberedListRowHTML(sBodyText)
 
 
         ' A "Fly Front" closure text also leads to the single back image, even when LClosure is
@@ -1278,7 +1280,7 @@ Module modGSDollSeams
         ' The placket style is the upper style name as a file-name fragment. "Bib Top" maps to
         ' "Straight" and any unlisted style maps to "Classic".
         Select Case udtStyleText.UStyle
-            Case "Bandeau", "Dolman", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "TieTop"
+            Case "Bandeau", "Dolman", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "Tie Top"
                 ' Spaces are removed so the name fits a file name. Example: "Strapless" gives
                 ' CLOSURES\CPStrapless.png.
                 sFrontPlacketStyle = Replace(udtStyleText.UStyle, " ", String.Empty)
