@@ -267,7 +267,6 @@ Module modGSDollsNumToCut
                 Select Case udtStyle.UClosure
                     Case 0
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 1 on fold", sBodyText)
-                        AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 2", sBodyText)
                     Case 1 To 3
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 2", sBodyText)
                 End Select
@@ -1228,7 +1227,6 @@ Module modGSDollsNumToCut
                     Case "Sarong", "Paper Bag", "Asymmetrical"
                     Case Else
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Waistband: Cut 1; Cut 1 interfacing", sBodyText)
-                        AppendBulletItemHTMLArrow(GetArrowColor(), "", sBodyText)
                 End Select
             Case 2
                 Select Case udtStyle.LClosure
@@ -1264,8 +1262,8 @@ Module modGSDollsNumToCut
         CreateBulletListRowHTML(sColSpan, sBodyText)
 
         Select Case udtStyle.SleeveStyle
-            ' Sleeve styles 13, 16 and 100 write no sleeve piece and leave iCut at 0.
-            Case 13, 16, 100
+            ' Sleeve styles 13 and 16 write no sleeve piece and leave iCut at 0.
+            Case 13, 16
 
             Case Else
                 ' One Shoulder has a single sleeve, so its counts are half the usual ones: 1
