@@ -275,7 +275,7 @@ Module modGSFitGarmentSteps
                             AppendNumberedListItemHTML("With RIGHT sides together, stitch the center front seam from the crotch point to the zipper marking and then baste the seam line from the zipper marking to the waistline.", sBodyText)
                             AppendNumberedListItemHTML("Press the front back seam open.", sBodyText)
                             EndNumberedListRowHTML(sBodyText)
-                            sImageName = udtImagePath.GuideSheets & "FITGARMENTS\" & "PantsCBZipper.png"
+                            sImageName = udtImagePath.GuideSheets & "FITGARMENTS\" & "PantsCFZipper.png"
                             PlaceImageWithCaptionAboveHTML(sImageName, String.Empty)
                         Else
                             CreateNumberedListRowHTML(True, sColSpan, sBodyText)
