@@ -517,6 +517,10 @@ Module modGSFitGarments
 						sImageName = udtImagePath.GuideSheets & "FITGARMENTS\FittingSkirt.png"
 				End Select
 
+			Case Else
+				' No picture exists for this style, so none is placed.
+				Exit Sub
+
 		End Select
 		' String.Empty passes no caption text with the picture.
 		PlaceImageWithCaptionAboveHTML(sImageName, String.Empty)
