@@ -173,7 +173,7 @@ Module modGSHats
         Call modHTML.AppendNumberedListItemHTML("With RIGHT SIDES together, stitch across the top of the hat, down the DiagonalClosure seam and the center back seam.", sBodyText)
         ' The first value is the inch text and the second the centimetre text, picked by the
         ' user's units. 5 in is 12.7 cm, shown rounded to 13.
-        Call modHTML.AppendNumberedListItemHTML("Turn the ' " & modUtilties.SetUnitTextPositions("5", "13") & " hem to the inside and topstitch in place.", sBodyText)
+        Call modHTML.AppendNumberedListItemHTML("Turn the " & modUtilties.SetUnitTextPositions("5", "13") & " hem to the inside and topstitch in place.", sBodyText)
         ' The ties are basted at this point, before the facing goes on. That is why the facing
         ' item later warns against catching the tie ends.
         Call modHTML.AppendNumberedListItemHTML("Baste one end of the tie end to the RIGHT side of the hat band at the marking circles matching raw edges.", sBodyText)
