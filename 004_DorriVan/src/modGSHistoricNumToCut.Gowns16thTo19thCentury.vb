@@ -249,7 +249,7 @@ Partial Module modGSHistoricNumToCut
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Front Sleeve: Cut 2", sBodyText)
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Back Sleeve: Cut 2", sBodyText)
                     Case "Winged"
-                        AppendBulletItemHTMLArrow(GetArrowColor(), "Sleeve Cut 2:", sBodyText)
+                        AppendBulletItemHTMLArrow(GetArrowColor(), "Sleeve: Cut 2", sBodyText)
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Winged Sleeve: Cut 2", sBodyText)
                 End Select
 
@@ -413,7 +413,7 @@ Partial Module modGSHistoricNumToCut
                     Case 100
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Collar: Cut 2; Cut 2 interfacing", sBodyText)
                     Case 4
-                        AppendBulletItemHTMLArrow(GetArrowColor(), "Collar: Cut 1 on fold; Cut 1 on fold", sBodyText)
+                        AppendBulletItemHTMLArrow(GetArrowColor(), "Collar: Cut 1 on fold; Cut 1 interfacing on fold", sBodyText)
                 End Select
 
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Sleeve Front: Cut 2", sBodyText)
