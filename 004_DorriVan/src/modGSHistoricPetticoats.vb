@@ -62,7 +62,7 @@ Friend Module modGSHistoricPetticoats
         ' below requires.
         AppendNumberedListItemHTML("On the other side of center back, the extra tape length will overlap.  Stop the top and bottom stitching about " & _
                                     SetUnitTextPositions("1 1/2", "4") & _
-                                    "from the center back seam line.", sBodyText)
+                                    " from the center back seam line.", sBodyText)
         ' The hem tape must wait, because it covers the hem allowance, which is folded up only
         ' after the center back seam is sewn.
         AppendNumberedListItemHTML("DO NOT stitch the tape for the bottom hem at this time.", sBodyText)
@@ -164,7 +164,7 @@ Friend Module modGSHistoricPetticoats
             " from the center back seam line and stitch the top and bottom of the tape only to the end of the tape.  Do not stitch the tape into the seam allowance.", sBodyText)
         AppendNumberedListItemHTML("On the other side of center back, the extra tape length will overlap.  Stop the top and bottom stitching about " & _
                             SetUnitTextPositions("1 1/2", "4") & _
-            "from the center back seam line.", sBodyText)
+            " from the center back seam line.", sBodyText)
         AppendNumberedListItemHTML("DO NOT stitch the tape for the bottom hem at this time.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
 
@@ -423,7 +423,7 @@ Friend Module modGSHistoricPetticoats
             " from the center back seam line and stitch the top and bottom of the tape only to the end of the tape.  Do not stitch the tape into the seam allowance.", sBodyText)
         AppendNumberedListItemHTML("On the other side of center back, the extra tape length will overlap.  Stop the top and bottom stitching about " & _
                             SetUnitTextPositions("1 1/2", "4") & _
-            "from the center back seam line.", sBodyText)
+            " from the center back seam line.", sBodyText)
         AppendNumberedListItemHTML("DO NOT stitch the tape for the bottom hem at this time.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
 
@@ -881,7 +881,7 @@ Friend Module modGSHistoricPetticoats
             " from the center back seam line and stitch the top and bottom of the tape only to the end of the tape.  Do not stitch the tape into the seam allowance.", sBodyText)
         AppendNumberedListItemHTML("On the other side of center back, the extra tape length will overlap.  Stop the top and bottom stitching about " & _
                             SetUnitTextPositions("1 1/2", "4") & _
-            "from the center back seam line.", sBodyText)
+            " from the center back seam line.", sBodyText)
         AppendNumberedListItemHTML("DO NOT stitch the tape for the bottom hem at this time.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
 
