@@ -226,7 +226,7 @@ Module modGSHistoricSeams
                         AppendNumberedListItemHTML("Stitch the shoulder seams from armhole edge to neck edge along the seamline.", sBodyText)
                         Select Case udtStyle.HemlineSweep
                             Case 3
-                                AppendNumberedListItemHTML("Stitch along the seamline from the markings to the sleeve hem.", sBodyText)
+                                AppendNumberedListItemHTML("Stitch along the seamline from the markings to the armhole.", sBodyText)
                                 AppendNumberedListItemHTML("Backstitch at the marking.", sBodyText)
                                 AppendNumberedListItemHTML("Apply desired seam finish and press seams.", sBodyText)
                                 AppendNumberedListItemHTML("DO NOT trim the seam allowance below the marking where the gore will be inserted.", sBodyText)
