@@ -342,7 +342,7 @@ Module modGSHistoricStyles
     Friend Sub HistoricSewMantua(ByRef sBodyText As String)
 
         giStepCounter += 1
-        sStepTitle = "Sew "
+        sStepTitle = "Sew Mantua"
         InsertImageDivider()
         InsertStepTitleHTML(sStepTitle, sBodyText)
 
