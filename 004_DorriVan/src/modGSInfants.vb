@@ -146,7 +146,7 @@ Module modGSInfants
     End Sub
     Friend Sub SewDiapers(ByRef sBodyText As String)
 
-        sStepTitle = "Sew "
+        sStepTitle = "Sew Diaper"
         giStepCounter += 1
 
         InsertImageDivider()
@@ -189,7 +189,7 @@ Module modGSInfants
     End Sub
     Friend Sub SewDisposalCover(ByRef sBodyText As String)
 
-        sStepTitle = "Sew "
+        sStepTitle = "Sew Disposal Cover"
         giStepCounter += 1
 
         InsertImageDivider()
