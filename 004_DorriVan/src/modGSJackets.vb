@@ -282,7 +282,7 @@ Friend Module modGSJackets
         InsertStepLabelHTML("Sew Jacket Panels", sBodyText)
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         AppendNumberedListItemHTML("With RIGHT sides together, stitch the front to the center front matching the marking symbols.", sBodyText)
-        AppendNumberedListItemHTML("With RIGHT sides together, stitch the center front to the side front matching the" &
+        AppendNumberedListItemHTML("With RIGHT sides together, stitch the center front to the side front matching the " &
                                    "marking symbols.", sBodyText)
         AppendNumberedListItemHTML("With RIGHT sides together, stitch the back to the side back matching marking symbols.", sBodyText)
         AppendNumberedListItemHTML("Trim the seam allowances and apply desired seam finish.", sBodyText)
@@ -619,7 +619,6 @@ Friend Module modGSJackets
         AppendNumberedListItemHTML("Stitch the cape front to the cape back at the shoulder seams.", sBodyText)
         AppendNumberedListItemHTML("Stitch the cape front to the cape back from the hemline to the filled circle marking on the sideseam.", sBodyText)
         AppendNumberedListItemHTML("Trim the seam allowances, apply desired seam finish and press the seams.", sBodyText)
-        AppendNumberedListItemHTML("Clean finish, serge or apply decorative stitches to the remaining sideseam raw edge.", sBodyText)
         AppendNumberedListItemHTML("Clean finish, serge or apply decorative stitches to the remaining sideseam raw edge.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
         sImageName = udtImagePath.GuideSheets & "JACKETS\SwingCape.png"
