@@ -117,12 +117,14 @@ Module modGSJumpsuits
                 End Select
 			End If
 			If sBClosure = "SNG" Then
-				Call InsertStepLabelHTML("Center Front Seam", sBodyText)
-				Call CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-				Call AppendNumberedListItemHTML("With RIGHT sides together, stitch along the center front seamline from the crotch point to the neckline.", sBodyText)
-				Call AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
-				Call AppendNumberedListItemHTML("Press the center front seam.", sBodyText)
-				Call EndNumberedListRowHTML(sBodyText)
+				If sFClosure <> "ZIP" And sFClosure <> "NC" Then
+					Call InsertStepLabelHTML("Center Front Seam", sBodyText)
+					Call CreateNumberedListRowHTML(True, sColSpan, sBodyText)
+					Call AppendNumberedListItemHTML("With RIGHT sides together, stitch along the center front seamline from the crotch point to the neckline.", sBodyText)
+					Call AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
+					Call AppendNumberedListItemHTML("Press the center front seam.", sBodyText)
+					Call EndNumberedListRowHTML(sBodyText)
+				End If
 				Call InsertStepLabelHTML("Center Back Seam", sBodyText)
 				Call CreateNumberedListRowHTML(True, sColSpan, sBodyText)
 				Call AppendNumberedListItemHTML("With RIGHT sides together, stitch the center back seam along the seamline from the crotch point to the button placket.", sBodyText)
@@ -225,7 +227,7 @@ Module modGSJumpsuits
 
                 Case 7
                     'just sew the right sideseams and insert the zipper before sewing the left sideseam
-                    Call InsertGSNoteHTML("Make the LEFT sideseam as described and insert the zipper prior to sewing the RIGHT sideseam.", sBodyText)
+                    Call InsertGSNoteHTML("Make the RIGHT sideseam as described and insert the zipper prior to sewing the LEFT sideseam.", sBodyText)
                     Select Case udtSetting.ZipperType
                         ' Type 2 stitches only the RIGHT sideseam and leaves the LEFT one open.
                         Case 2
