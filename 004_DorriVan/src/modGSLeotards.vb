@@ -137,7 +137,7 @@ Friend Module modGSLeotards
                 CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch center front seam along the seamline from the leg opening to the neckline.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
-                AppendNumberedListItemHTML("Press the center back seam.", sBodyText)
+                AppendNumberedListItemHTML("Press the center front seam.", sBodyText)
                 EndNumberedListRowHTML(sBodyText)
 
             End If
@@ -463,7 +463,7 @@ Friend Module modGSLeotards
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the shoulder seams and sideseams.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finish and press the seams.", sBodyText)
 
-            Case "One Shoulder"
+            Case "OneShoulder"
 
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the shoulder seam and sideseams.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finish and press the seams.", sBodyText)
