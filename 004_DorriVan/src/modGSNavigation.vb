@@ -1004,10 +1004,6 @@ Friend Module modGSNavigation
                                 End Select
 
                         End Select
-                        If modStructures.udtStyle.BeltLoops = True Then
-                            giArrayCounter += 1
-                            gsStepList(giArrayCounter) = "Sew Belt Loops"
-                        End If
                     Case 9  'Buckle Waist
                         giArrayCounter += 1
                         gsStepList(giArrayCounter) = "Sew Buckle Waistband"
