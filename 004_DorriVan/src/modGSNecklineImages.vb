@@ -735,7 +735,7 @@ Module modGSNecklineImages
             Call PlaceImagesThreeWithCaptionHTML(sImageName1, sImageName2, sImageName3, "Front", "Back")
             'Insert the finishing images
             sImageName = udtImagePath.GuideSheets & "NECKLINES\FRONT\" & sFClosure & "\" & sFClosure & sFStyle & "Finish.png"
-            Call PlaceImageWithCaptionAboveHTML(sImageName, "Back")
+            Call PlaceImageWithCaptionAboveHTML(sImageName, "Front")
 
         End If
 
@@ -774,7 +774,7 @@ Module modGSNecklineImages
 
         'Make the interior of front and back
         sImageName1 = udtImagePath.GuideSheets & "NECKLINES\INT\FRONT\" & sFClosure & "\" & sFClosure & sFNeck & sFHemShape & "INT.png"
-        sImageName2 = udtImagePath.GuideSheets & "NECKLINES\INT\FRONT\" & sFClosure & "\" & sBClosure & sBNeck & sBHemShape & "INT.png"
+        sImageName2 = udtImagePath.GuideSheets & "NECKLINES\INT\BACK\" & sBClosure & "\" & sBClosure & sBNeck & sBHemShape & "INT.png"
         Call PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2)
 
         'Insert the images for facing and understitching
@@ -1120,7 +1120,7 @@ Module modGSNecklineImages
 
         'Insert the images for facing
         sImageName1 = udtImagePath.GuideSheets & "NECKLINES\MAKE\FRONT\" & sFClosure & "\" & sFClosure & "Stitch" & sTemp & sFNeck & "Facing.png"
-        sImageName2 = udtImagePath.GuideSheets & "NECKLINES\MAKE\BACK\" & sBClosure & "Stitch" & sTemp & sBNeck & "Facing.png"
+        sImageName2 = udtImagePath.GuideSheets & "NECKLINES\MAKE\BACK\" & sBClosure & "\" & sBClosure & "Stitch" & sTemp & sBNeck & "Facing.png"
         ' The third make picture comes from the SNG side when there is one, with the back taking
         ' precedence; otherwise it comes from the front.
         If sFClosure = "SNG" Or sBClosure = "SNG" Then
@@ -1220,7 +1220,7 @@ Module modGSNecklineImages
             Call InsertImageDivider()
 
             'Insert the finishing images
-            sImageName = udtImagePath.GuideSheets & "NECKLINES\BACK\" & sBClosure & "\" & sBClosure & "Finish.png"
+            sImageName = udtImagePath.GuideSheets & "NECKLINES\BACK\" & sBClosure & "\" & sBClosure & sTemp & sBNeck & "Finish.png"
             Call PlaceImageWithCaptionAboveHTML(sImageName, "Back")
         Else
             'Insert the images for facing and understitching
