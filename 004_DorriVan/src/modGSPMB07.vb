@@ -295,7 +295,7 @@ Module modGSPMB07
         InsertStepLabelHTML("Back", sBodyText)
 
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-        AppendNumberedListItemHTML("With RIGHT SIDES together, stitch 5 to section 4.", sBodyText)
+        AppendNumberedListItemHTML("With RIGHT SIDES together, stitch section 5 to section 4.", sBodyText)
         AppendNumberedListItemHTML("Finish the seams as desired and press.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
 
@@ -342,7 +342,7 @@ Module modGSPMB07
         InsertStepLabelHTML("Front", sBodyText)
 
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-        AppendNumberedListItemHTML("With RIGHT SIDES together, stitch section 3 to section.", sBodyText)
+        AppendNumberedListItemHTML("With RIGHT SIDES together, stitch section 3 to section 2.", sBodyText)
         AppendNumberedListItemHTML("With RIGHT SIDES together, stitch section 2/3 to section 1.", sBodyText)
         ' The item text is conditional on how the pattern was cut; the list emits it for every
         ' garment of this style.
