@@ -129,12 +129,12 @@ Partial Module modGSPMBNumToCut
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 1", sBodyText)
 
             Case Else
-                ' Front neckline 100 gives a single front and skips the dart and closure checks.
-                ' Value 19 gives two fronts.
-                Select Case udtStyle.FNeckline
-                    Case 100 'Not Selected
+                ' Front neckline 100 gives a single front and skips the dart and closure checks,
+                ' except for Strapless. Value 19 gives two fronts.
+                Select Case True
+                    Case udtStyle.FNeckline = 100 AndAlso udtStyleText.UStyle <> "Strapless" 'Not Selected
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 1", sBodyText)
-                    Case 19
+                    Case udtStyle.FNeckline = 19
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 2", sBodyText)
 
                     Case Else
