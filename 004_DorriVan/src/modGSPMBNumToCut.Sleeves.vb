@@ -57,17 +57,13 @@ Partial Module modGSPMBNumToCut
           End Select
         End If
 
-        ' Styles 13, 16 and 100 print no sleeve pieces here. They open the list row only when a
-        ' cuff line will follow.
+        ' Styles 13, 16 and 100 print no sleeve pieces here. They still open the list row for the
+        ' cuff, gusset, placket and treatment lines that follow.
         Select Case udtStyle.SleeveStyle
 
           Case 13, 16, 100
 
-            If udtStyle.SleeveCuff > 0 Then
-
-              Call CreateBulletListRowHTML(sColSpan, sBodyText)
-
-            End If
+            Call CreateBulletListRowHTML(sColSpan, sBodyText)
 
           Case Else
 
@@ -89,7 +85,7 @@ Partial Module modGSPMBNumToCut
 
               Case 6, 7
 
-                Call AppendBulletItemHTMLArrow("green", .SleeveStyle & " Sleeve: Cut 4", sBodyText)
+                Call AppendBulletItemHTMLArrow("green", .SleeveStyle & " Sleeve: Cut " & Cnt, sBodyText)
 
               Case 9
 
@@ -98,13 +94,13 @@ Partial Module modGSPMBNumToCut
 
                 If udtStyle.Lining = 2 Then
 
-                  Call AppendBulletItemHTMLArrow("green", "Upper Sleeve: Cut 2 in lining", sBodyText)
+                  Call AppendBulletItemHTMLArrow("green", "Upper Sleeve: Cut " & Cnt & " in lining", sBodyText)
 
                 End If
 
                 If udtStyle.Lining = 2 Then
 
-                  Call AppendBulletItemHTMLArrow("green", "Under Sleeve: Cut 2 in lining", sBodyText)
+                  Call AppendBulletItemHTMLArrow("green", "Under Sleeve: Cut " & Cnt & " in lining", sBodyText)
 
                 End If
 
@@ -115,13 +111,13 @@ Partial Module modGSPMBNumToCut
 
                 If udtStyle.Lining = 2 Then
 
-                  Call AppendBulletItemHTMLArrow("green", "Front Sleeve: Cut 2 in lining", sBodyText)
+                  Call AppendBulletItemHTMLArrow("green", "Front Sleeve: Cut " & Cnt & " in lining", sBodyText)
 
                 End If
 
                 If udtStyle.Lining = 2 Then
 
-                  Call AppendBulletItemHTMLArrow("green", "Back Sleeve: Cut 2 in lining", sBodyText)
+                  Call AppendBulletItemHTMLArrow("green", "Back Sleeve: Cut " & Cnt & " in lining", sBodyText)
 
                 End If
 
