@@ -21,7 +21,7 @@ Partial Friend Module modGSPMBNumToCut
             Select Case udtStyle.CollarStyle
                 ' The detached-collar note is inserted before the bullet row opens, so it appears
                 ' above the list rather than as one of its items.
-                Case 100
+                Case 22
                     InsertGSNoteHTML("The " & udtStyleText.CollarStyle & " collar is a detached collar.", sBodyText)
             End Select
 
@@ -85,7 +85,7 @@ Partial Friend Module modGSPMBNumToCut
 
                 Case 7, 26        'Band Collar, Band Collar - 3pc - Patterns
                     If udtStyle.BClosure > 0 Then
-                        AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), udtStyleText.CollarStyle & " Collar: Cut 2; Cut 1", sBodyText)
+                        AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), udtStyleText.CollarStyle & " Collar: Cut 4; Cut 2 interfacing", sBodyText)
                         AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Collar Stand: Cut 4; Cut 2 interfacing", sBodyText)
                     Else
                         AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), udtStyleText.CollarStyle & " Collar: Cut 2 on fold; Cut 1 interfacing on fold", sBodyText)
@@ -151,6 +151,7 @@ Partial Friend Module modGSPMBNumToCut
             Select Case udtStyle.CollarStyle
                 Case 3, 7, 9, 10, 11, 18, 19, 20, 23, 25, 26, 100
                     'Nothing specific for these collar patterns
+                    EndBulletListRowHTML(sBodyText)
 
                 Case 4, 5, 6, 35
                     ' UClosure 1, 2, 3 and 14 give a front split at centre front, so two front
@@ -173,11 +174,13 @@ Partial Friend Module modGSPMBNumToCut
                         Case Else
                             AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Back " & sNeckArm & " Facing: Cut 1 on fold; Cut 1 interfacing on fold", sBodyText)
                     End Select
+                    EndBulletListRowHTML(sBodyText)
 
                 Case Else
                     Select Case udtStyle.UClosure
                         ' UClosure 4 or 5 lists no neck facings for these collars.
                         Case 4, 5
+                            EndBulletListRowHTML(sBodyText)
                         Case Else
                             Select Case udtStyle.UClosure
                                 Case 1, 2, 3, 14
