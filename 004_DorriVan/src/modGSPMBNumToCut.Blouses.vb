@@ -113,13 +113,13 @@ Partial Module modGSPMBNumToCut
                         Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Lining Back: Cut 2", sBodyText)
                 End Select
             Case Else
-                ' Neckline codes 100 and 19 fix the front count before darts or closure are
-                ' checked. A front-dart code of 100 then overrides closure. Only after both does
-                ' the front closure decide between one piece on the fold and two pieces.
-                Select Case udtStyle.FNeckline
-                    Case 100
+                ' Neckline codes 100 (except for Strapless) and 19 fix the front count before darts
+                ' or closure are checked. A front-dart code of 100 then overrides closure. Only after
+                ' both does the front closure decide between one piece on the fold and two pieces.
+                Select Case True
+                    Case udtStyle.FNeckline = 100 AndAlso udtStyleText.UStyle <> "Strapless"
                         Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Front:  Cut 1", sBodyText)
-                    Case 19
+                    Case udtStyle.FNeckline = 19
                         Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Front:  Cut 2", sBodyText)
                     Case Else
                         Select Case udtStyle.FDarts
