@@ -40,7 +40,7 @@ Partial Module modGSPMBNumToCut
                                 AppendBulletItemHTMLArrow(GetArrowColor, "Bra Bottom Lining: Cut 2", sBodyText)
                             Case Else
                                 AppendBulletItemHTMLArrow(GetArrowColor, "Front:  Cut 1 on fold", sBodyText)
-                                AppendBulletItemHTMLArrow(GetArrowColor, "Front Lining: Cut 2", sBodyText)
+                                AppendBulletItemHTMLArrow(GetArrowColor, "Front Lining: Cut 1 on fold", sBodyText)
                         End Select
                 End Select
                 Select Case udtStyle.BClosure
