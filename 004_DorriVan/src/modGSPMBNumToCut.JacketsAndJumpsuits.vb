@@ -82,13 +82,12 @@ Partial Module modGSPMBNumToCut
             Case "Trench Coat"
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 2", sBodyText)
                 ' A BClosure from 1 to 5 gives a back in two halves. Any other value, including 0,
-                ' cuts the back on the fold, and only then is the lining back listed here.
+                ' cuts the back on the fold.
                 Select Case udtStyle.BClosure
                     Case 1 To 5
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 2", sBodyText)
                     Case Else
                         AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 1 on fold", sBodyText)
-                        If udtStyle.Lining = 2 Then AppendBulletItemHTMLArrow(GetArrowColor(), "Lining Back: Cut 2", sBodyText)
                 End Select
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Epaulettes: Cut 4", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Belt: Cut 1 on fold", sBodyText)
@@ -98,7 +97,6 @@ Partial Module modGSPMBNumToCut
                 If udtStyle.SleeveCuff = 0 Then AppendBulletItemHTMLArrow(GetArrowColor(), "Sleeve Straps: Cut 2", sBodyText)
                 If udtStyle.Lining = 2 Then
                     AppendBulletItemHTMLArrow(GetArrowColor(), "Lining Front: Cut 2", sBodyText)
-                    AppendBulletItemHTMLArrow(GetArrowColor(), "Lining Side Panel: Cut 2", sBodyText)
                     AppendBulletItemHTMLArrow(GetArrowColor(), "Lining Back: Cut 2", sBodyText)
                 End If
             Case "Peplum"
