@@ -240,9 +240,9 @@ Partial Module modGSPMBNumToCut
                         bElastic = False
                 End Select
         End Select
-        ' The elastic line sits inside this block, so elastic is listed only when iFNotions is
-        ' above 0.
-        If iFNotions > 0 Then
+        ' The elastic line sits inside this block, so the block also opens when elastic is
+        ' needed, even if iFNotions is 0.
+        If iFNotions > 0 OrElse bElastic Then
             Call InsertImageDivider()
             Call InsertGSHeadingHTML("Notions", sBodyText)
             Call CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -267,7 +267,7 @@ Partial Module modGSPMBNumToCut
                         If iCenterBack <> 0 Then
                             Call AppendBulletItemHTMLArrow("gold", "Front Zipper Length:  " & CStr(iCenterBack) & " " & udtGlobal.sUnits.ToLower & String.Empty, sBodyText)
                         End If
-                        If iBHipZip <> 0 Then
+                        If iBHipZip <> 0 AndAlso iBNotions = 0 Then
                             Call AppendBulletItemHTMLArrow("gold", "Back Zipper Length:  " & CStr(iBHipZip) & " " & udtGlobal.sUnits.ToLower & String.Empty, sBodyText)
                         End If
                     End If
