@@ -105,10 +105,10 @@ DressSkirtYoke:
 
             End Select
 
-            ' In this branch only BClosure 1 gives two back pieces. Values 2 to 5 fall into the
-            ' on-fold case here, unlike the other back checks.
+            ' In this branch BClosure 1 to 5 gives two back pieces, the same as the other back
+            ' checks.
             Select Case udtStyle.BClosure
-               Case 1
+               Case 1, 2, 3, 4, 5
                   AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style " & udtStyleText.LYoke & " Back: Cut 2", sBodyText)
 
                Case Else
