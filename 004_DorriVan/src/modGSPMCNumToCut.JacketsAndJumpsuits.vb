@@ -243,6 +243,7 @@ Partial Module modGSPMCNumToCut
     Friend Sub GetPMCJumpsuitsNumToCut(ByRef sBodyText As String)
         Dim sFrontSighline As String
         Dim sBackSighline As String
+        Dim bPants As Boolean
 
         CreateBulletListRowHTML(sColSpan, sBodyText)
 
@@ -337,18 +338,19 @@ Partial Module modGSPMCNumToCut
         End Select
 
         Select Case udtStyleText.UStyle
-            Case Is = "Leotard"
+            Case Is = "Leotard", "Skirted Leotard"
 
             Case Is = "Skirted Letorad"
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Skirt: Cut 2", sBodyText)
 
             Case Else
                 ' A ULength of zero means no lower length, so no pants pieces are listed.
-                If udtStyle.ULength <> 0 Then GetPMCJumpsuitPantsNumToCut(sBodyText)
+                bPants = (udtStyle.ULength <> 0)
 
         End Select
 
         EndBulletListRowHTML(sBodyText)
+        If bPants Then GetPMCJumpsuitPantsNumToCut(sBodyText)
         GetSleevesNumToCut(sBodyText)
         GetCollarsNumToCut(sBodyText)
         GetPocketsNumToCut(sBodyText)
