@@ -201,7 +201,7 @@ Partial Module modGSPMCNumToCut
                             Case "Sarong", "Paper Bag"
                                 iStretchLength = 0
                             Case Else
-                                iZipLength = CInt(CInt(udtSetting.HipDepth - udtSetting.CfDrop) * udtGlobal.dUnits)
+                                iZipLength = CInt(CInt(udtSetting.HipDepth - udtSetting.CbDrop) * udtGlobal.dUnits)
                                 iStretchLength = 1
                         End Select
                     Case Else
