@@ -701,8 +701,8 @@ Module modGSPMKNumToCut
                             Call AppendBulletItemHTMLArrow(GetArrowColor(), "Side Front: Cut 2", sBodyText)
                     End Select
                     If udtStyle.FYoke Then
-                        Select Case udtStyle.BClosure
-                            Case 0, 1
+                        Select Case udtStyle.UClosure
+                            Case 0, 7
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Front: Cut 1 on fold", sBodyText)
                             Case Else
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Front: Cut 2", sBodyText)
@@ -829,8 +829,8 @@ Module modGSPMKNumToCut
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Front: Cut 2", sBodyText)
                                 End Select
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Side Front: Cut 2", sBodyText)
-                                Select Case udtStyle.UClosure
-                                    Case 6
+                                Select Case udtStyle.BClosure
+                                    Case 1
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Back: Cut 2", sBodyText)
                                     Case Else
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Back: Cut 1 on fold", sBodyText)
