@@ -115,11 +115,10 @@ Module modGSPMTNumToCut
 			' the front result.
 			Select Case udtStyle.BClosure
 			Case 1 'Center Back
-				' The inner CInt rounds the length below the back neck before hip depth is added,
-				' and the outer CInt rounds again after unit conversion. VB's CInt rounds halves
-				' to even: Cb 16.6 minus BNeckDepth 0.1 gives 16.5, which becomes 16. Adding
-				' HipDepth 8 with dUnits 1 then gives 24.
-				iBZipperLength = CInt((CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth) * udtGlobal.dUnits)
+				' The back zipper covers the Cb length below BNeckDepth plus hip depth, rounded
+				' once after unit conversion. VB's CInt rounds halves to even: Cb 16.6,
+				' BNeckDepth 0.1 and HipDepth 8 with dUnits 1 give 24.5, which becomes 24.
+				iBZipperLength = CInt((udtMeas.Cb - udtSetting.BNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits)
 				iNotions = 1
 			Case 3
 				iNotions = 2
@@ -397,7 +396,7 @@ Module modGSPMTNumToCut
 			End If 
 			
 			' BDarts 8 is the vent back, whose pieces below replace the plain back piece.
-			If udtStyle.BDarts <> 8 Then
+			If udtStyle.BDarts <> 8 AndAlso udtStyle.BYoke = False Then
 				Select Case udtStyle.BClosure
 				Case 0
 					Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 1 on fold", sBodyText)
@@ -618,10 +617,6 @@ Module modGSPMTNumToCut
 					Call AppendBulletItemHTMLArrow(GetArrowColor, "Yoke Back: Cut 2", sBodyText)
 				End Select 
 			End If 
-			Select Case udtStyle.BDarts
-			Case 5, 6
-				Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back: Cut 2", sBodyText)
-			End Select 
 		End Select 
 		
 		Select Case udtStyleText.UStyle
