@@ -91,6 +91,7 @@ Module modGSPMVNumToCut
         Dim iZipper As Integer
         Dim bWaistband As Boolean
         Dim dWaistband As Double
+        Dim bStretch As Boolean = (udtSetting.StretchType > 0 Or giGarmentType = 12) And giGarmentType <> 10
 
         Select Case giGarmentType
             Case 12 '12
@@ -214,17 +215,17 @@ Module modGSPMVNumToCut
                     Case Else
                         bWaistband = False
                 End Select
-            ' Types 7 and 9 leave iZipper at 0 and bWaistband False, so they get no Notions
-            ' heading.
+            ' Types 7 and 9 leave iZipper at 0 and bWaistband False, so they get a Notions
+            ' heading only for a stretch fabric.
             Case 7
 
             Case 9
 
         End Select
 
-        ' The heading and list row open only when there is a zipper, button, elastic or waistband
-        ' line to show.
-        If (iZipper > 0) Or (bWaistband) Then
+        ' The heading and list row open only when there is a zipper, button, elastic, waistband
+        ' or stretch needle line to show.
+        If (iZipper > 0) Or (bWaistband) Or bStretch Then
             Call InsertImageDivider()
             Call InsertGSHeadingHTML("Notions", sBodyText)
             'create the HTML table row for the bullet list
@@ -290,16 +291,16 @@ Module modGSPMVNumToCut
 
         'Set up STRETCH thread for swimwear and certain fabric types
 
-        If udtSetting.StretchType > 0 Or giGarmentType = 12 Then
+        If bStretch Then
             ' Swimwear (type 12) always gets the stretch needle and thread; other types get them
-            ' only when StretchType is above 0. This block runs whether or not the Notions row
-            ' above was opened.
+            ' only when StretchType is above 0. Foundations list them in FoundationNotions
+            ' instead.
             Call AppendBulletItemHTMLArrow(GetArrowColor, "new STRETCH needle in size 75/11", sBodyText)
             Call AppendBulletItemHTMLArrow("gray", "100% polyester thread.", sBodyText)
         End If
 
         'Complete the HTML table and add to the HTML string
-        Call EndBulletListRowHTML(sBodyText)
+        If (iZipper > 0) Or (bWaistband) Or bStretch Then Call EndBulletListRowHTML(sBodyText)
 
         'Add additional instructions
         Select Case giGarmentType
@@ -863,9 +864,9 @@ Module modGSPMVNumToCut
                         If udtStyle.CrotchPanel = True Then
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Crotch Panel: Cut 1 on fold" & sLining, sBodyText)
                         End If
-                        If udtStyleText.UStyle = "Bandeau" Then
+                        If udtStyleText.BodiceStyle = "Bandeau" Then
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Straps: Cut 2" & sLiningSA, sBodyText)
-                        ElseIf udtStyleText.UStyle = "Halter" Then
+                        ElseIf udtStyleText.BodiceStyle = "Halter" Then
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Ties: Cut 2", sBodyText)
                         End If
 
@@ -922,13 +923,14 @@ Module modGSPMVNumToCut
 
                     Case "One Shoulder"
                         ' One Shoulder pieces are cut singly, so the fold lining text is swapped
-                        ' for "Cut 1". The new value stays for the rest of this call, including
-                        ' the crotch panel line below.
+                        ' for "Cut 1" for the front and back, then set back for the fold pieces
+                        ' below.
                         If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1"
                         'Front
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1" & sLining, sBodyText)
                         'Back
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 1" & sLining, sBodyText)
+                        If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1 on fold"
                         If udtStyle.ULength > 0 Then
                             If udtStyle.LDarts = 1 Then
                                 'Lower Front
@@ -1002,7 +1004,7 @@ Module modGSPMVNumToCut
                     Case "Bandeau"
                         'Front
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1 on fold" & sLining, sBodyText)
-                        Call AppendBulletItemHTMLArrow(GetArrowColor, "Front Lining: Cut 1 on fold" & sLining, sBodyText)
+                        Call AppendBulletItemHTMLArrow(GetArrowColor, "Front Lining: Cut 1 on fold", sBodyText)
                         'Knot
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Knot: Cut 1", sBodyText)
                         'Straps
@@ -1015,14 +1017,15 @@ Module modGSPMVNumToCut
                         'Ties
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Ties: Cut 2", sBodyText)
                     Case "One Shoulder"
-                        ' Same swap as in Maillot. Here the "Cut 1" lining text also follows the
-                        ' non-Shorty Panty Front, Panty Back and Crotch Panel lines after this
-                        ' Select.
+                        ' Same swap as in Maillot, set back after the back so the non-Shorty
+                        ' Panty Front, Panty Back and Crotch Panel lines after this Select keep
+                        ' the fold lining text.
                         If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1"
                         'Front
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1" & sLining, sBodyText)
                         'Back
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 1" & sLining, sBodyText)
+                        If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1 on fold"
                     Case "Gathered Band"
                         'Front
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1 on fold" & sLining, sBodyText)
@@ -1123,9 +1126,9 @@ Module modGSPMVNumToCut
                                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back: Cut 2" & sLiningSA, sBodyText)
                             End If
                         End If
-                        If udtStyleText.UStyle = "Bandeau" Then
+                        If udtStyleText.BodiceStyle = "Bandeau" Then
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Straps: Cut 2" & sLiningSA, sBodyText)
-                        ElseIf udtStyleText.UStyle = "Halter" Then
+                        ElseIf udtStyleText.BodiceStyle = "Halter" Then
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Ties: Cut 4", sBodyText)
                         End If
                     Case "Ballerina"
@@ -1163,13 +1166,14 @@ Module modGSPMVNumToCut
                             Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 2" & sLiningSA, sBodyText)
                         End If
                     Case "One Shoulder"
-                        ' Same swap. The changed sLining carries into the panty and crotch panel
-                        ' lines after this Select.
+                        ' Same swap, set back after the back so the panty and crotch panel
+                        ' lines after this Select keep the fold lining text.
                         If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1"
                         'LFront
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1" & sLining, sBodyText)
                         'LBack
                         Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 1" & sLining, sBodyText)
+                        If udtStyle.Lining = 2 Then sLining = "; Lining: Cut 1 on fold"
                 End Select
 
                 If udtStyleText.PantyStyle = "Shorty" Then
