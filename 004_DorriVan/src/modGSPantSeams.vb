@@ -56,7 +56,6 @@ Module modGSPantSeams
                         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                         Select Case udtStyle.LClosure
                             Case 3
-                                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                                 AppendNumberedListItemHTML("Mark the location for the zipper on the center front seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
                                 AppendNumberedListItemHTML("Apply desired seam finishes prior to inserting the zipper.", sBodyText)
                                 AppendNumberedListItemHTML("With RIGHT sides together, pin the fronts together at center front seam, stitch along the seamline to the zipper marking, and then baste the seam line from the zipper marking to the waistline.", sBodyText)
@@ -77,14 +76,13 @@ Module modGSPantSeams
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         Select Case udtStyle.LClosure
             Case 6 'Center Back Zipper
-                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                 AppendNumberedListItemHTML("Mark the location for the zipper on the center back seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finishes prior to inserting the zipper.", sBodyText)
                 AppendNumberedListItemHTML("With RIGHT sides together, pin the backs together at center back seam, stitch along the seamline to the zipper marking, and then baste the seam line from the zipper marking to the waistline.", sBodyText)
                 AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve to the zipper marking and trim and clip the crotch curve.", sBodyText)
                 AppendNumberedListItemHTML("Press the center back seam open.", sBodyText)
             Case Else
-                AppendNumberedListItemHTML("With RIGHT sides together, stitch the center back seam from the crotch point to the waistline.", sBodyText)
+                AppendNumberedListItemHTML("With RIGHT sides together, pin the backs together at the center back seam.", sBodyText)
                 AppendNumberedListItemHTML("Stitch along the seamline from the crotch point to the waistline.", sBodyText)
                 AppendNumberedListItemHTML("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                 AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
@@ -261,8 +259,6 @@ Module modGSPantSeams
                     AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
                     AppendNumberedListItemHTML("Press the sideseams.", sBodyText)
                     EndNumberedListRowHTML(sBodyText)
-                    ' Used only in the closure 11 branch.
-                    InsertStepLabelHTML("Sew Inseam", sBodyText)
                     SewPantInseams(sBodyText)
                 Case 13 'Side Gusset
                     InsertStepLabelHTML("Sew Sideseams", sBodyText)
