@@ -380,7 +380,7 @@ Module modGSPanties
         ' Only these two upper styles get waistline elastic in this step.
         If udtStyleText.UStyle = "Bikini" Or udtStyleText.UStyle = "Bloomers" Then
             AppendNumberedListItemHTML("Cut elastic for waistline as shown in the elastic diagram.", sBodyText)
-            AppendNumberedListItemHTML("Overlap the ends of each piece of elastic for the leg openings " & SetUnitTextPositions("3/8", "1") & " and stitch together with a zig zag stitch.", sBodyText)
+            AppendNumberedListItemHTML("Overlap the ends of the elastic for the waistline " & SetUnitTextPositions("3/8", "1") & " and stitch together with a zig zag stitch.", sBodyText)
             AppendNumberedListItemHTML("Pin the elastic to the WRONG side of the waistline.", sBodyText)
             AppendNumberedListItemHTML("Stitch through the elastic and fabric to secure to the waistline without stretching to fit.", sBodyText)
             AppendNumberedListItemHTML("Fold the elastic to the WRONG side of the waistline and sew over the inner edge of the elastic stretching the elastic and fabric slightly while sewing.", sBodyText)
