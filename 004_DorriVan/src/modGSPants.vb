@@ -97,9 +97,8 @@ Friend Module modGSPants
 		InsertStepTitleHTML(sStepTitle, sBodyText)
 
 		CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-		' Closures not named in this Select add no seam items, so their list holds only the two
-		' closing items after End Select. The image Select below has a Case Else for them, but
-		' this one does not.
+		' Closures not named in this Select add no seam items, so their list holds only the
+		' clip item from Case Else and the hem item after End Select.
 		Select Case udtStyle.LClosure
 			Case eLClosures.NoClosure, eLClosures.Drawstring
 				AppendNumberedListItemHTML("With RIGHT sides together, stitch the center back seam.", sBodyText)
@@ -144,10 +143,11 @@ Friend Module modGSPants
 					AppendNumberedListItemHTML("Baste the LEFT sideseam from the zipper marking to the waistline   .", sBodyText)
 					AppendNumberedListItemHTML("Press the seam open and finish the raw edges on each side separately.", sBodyText)
 				End If
+			Case Else
+				AppendNumberedListItemHTML("Clip curves and finish the seam allowances as desired.", sBodyText)
 		End Select
 		' Added after every closure branch, including unlisted closures, so every briefs list ends
-		' with these two items.
-		AppendNumberedListItemHTML("Clip curves and finish the seam allowances as desired.", sBodyText)
+		' with this item.
 		AppendNumberedListItemHTML("Clean finish the pant hem.", sBodyText)
 		EndNumberedListRowHTML(sBodyText)
 
@@ -162,11 +162,10 @@ Friend Module modGSPants
 				sImageName1 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\ZIPBriefsCF.png"
 				sImageName2 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\NCBriefsCB.png"
 				sImageName3 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\SIDE\NCBriefs.png"
-				' Two images only when ZipperType is 2 and gbGSWaistSeam is off. ZipperType 2 with
-				' a waist seam still gets the three-image set that includes ZIPBriefsCF. This test
-				' is not the one that chose the text steps above, so check both when changing
+				' Two images when ZipperType is 2 or gbGSWaistSeam is on. This test is the exact
+				' negation of the one that chose the text steps above, so check both when changing
 				' either.
-				If udtSetting.ZipperType = 2 And Not gbGSWaistSeam Then
+				If udtSetting.ZipperType = 2 Or gbGSWaistSeam Then
 					PlaceImagesTwoWithCaptionHTML(sImageName2, sImageName3, String.Empty, String.Empty)
 				Else
 					PlaceImagesThreeWithCaptionHTML(sImageName1, sImageName2, sImageName3, String.Empty, String.Empty, String.Empty)
@@ -177,7 +176,7 @@ Friend Module modGSPants
 				sImageName3 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\SIDE\NCBriefs.png"
 				' Same test as the Zipper image case. The two-image set drops ZIPBriefsCB and
 				' keeps the plain center front and side images.
-				If udtSetting.ZipperType = 2 And Not gbGSWaistSeam Then
+				If udtSetting.ZipperType = 2 Or gbGSWaistSeam Then
 					PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName3, String.Empty, String.Empty)
 				Else
 					PlaceImagesThreeWithCaptionHTML(sImageName1, sImageName2, sImageName3, String.Empty, String.Empty, String.Empty)
