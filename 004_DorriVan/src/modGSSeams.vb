@@ -246,7 +246,7 @@ Friend Module modGSSeams
                                     AppendNumberedListItemHTML("With RIGHT sides together, baste the center back seam line from the zipper marking to the neckline.", sBodyText)
                                     AppendNumberedListItemHTML("Stitch the center back seamline from the zipper marking down to the corner of the kick pleat pivoting to stitch across the top of the kick pleat.", sBodyText)
                                     AppendNumberedListItemHTML("Clip diagonally into the corner of the kick pleat.", sBodyText)
-                                    AppendNumberedListItemHTML("Press the center front seam open and the kick pleat to one side.", sBodyText)
+                                    AppendNumberedListItemHTML("Press the center back seam open and the kick pleat to one side.", sBodyText)
                                     AppendNumberedListItemHTML("Top stitch across the top of the kick pleat to secure it in place.", sBodyText)
 
                                     EndNumberedListRowHTML(sBodyText)
@@ -308,7 +308,7 @@ Friend Module modGSSeams
 
                                 AppendNumberedListItemHTML("Stitch the center back seamline from the neckline down to the corner of the kick pleat pivoting to stitch across the top of the kick pleat.", sBodyText)
                                 AppendNumberedListItemHTML("Clip diagonally into the corner of the kick pleat.", sBodyText)
-                                AppendNumberedListItemHTML("Press the center front seam open and the kick pleat to one side.", sBodyText)
+                                AppendNumberedListItemHTML("Press the center back seam open and the kick pleat to one side.", sBodyText)
                                 AppendNumberedListItemHTML("Top stitch across the top of the kick pleat to secure it in place.", sBodyText)
 
                                 EndNumberedListRowHTML(sBodyText)
@@ -1047,7 +1047,7 @@ Friend Module modGSSeams
                 End If
                 If udtStyle.BClosure = 1 Then
                     AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together at the center front seam and stitch.  The center front seam will become the center of one pleat.", sBodyText)
-                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center back seam.", sBodyText)
+                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center front seam.", sBodyText)
                 End If
 
                 AppendNumberedListItemHTML("Fold and press to complete the marked pleats as desired.  The pleats can be folded as box pleats, inverted pleats, or knife pleats.", sBodyText)
@@ -1184,7 +1184,7 @@ Friend Module modGSSeams
                 End If
                 If udtStyle.BClosure = 1 Then
                     AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together at the center front seam and stitch.  The center front seam will become the center of one pleat.", sBodyText)
-                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center back seam.", sBodyText)
+                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center front seam.", sBodyText)
                 End If
 
                 AppendNumberedListItemHTML("Fold and press to complete the marked pleats as desired.  The pleats can be folded as box pleats, inverted pleats, or knife pleats.", sBodyText)
@@ -1301,7 +1301,7 @@ Friend Module modGSSeams
                 End If
                 If udtStyle.BClosure = 1 Then
                     AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together at the center front seam and stitch.  The center front seam will become the center of one pleat.", sBodyText)
-                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center back seam.", sBodyText)
+                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center front seam.", sBodyText)
                 End If
 
                 AppendNumberedListItemHTML("Fold and press to complete the marked pleats as desired.  The pleats can be folded as box pleats, inverted pleats, or knife pleats.", sBodyText)
@@ -1357,6 +1357,7 @@ Friend Module modGSSeams
                 AppendNumberedListItemHTML("Stitch along the seamlines.", sBodyText)
                 AppendNumberedListItemHTML("Trim the seam allowances, apply desired seam finish, and press seams.", sBodyText)
 
+                EndNumberedListRowHTML(sBodyText)
                 Exit Sub
             Case "Shirred"
                 AppendNumberedListItemHTML("Baste two rows of ease stitches along the sideseams of the shirred peplum.  The first row should be just inside the seam line and the second row should be about " & SetUnitTextPositions("1/8", "0.25") & " from the stitching line.", sBodyText)
@@ -1365,6 +1366,7 @@ Friend Module modGSSeams
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams pulling up the basting stitches to gather the peplum sideseams to match the template guide.", sBodyText)
                 AppendNumberedListItemHTML("Apply any desired seam finishes and press the seams.", sBodyText)
 
+                EndNumberedListRowHTML(sBodyText)
                 Exit Sub
             Case "Graduated"
                 AppendNumberedListItemHTML("Fold and press to complete the center back pleat as desired.  The pleat can be folded as a box pleat, inverted box pleat, or as knife pleats.", sBodyText)
@@ -1373,6 +1375,7 @@ Friend Module modGSSeams
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendNumberedListItemHTML("Apply any desired seam finishes and press the seams.", sBodyText)
 
+                EndNumberedListRowHTML(sBodyText)
                 Exit Sub
             Case "Petal", "Split"
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
@@ -1381,17 +1384,17 @@ Friend Module modGSSeams
                 AppendNumberedListItemHTML("Apply any desired seam finishes and press the seams.", sBodyText)
                 AppendNumberedListItemHTML("Clean finish peplum hem.", sBodyText)
 
+                EndNumberedListRowHTML(sBodyText)
                 Exit Sub
             Case "Pleated"
 
-                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
                 If udtStyle.UClosure = 3 Then
                     AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together at the center back seam and stitch.  The center back seam will become the center of one pleat.", sBodyText)
                     AppendNumberedListItemHTML("Apply any desired seam finishes and press the center back seam.", sBodyText)
                 End If
                 If udtStyle.BClosure = 1 Then
                     AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together at the center front seam and stitch.  The center front seam will become the center of one pleat.", sBodyText)
-                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center back seam.", sBodyText)
+                    AppendNumberedListItemHTML("Apply any desired seam finishes and press the center front seam.", sBodyText)
                 End If
 
                 AppendNumberedListItemHTML("Fold and press to complete the marked pleats as desired.  The pleats can be folded as box pleats, inverted pleats, or knife pleats.", sBodyText)
@@ -1404,8 +1407,6 @@ Friend Module modGSSeams
                 EndNumberedListRowHTML(sBodyText)
 
             Case "Circle", "Flounce", "Handkerchief"
-
-                CreateNumberedListRowHTML(True, sColSpan, sBodyText)
 
                 AppendNumberedListItemHTML("With RIGHT sides together, pin the peplum together along one center seam and stitch.", sBodyText)
                 AppendNumberedListItemHTML("Apply any desired seam finishes and press the center seam.", sBodyText)
