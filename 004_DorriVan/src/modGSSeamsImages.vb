@@ -678,7 +678,7 @@ Module modGSSeamsImages
                          "Handkerchief"
 
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Make Belt", "Make Peplum")
 
                         InsertImageDivider()
@@ -826,7 +826,7 @@ Module modGSSeamsImages
 
 
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Make Belt", "Make Peplum")
 
                         InsertImageDivider()
@@ -962,7 +962,7 @@ Module modGSSeamsImages
 
 
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaptionHTML(sImageName1, sImageName2, "Make Belt", "Make Peplum")
 
                         InsertImageDivider()
