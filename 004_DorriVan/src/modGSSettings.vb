@@ -22,14 +22,14 @@ Module modGSSettings
 
         Select Case udtStyle.BDarts
             Case 9 ' double princess
-                bMakeDarts = True
+                bBMakeDarts = True
             Case 1, 2, 3, 4 ' add back darts
-                bMakeDarts = True
+                bBMakeDarts = True
             Case 5, 6, 8 'SS Deco, Empire or Back No Wb Princess
-                bMakePrincess = True
-                If udtStyle.NumBTorsoDarts > 0 Then bMakeDarts = True
+                bBMakePrincess = True
+                If udtStyle.NumBTorsoDarts > 0 Then bBMakeDarts = True
             Case Else
-                If udtStyle.NumBTorsoDarts > 0 Then bMakeDarts = True
+                If udtStyle.NumBTorsoDarts > 0 Then bBMakeDarts = True
         End Select
 
         ' This runs after the dart codes, so a style listed here overrides what FDarts and BDarts
@@ -98,6 +98,7 @@ Module modGSSettings
                 bMakePrincess = False
 
             Case "Blazer"
+                bMakeDarts = True
                 bBMakeDarts = True
                 bMakePrincess = False
             Case "Panel", "Panel Shirt", "Blazer"
