@@ -1261,7 +1261,7 @@ Module modGSSkirts
                         AppendNumberedListItemHTML("Apply desired seam finish and press the seams.", sBodyText)
                         sImageName = udtImagePath.GuideSheets & "SKIRTS\FlounceHandkerchief.png"
 
-                    Case "Circle", "Flounce", "Flounces"
+                    Case "Circle", "Flounce", "Flounces", "Circular"
                         sImageName = udtImagePath.GuideSheets & "SKIRTS\FlounceCircular.png"
                 End Select
 
