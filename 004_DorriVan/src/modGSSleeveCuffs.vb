@@ -7,7 +7,7 @@ Module modGSSleeveCuffs
     Private sStepTitle As String
 
     ''' <summary>
-    ''' Module-level and never reset, so it holds the last path assigned by any routine here until
+    ''' Module-level, so it holds the last path assigned by any routine here until
     ''' the next assignment.
     ''' </summary>
     Private sImageName As String
@@ -656,6 +656,7 @@ Module modGSSleeveCuffs
     ''' </summary>
     Friend Sub SewSleeveHemShape(ByRef sBodyText As String)
 
+        sImageName = String.Empty
         giStepCounter = giStepCounter + 1
 
         sStepTitle = "Sew " & udtStyleText.SleeveHemShape & " Hem Shape"
