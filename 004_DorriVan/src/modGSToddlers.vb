@@ -684,7 +684,7 @@ Module modGSToddlers
         Dim sFullStyle As String
 
         sStyle = GetGSStyleForShirtSleeve()
-        sFullStyle = ""
+        sFullStyle = udtImagePath.GuideSheets
 
         giStepCounter += 1
         sStepTitle = "Sew Side and Underarm Seams"
