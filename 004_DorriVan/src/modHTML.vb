@@ -29,10 +29,10 @@ Module modHTML
     Friend Sub EndNumberedListRowHTML(ByRef sBodyText As String)
 
         sBodyText = sBodyText & "</ol>" & vbCrLf
-        sBodyText = sBodyText & "</td>" & vbCrLf
         If gbPrintDoc Then
             sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
         End If
+        sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
     End Sub
@@ -58,10 +58,10 @@ Module modHTML
     Friend Sub EndBulletListRowHTML(ByRef sBodyText As String)
 
         sBodyText = sBodyText & "</ul>" & vbCrLf
-        sBodyText = sBodyText & "</td>" & vbCrLf
         If gbPrintDoc Then
             sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
         End If
+        sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
         ' This flag makes the next GetArrowColor call restart its count, so the next list begins
         ' again from the first colour.
@@ -247,6 +247,7 @@ Module modHTML
                                 " width=" & Chr(34) & CStr(CInt(myBitmapData.Width / nScaleFactor)) & Chr(34) & _
                                 " height=" & Chr(34) & CStr(CInt(myBitmapData.Height / nScaleFactor)) & Chr(34) & " />" & _
                                 "</div>" & vbCrLf
+        myBitmapData.Dispose()
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -324,6 +325,7 @@ Module modHTML
                                     " height=" & Chr(34) & CStr(CInt(myBitmapData.Height / nScaleFactor)) & Chr(34) & " />" & _
                                     "</div>" & vbCrLf
         End If
+        myBitmapData.Dispose()
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
