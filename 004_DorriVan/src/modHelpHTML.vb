@@ -73,7 +73,6 @@ Module modHelpHTML
         sBodyText = sBodyText & "<div class=" & Chr(34) & "textHelpBody" & Chr(34) & ">" & sText & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
-        sBodyText = sBodyText & "<td>" & vbCrLf
 
     End Sub
     Friend Sub InsertHelpNoteHTML(ByVal sNote As String, ByRef sBodyText As String)
