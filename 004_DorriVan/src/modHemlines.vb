@@ -266,14 +266,14 @@ Module modHemlines
                 gdBHemline = modCalculations.LINELENGTH(CbHem, BSideHem)
 
                 If modStructures.udtSetting.SeamAll > 0 Then
-                    dpP0.X = BArmDepth.X + modStructures.udtSetting.SeamAll
+                    dpP0.X = BSideHem.X + modStructures.udtSetting.SeamAll
                     dpP0.Y = FinLength - HemAllowance
 
-                    dpP1.X = BArmDepth.X + modStructures.udtSetting.SeamAll
+                    dpP1.X = BSideHem.X + modStructures.udtSetting.SeamAll
                     dpP1.Y = FinLength
                     modMarkings.DrawHemlineSeam(dpP0, dpP1)
 
-                    dpP0.X = BArmDepth.X + modStructures.udtSetting.SeamAll
+                    dpP0.X = BSideHem.X + modStructures.udtSetting.SeamAll
                     dpP0.Y = FinLength - HemAllowance
 
                     dpP1.X = -modGlobals.gdBodyWidth
@@ -438,7 +438,7 @@ Module modHemlines
                     dpP1.X = 0
                     dpP1.Y = FinLength
                     modMarkings.DrawHemline(FSideHem, dpP1)
-                    gdFHemline = modCalculations.LINELENGTH(FSideHem, dpP1)
+                    gdFHemline = modCalculations.LINELENGTH(FSideHem, dpP1) + modGlobals.gdFHemlineExt
                 End If
 
                 'center front cut edge in pleat
@@ -1366,7 +1366,7 @@ Module modHemlines
         WaistLeftDart.X = -(modGlobals.gdBodyWidth - (modStructures.udtSetting.BTorsoDartPosition - dDartWidth))
         WaistLeftDart.Y = 0
         LDartPoint.X = -(modGlobals.gdBodyWidth - modStructures.udtSetting.BTorsoDartPosition)
-        LDartPoint.Y = FinLength - modStructures.udtSetting.CfExtension
+        LDartPoint.Y = FinLength - modStructures.udtSetting.CbExtension
         ' BHip is likewise the module field as last set by GetHip in another method.
         BSideHem.X = -(modGlobals.gdBodyWidth - BHip)
         BSideHem.Y = FinLength
@@ -1397,7 +1397,7 @@ Module modHemlines
         modMarkings.FilledRectangleMarking(WaistLeftDart)
 
         dpP0.X = -modGlobals.gdBodyWidth
-        dpP0.Y = FinLength - modStructures.udtSetting.CfExtension
+        dpP0.Y = FinLength - modStructures.udtSetting.CbExtension
         Select Case modStructures.udtStyle.HemShape
 
             Case 2, 3  ' back A-line, A-line
@@ -1468,7 +1468,7 @@ Module modHemlines
             Case Else
                 modFunctionCalls.AddLineBP(BArmDepth, BSideHem)
                 dpP1.X = LDartPoint.X + 0.25
-                dpP1.Y = FinLength - modStructures.udtSetting.CfExtension
+                dpP1.Y = FinLength - modStructures.udtSetting.CbExtension
 
                 Select Case modStructures.udtStyle.HemShape
 
@@ -1615,7 +1615,7 @@ Module modHemlines
         ' The vent starts from the side hem 2 above FinLength, matching the corner drawn above.
         BSideHem.Y = FinLength + 2
         If modStructures.udtStyleText.UStyle = "Side Placket" Then
-            modMarkings.DrawBackSideVent(FinLength, BArmDepth, BSideHip, BSideHem, 104, modLayerConstants.colUBack)
+            modMarkings.DrawBackSideVent(BSideHem.Y, BArmDepth, BSideHip, BSideHem, 104, modLayerConstants.colUBack)
         End If
     End Sub
 
@@ -1697,9 +1697,9 @@ Module modHemlines
         WaistLeftDart.Y = 0
 
         LDartPoint.X = -(modGlobals.gdBodyWidth - modStructures.udtSetting.BTorsoDartPosition)
-        ' The gored back dart point is fixed 3 below FinLength rather than following
-        ' FrontHemDepth.
-        LDartPoint.Y = FinLength - 3
+        ' The gored back dart point sits FrontHemDepth below FinLength, level with the
+        ' center back hem.
+        LDartPoint.Y = FinLength - modStructures.udtSetting.FrontHemDepth
 
         modGlobals.gActiveCAD.SetLayer(-1, 104)
         modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
