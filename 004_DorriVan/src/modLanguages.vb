@@ -12,7 +12,7 @@ Module modLanguages
 
         Dim objDT As New DataTable
         Dim objDR As DataRow
-        Dim objDP As SqlCeDataAdapter
+        Dim objDP As SqlCeDataAdapter = Nothing
         Dim sSQL As String
         Dim objCN As New SqlCeConnection(gsLanguageData)
 
@@ -75,6 +75,8 @@ Module modLanguages
             GeneralError(sProcName, ex)
         Finally
             objDT.Dispose()
+            If objDP IsNot Nothing Then objDP.Dispose()
+            objCN.Dispose()
         End Try
 
     End Function

@@ -7,7 +7,7 @@ using Mono.Data.Sqlite;
 
 namespace System.Data.SqlServerCe
 {
-    public class SqlCeDataAdapter
+    public class SqlCeDataAdapter : IDisposable
     {
         public SqlCeDataAdapter(string selectCommandText, SqlCeConnection selectConnection)
         {
@@ -18,6 +18,9 @@ namespace System.Data.SqlServerCe
             : this(selectCommandText, new SqlCeConnection(selectConnectionString)) { }
 
         public SqlCeCommand SelectCommand { get; }
+
+        /// <summary>Releases nothing of its own: the connection stays its owner's, as SQL CE's adapter leaves it.</summary>
+        public void Dispose() { }
 
         /// <summary>Adds the result's columns that the table lacks and its rows; opens and closes the connection if it was closed.</summary>
         public int Fill(DataTable dataTable)
