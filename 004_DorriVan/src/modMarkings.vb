@@ -1940,6 +1940,10 @@ Module modMarkings
 					gActiveCAD.EntityLength(EntityH, Line3)
 					Line2 = 0
 					Line1 = 0
+				Case Else
+					Line1 = 0
+					Line2 = 0
+					Line3 = 0
 			End Select
 			
 			TotalLength = TotalLength + Line1 + Line2 + Line3
@@ -1961,8 +1965,8 @@ Module modMarkings
 	End Sub
 	
 	''' <summary>
-	''' Reads the front drawing, gsDrawFrontCAD, not gActiveCAD. The caption changes only when the
-	''' kind last read is 14.
+	''' Reads the front drawing, gsDrawFrontCAD, not gActiveCAD. The caption changes only when a
+	''' symbol (kind 14) is among the selected entities.
 	''' </summary>
 	Friend Sub GetFrontSymbolName()
 		
@@ -1977,9 +1981,10 @@ Module modMarkings
 		For i = 0 To EntityCount - 1
 			EntityKind = gsDrawFrontCAD.GetKind(EntityH)
 			If EntityKind = 14 Then SymbolName = gsDrawFrontCAD.GetSymbolName(EntityH)
+			gsDrawFrontCAD.NextSelected(EntityH)
 		Next i
 		
-		If EntityKind = 14 Then
+		If SymbolName <> "" Then
 			frmMain.sbShowMeas.Caption = SymbolName
 		End If
 		
@@ -1998,9 +2003,10 @@ Module modMarkings
 		For i = 0 To EntityCount - 1
 			EntityKind = gsDrawBackCAD.GetKind(EntityH)
 			If EntityKind = 14 Then SymbolName = gsDrawBackCAD.GetSymbolName(EntityH)
+			gsDrawBackCAD.NextSelected(EntityH)
 		Next i
 		
-		If EntityKind = 14 Then
+		If SymbolName <> "" Then
 			frmMain.sbShowMeas.Caption = SymbolName
 		End If
 		
