@@ -247,7 +247,7 @@ Module modMeasureHelp
         ' text but no image row.
         If File.Exists(sImageName) Then
 
-            Dim img1 As Bitmap = New Bitmap(sImageName)
+            Using img1 As Bitmap = New Bitmap(sImageName)
 
             ' Appends to the module field sBodyText, not to a caller's parameter. The generators
             ' here pass that same field ByRef, so the image row lands after the heading and text
@@ -265,6 +265,7 @@ Module modMeasureHelp
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""" & "alt=""""" & " width=""" & CInt(img1.Width / dScale) & """ height=""" & CInt(img1.Height / dScale) & """ /></div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
+            End Using
         End If
 
 
