@@ -91,8 +91,7 @@ Module modMeasures
                 FormatNotesRTF()
             End If
 
-            ' An empty date leaves the picker unchanged. Only a stored but unparseable date resets
-            ' it to today.
+            ' An empty date or a stored but unparseable date resets the picker to today.
             If udtMeas.DateEntered <> String.Empty Then
                 Dim dateTimeValue As Date
                 Dim success = DateTime.TryParse(udtMeas.DateEntered, dateTimeValue)
@@ -108,6 +107,8 @@ Module modMeasures
                     'Set date picker to today if no date stored in chart
                     frmMeasure.DTPicker1.Value = Today
                 End If
+            Else
+                frmMeasure.DTPicker1.Value = Today
             End If
         Catch ex As Exception
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
