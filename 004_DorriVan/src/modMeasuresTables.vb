@@ -40,6 +40,7 @@ Module modMeasuresTables
             'fill the table with the next client's information
 
             sLabel = "Chart Name:"
+            sData = ""
             ' Only the name depends on bBlankTable. The date and units rows are always filled.
             If Not bBlankTable Then
                 sData = gsFirstName & " " & gsLastName
