@@ -16,10 +16,11 @@ Module modNavBars
 		Dim bActive As Boolean
 		Dim iGarmentType As Integer
 		Dim group1 As NavBarGroup, group2 As NavBarGroup, group3 As NavBarGroup, group4 As NavBarGroup, group5 As NavBarGroup, group6 As NavBarGroup
-		Dim dbDataAdapt As SqlCeDataAdapter
+		Dim dbDataAdapt As SqlCeDataAdapter = Nothing
 		
 		Try
 			navbarGarments.Items.Clear()
+			navbarGarments.Groups.Clear()
 			
 			'add the group
 			group1 = navbarGarments.Groups.Add
@@ -125,6 +126,8 @@ Module modNavBars
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
 		Finally
 			dtable.Dispose()
+			If dbDataAdapt IsNot Nothing Then dbDataAdapt.Dispose()
+			cncnStyles.Dispose()
 		End Try
 		
 	End Sub
@@ -140,10 +143,11 @@ Module modNavBars
 		Dim drow As DataRow
 		Dim i As Integer
 		Dim group1 As NavBarGroup, group2 As NavBarGroup, group3 As NavBarGroup, group4 As NavBarGroup
-		Dim dbDataAdapt As SqlCeDataAdapter
+		Dim dbDataAdapt As SqlCeDataAdapter = Nothing
 		
 		Try
 			navbarGarments.Items.Clear()
+			navbarGarments.Groups.Clear()
 
 			'add the group
 			group1 = navbarGarments.Groups.Add
@@ -219,6 +223,8 @@ Module modNavBars
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
 		Finally
 			dtable.Dispose()
+			If dbDataAdapt IsNot Nothing Then dbDataAdapt.Dispose()
+			cncnStyles.Dispose()
 		End Try
 		
 	End Sub
