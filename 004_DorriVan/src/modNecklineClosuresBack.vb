@@ -401,7 +401,7 @@ Module modNecklineClosuresBack
         ' The overlap's shoulder edge is laid off by gdFShLth from the neck arc point.
         Locate(P0, P1, gdFShLth, P1)
         AddLineBP(P0, P1)
-        If BExtension < P1.X + 1 Then BExtension = P1.X - 1
+        If BExtension < -(P1.X + gdBodyWidth) + 1 Then BExtension = -(P1.X + gdBodyWidth) + 1
         Select Case udtStyle.ULength
             Case 1
                 dpP0.X = -(gdBodyWidth + BExtension)
