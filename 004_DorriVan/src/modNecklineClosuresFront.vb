@@ -1114,7 +1114,7 @@ Module modNecklineClosuresFront
 
     ' CfHem.Y is FrontFinLength minus CfExtension, so 20 and 2 give 18.
     Dim CfHem As New Point2d With {.X = CfNeckPt.X, .Y = FrontFinLength - udtSetting.CfExtension}
-    Dim dpFn As Point2d
+    Dim dpFn As New Point2d With {.X = gdpFNeckPt.X, .Y = gdpFNeckPt.Y}
 
     'check closure style
     Select Case udtStyle.UClosure
