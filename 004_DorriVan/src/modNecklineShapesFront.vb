@@ -358,6 +358,7 @@ Module modNecklineShapesFront
 
                 If udtStyle.FDarts = 4 Or giGarmentType = eGarmentType.Shackets Then
                     AddArcBP(dpP0, dpP1, FNeckPt)
+                    gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
                 Else
                     DrawArcMarkings(dpP0, dpP1, FNeckPt)
                     gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
@@ -439,6 +440,8 @@ Module modNecklineShapesFront
         dpP1.X = gdpFNeckPt.X + 1 + udtSetting.FNeckWidth
         dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
         AddLineBP(dpP0, dpP1)
+
+        gdFNeckLength = gdFNeckLength + LINELENGTH(dpP0, dpP1)
     End Sub
 
     Friend Sub DrawVeeBoatNeckline()
@@ -545,7 +548,6 @@ Module modNecklineShapesFront
                 gdFNeckLength = LENGTHOFARC(CfNeckPt, dpP1, gdpFNeckPt)
             Case 4
                 DrawScoopNeckline(gdpRaglanFMidNeck)
-                gdFNeckLength = LegLength + LINELENGTH(dpP2, gdpRaglanFMidNeck)
             Case 9
                 DrawSquareNeckline(gdpRaglanFMidNeck)
             Case 6
