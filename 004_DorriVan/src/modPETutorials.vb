@@ -303,7 +303,7 @@ Module modPETutorials
 		Call InsertHelpImageDivider(sBodyText)
 
 		sImageName = sImagePath + "tutorials\align2.png"
-		Call PlaceArticleImageBelow(sBodyText, sImageName, "Figure 14.  Align Objects")
+		Call PlaceArticleImageBelow(sBodyText, sImageName, "Align Objects")
 		Call InsertHelpImageDivider(sBodyText)
 	End Sub
 	''' <summary>
