@@ -14,7 +14,7 @@ Module modPMTDimensionsTables
         'Create the garment dimension document
         Try
 
-            Dim server As New RichEditDocumentServer()
+            Using server As New RichEditDocumentServer()
             doc = server.Document
             ' While this unit is set, lengths given to the document API are read in inches. It is
             ' put back to Document before saving.
@@ -71,6 +71,7 @@ Module modPMTDimensionsTables
             ' Errors inside the table routines are caught there, so a half-built table is still
             ' saved here.
             server.SaveDocument(gsDimensionsRTF, DocumentFormat.OpenXml)
+            End Using
 
         Catch ex As Exception
 
@@ -727,8 +728,8 @@ Module modPMTDimensionsTables
                     iRow += 1
 
                     sLabel = "Front Knee Width:"
-                    ' The knee rows show two decimals, but the total adds the parts rounded to one
-                    ' decimal.
+                    ' The knee rows show two decimals, and the total adds the parts rounded to two
+                    ' decimals.
                     sData = Math.Round(gdFKneeWidth * udtGlobal.dUnits, 2).ToString
 
                     AddTableCells(myTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -745,7 +746,7 @@ Module modPMTDimensionsTables
                     iRow += 1
 
                     sLabel = "Total Knee Width:"
-                    sData = (Math.Round(gdFKneeWidth * udtGlobal.dUnits, 1) + Math.Round(gdBKneeWidth * udtGlobal.dUnits, 1)).ToString
+                    sData = (Math.Round(gdFKneeWidth * udtGlobal.dUnits, 2) + Math.Round(gdBKneeWidth * udtGlobal.dUnits, 2)).ToString
 
                     AddTableCells(myTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
