@@ -19,12 +19,13 @@ Module modPMTSummaries
     Friend Sub PMTCreateSummaries()
         'This procedure prepares all output for both the designer and manufacturer summaries.
 
+        Dim serverWord As RichEditDocumentServer = Nothing
         Try
 
             ' The server is local, but doc is not. Every helper below writes through doc, so doc
             ' must point at this server's document before any of them runs. Overlapping calls
             ' would share that one reference.
-            Dim serverWord As New RichEditDocumentServer
+            serverWord = New RichEditDocumentServer
             doc = serverWord.Document
             ' Sizes set from here on are read as inches until doc.Unit is switched before the
             ' picture sections. That switch happens only inside the InterfaceStyle = 1 branch.
@@ -605,7 +606,7 @@ Module modPMTSummaries
                 'Section Heading
                 'Garment Description and Notes
                 'udtStyle.Description and udtStyle.Notes
-                If udtStyle.Description <> String.Empty Or udtStyle.Notes <> String.Empty Then
+                If udtStyle.Description <> String.Empty Then
                     If udtGuideText.IncludeSectionDividers Then Call InsertSectionDivider(1, 25)
                     ' Notes are written in their own section next, not under this heading.
                     Call InsertHeader("SectionTitle", 1, 0, "", "Style Description")
@@ -750,6 +751,9 @@ Module modPMTSummaries
             ' by checking for the file, which is what DisplaySummaries does.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            doc = Nothing
+            If serverWord IsNot Nothing Then serverWord.Dispose()
         End Try
     End Sub
 
