@@ -212,8 +212,8 @@ Friend Module modPeplumGoredStyles
     End Sub
 
     ''' <summary>
-    ''' Run this only after a front routine. It reads gdFSideseamLength and FrontFinLength, and in
-    ''' this module only the front routines set them. There is no Try block here, so an error goes
+    ''' Run this only after a front routine. It reads gdFSideseamLength, and in
+    ''' this module only the front routines set it. There is no Try block here, so an error goes
     ''' to the caller, not to GeneralError.
     ''' </summary>
     Friend Sub PeplumArmscyePrincessBack()
@@ -331,9 +331,8 @@ Friend Module modPeplumGoredStyles
         dpP0.Y = BArmDepth.Y
 
         dpP1.X = BArmDepth.X - 3
-        ' FrontFinLength is not set in this routine. The grainline end takes the value left by the
-        ' last front routine run in this module.
-        dpP1.Y = FrontFinLength + 3
+        ' The grainline end sits 3 above BackFinLength, which is set in this routine.
+        dpP1.Y = BackFinLength + 3
         DrawGrainline(dpP0, dpP1)
 
         dpP0.X = -gdBodyWidth
@@ -560,8 +559,8 @@ Friend Module modPeplumGoredStyles
     End Sub
 
     ''' <summary>
-    ''' Run this only after a front routine. It reads gdFShLth, gdFSideseamLength and
-    ''' FrontFinLength, and in this module only the front routines set them. There is no Try block
+    ''' Run this only after a front routine. It reads gdFShLth and gdFSideseamLength,
+    ''' and in this module only the front routines set them. There is no Try block
     ''' here, so an error goes to the caller.
     ''' </summary>
     Friend Sub PeplumGoredBack()
@@ -663,8 +662,8 @@ Friend Module modPeplumGoredStyles
         dpP0.Y = BArmDepth.Y
 
         dpP1.X = BArmDepth.X - 3
-        ' FrontFinLength comes from the last front routine, not from this one.
-        dpP1.Y = FrontFinLength + 3
+        ' BackFinLength is set in this routine.
+        dpP1.Y = BackFinLength + 3
 
         DrawGrainline(dpP0, dpP1)
 
