@@ -22,7 +22,7 @@ Module modPrintMeasures
 
 		Try
 
-			Dim wordProcessor As New DevExpress.XtraRichEdit.RichEditDocumentServer
+			Using wordProcessor As New DevExpress.XtraRichEdit.RichEditDocumentServer
 
 			' doc is the shared module-level Document. From here on it points at this local
 			' server's document.
@@ -108,6 +108,7 @@ Module modPrintMeasures
 					End If
 				End If
 			End If
+			End Using
 
 		Catch ex As Exception
 			Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -129,7 +130,7 @@ Module modPrintMeasures
 		sPhotoPath = gsSystemPath & "\Charts\Photos\"
 
 		Try
-			Dim wordProcessor As New DevExpress.XtraRichEdit.RichEditDocumentServer
+			Using wordProcessor As New DevExpress.XtraRichEdit.RichEditDocumentServer
 
 			doc = wordProcessor.Document
 
@@ -176,6 +177,7 @@ Module modPrintMeasures
 			'save the new document here
 			If sFileName <> "" Then _
 			wordProcessor.SaveDocument(sFileName, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+			End Using
 
 		Catch ex As Exception
 			Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
