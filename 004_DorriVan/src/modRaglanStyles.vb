@@ -265,7 +265,7 @@ Module modRaglanStyles
         ' A midpoint past the centre back means the arc was measured the other way round, so both
         ' points are found again with negative distances.
         If MidBNeck.X < ptFrom.X Then
-            LocatePtArc(ptFrom, dpP1, gdpBNeckPt, -(LegLength / 2), MidBNeck)
+            LocatePtArc(ptFrom, dpP1, gdpBNeckPt, -(gdBNeckLength / 2), MidBNeck)
             LocatePtArc(gdpBNeckPt, dpP1, ptFrom, -0.25, dpP1)
         End If
 
@@ -411,9 +411,8 @@ Module modRaglanStyles
             CalcNeckline()
             CalcNeckShoulderPoints()
 
-            ' This local hides the module field Depth; the field, which HoodedCoverupBack reads,
-            ' is not changed here.
-            Dim Depth As Double = udtMeas.Cf - (udtMeas.Cb / 3) - 1
+            ' This sets the module field Depth, which HoodedCoverupBack reads.
+            Depth = udtMeas.Cf - (udtMeas.Cb / 3) - 1
             ' The hem lies below the waist line at Y = 0; for example, FinLength 10 gives -10.
             FinLength = 0 - udtSetting.FinLength
             ' Quarter circumference plus ease, plus 3; for example, chest 36 with ease 4 gives 40
@@ -594,7 +593,7 @@ Module modRaglanStyles
                 dpP1.Y = FinLength
 
                 AddLineBP(dpP0, dpP1)                         ' hem
-                gdFHemline = LINELENGTH(dpP0, dpP1)
+                gdBHemline = LINELENGTH(dpP0, dpP1)
 
                 dpP0.X = gdpBNeckPt.X + PeakLength
                 dpP0.Y = gdpBNeckPt.Y - ShLength
