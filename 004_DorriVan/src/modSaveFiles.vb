@@ -14,6 +14,7 @@ Module modSaveFiles
             bReturnVal = CADAll.SaveLAS(sFile)
             ' Only the main pattern save sets gbTorsoFile.
             If bReturnVal Then gbTorsoFile = True
+            Dim bMainSaved As Boolean = bReturnVal
 
             'purge and save symbol symbols
             CAD2.PurgeErased()
@@ -33,11 +34,11 @@ Module modSaveFiles
 
             LoadDrawingSymbolFiles()
 
-            gbPatternsSaved = True
+            If bMainSaved Then gbPatternsSaved = True
             udtGlobal.OpenStyleName = udtStyle.StyleName
             UpdateSettings()
             ' The recent files list records the main pattern file, not the sketch files.
-            WriteYCRecentFiles(sFile)
+            If bMainSaved Then WriteYCRecentFiles(sFile)
 
         Catch ex As Exception
             Dim s As String = System.Reflection.MethodBase.GetCurrentMethod().Name
