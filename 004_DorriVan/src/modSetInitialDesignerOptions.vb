@@ -313,10 +313,10 @@ Module modSetInitialDesignerOptions
                 udtStyle.NumFTorsoDarts = 0
                 udtStyle.NumBTorsoDarts = 0
             Case "Hooded Wrap"
-                ' Only the codes change in this case. The sleeve display name keeps its earlier
-                ' value.
+                ' The sleeve code and its display name are both set to kimono here.
                 udtStyle.ArmholeType = 8
                 udtStyle.SleeveStyle = 16                             'kimono
+                udtStyleText.SleeveStyle = "Kimono"
 
                 udtStyle.FDarts = 0
                 udtStyleText.FDarts = "No Darts"
@@ -452,6 +452,7 @@ Module modSetInitialDesignerOptions
                 udtStyle.LWaist = 3       'elastic
                 udtStyleText.LWaistline = "Full Elastic"
                 udtStyle.WaistFit = 3                                 'unfitted
+                udtStyleText.WaistFit = "Unfitted"
                 ' The drops copy the yoke depth as it stands now. A later change to LYokeDepth
                 ' does not update them.
                 udtSetting.SsDrop = udtSetting.LYokeDepth
