@@ -70,10 +70,10 @@ Module modSetJumpsuitStylesVisible
                             SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                             SetGalleryItemVisible(GalleryGrp, 4, bVisible)
 
-                            ' Leg styles 3, 4 and 5 are reset to 1 ("Slim Cut") with the text
+                            ' Leg styles 2, 4 and 5 are reset to 1 ("Slim Cut") with the text
                             ' field kept in step. Only after that is the item checked.
                             Select Case udtStyle.PantLegStyle
-                                Case 3, 4, 5
+                                Case 2, 4, 5
 
                                     udtStyle.PantLegStyle = 1
                                     udtStyleText.PantLegStyle = "Slim Cut"
