@@ -73,10 +73,12 @@ Module modSetNecklinesVisible
                 ' as an earlier call set it.
                 udtCount.SleeveStyle = GetOptionCount("SleeveStyle")
         End Select
-        ' This runs after the Select so the branches above still see the old collar code. Case 10
-        ' tests for 18 before it is cleared here.
-        udtStyle.CollarStyle = 0
-        udtStyleText.CollarStyle = "No Collar"
+        ' This runs after the Select so the branches above still see the old collar code. The
+        ' tuxedo (10) and shawl (11) collars are kept.
+        If udtStyle.FNeckline <> 10 AndAlso udtStyle.FNeckline <> 11 Then
+            udtStyle.CollarStyle = 0
+            udtStyleText.CollarStyle = "No Collar"
+        End If
         ' This is checked after the Select, so a yoked back clears the neck closure count even
         ' when Case Else has just filled it from GetOptionCount.
         If udtStyle.BYoke Then udtCount.BNeck = False 'Has no closure if yoked 3-9-20-06
@@ -278,10 +280,12 @@ Module modSetNecklinesVisible
             udtStyle.BNeckline = 1
             udtStyleText.BNeckline = "Jewel"
         End If
-        ' The collar is cleared before the Select, so only tuxedo (10) and shawl (11) leave a
-        ' collar code set. Every other neckline ends with no collar.
-        udtStyle.CollarStyle = 0
-        udtStyleText.CollarStyle = "No Collar"
+        ' The collar is cleared before the Select for every neckline but tuxedo (10), so only
+        ' tuxedo (10) and shawl (11) leave a collar code set. Every other neckline ends with no collar.
+        If udtStyle.FNeckline <> 10 Then
+            udtStyle.CollarStyle = 0
+            udtStyleText.CollarStyle = "No Collar"
+        End If
         Select Case udtStyle.FNeckline
             Case 14
                 'diagonal front neckline forces diagonal closure 3-4-20-06
@@ -474,9 +478,13 @@ Module modSetNecklinesVisible
             SetGalleryItemVisible(GalleryGrp, 4, bVisible)
         End If
 
-        ' Back closures 2 and 4 are the only items hidden above. They are cleared to 0 on every
-        ' call, so the value looked up below is never 2 or 4.
-        If udtStyle.BClosure = 2 Or udtStyle.BClosure = 4 Then
+        ' Back closures 2 and 4 are the only items hidden above. They are cleared to 0 when the
+        ' conditions above hid them, so the value looked up below is never a hidden item.
+        If (udtStyle.BClosure = 2 AndAlso (udtStyleText.UStyle = "Cape" OrElse
+                Not udtStyle.BNeckline = 1 OrElse udtStyle.BDarts = 4)) OrElse
+            (udtStyle.BClosure = 4 AndAlso (udtStyleText.UStyle = "Cape" OrElse
+                udtStyleText.UStyle = "Raglan" OrElse Not udtStyle.BNeckline = 1 OrElse
+                udtStyle.BDarts = 4 OrElse udtStyle.BYoke)) Then
             udtStyle.BClosure = 0
             udtStyleText.BClosure = "No Closure"
         End If
