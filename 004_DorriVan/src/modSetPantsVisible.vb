@@ -101,6 +101,7 @@ Module modSetPantsVisible
               udtCount.PantLenOption = False
               udtStyle.PantLenOption = 5
               udtStyleText.PantLenOption = "Pant" 'turn off long/short option
+              GetPantLength()
             Case Else
               LoadPantsOptionCounts()
           End Select
@@ -179,11 +180,13 @@ Module modSetPantsVisible
               SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'long
               SetGalleryItemVisible(GalleryGrp, 3, bVisible) 'short
           End Select
-          ' Length options 1 to 3 become 5 for every style, not only "Chevron".
+          ' Length options 1 to 3 become 5 only for "Chevron".
           Select Case udtStyle.PantLenOption
             Case 1, 2, 3
-              udtStyle.PantLenOption = 5
-              udtStyleText.PantLenOption = "Pant"
+              If udtStyleText.LStyle = "Chevron" Then
+                udtStyle.PantLenOption = 5
+                udtStyleText.PantLenOption = "Pant"
+              End If
           End Select
 
           Select Case udtStyle.PantLegStyle
