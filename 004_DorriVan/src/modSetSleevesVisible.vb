@@ -254,6 +254,10 @@ Module modSetSleevesVisible
                 Case 17 ' Soft Shoulder
                     SetGalleryItemVisible(GalleryGrp, 3, bVisible)   ' Hide Tailored Seam
                     SetGalleryItemVisible(GalleryGrp, 4, bVisible)   ' Hide Tapered Seam
+                    If udtStyle.SleeveSeam = 3 Or udtStyle.SleeveSeam = 4 Then
+                        udtStyle.SleeveSeam = 1
+                        udtStyleText.SleeveSeam = "Tapered"
+                    End If
             End Select
 
             ' Lengths 1 to 3 rule out seam 4 whatever the sleeve style.
