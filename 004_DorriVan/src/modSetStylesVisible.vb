@@ -58,6 +58,7 @@ Module modSetStylesVisible
                 Case "Hem Shape"
                     SetUpperHemShapeVisible() ' Hem Shape
                 Case "IntegratedPocket"
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.LPocket)
                     GalleryGrp.Items(iIndex).Checked = True
             End Select
