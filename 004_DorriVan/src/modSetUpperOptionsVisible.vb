@@ -207,7 +207,7 @@ Module modSetUpperOptionsVisible
           udtStyleText.BDarts = "No Darts"
 
           udtStyle.NumBTorsoDarts = eNO_DARTS
-          udtCount.BDarts = True
+          udtCount.BDarts = Not udtStyle.BYoke
           udtCount.NumBTorsoDarts = Not udtStyle.BYoke
         End If
 
