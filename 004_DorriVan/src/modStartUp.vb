@@ -561,7 +561,7 @@ Module modStartUp
 
         ' The text must match these literals, with the space in "Fit Garments" as GetGarmentType
         ' produces it. In Visual Basic, Nothing compares equal to String.Empty, so it also maps to
-        ' Invalid. Any other text, "Jumpsuits" included, returns the initial 0.
+        ' Invalid. Any other text returns the initial 0.
         Select Case sGarmentType
             Case String.Empty
                 iGarmentType = GarmentType.Invalid
@@ -574,6 +574,9 @@ Module modStartUp
 
             Case "Jackets"
                 iGarmentType = GarmentType.Jackets
+
+            Case "Jumpsuits"
+                iGarmentType = GarmentType.Jumpsuits
 
             Case "Pants"
                 iGarmentType = GarmentType.Pants
