@@ -231,8 +231,7 @@ Friend Module modText
 			'reset the text parameters
 			gActiveCAD.SetTextAngle(-1, 0.0)
 			
-			' The height stays at 0.125 afterwards, so text drawn later must set its own height.
-			gActiveCAD.SetTextHeight(-1, 0.125)
+			gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
 			
 		End If
 	End Sub
@@ -244,7 +243,7 @@ Friend Module modText
 			gActiveCAD.SetTextHeight(-1, 0.125)
 			AddTextBP(dpP0, PieceText)
 			gActiveCAD.SetTextAngle(-1, 0)
-			' The height is left at 0.125, the same as in DrawFoldlineText.
+			' The height is left at 0.125.
 			gActiveCAD.SetTextHeight(-1, 0.125)
 		End If
 	End Sub
