@@ -165,7 +165,7 @@ Module modUtilties
 
         ' The cm text is converted to a Double using the current culture, so a comma culture needs
         ' "," as the decimal mark here.
-        If gbCommaSep Then
+        If NumberFormatInfo.CurrentInfo.NumberDecimalSeparator = "," Then
             sTextCM = Replace(sTextCM, ".", ",")
         End If
 
