@@ -24,10 +24,10 @@ Module modVersion
 
                 ' Setup for this app
                 Dim request As HttpWebRequest = WebRequest.Create(sWebCheck.ToString)
-                Dim response As HttpWebResponse = request.GetResponse()
+                Using response As HttpWebResponse = request.GetResponse()
 
                 ' Read our file
-                Dim sr As Stream = response.GetResponseStream()
+                Using sr As Stream = response.GetResponseStream()
                 ' Create our temp data storage
                 Dim data As Byte() = New Byte(100000) {}
 
@@ -52,7 +52,7 @@ Module modVersion
                     totalBytesToRead -= bytesReadThisTime    ' Subtract it off the total count to keep positive...
                 End While
 
-                Dim fs As FileStream = New FileStream(sLocalPath, FileMode.OpenOrCreate, FileAccess.Write)
+                Using fs As FileStream = New FileStream(sLocalPath, FileMode.Create, FileAccess.Write)
 
                 ' Write the bytes...
                 ' Where to write from, where in the array to start, how many to write
@@ -62,11 +62,15 @@ Module modVersion
                 ' in the file.
                 sr.Close()
                 fs.Close()
+                End Using
+                End Using
+                End Using
 
                 ' Read local file
-                Dim local As New StreamReader(sLocalPath)
+                Using local As New StreamReader(sLocalPath)
                 iWebCheck = local.ReadToEnd.Replace(".", String.Empty).Substring(0, 4)
                 local.Close()
+                End Using
 
                 Dim iLocalCheck As Integer = Application.ProductVersion.Replace(".", String.Empty)
 
