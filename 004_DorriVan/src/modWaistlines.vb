@@ -498,9 +498,9 @@ Module modWaistlines
                         End If
 
                         'SS notch
-                        dpP0.X = -(gdFWaistLength * 2)
+                        dpP0.X = -(gdFWaistLength + gdBWaistLength)
                         dpP0.Y = 0
-                        dpP1.X = -(gdFWaistLength * 2)
+                        dpP1.X = -(gdFWaistLength + gdBWaistLength)
                         dpP1.Y = udtSetting.WaistbandWidth * 2
                         Call DrawNotch(dpP0, dpP1)
 
