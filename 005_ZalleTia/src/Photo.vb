@@ -15,7 +15,8 @@ Public Class Photo
         g.InterpolationMode = InterpolationMode.HighQualityBicubic
 
         'draw the bitmap in it's new size
-        g.DrawImage(resizedPhoto, 0, 0, newSize.Width, newSize.Height)
+        g.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        g.Dispose()
 
         'return the resized bitmap
         Return resizedPhoto
