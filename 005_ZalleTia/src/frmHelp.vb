@@ -133,6 +133,7 @@ Public Class frmHelp
     End Sub
 
     Private Sub tbSupport_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles tbSupport.ItemClick
+        gbShowHelp = False
         Dispose()
         frmTechSupport.ShowDialog()
     End Sub
