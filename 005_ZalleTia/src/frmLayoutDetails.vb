@@ -197,9 +197,9 @@ Public Class frmLayoutDetails
                     sFullPhoto = .FileName
                     Dim sExt As String = GetFileExtension(sFullPhoto)
                     If sFullPhoto <> "" Then
-                        ' The swatch name comes from the style name, so all layouts of one style
-                        ' get the same file name for a given extension.
-                        sSwatchName = udtStyle.StyleName & "_Swatch" & sExt
+                        ' The swatch name comes from the style and layout names, so each layout
+                        ' of a style gets its own file name.
+                        sSwatchName = udtStyle.StyleName & "_" & udtLayout.LayoutName & "_Swatch" & sExt
                         udtLayout.Swatch = sSwatchName
                         OpenPhoto(sSwatchFolder, sSwatchName, sFullPhoto)
                     End If
