@@ -164,6 +164,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: " & "0" & ControlChars.CrLf & ControlChars.Lf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case CADDefs.Kind.kArc
                         sEType = "Arc"
@@ -268,6 +269,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: " & "0" & ControlChars.CrLf & ControlChars.Lf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' The length is cleared once the arc is written, so a later object never
                         ' starts from this arc's value.
@@ -627,6 +629,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: " & "0" & ControlChars.CrLf & ControlChars.Lf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case CADDefs.Kind.kArc
                         sEType = "Arc"
@@ -648,6 +651,9 @@ Public Class frmObjectInfo
                         ' This is the value both the length test and the Length row use, so the
                         ' conversion must stay after the last EntityLength call.
                         dELength = dELength * udtGlobal.dUnits
+                        dpCenter.X = dpCenter.X * udtGlobal.dUnits
+                        dpCenter.Y = dpCenter.Y * udtGlobal.dUnits
+                        dArcRadius = dArcRadius * udtGlobal.dUnits
 
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                         txtObjectInfo.SelectedText = "# "
@@ -740,6 +746,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: " & "0" & ControlChars.CrLf & ControlChars.Lf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         dELength = 0
                     Case CADDefs.Kind.kCircle
@@ -758,7 +765,6 @@ Public Class frmObjectInfo
                         ' The radius is the distance between the two base points after they have
                         ' been converted.
                         dCircleRadius = LINELENGTH(dpP0, dpP1)
-                        dCircleRadius = dCircleRadius * udtGlobal.dUnits
 
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                         txtObjectInfo.SelectedText = "# "
