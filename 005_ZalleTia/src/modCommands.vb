@@ -557,7 +557,7 @@ Module modCommands
             bReturnValue = gActiveCAD.First(lEHandle)
             ' Clearing the selection first means that only entities flagged here are erased, and
             ' nothing the user had selected.
-            bReturnValue = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
             Do While bReturnValue = True
 
                 lKind = gActiveCAD.GetKind(lEHandle)
@@ -617,7 +617,7 @@ Module modCommands
     ' ****************************************************************************
     Friend Sub DeleteEmptySymbolDefinitions()
 
-        ' Erases symbols whose extents have equal absolute minimum and maximum on both axes.
+        ' Erases symbols whose extents have equal minimum and maximum on both axes.
         ' Extents of (0,0) to (0,0) are an example. Unlike DeleteInvalidObjects, this always
         ' reports a successful erase.
         Dim bReturnValue As Boolean
@@ -637,7 +637,7 @@ Module modCommands
 
                     Case objSymbols
                         gActiveCAD.GetEntityExtents(lEHandle, dpExtMin.X, dpExtMin.Y, dpExtMax.X, dpExtMax.Y)
-                        If Math.Abs(dpExtMin.X) = Math.Abs(dpExtMax.X) And Math.Abs(dpExtMin.Y) = Math.Abs(dpExtMax.Y) Then
+                        If dpExtMin.X = dpExtMax.X And dpExtMin.Y = dpExtMax.Y Then
                             bReturnValue = gActiveCAD.SetSelected(lEHandle, True)
                             lNum += 1
 
