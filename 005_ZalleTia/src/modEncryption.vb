@@ -87,7 +87,7 @@ Module modEncryption
                 CryptoStreamMode.Read)
             'Read the CryptoStream (ie, decrypt the data) to the byte array, bytTemp
             objCryptoStream.Read(bytTemp, 0, bytTemp.Length)
-            objCryptoStream.FlushFinalBlock()
+            If objCryptoStream.CanWrite Then objCryptoStream.FlushFinalBlock()
             'Close the streams
             objMemoryStream.Close()
             objCryptoStream.Close()
@@ -105,7 +105,7 @@ Module modEncryption
         intPosition = 1
         strStringWithoutNulls = vstrStringWithNulls
         Do While intPosition > 0
-            intPosition = InStr(intPosition, vstrStringWithNulls, vbNullChar)
+            intPosition = InStr(intPosition, strStringWithoutNulls, vbNullChar)
             If intPosition > 0 Then
                 strStringWithoutNulls = Left(strStringWithoutNulls, intPosition - 1) & _
                    Right(strStringWithoutNulls, Len(strStringWithoutNulls) - intPosition)
