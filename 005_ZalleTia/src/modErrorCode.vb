@@ -22,7 +22,7 @@ Module modErrorCode
         sCommonError &= "Error: " & theError.Message & vbNewLine
 
         If theError.InnerException IsNot Nothing Then
-            sCommonError &= "Error - Inner: " & theError.InnerException.Message
+            sCommonError &= "Error - Inner: " & theError.InnerException.Message & vbNewLine
         End If
         sCommonError &= "Source: " & theError.Source & vbNewLine
 
