@@ -441,6 +441,8 @@ Module modLayoutsRecordsDB
         Catch ex As Exception
             Dim ProcName As String = MethodBase.GetCurrentMethod.Name
             Call GeneralError(ProcName, ex)
+        Finally
+            cnSQL.Close()
         End Try
     End Sub
 End Module
