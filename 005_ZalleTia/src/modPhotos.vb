@@ -17,7 +17,7 @@ Module modPhotos
             Dim iWidth As Integer
             Dim iHeight As Integer
 
-            Dim image As New Bitmap(sFileName)
+            Using image As New Bitmap(sFileName)
             ' Keeps the aspect ratio. For example, 1200x900 becomes 240 x CInt(900 * 0.2) = 180.
             If image.Width > 240 Then
                 iWidth = 240
@@ -30,6 +30,7 @@ Module modPhotos
                 resizeImage(sFileName, destFolder, destFileName, iWidth, iHeight)
 
             End If
+            End Using
 
         Catch ex As Exception
             ' Use reflection to get the current name of the method.
@@ -56,19 +57,27 @@ Module modPhotos
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
                     ' If the target file is in use, it is skipped without any message.
                     If Not FileInUse(fName) Then
-                        pi.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Imaging.ImageFormat.Jpeg)
+                        Using resized As Image = pi.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, Imaging.ImageFormat.Jpeg)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".gif") Then
                     If Not FileInUse(fName) Then
-                        pi.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Imaging.ImageFormat.Gif)
+                        Using resized As Image = pi.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".bmp") Then
                     If Not FileInUse(fName) Then
-                        pi.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Imaging.ImageFormat.Bmp)
+                        Using resized As Image = pi.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, Imaging.ImageFormat.Bmp)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then
-                        pi.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Imaging.ImageFormat.Png)
+                        Using resized As Image = pi.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, Imaging.ImageFormat.Png)
+                        End Using
                     End If
                 End If
 
@@ -80,6 +89,11 @@ Module modPhotos
             Dim m As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(m, ex)
 
+        Finally
+            If iSourceImage IsNot Nothing Then
+                iSourceImage.Dispose()
+                iSourceImage = Nothing
+            End If
         End Try
 
 
@@ -94,7 +108,7 @@ Module modPhotos
         ' Only SqlCeException is handled here. A failure reading the image file reaches the
         ' caller.
         Try
-            Dim spConnection As New SqlCeConnection(gsChartsData)
+            Using spConnection As New SqlCeConnection(gsChartsData)
             Dim spCommand As New SqlCeCommand("UPDATE Layouts SET " & sField & " = @Image1Data WHERE LayoutName = @LayoutName", spConnection)
 
             spCommand.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(sImage)
@@ -104,6 +118,7 @@ Module modPhotos
             spConnection.Open()
             spCommand.ExecuteNonQuery()
             spConnection.Close()
+            End Using
 
         Catch spexception As SqlCeException
             ' Use reflection to get the current name of the method.
@@ -119,7 +134,7 @@ Module modPhotos
         ' Only SqlCeException is handled here. A missing row or empty column fails in the cast
         ' below and reaches the caller.
         Try
-            Dim spConnection As New SqlCeConnection(gsChartsData)
+            Using spConnection As New SqlCeConnection(gsChartsData)
             Dim spCommand As New SqlCeCommand("SELECT SwatchImage FROM Layouts WHERE LayoutName = @LayoutName", spConnection)
             spCommand.Parameters.AddWithValue("@LayoutName", If(udtLayout.LayoutName, ""))
 
@@ -128,8 +143,11 @@ Module modPhotos
             spConnection.Close()
 
             Using ms As New MemoryStream(data)
-                frmLayoutDetails.picSwatch.Image = Image.FromStream(ms)
+                Using img As Image = Image.FromStream(ms)
+                    frmLayoutDetails.picSwatch.Image = New Bitmap(img)
+                End Using
                 frmLayoutDetails.picSwatch.SizeMode = PictureBoxSizeMode.Zoom
+            End Using
             End Using
 
         Catch spexception As SqlCeException
