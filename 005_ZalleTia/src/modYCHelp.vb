@@ -777,7 +777,7 @@ Module modYCHelp
         If IO.File.Exists(sImageName) Then
             ' The bitmap is loaded only to read its pixel size. The page refers to the image by
             ' its file path.
-            Dim oBitmap As New Bitmap(sImageName)
+            Using oBitmap As New Bitmap(sImageName)
 
             sBodyText &= "<tr>" & vbCrLf
             sBodyText &= "<td colspan=""3"">" & vbCrLf
@@ -812,6 +812,7 @@ Module modYCHelp
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             End If
+            End Using
 
         End If
 
@@ -827,7 +828,7 @@ Module modYCHelp
 
         Dim dRatio As Double = 1.0#
         If IO.File.Exists(sImageName) Then
-            Dim oBitmap As New Bitmap(sImageName)
+            Using oBitmap As New Bitmap(sImageName)
 
             ' As above, the ratio is width / 650. For example, 1300 x 800 gives 2.0 and is shown
             ' at 650 x 400. Images up to 650 px wide keep their natural size.
@@ -845,6 +846,7 @@ Module modYCHelp
             sBodyText &= "<br />" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
+            End Using
 
         End If
 
@@ -866,6 +868,7 @@ Module modYCHelp
         AppendBulletItemHTMLArrow(GetArrowColor, "Use the Merge command to merge multiple files together to create a complete layout for the style.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "If you set the program to Rotate on Open on the System Settings screen, the patterns will rotate 90 degrees upon opening.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "You can also check the box on the Open screen to rotate 90 degrees.", sBodyText)
+        EndBulletListRowHTML(sBodyText)
 
         sImageName = sImagePath & "YCRectangle.png"
         PlaceHelpImageBelow(sImageName, "Yardage Layout")
