@@ -380,7 +380,7 @@ nextent:
 
                 Case unCM
                     sMsg = "Fabric Length: "
-                    TempLength = udtLayout.FLength * 2.54
+                    TempLength = udtLayout.FLength * udtGlobal.dUnits
                     TextString = sMsg & CStr(RoundNum(TempLength)) & " " & udtGlobal.sUnits
                     sMsg = "Fabric Length: "
                     TempLength = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01)
