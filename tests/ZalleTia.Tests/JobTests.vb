@@ -507,6 +507,28 @@ Public Class JobTests
                       End Sub)
     End Sub
 
+    ' Layout information in centimetres: a circle of radius 5 in is listed with radius 12.7 cm
+    ' (to the nearest eighth), converted once.
+    <Fact>
+    Public Sub LayoutInformation_CircleInCentimetres_ListsItsRadiusInCentimetres()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              StartProgram()
+                              Main.btnUnits.PerformClick()
+                              Main.CAD1.AddCircle(0, 0, 3, 4)
+                              Main.CAD1.SelectAll()
+                              Dim sInfo As String = ""
+                              drv.OnForm(Of ZalleTia.frmObjectInfo)(Sub(f)
+                                                                        sInfo = f.txtObjectInfo.Text
+                                                                        f.cmdClose.PerformClick()
+                                                                    End Sub)
+                              Main.btnObjectInfo.PerformClick()
+                              Assert.Contains("Radius: " & vbTab & "12.75" & vbCrLf, sInfo)
+                          End Using
+                      End Sub)
+    End Sub
+
     ' Help: a topic picked in the index is written as the help page and shown.
     <Fact>
     Public Sub Help_TopicPicked_WritesItsPage()
