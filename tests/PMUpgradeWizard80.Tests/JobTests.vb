@@ -76,6 +76,27 @@ Public Class JobTests
         Assert.True(udtGlobal.Upgraded)
     End Sub
 
+    ' Upgrade where a folder cannot be copied (a file named Patterns stands where the folder goes):
+    ' the error is shown, and the upgrade is neither reported complete nor marked as done.
+    <Fact>
+    Public Sub Upgrade_FolderCannotBeCopied_IsNotMarkedAsDone()
+        Reset()
+        File.WriteAllText(Path.Combine(SystemPath, "Patterns"), "")
+        Dim sOld As String = MakeOldFolder("BraleVex7", 7)
+        RunOnUiThread(Sub()
+                          Using drv As New FormDriver
+                              drv.OpenAndBrowse(sOld)
+                              drv.Answers.Enqueue(MsgYes)
+                              Wizard.btnUpgrade.PerformClick()
+                              Assert.Contains(drv.Messages, Function(m) m.Contains("CopyPatternFiles"))
+                              Assert.DoesNotContain(drv.Messages, Function(m) m.StartsWith("Upgrade from"))
+                          End Using
+                      End Sub)
+
+        Assert.False(udtGlobal.Upgraded)
+        Assert.NotEqual("1", Sql(ChartsDB, "SELECT Upgraded FROM Settings WHERE ID = 0;"))
+    End Sub
+
     ' Help writes the help page and opens the help window.
     <Fact>
     Public Sub Help_WritesTheHelpPageAndOpensTheWindow()
