@@ -121,6 +121,30 @@ Public Class JobTests
         Assert.Contains("The sleeve is too long.", sTicket)
     End Sub
 
+    ' A user name with a character that a file name cannot hold still sends the ticket; the log
+    ' copy takes the name with that character replaced.
+    <Fact>
+    Public Sub TechSupport_NameWithASlash_WritesTheTicket()
+        Reset()
+        File.WriteAllText(Path.Combine(SystemPath, "error.txt"), "disk full")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Dim frm As New DorriVan.frmTechSupport
+                              frm.Show()
+                              gbInternetConnection = False
+                              frm.txtName.Text = "Ann/Bob Smith"
+                              frm.txtEmail.Text = "ann@example.com"
+                              frm.txtTelephone.Text = "555-0100"
+                              Click(frm.btnEmail)
+                              frm.Close()
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Contains("Ann/Bob Smith", File.ReadAllText(Path.Combine(SystemPath, "TechSupport.txt")))
+        Assert.True(File.Exists(Path.Combine(SystemPath, "error_Ann_Bob Smith.txt")))
+    End Sub
+
     ' The settings screen shows the saved settings; a changed option is saved and read back
     ' after a restart.
     <Fact>
