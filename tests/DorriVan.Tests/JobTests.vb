@@ -170,6 +170,25 @@ Public Class JobTests
         Assert.Equal("Inches", udtGlobal.sUnits)
     End Sub
 
+    ' The text height is shown in the chosen units, and the inch list offers the usual sizes.
+    <Fact>
+    Public Sub Settings_ShowsTheTextHeightInTheChosenUnits()
+        For Each iUnits In {1, 0}
+            Reset("UPDATE Settings SET Units = " & iUnits & ", TextHeight = 0.2 WHERE ID = 0;")
+            RunOnUiThread(Sub()
+                              Using drv As New DialogAnswerer
+                                  Main.Show()
+                                  Dim frm As New DorriVan.frmSettings
+                                  frm.Show()
+                                  Assert.Equal((0.2 * udtGlobal.dUnits).ToString, frm.cboHeight.Text)
+                                  If iUnits = 0 Then Assert.Contains(0.2, frm.cboHeight.Items.Cast(Of Double)())
+                                  frm.Close()
+                                  Main.Close()
+                              End Using
+                          End Sub)
+        Next
+    End Sub
+
     ' The about box shows the program and version, a message box returns the user's answer
     ' and an error is logged to messages.txt without a dialog.
     <Fact>
