@@ -333,6 +333,24 @@ Public Class DraftingRuleTests
                                    End Sub, "Front Darts", "Armscye Gored")
     End Sub
 
+    ' The armscye princess side front (102) starts its seam halfway down the armhole: an armhole an
+    ' inch lower (Armhole list 1, not 0) lowers the seam's top half an inch, as it does the back's.
+    <Fact>
+    Public Sub ArmscyeGoredSideFront_SeamStartsHalfwayDownTheArmhole()
+        Dim d As New List(Of Double)
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                                       shirts.tabAll.SelectedTabPage = CType(shirts.cmbArmhole.Parent.Parent.Parent, DevExpress.XtraTab.XtraTabPage)
+                                       For Each sDrop In {"0", "1"}
+                                           shirts.cmbArmhole.Focus()
+                                           shirts.cmbArmhole.EditValue = sDrop
+                                           Application.DoEvents()
+                                           d.Add(Span(cad, 102, 1, 8)(1))
+                                       Next
+                                   End Sub, "Front Darts", "Armscye Gored")
+        Assert.Equal(0.5, Math.Round(d(0) - d(1), 2))
+    End Sub
+
     ' The princess jacket styles draft the princess seams their names give, front and back: the
     ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
     ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
