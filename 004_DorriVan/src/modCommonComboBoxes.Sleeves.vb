@@ -103,8 +103,6 @@ Sleeve_Hem_Cir:
                                 For SngVal = 5 To CDbl(CInt(udtMeas.Bicep + 10)) Step 0.5
                                     cmbSleeveHemCir.Properties.Items.Add(SngVal)
                                 Next
-                                ' The inch setting is shown as stored, so a half-inch value such
-                                ' as 10.5 shows as 10.5.
                                 cmbSleeveHemCir.Text = udtSetting.SleeveHemCir.ToString
                             Case 1
                                 For SngVal = 13 To CDbl(CInt((udtMeas.Bicep + 10) * udtGlobal.dUnits)) Step 1.3

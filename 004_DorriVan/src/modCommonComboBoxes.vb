@@ -369,8 +369,6 @@ Module modCommonComboBoxes
 
                         Loop
 
-                        ' Like the other fields, this value is converted and rounded to
-                        ' RoundUnits places, so the preselected text keeps its fraction.
                         cmbCfLength.Text = Math.Round(udtSetting.CfLength *
                                                  udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
@@ -490,7 +488,6 @@ Module modCommonComboBoxes
                                 cmbHipDepth.Properties.Items.Add(dIndex)
                             Next
 
-                            ' The saved hip depth is shown as stored, like the other inch fields.
                             cmbHipDepth.Text = udtSetting.HipDepth.ToString
 
                         Case Is = giCENT
