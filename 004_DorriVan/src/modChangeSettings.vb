@@ -361,8 +361,6 @@ Module modChangeSettings
 
                 Case 3 'pointed
 
-                    ' This runs before the Text is set, so the box shows the width of 1
-                    ' that udtSetting.CollarWidth now holds.
                     udtSetting.CollarWidth = 1
 
                     Select Case udtGlobal.iUnits
