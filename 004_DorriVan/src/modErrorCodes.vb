@@ -51,7 +51,8 @@ Module modErrorCodes
         Select Case routineName
             Case "get_HardMarginX"   'PLUS throws this error in get_HardMarginX; don't know the number because it is coming from within their code
                 ' The message is passed on unchanged. It gets tailored text only when it equals
-                ' one of the Case strings in SpecificErrorMessages exactly.
+                ' one of the Case strings in SpecificErrorMessages, apart from case and a final
+                ' period.
                 Call SpecificErrorMessages(theError.Message)
 
             Case Else
