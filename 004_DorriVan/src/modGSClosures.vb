@@ -481,7 +481,7 @@ Module modGSClosures
         Select Case udtStyleText.UStyle
             ' These styles use their own name as the picture suffix. Bib Top uses the Straight
             ' pictures, and every other style uses the Classic ones.
-            Case "Bandeau", "Halter", "Strapless", "Strapped", "Sundress", "TieTop", "Raglan", "Dolman"
+            Case "Bandeau", "Halter", "Strapless", "Strapped", "Sundress", "Tie Top", "Raglan", "Dolman"
                 sGarmentStyle = Replace(udtStyleText.UStyle, " ", String.Empty)
             Case "Bib Top"
                 sGarmentStyle = "Straight"
