@@ -330,18 +330,7 @@ Module modGSDollSeams
         End If
 
 
-        ' With a back SNG closure, this block writes both a Center Front Seam section and a Center
-        ' Back Seam section.
         If sBClosure = "SNG" Then
-            InsertStepLabelHTML("Center Front Seam", sBodyText)
-
-            CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-            AppendNumberedListItemHTML("With RIGHT sides together, stitch along the center front " &
-                "seamline from the crotch point to the neckline.", sBodyText)
-            AppendNumberedListItemHTML("Apply desired seam finish.", sBodyText)
-            AppendNumberedListItemHTML("Press the center front seam.", sBodyText)
-            EndNumberedListRowHTML(sBodyText)
-
             InsertStepLabelHTML("Center Back Seam", sBodyText)
 
             CreateNumberedListRowHTML(True, sColSpan, sBodyText)
