@@ -1141,7 +1141,7 @@ Module modGSDollsNumToCut
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front: Cut 1 on fold", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Back: Cut 2 on fold", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Side Front: Cut 2", sBodyText)
-                AppendBulletItemHTMLArrow(GetArrowColor(), "Side Back Cut 2:", sBodyText)
+                AppendBulletItemHTMLArrow(GetArrowColor(), "Side Back: Cut 2", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Waistband: Cut 1; Cut 1 interfacing", sBodyText)
                 ' Ruffle length is the tier length doubled and multiplied by the gather ratio,
                 ' then passed through CInt. CInt rounds to the nearest whole number and sends an
