@@ -601,7 +601,7 @@ Partial Module modGSHistoricNumToCut
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1 on fold", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 1 on fold", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Front: Cut 2", sBodyText)
-                Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back Cut 2:", sBodyText)
+                Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back: Cut 2", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Waistband: Cut 1; Cut 1 interfacing", sBodyText)
                 Call InsertBlankLineHTML(sBodyText)
                 ' The ruffle length is LengthN × 2 × RuffleGathers, whole-numbered by CInt with
@@ -659,7 +659,7 @@ Partial Module modGSHistoricNumToCut
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1 on fold", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 2 on fold", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Front: Cut 2", sBodyText)
-                Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back Cut 2:", sBodyText)
+                Call AppendBulletItemHTMLArrow(GetArrowColor, "Side Back: Cut 2", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Waistband: Cut 1; Cut 1 interfacing", sBodyText)
                 Call InsertBlankLineHTML(sBodyText)
                 ' These use the same ruffle formulas as "Petticoat". The piece list differs only
@@ -854,7 +854,7 @@ Partial Module modGSHistoricNumToCut
             Case "Combination"
 
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 2", sBodyText)
-                Call AppendBulletItemHTMLArrow(GetArrowColor, "Back Cut 2:", sBodyText)
+                Call AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 2", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Sleeve: Cut 2", sBodyText)
                 Call AppendBulletItemHTMLArrow(GetArrowColor, "Panel: Cut 1", sBodyText)
 
