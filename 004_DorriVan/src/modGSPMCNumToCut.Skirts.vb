@@ -286,7 +286,7 @@ Partial Module modGSPMCNumToCut
                     AppendBulletItemHTMLArrow(GetArrowColor, "Front: Cut 1 on fold", sBodyText)
                     AppendBulletItemHTMLArrow(GetArrowColor, "Back: Cut 2", sBodyText)
                     AppendBulletItemHTMLArrow(GetArrowColor, "Side Front: Cut 2", sBodyText)
-                    AppendBulletItemHTMLArrow(GetArrowColor, "Side Back Cut 2:", sBodyText)
+                    AppendBulletItemHTMLArrow(GetArrowColor, "Side Back: Cut 2", sBodyText)
                     ' Ruffle length is converted to whole units with CInt, which rounds halves to
                     ' the nearest even number. A value outside the Int32 range throws
                     ' OverflowException. Width goes through RoundNum instead. For Length1 = 20,
