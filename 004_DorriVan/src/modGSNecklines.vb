@@ -921,7 +921,7 @@ Module modGSNecklines
         AppendNumberedListItemHTML("Trim the lining hem allowance along the bottom of the garment hemline.", sBodyText)
         ' The two arguments in each call are alternative texts for one length. When one is
         ' changed, change its partner with it.
-        AppendNumberedListItemHTML("Press the lining hemline up twice such that the lining hemline is about ' " & SetUnitTextPositions("1/2", "1.25") & " to ' " & SetUnitTextPositions("1", "2.5") & " shorter than the garment.", sBodyText)
+        AppendNumberedListItemHTML("Press the lining hemline up twice such that the lining hemline is about " & SetUnitTextPositions("1/2", "1.25") & " to " & SetUnitTextPositions("1", "2.5") & " shorter than the garment.", sBodyText)
         AppendNumberedListItemHTML("Slipstitch or clean finish the lining hemline.", sBodyText)
         AppendNumberedListItemHTML("Tack the lining to the garment at the seams.", sBodyText)
         ' The same SleeveStyle test also decides whether the third lining image is placed, so the
@@ -1021,7 +1021,7 @@ Module modGSNecklines
         AppendNumberedListItemHTML("Trim the lining hem allowance along the bottom of the garment hemline.", sBodyText)
         ' This uses the same length pairs as the classic lining. Keep both procedures' values
         ' together.
-        AppendNumberedListItemHTML("Press the lining hemline up twice such that the lining hemline is about ' " & SetUnitTextPositions("1/2", "1.25") & " to " & SetUnitTextPositions("1", "2.5") & " shorter than the garment.", sBodyText)
+        AppendNumberedListItemHTML("Press the lining hemline up twice such that the lining hemline is about " & SetUnitTextPositions("1/2", "1.25") & " to " & SetUnitTextPositions("1", "2.5") & " shorter than the garment.", sBodyText)
         AppendNumberedListItemHTML("Slipstitch or clean finish the lining hemline.", sBodyText)
         AppendNumberedListItemHTML("Tack the lining to the garment at the seams.", sBodyText)
         If udtStyle.SleeveStyle > 0 Then
