@@ -7,6 +7,10 @@ Public Class GuideSheetRuleTests
         Return Enumerable.Range(1, giArrayCounter).Select(Function(i) gsStepList(i)).ToArray()
     End Function
 
+    Private Shared Function Rows(ByVal sBody As String, ByVal sItem As String) As Integer
+        Return (sBody.Length - sBody.Replace(">" & sItem & "<", "").Length) \ (sItem.Length + 2)
+    End Function
+
     ' A top is sewn shoulders, neckline, sleeves, then side seams; a band collar (style 9) is sewn in
     ' place of the neckline step; a leotard style of the same garment types takes the leotard steps.
     <Fact>
@@ -45,6 +49,22 @@ Public Class GuideSheetRuleTests
         udtStyleText = New NewStyleText With {.UStyle = "No Such Accessory"}
         FillGSPMTArrays(sBody)
         Assert.Contains("Cut the pieces listed above", sBody)
+    End Sub
+
+    ' The cutting list of the Indian collection: the off shoulder sari blouse has its front and the
+    ' Anarkali its bodice back.
+    <Fact>
+    Public Sub IndianCollectionCuttingList_HasFrontAndBack()
+        Reset()
+        Dim sBody As String = String.Empty
+        udtStyle = New NewStyle
+        udtStyleText = New NewStyleText With {.UStyle = "Sari Blouse Off Shoulder"}
+        GetPMB08NumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front: Cut 1 on fold"))
+        sBody = String.Empty
+        udtStyleText.UStyle = "Anarkali"
+        GetPMB08NumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
     End Sub
 
 End Class
