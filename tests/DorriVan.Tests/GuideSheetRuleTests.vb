@@ -67,4 +67,24 @@ Public Class GuideSheetRuleTests
         Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
     End Sub
 
+    ' The doll clothes cutting list: a strapless dress lists its back once; a cape sleeve is listed
+    ' and its cuff counts four.
+    <Fact>
+    Public Sub DollCuttingList_CountsBackAndCapeSleeve()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = 3
+        udtStyle = New NewStyle
+        udtStyleText = New NewStyleText With {.UStyle = "Strapless"}
+        GetWTDNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 2"))
+        sBody = String.Empty
+        giGarmentType = 2
+        udtStyle = New NewStyle With {.SleeveStyle = 100, .SleeveCuff = 3}
+        udtStyleText = New NewStyleText With {.UStyle = "Classic", .SleeveCuff = "Band"}
+        GetWTDNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Cape Sleeve: Cut 2 on fold"))
+        Assert.Equal(1, Rows(sBody, "Band Sleeve Cuff: Cut 4"))
+    End Sub
+
 End Class
