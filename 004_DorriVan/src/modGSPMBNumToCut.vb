@@ -226,7 +226,7 @@ Partial Module modGSPMBNumToCut
                             Case "Sarong", "Paper Bag"
                                 iFNotions = 0
                             Case Else
-                                iFHipZip = CInt((udtSetting.HipDepth - udtSetting.CfDrop) * udtGlobal.dUnits)
+                                iFHipZip = CInt((udtSetting.HipDepth - udtSetting.CbDrop) * udtGlobal.dUnits)
                                 iFNotions = 1
                         End Select
                     Case Else
