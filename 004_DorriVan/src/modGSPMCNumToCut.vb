@@ -217,14 +217,13 @@ Partial Module modGSPMCNumToCut
         End Select
 
         'show notions row only if there are notions
-        If iStretchLength > 0 Then
+        If iStretchLength > 0 OrElse bShowElastic Then
             InsertImageDivider()
             InsertGSHeadingHTML("Notions", sBodyText)
             '-------------------- NOTIONS --------------------            
             CreateBulletListRowHTML(sColSpan, sBodyText)
             ' iStretchLength is a notions code, not a length. 1 lists zippers, 2 lists buttons, 3
-            ' lists swimwear elastic and 4 lists peasant casing. 0 means the whole Notions
-            ' section, including the waist elastic line, is left out.
+            ' lists swimwear elastic and 4 lists peasant casing. 0 lists none of them.
             Select Case iStretchLength
 
                 Case 1  ' skirts and pants backwaist zipper
