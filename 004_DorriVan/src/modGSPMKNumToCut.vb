@@ -183,10 +183,9 @@ Module modGSPMKNumToCut
                 End Select
         End Select
 
-        ' The elastic line is written inside this block, so it appears only when a zipper or
-        ' button line also qualified. A pants or skirt whose closure falls outside the listed
-        ' cases gets no Notions section at all, even when bElasticLength was set.
-        If iNumToPrint > 0 Then
+        ' The elastic line is written inside this block, so the block also opens when elastic
+        ' is needed, even if iNumToPrint is 0.
+        If iNumToPrint > 0 OrElse bElasticLength Then
             Call InsertImageDivider()
             Call InsertGSHeadingHTML("Notions", sBodyText)
             Call CreateBulletListRowHTML(sColSpan, sBodyText)
