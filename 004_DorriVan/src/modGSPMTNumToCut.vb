@@ -162,10 +162,10 @@ Module modGSPMTNumToCut
 			End Select
 		End Select
 		
-		' With iNotions 0 no Notions heading or list is written at all. Garment type 9 never sets
-		' iNotions, so accessories get no Notions section and list their notions with the pieces
-		' instead.
-		If iNotions > 0 Then 'Create Notions
+		' With iNotions 0 and no elastic no Notions heading or list is written at all. Garment type
+		' 9 never sets iNotions, so accessories get no Notions section and list their notions with
+		' the pieces instead.
+		If iNotions > 0 OrElse bShowElastic Then 'Create Notions
 			InsertImageDivider()
 			sTitle = "Notions"
 			InsertGSHeadingHTML(sTitle, sBodyText)
