@@ -130,7 +130,7 @@ Partial Module modGSPMCNumToCut
                 ' below promoted from underneath CfClosure.  Added for Toddler Dress.
                 Select Case udtStyle.BClosure
                     Case 1
-                        iBZipLength = CInt((CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth) * udtGlobal.dUnits)
+                        iBZipLength = CInt((udtMeas.Cb - udtSetting.BNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits)
                         iStretchLength = 1
                     Case 3
                         iStretchLength = 2
