@@ -87,4 +87,33 @@ Public Class GuideSheetRuleTests
         Assert.Equal(1, Rows(sBody, "Band Sleeve Cuff: Cut 4"))
     End Sub
 
+    ' A shirt with a back yoke lists its back once, beside the yoke back, in the pieces to cut.
+    <Fact>
+    Public Sub ShirtWithBackYoke_ListsTheBackOnce()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Shirts
+        udtStyle = New NewStyle With {.BYoke = True}
+        udtStyleText = New NewStyleText With {.UStyle = "Classic"}
+        GetPMTNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
+        Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
+    End Sub
+
+    ' Pull-on pants (no closure) with an elastic waist list the waist elastic in the notions.
+    <Fact>
+    Public Sub PullOnPantsWithElasticWaist_ListTheElastic()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Pants
+        udtStyle = New NewStyle With {.LWaist = 3}
+        udtStyleText = New NewStyleText With {.LStyle = "Classic"}
+        udtMeas.WaistCir = 36
+        udtSetting.WaistbandWidth = 1
+        udtGlobal.iUnits = 0
+        GetPMTNotions(sBody)
+        Assert.Contains("Notions", sBody)
+        Assert.Contains("Elastic:  1 yds of 1 ins wide elastic", sBody)
+    End Sub
+
 End Class
