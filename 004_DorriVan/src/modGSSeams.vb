@@ -1423,6 +1423,7 @@ Friend Module modGSSeams
                 AppendNumberedListItemHTML("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendNumberedListItemHTML("Apply any desired seam finishes and press the seams.", sBodyText)
 
+                EndNumberedListRowHTML(sBodyText)
         End Select
 
     End Sub
