@@ -117,6 +117,24 @@ Public Class ChartsJobTests
                       End Sub)
     End Sub
 
+    ' A chart with no stored date opens with today's date, not the date of the chart opened
+    ' before it (which saving would then write into this chart).
+    <Fact>
+    Public Sub OpenChart_WithoutADate_ShowsToday()
+        Reset(AnnLee & "UPDATE Charts SET DateEntered = '2020-01-02' WHERE FirstName = 'Sample';")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              OpenSavedChart("Measurements Sample")
+                              Assert.Equal(#1/2/2020#, Measure.DTPicker1.Value.Date)
+                              SelectChart("Lee Ann")
+                              Click(Measure.btnOpen)
+                              Assert.Equal("Ann", Measure.txtFirstName.Text)
+                              Assert.Equal(Today, Measure.DTPicker1.Value.Date)
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' A licensed user saves a new chart: its row and optional row are written, it is listed, and
     ' the chart document is saved as Charts\First_Last_Chart.docx and .pdf.
     <Fact>
