@@ -445,6 +445,28 @@ Public Class DraftingRuleTests
                       End Sub)
     End Sub
 
+    ' A gored flared back hangs by the centre back extension, not the centre front's: two more
+    ' at the centre back lowers the back hem (104) by two.
+    <Fact>
+    Public Sub GoredFlaredBack_HangsByTheBackExtension()
+        Reset()
+        Dim dLow(1) As Double
+        RunOnUiThread(Sub()
+                          For i As Integer = 0 To 1
+                              Using cad As New CADEngine.NET.CADControl
+                                  gActiveCAD = cad
+                                  gdBodyWidth = 10
+                                  udtMeas.Cf = 16
+                                  udtStyle = New NewStyle With {.HemShape = 1}
+                                  udtSetting = New NewStyleSetting With {.FinLength = 20, .BTorsoDartPosition = 4, .CbExtension = 2 * i}
+                                  GoredFlaredHemlineBack(New Point2d With {.X = -2, .Y = -8})
+                                  dLow(i) = Span(cad, 104, 1, 3, 8, 19)(0)
+                              End Using
+                          Next
+                      End Sub)
+        Assert.Equal(2, dLow(0) - dLow(1), 3)
+    End Sub
+
     ' The raglan sleeve (120), cut with the body, has a hem of its own and does not fold onto
     ' itself (no line of it shrinks to a point) when no sleeve length option has set its length and hem.
     <Fact>
