@@ -148,6 +148,16 @@ Public Class RuleTests
         Assert.Equal("Scoop", udtStyleText.FNeckline)
         UpdateDesignerStyle("Yokes", 2, "Back Yoke OFF")
         Assert.True(udtStyle.BYoke)
+        ' A shawl or tuxedo front neckline keeps the collar it brings once the counts are redone.
+        UpdateDesignerStyle("Front Neckline", 11, "Shawl")
+        SetDesignerFrontNeckStyles()
+        SetNeckComponentCounts()
+        Assert.Equal(20, udtStyle.CollarStyle)
+        UpdateDesignerStyle("Front Neckline", 10, "Tuxedo")
+        SetDesignerFrontNeckStyles()
+        SetNeckComponentCounts()
+        Assert.Equal(18, udtStyle.CollarStyle)
+        Assert.Equal("Notched", udtStyleText.CollarStyle)
     End Sub
 
     ' Lengths: the sheath length follows its option; the hem allowance is the hem width for a plain
