@@ -238,6 +238,10 @@ Public Class DesignerJobTests
                               Dim wild As DorriVan.frmWildStyles = Forms.frmWildStyles
                               Dim shirts = wild.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).First(Function(g) g.Caption = "Shirts")
                               Assert.True(shirts.Visible)
+                              ' Each group's caption gives its garment type, as a click on the group reads it.
+                              For Each g As DevExpress.XtraNavBar.NavBarGroup In wild.navbarGarments.Groups
+                                  Assert.Equal(CInt(g.Tag), GetGarmentTypeForWildStyles(g.Caption))
+                              Next
                               Assert.Contains("Wild_Raglan", shirts.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Select(Function(l) CStr(l.Item.Tag)))
                               Assert.Contains("Wild_Raglan", File.ReadAllText(gsWildStylesHTML))
                               wild.GetStyleName("Wild_Raglan", 2)
