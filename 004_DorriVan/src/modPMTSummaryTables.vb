@@ -319,7 +319,7 @@ Module modPMTSummaryTables
     ''' </summary>
     Friend Sub DefaultsSummaries()
         Try
-            Dim serverWord As New RichEditDocumentServer
+            Using serverWord As New RichEditDocumentServer
             doc = serverWord.Document
             doc.Unit = DevExpress.Office.DocumentUnit.Inch
             AddParagraphStyles()
@@ -348,6 +348,7 @@ Module modPMTSummaryTables
             End With
             InsertCopyright()
             serverWord.SaveDocument(gsDefaultsRTF, DocumentFormat.OpenXml)
+            End Using
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
