@@ -26,7 +26,7 @@ Module modYardageTables
     Try
 
       Dim sFullName As String
-      Dim server As New RichEditDocumentServer()
+      Using server As New RichEditDocumentServer()
       doc = server.Document
       ' Modify the default document formatting settings.
       With doc
@@ -123,6 +123,7 @@ Module modYardageTables
       If sFileName <> "" Then
         server.SaveDocument(sFileName, DocumentFormat.OpenXml)
       End If
+      End Using
 
     Catch ex As Exception
       ' The method name is passed so the error report shows where the exception happened.
