@@ -313,7 +313,6 @@ Module modSetInitialDesignerOptions
                 udtStyle.NumFTorsoDarts = 0
                 udtStyle.NumBTorsoDarts = 0
             Case "Hooded Wrap"
-                ' The sleeve code and its display name are both set to kimono here.
                 udtStyle.ArmholeType = 8
                 udtStyle.SleeveStyle = 16                             'kimono
                 udtStyleText.SleeveStyle = "Kimono"
