@@ -340,6 +340,8 @@ Friend Module modDesignTools
           LinePt(dpLine0P0, dpLoc1, OffsetDist, dAngle * 2, dpNewPoint5)
           AddLineBP(dpLine0P0, dpNewPoint5)
 
+        Else
+          Exit Select
         End If
 
         'create the first line for the third layer
@@ -404,6 +406,8 @@ Friend Module modDesignTools
 
           AddLineBP(dpLine0P0, dpNewPoint3)
 
+        Else
+          Exit Select
         End If
 
         'draw the connecting line
