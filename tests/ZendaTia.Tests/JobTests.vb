@@ -667,6 +667,29 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ChangeObjectSettings_RecoloursASymbolAndTheLinesAfterIt()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SymbolCreateAutoRefPoint("Notch")
+                   gActiveCAD.AddLine(0, 5, 5, 5)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnChange.PerformClick()
+                   Dim dock = F.frmDockerOB
+                   dock.chkCHColor.Checked = True
+                   dock.cboCHColorEdit.Color = Color.Red
+                   dock.btnCHApply.PerformClick()
+                   Dim r, g, b As Integer
+                   gActiveCAD.GetColorRGB(Entities(1).Single(), r, g, b)
+                   Assert.Equal({255, 0, 0}, {r, g, b})
+                   gActiveCAD.SetDefSection("Notch")
+                   gActiveCAD.GetColorRGB(Entities(1).Single(), r, g, b)
+                   gActiveCAD.SetEntitySection()
+                   Assert.Equal({255, 0, 0}, {r, g, b})
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FlipHorizontal_MirrorsTheSelection()
         Ui.Run(Sub()
                    gActiveCAD.AddLine(0, 0, 4, 2)
