@@ -54,6 +54,7 @@ Friend Class frmDocker
             gActiveCAD.RedrawTool()
             gActiveCAD.SelectionTool()
             lblCmd.Text = String.Empty
+            CADMouseEvents.CloseDocker()
             Me.Dispose()
         End If
     End Sub
