@@ -48,6 +48,7 @@ Friend Class frmDockerMS
             gActiveCAD.RedrawTool()
             gActiveCAD.SelectionTool()
             lblCmd.Text = String.Empty
+            CADMouseEvents.CloseDocker()
             Me.Dispose()
         ElseIf e.KeyData = Keys.Enter And fraUA.Visible Then
             UnAlignEvent()
