@@ -205,6 +205,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Exit_SaveAsCancelledKeepsTheChangedDrawingOpen()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gbDrawingHasChanged = True
+                   gsDrawingName = "Drawing 1"
+                   udtGlobal.LastSavePath = sDir & "\Patterns"
+                   ' Save is answered, then the save dialog is cancelled.
+                   Ui.AnswerNextDialog("btn1")
+                   Ui.WhenShown("DialogForm", Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
+                   F.frmPatterns.btnExit.PerformClick()
+                   Assert.True(gbCancelExit)
+                   Assert.True(F.frmPatterns.Visible)
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TapeMeasure_ShowsInchesAndCentimetres()
         Ui.Run(Sub()
                    F.frmPatterns.btnTapeMeasure.PerformClick()
