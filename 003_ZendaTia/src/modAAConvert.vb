@@ -198,7 +198,7 @@ Module modAAConvert
 
             ' Only layers that held data before any copying are visited, so copies are not
             ' copied again.
-            Dim bHadData(300) As Boolean
+            Dim bHadData(lNumLayers) As Boolean
             For iLayer = 100 To lNumLayers
                 bHadData(iLayer) = gCAD.GetLayerHasData(iLayer)
             Next
@@ -258,7 +258,7 @@ Module modAAConvert
 
             ' Only layers that held data before any copying are visited, so copies are not
             ' copied again.
-            Dim bHadData(300) As Boolean
+            Dim bHadData(lNumLayers) As Boolean
             For iLayer = 100 To lNumLayers
                 bHadData(iLayer) = gCAD.GetLayerHasData(iLayer)
             Next
