@@ -1147,9 +1147,8 @@ Friend Module modCommands
                 ' Only symbols (kind 14) are checked; other kinds skip to the next entity.
                 If lType <> 14 Then GoTo NextLine
                 gActiveCAD.GetEntityExtents(lID, dpExtMin.X, dpExtMin.Y, dpExtMax.X, dpExtMax.Y)
-                ' A symbol is marked when both of its extent corners agree by absolute value, as
-                ' with a zero-size extent.
-                If Math.Abs(dpExtMin.X) = Math.Abs(dpExtMax.X) And Math.Abs(dpExtMin.Y) = Math.Abs(dpExtMax.Y) Then
+                ' A symbol is marked when both of its extent corners agree, a zero-size extent.
+                If dpExtMin.X = dpExtMax.X And dpExtMin.Y = dpExtMax.Y Then
                     bReturnVal = gActiveCAD.SetSelected(lID, True)
                     Counter += 1
                 End If
