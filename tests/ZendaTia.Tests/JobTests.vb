@@ -616,6 +616,15 @@ Public Class JobTests
                    Ui.AnswerNextDialog("btn0")
                    F.frmPatterns.btnEraseInvalid.PerformClick()
                    Assert.Single(Entities(1))
+                   ' A symbol centred on the origin has a size: it is not erased as empty.
+                   Dim h As Integer
+                   gActiveCAD.AddLine(-2, -1, 2, 1)
+                   gActiveCAD.Last(h)
+                   gActiveCAD.SetSelected(h, True)
+                   gActiveCAD.SymbolCreateAutoRefPoint("Centred")
+                   Ui.AnswerNextDialog("btn0")
+                   F.frmPatterns.btnEraseInvalid.PerformClick()
+                   Assert.Single(Entities(14))
                End Sub)
     End Sub
 
