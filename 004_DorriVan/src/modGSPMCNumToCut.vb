@@ -130,7 +130,7 @@ Partial Module modGSPMCNumToCut
                 ' below promoted from underneath CfClosure.  Added for Toddler Dress.
                 Select Case udtStyle.BClosure
                     Case 1
-                        iBZipLength = CInt((CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth) * udtGlobal.dUnits)
+                        iBZipLength = CInt((udtMeas.Cb - udtSetting.BNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits)
                         iStretchLength = 1
                     Case 3
                         iStretchLength = 2
@@ -201,7 +201,7 @@ Partial Module modGSPMCNumToCut
                             Case "Sarong", "Paper Bag"
                                 iStretchLength = 0
                             Case Else
-                                iZipLength = CInt(CInt(udtSetting.HipDepth - udtSetting.CfDrop) * udtGlobal.dUnits)
+                                iZipLength = CInt(CInt(udtSetting.HipDepth - udtSetting.CbDrop) * udtGlobal.dUnits)
                                 iStretchLength = 1
                         End Select
                     Case Else
@@ -217,14 +217,13 @@ Partial Module modGSPMCNumToCut
         End Select
 
         'show notions row only if there are notions
-        If iStretchLength > 0 Then
+        If iStretchLength > 0 OrElse bShowElastic Then
             InsertImageDivider()
             InsertGSHeadingHTML("Notions", sBodyText)
             '-------------------- NOTIONS --------------------            
             CreateBulletListRowHTML(sColSpan, sBodyText)
             ' iStretchLength is a notions code, not a length. 1 lists zippers, 2 lists buttons, 3
-            ' lists swimwear elastic and 4 lists peasant casing. 0 means the whole Notions
-            ' section, including the waist elastic line, is left out.
+            ' lists swimwear elastic and 4 lists peasant casing. 0 lists none of them.
             Select Case iStretchLength
 
                 Case 1  ' skirts and pants backwaist zipper

@@ -183,10 +183,9 @@ Module modGSPMKNumToCut
                 End Select
         End Select
 
-        ' The elastic line is written inside this block, so it appears only when a zipper or
-        ' button line also qualified. A pants or skirt whose closure falls outside the listed
-        ' cases gets no Notions section at all, even when bElasticLength was set.
-        If iNumToPrint > 0 Then
+        ' The elastic line is written inside this block, so the block also opens when elastic
+        ' is needed, even if iNumToPrint is 0.
+        If iNumToPrint > 0 OrElse bElasticLength Then
             Call InsertImageDivider()
             Call InsertGSHeadingHTML("Notions", sBodyText)
             Call CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -701,8 +700,8 @@ Module modGSPMKNumToCut
                             Call AppendBulletItemHTMLArrow(GetArrowColor(), "Side Front: Cut 2", sBodyText)
                     End Select
                     If udtStyle.FYoke Then
-                        Select Case udtStyle.BClosure
-                            Case 0, 1
+                        Select Case udtStyle.UClosure
+                            Case 0, 7
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Front: Cut 1 on fold", sBodyText)
                             Case Else
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Front: Cut 2", sBodyText)
@@ -829,8 +828,8 @@ Module modGSPMKNumToCut
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Front: Cut 2", sBodyText)
                                 End Select
                                 Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Side Front: Cut 2", sBodyText)
-                                Select Case udtStyle.UClosure
-                                    Case 6
+                                Select Case udtStyle.BClosure
+                                    Case 1
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Back: Cut 2", sBodyText)
                                     Case Else
                                         Call AppendBulletItemHTMLArrow(GetArrowColor(), "Yoke Skirt Style: " & udtStyleText.LYoke & " Back: Cut 1 on fold", sBodyText)

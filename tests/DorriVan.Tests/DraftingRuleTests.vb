@@ -333,6 +333,24 @@ Public Class DraftingRuleTests
                                    End Sub, "Front Darts", "Armscye Gored")
     End Sub
 
+    ' The armscye princess side front (102) starts its seam halfway down the armhole: an armhole an
+    ' inch lower (Armhole list 1, not 0) lowers the seam's top half an inch, as it does the back's.
+    <Fact>
+    Public Sub ArmscyeGoredSideFront_SeamStartsHalfwayDownTheArmhole()
+        Dim d As New List(Of Double)
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       Dim shirts As DorriVan.frmShirts = Forms.frmShirts
+                                       shirts.tabAll.SelectedTabPage = CType(shirts.cmbArmhole.Parent.Parent.Parent, DevExpress.XtraTab.XtraTabPage)
+                                       For Each sDrop In {"0", "1"}
+                                           shirts.cmbArmhole.Focus()
+                                           shirts.cmbArmhole.EditValue = sDrop
+                                           Application.DoEvents()
+                                           d.Add(Span(cad, 102, 1, 8)(1))
+                                       Next
+                                   End Sub, "Front Darts", "Armscye Gored")
+        Assert.Equal(0.5, Math.Round(d(0) - d(1), 2))
+    End Sub
+
     ' The princess jacket styles draft the princess seams their names give, front and back: the
     ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
     ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
@@ -425,6 +443,28 @@ Public Class DraftingRuleTests
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
                       End Sub)
+    End Sub
+
+    ' A gored flared back hangs by the centre back extension, not the centre front's: two more
+    ' at the centre back lowers the back hem (104) by two.
+    <Fact>
+    Public Sub GoredFlaredBack_HangsByTheBackExtension()
+        Reset()
+        Dim dLow(1) As Double
+        RunOnUiThread(Sub()
+                          For i As Integer = 0 To 1
+                              Using cad As New CADEngine.NET.CADControl
+                                  gActiveCAD = cad
+                                  gdBodyWidth = 10
+                                  udtMeas.Cf = 16
+                                  udtStyle = New NewStyle With {.HemShape = 1}
+                                  udtSetting = New NewStyleSetting With {.FinLength = 20, .BTorsoDartPosition = 4, .CbExtension = 2 * i}
+                                  GoredFlaredHemlineBack(New Point2d With {.X = -2, .Y = -8})
+                                  dLow(i) = Span(cad, 104, 1, 3, 8, 19)(0)
+                              End Using
+                          Next
+                      End Sub)
+        Assert.Equal(2, dLow(0) - dLow(1), 3)
     End Sub
 
     ' The raglan sleeve (120), cut with the body, has a hem of its own and does not fold onto

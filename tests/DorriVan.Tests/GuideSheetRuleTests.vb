@@ -7,6 +7,10 @@ Public Class GuideSheetRuleTests
         Return Enumerable.Range(1, giArrayCounter).Select(Function(i) gsStepList(i)).ToArray()
     End Function
 
+    Private Shared Function Rows(ByVal sBody As String, ByVal sItem As String) As Integer
+        Return (sBody.Length - sBody.Replace(">" & sItem & "<", "").Length) \ (sItem.Length + 2)
+    End Function
+
     ' A top is sewn shoulders, neckline, sleeves, then side seams; a band collar (style 9) is sewn in
     ' place of the neckline step; a leotard style of the same garment types takes the leotard steps.
     <Fact>
@@ -45,6 +49,71 @@ Public Class GuideSheetRuleTests
         udtStyleText = New NewStyleText With {.UStyle = "No Such Accessory"}
         FillGSPMTArrays(sBody)
         Assert.Contains("Cut the pieces listed above", sBody)
+    End Sub
+
+    ' The cutting list of the Indian collection: the off shoulder sari blouse has its front and the
+    ' Anarkali its bodice back.
+    <Fact>
+    Public Sub IndianCollectionCuttingList_HasFrontAndBack()
+        Reset()
+        Dim sBody As String = String.Empty
+        udtStyle = New NewStyle
+        udtStyleText = New NewStyleText With {.UStyle = "Sari Blouse Off Shoulder"}
+        GetPMB08NumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front: Cut 1 on fold"))
+        sBody = String.Empty
+        udtStyleText.UStyle = "Anarkali"
+        GetPMB08NumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
+    End Sub
+
+    ' The doll clothes cutting list: a strapless dress lists its back once; a cape sleeve is listed
+    ' and its cuff counts four.
+    <Fact>
+    Public Sub DollCuttingList_CountsBackAndCapeSleeve()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = 3
+        udtStyle = New NewStyle
+        udtStyleText = New NewStyleText With {.UStyle = "Strapless"}
+        GetWTDNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 2"))
+        sBody = String.Empty
+        giGarmentType = 2
+        udtStyle = New NewStyle With {.SleeveStyle = 100, .SleeveCuff = 3}
+        udtStyleText = New NewStyleText With {.UStyle = "Classic", .SleeveCuff = "Band"}
+        GetWTDNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Cape Sleeve: Cut 2 on fold"))
+        Assert.Equal(1, Rows(sBody, "Band Sleeve Cuff: Cut 4"))
+    End Sub
+
+    ' A shirt with a back yoke lists its back once, beside the yoke back, in the pieces to cut.
+    <Fact>
+    Public Sub ShirtWithBackYoke_ListsTheBackOnce()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Shirts
+        udtStyle = New NewStyle With {.BYoke = True}
+        udtStyleText = New NewStyleText With {.UStyle = "Classic"}
+        GetPMTNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
+        Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
+    End Sub
+
+    ' Pull-on pants (no closure) with an elastic waist list the waist elastic in the notions.
+    <Fact>
+    Public Sub PullOnPantsWithElasticWaist_ListTheElastic()
+        Reset()
+        Dim sBody As String = String.Empty
+        giGarmentType = GarmentType.Pants
+        udtStyle = New NewStyle With {.LWaist = 3}
+        udtStyleText = New NewStyleText With {.LStyle = "Classic"}
+        udtMeas.WaistCir = 36
+        udtSetting.WaistbandWidth = 1
+        udtGlobal.iUnits = 0
+        GetPMTNotions(sBody)
+        Assert.Contains("Notions", sBody)
+        Assert.Contains("Elastic:  1 yds of 1 ins wide elastic", sBody)
     End Sub
 
 End Class

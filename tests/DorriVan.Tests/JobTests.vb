@@ -121,6 +121,30 @@ Public Class JobTests
         Assert.Contains("The sleeve is too long.", sTicket)
     End Sub
 
+    ' A user name with a character that a file name cannot hold still sends the ticket; the log
+    ' copy takes the name with that character replaced.
+    <Fact>
+    Public Sub TechSupport_NameWithASlash_WritesTheTicket()
+        Reset()
+        File.WriteAllText(Path.Combine(SystemPath, "error.txt"), "disk full")
+        RunOnUiThread(Sub()
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              Dim frm As New DorriVan.frmTechSupport
+                              frm.Show()
+                              gbInternetConnection = False
+                              frm.txtName.Text = "Ann/Bob Smith"
+                              frm.txtEmail.Text = "ann@example.com"
+                              frm.txtTelephone.Text = "555-0100"
+                              Click(frm.btnEmail)
+                              frm.Close()
+                              Main.Close()
+                          End Using
+                      End Sub)
+        Assert.Contains("Ann/Bob Smith", File.ReadAllText(Path.Combine(SystemPath, "TechSupport.txt")))
+        Assert.True(File.Exists(Path.Combine(SystemPath, "error_Ann_Bob Smith.txt")))
+    End Sub
+
     ' The settings screen shows the saved settings; a changed option is saved and read back
     ' after a restart.
     <Fact>
@@ -144,6 +168,25 @@ Public Class JobTests
         LoadSettings()
         Assert.Equal(0, udtGlobal.iUnits)
         Assert.Equal("Inches", udtGlobal.sUnits)
+    End Sub
+
+    ' The text height is shown in the chosen units, and the inch list offers the usual sizes.
+    <Fact>
+    Public Sub Settings_ShowsTheTextHeightInTheChosenUnits()
+        For Each iUnits In {1, 0}
+            Reset("UPDATE Settings SET Units = " & iUnits & ", TextHeight = 0.2 WHERE ID = 0;")
+            RunOnUiThread(Sub()
+                              Using drv As New DialogAnswerer
+                                  Main.Show()
+                                  Dim frm As New DorriVan.frmSettings
+                                  frm.Show()
+                                  Assert.Equal((0.2 * udtGlobal.dUnits).ToString, frm.cboHeight.Text)
+                                  If iUnits = 0 Then Assert.Contains(0.2, frm.cboHeight.Items.Cast(Of Double)())
+                                  frm.Close()
+                                  Main.Close()
+                              End Using
+                          End Sub)
+        Next
     End Sub
 
     ' The about box shows the program and version, a message box returns the user's answer

@@ -205,6 +205,24 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Exit_SaveAsCancelledKeepsTheChangedDrawingOpen()
+        Ui.Run(Sub()
+                   gbRetailMode = True
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gbDrawingHasChanged = True
+                   gsDrawingName = "Drawing 1"
+                   udtGlobal.LastSavePath = sDir & "\Patterns"
+                   ' Save is answered, then the save dialog is cancelled.
+                   Ui.AnswerNextDialog("btn1")
+                   Ui.WhenShown("DialogForm", Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
+                   F.frmPatterns.btnExit.PerformClick()
+                   Assert.True(gbCancelExit)
+                   Assert.True(F.frmPatterns.Visible)
+                   Assert.Single(Entities(1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TapeMeasure_ShowsInchesAndCentimetres()
         Ui.Run(Sub()
                    F.frmPatterns.btnTapeMeasure.PerformClick()
@@ -598,6 +616,15 @@ Public Class JobTests
                    Ui.AnswerNextDialog("btn0")
                    F.frmPatterns.btnEraseInvalid.PerformClick()
                    Assert.Single(Entities(1))
+                   ' A symbol centred on the origin has a size: it is not erased as empty.
+                   Dim h As Integer
+                   gActiveCAD.AddLine(-2, -1, 2, 1)
+                   gActiveCAD.Last(h)
+                   gActiveCAD.SetSelected(h, True)
+                   gActiveCAD.SymbolCreateAutoRefPoint("Centred")
+                   Ui.AnswerNextDialog("btn0")
+                   F.frmPatterns.btnEraseInvalid.PerformClick()
+                   Assert.Single(Entities(14))
                End Sub)
     End Sub
 
@@ -662,6 +689,29 @@ Public Class JobTests
                    dock.btnCHApply.PerformClick()
                    Dim r, g, b As Integer
                    gActiveCAD.GetColorRGB(Entities(1)(0), r, g, b)
+                   Assert.Equal({255, 0, 0}, {r, g, b})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeObjectSettings_RecoloursASymbolAndTheLinesAfterIt()
+        Ui.Run(Sub()
+                   gActiveCAD.AddLine(0, 0, 5, 0)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SymbolCreateAutoRefPoint("Notch")
+                   gActiveCAD.AddLine(0, 5, 5, 5)
+                   gActiveCAD.SelectAll()
+                   F.frmPatterns.btnChange.PerformClick()
+                   Dim dock = F.frmDockerOB
+                   dock.chkCHColor.Checked = True
+                   dock.cboCHColorEdit.Color = Color.Red
+                   dock.btnCHApply.PerformClick()
+                   Dim r, g, b As Integer
+                   gActiveCAD.GetColorRGB(Entities(1).Single(), r, g, b)
+                   Assert.Equal({255, 0, 0}, {r, g, b})
+                   gActiveCAD.SetDefSection("Notch")
+                   gActiveCAD.GetColorRGB(Entities(1).Single(), r, g, b)
+                   gActiveCAD.SetEntitySection()
                    Assert.Equal({255, 0, 0}, {r, g, b})
                End Sub)
     End Sub
