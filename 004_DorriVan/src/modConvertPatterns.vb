@@ -216,7 +216,7 @@ Module modConvertPatterns
 
                     If bSuccess = True Then
 
-                        gCAD.SetDoNotExplodeDef(sHolder, False) 'Ensures symbol not exploded
+                        gCAD.SetDoNotExplodeDef(sHolder, False) 'Leaves the symbol explodable, for Ungroup
 
                         ' The last entity is taken to be the insert just created, and it is tagged
                         ' with XData 201 at index 0.
@@ -313,7 +313,7 @@ Module modConvertPatterns
 
                 If bSuccess = True Then
 
-                    gCAD.SetDoNotExplodeDef(sHolder, False) 'Ensures symbol not exploded
+                    gCAD.SetDoNotExplodeDef(sHolder, False) 'Leaves the symbol explodable, for Ungroup
 
                     bSuccess = gActiveCAD.Last(lHandle)
 
