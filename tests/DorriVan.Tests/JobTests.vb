@@ -101,46 +101,30 @@ Public Class JobTests
     <Fact>
     Public Sub TechSupport_WithoutConnection_WritesTheTicket()
         Reset()
-        RunOnUiThread(Sub()
-                          Using drv As New DialogAnswerer
-                              Main.Show()
-                              Dim frm As New DorriVan.frmTechSupport
-                              frm.Show()
-                              gbInternetConnection = False
-                              frm.txtName.Text = "Ann Smith"
-                              frm.txtEmail.Text = "ann@example.com"
-                              frm.txtTelephone.Text = "555-0100"
-                              frm.txtComments.Text = "The sleeve is too long."
-                              Click(frm.btnEmail)
-                              frm.Close()
-                              Main.Close()
-                          End Using
-                      End Sub)
+        Dim SendTicket As Action(Of String) =
+            Sub(sName) RunOnUiThread(Sub()
+                                         Using drv As New DialogAnswerer
+                                             Main.Show()
+                                             Dim frm As New DorriVan.frmTechSupport
+                                             frm.Show()
+                                             gbInternetConnection = False
+                                             frm.txtName.Text = sName
+                                             frm.txtEmail.Text = "ann@example.com"
+                                             frm.txtTelephone.Text = "555-0100"
+                                             frm.txtComments.Text = "The sleeve is too long."
+                                             Click(frm.btnEmail)
+                                             frm.Close()
+                                             Main.Close()
+                                         End Using
+                                     End Sub)
+        SendTicket("Ann Smith")
         Dim sTicket As String = File.ReadAllText(Path.Combine(SystemPath, "TechSupport.txt"))
         Assert.Contains("Ann Smith", sTicket)
         Assert.Contains("The sleeve is too long.", sTicket)
-    End Sub
-
-    ' A user name with a character that a file name cannot hold still sends the ticket; the log
-    ' copy takes the name with that character replaced.
-    <Fact>
-    Public Sub TechSupport_NameWithASlash_WritesTheTicket()
-        Reset()
+        ' A user name with a character that a file name cannot hold still sends the ticket; the log
+        ' copy takes the name with that character replaced.
         File.WriteAllText(Path.Combine(SystemPath, "error.txt"), "disk full")
-        RunOnUiThread(Sub()
-                          Using drv As New DialogAnswerer
-                              Main.Show()
-                              Dim frm As New DorriVan.frmTechSupport
-                              frm.Show()
-                              gbInternetConnection = False
-                              frm.txtName.Text = "Ann/Bob Smith"
-                              frm.txtEmail.Text = "ann@example.com"
-                              frm.txtTelephone.Text = "555-0100"
-                              Click(frm.btnEmail)
-                              frm.Close()
-                              Main.Close()
-                          End Using
-                      End Sub)
+        SendTicket("Ann/Bob Smith")
         Assert.Contains("Ann/Bob Smith", File.ReadAllText(Path.Combine(SystemPath, "TechSupport.txt")))
         Assert.True(File.Exists(Path.Combine(SystemPath, "error_Ann_Bob Smith.txt")))
     End Sub

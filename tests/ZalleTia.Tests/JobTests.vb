@@ -503,22 +503,11 @@ Public Class JobTests
                                                                     End Sub)
                               Main.btnObjectInfo.PerformClick()
                               Assert.Contains("Symbol", sInfo)
-                          End Using
-                      End Sub)
-    End Sub
-
-    ' Layout information in centimetres: a circle of radius 5 in is listed with radius 12.7 cm
-    ' (to the nearest eighth), converted once.
-    <Fact>
-    Public Sub LayoutInformation_CircleInCentimetres_ListsItsRadiusInCentimetres()
-        Reset()
-        RunOnUiThread(Sub()
-                          Using drv As New FormDriver
-                              StartProgram()
+                              ' In centimetres a circle of radius 5 in is listed with radius 12.7 cm (to the
+                              ' nearest eighth), converted once.
                               Main.btnUnits.PerformClick()
                               Main.CAD1.AddCircle(0, 0, 3, 4)
                               Main.CAD1.SelectAll()
-                              Dim sInfo As String = ""
                               drv.OnForm(Of ZalleTia.frmObjectInfo)(Sub(f)
                                                                         sInfo = f.txtObjectInfo.Text
                                                                         f.cmdClose.PerformClick()

@@ -201,15 +201,7 @@ Public Class JobTests
                    Assert.True(gbCancelExit)
                    Assert.True(F.frmPatterns.Visible)
                    Assert.Single(Entities(1))
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Exit_SaveAsCancelledKeepsTheChangedDrawingOpen()
-        Ui.Run(Sub()
-                   gbRetailMode = True
-                   gActiveCAD.AddLine(0, 0, 5, 0)
-                   gbDrawingHasChanged = True
+                   gbCancelExit = False
                    gsDrawingName = "Drawing 1"
                    udtGlobal.LastSavePath = sDir & "\Patterns"
                    ' Save is answered, then the save dialog is cancelled.
