@@ -324,21 +324,14 @@ Public Class DraftingRuleTests
 
     ' The armscye princess side front (102) meets its armhole at an angle: its seam allowance
     ' (kind 19) rises no more than a mitred corner (five allowances) above the piece, not in a spike
-    ' past the armhole.
+    ' past the armhole. It starts its seam halfway down the armhole: an armhole an inch lower
+    ' (Armhole list 1, not 0) lowers the seam's top half an inch, as it does the back's.
     <Fact>
     Public Sub ArmscyeGoredSideFront_SeamStaysAtTheArmhole()
+        Dim d As New List(Of Double)
         DraftAndCheck("btnShirts", Sub(cad)
                                        Dim dRise As Double = Span(cad, 102, 19)(1) - Span(cad, 102, 1, 8)(1)
                                        Assert.True(dRise < udtSetting.SeamAll * 5, dRise.ToString)
-                                   End Sub, "Front Darts", "Armscye Gored")
-    End Sub
-
-    ' The armscye princess side front (102) starts its seam halfway down the armhole: an armhole an
-    ' inch lower (Armhole list 1, not 0) lowers the seam's top half an inch, as it does the back's.
-    <Fact>
-    Public Sub ArmscyeGoredSideFront_SeamStartsHalfwayDownTheArmhole()
-        Dim d As New List(Of Double)
-        DraftAndCheck("btnShirts", Sub(cad)
                                        Dim shirts As DorriVan.frmShirts = Forms.frmShirts
                                        shirts.tabAll.SelectedTabPage = CType(shirts.cmbArmhole.Parent.Parent.Parent, DevExpress.XtraTab.XtraTabPage)
                                        For Each sDrop In {"0", "1"}
