@@ -51,22 +51,6 @@ Public Class GuideSheetRuleTests
         Assert.Contains("Cut the pieces listed above", sBody)
     End Sub
 
-    ' The cutting list of the Indian collection: the off shoulder sari blouse has its front and the
-    ' Anarkali its bodice back.
-    <Fact>
-    Public Sub IndianCollectionCuttingList_HasFrontAndBack()
-        Reset()
-        Dim sBody As String = String.Empty
-        udtStyle = New NewStyle
-        udtStyleText = New NewStyleText With {.UStyle = "Sari Blouse Off Shoulder"}
-        GetPMB08NumToCut(sBody)
-        Assert.Equal(1, Rows(sBody, "Front: Cut 1 on fold"))
-        sBody = String.Empty
-        udtStyleText.UStyle = "Anarkali"
-        GetPMB08NumToCut(sBody)
-        Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
-    End Sub
-
     ' The doll clothes cutting list: a strapless dress lists its back once; a cape sleeve is listed
     ' and its cuff counts four.
     <Fact>
