@@ -1736,20 +1736,18 @@ Module modArticlesGetFit
     End Sub
 
     ''' <summary>
-    ''' Knit pants article. It fixes the PMK folder and writes ProgramFlag before choosing any
-    ''' image, so its images do not depend on the flag the caller had.
+    ''' Knit pants article. It fixes the PMK folder and picks its images as for flag 5, so its
+    ''' images do not depend on the flag the caller had, and it leaves ProgramFlag as it was.
     ''' </summary>
     Friend Sub FittingKnitPantsArticle(ByRef sBodyText As String)
 
-        ' Fixed to the PMK folder before the flag is written below. The folder does not depend on
+        ' Fixed to the PMK folder before the flag is set below. The folder does not depend on
         ' the flag.
         sImageSubPath = sImagePath & "Articles\DraftFitGarments\PMK\"
 
-        ' This writes the shared program flag itself, not a local copy. The value 5 stays in
-        ' udtGlobal after this Sub returns, so any code that reads ProgramFlag afterwards sees 5,
-        ' whatever it held before this article was built. The assignment must stay above the two
-        ' Select Case blocks below, which read it.
-        udtGlobal.ProgramFlag = 5
+        ' A local copy, not the shared program flag, so udtGlobal.ProgramFlag keeps the edition the
+        ' caller had. The assignment must stay above the two Select Case blocks below, which read it.
+        Dim iProgramFlag As Integer = 5
 
         Call modHelpHTML.InsertHelpH1("Drafting the Fitting Pants", sBodyText)
         Call modHelpHTML.InsertHelpRow("To test the body measurements and obtain support for measuring and fit, You <span class=""txt-dkredbold"">MUST</span> make the fit garment as described in this article.", sBodyText)
@@ -1758,9 +1756,9 @@ Module modArticlesGetFit
         Call modHelpHTML.InsertHelpNoteHTML("<span class=""txt-dkbluebold"">DO NOT</span> make changes to the default settings unless advised to by Bluefern support.", sBodyText)
         Call modHelpHTML.InsertHelpNoteHTML("if the fit garment is too tight and cannot be closed, STOP sewing and contact <span class=""txt-dkgreenbold"">support@bluefern.example</span>. We are not able to judge fit garments that are too tight. You should be able to pinch ease at the chest and hip level.", sBodyText)
 
-        ' ProgramFlag was set to 5 a few lines up, so this block takes the Case 5 branch and uses
+        ' iProgramFlag was set to 5 a few lines up, so this block takes the Case 5 branch and uses
         ' the PMKFitGarments image from the PMK folder fixed above.
-        Select Case udtGlobal.ProgramFlag
+        Select Case iProgramFlag
             Case 5
                 sImageName = sImageSubPath & "PMKFitGarments.png"
             Case Else
@@ -1779,8 +1777,8 @@ Module modArticlesGetFit
 
         Call modHTML.EndBulletListRowHTML(sBodyText)
 
-        ' The flag still holds the 5 written above, so the PMKMeasures image is the one placed.
-        Select Case udtGlobal.ProgramFlag
+        ' The local flag still holds the 5 set above, so the PMKMeasures image is the one placed.
+        Select Case iProgramFlag
             Case 5
                 sImageName = sImagePath & "articles\Measurements\PMKMeasures.png"
             Case Else

@@ -94,6 +94,11 @@ Public Class JobTests
         Assert.Contains("Understanding Ease", File.ReadAllText(gsArticleHTML))
         GenerateGlossaryHTML("armscye", False)
         Assert.Contains("Armscye", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "Glossary.htm")))
+        ' The fitting pants article of edition 4 (the knit one) leaves the edition the program runs as.
+        udtGlobal.ProgramFlag = 4
+        CreateArticle("Fitting Pants", False)
+        Assert.Contains("Drafting the Fitting Pants", File.ReadAllText(gsArticleHTML))
+        Assert.Equal(4, udtGlobal.ProgramFlag)
     End Sub
 
     ' With no connection the support ticket is written to TechSupport.txt with the fields the
