@@ -450,6 +450,7 @@ Partial Module modCommonComboBoxes
         cmbPocketWidth(i).Text = Math.Round(adWidth(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
       Next
 
+      cmbLPocketHeight.Properties.Items.Clear()
       Select Case udtGlobal.iUnits
         Case Is = 0
           dVal = 1

@@ -5,6 +5,7 @@ Public Class LowerPocketTests
 
     ' The pants screen's lower pocket buttons are captioned as the designer's Integrated Pocket data names
     ' their tags; Welt picked is stored with its name, and the printed patterns get the pocket bag (layer 159).
+    ' The lower pocket height list, filled as the screen opens, holds each height once.
     <Fact>
     Public Sub LowerPocketButtons_AreCaptionedAndAPickIsDrafted()
         DesignerJobTests.Install()
@@ -19,6 +20,8 @@ Public Class LowerPocketTests
                               Application.DoEvents()
                               Dim pants As DorriVan.frmPants = Forms.frmPants
                               captions.AddRange({0, 1, 2, 3, 6, 7, 9, 10}.Select(Function(i) LPockets(i).Text))
+                              Dim heights As List(Of Object) = pants.cmbLPocketHeight.Properties.Items.Cast(Of Object)().ToList()
+                              Assert.Equal(heights.Distinct().Count(), heights.Count)
                               DesignerJobTests.PickOnScreen(pants.optLPocket2)
                               Assert.Equal(2, udtStyle.LPocket)
                               Assert.Equal("Welt", udtStyleText.LPocket)
