@@ -321,9 +321,9 @@ Partial Public Class frmDockerOB
                 End Select
                 gActiveCAD.SetLayer(-1, udtObj.Layer)
                 gActiveCAD.SetColor(-1, udtObj.Color)
-                ' udtObj.Width is the 0 to 4 button index, while SetLineWidth is given one more,
-                ' so index 0 sets width 1 and index 4 sets width 5.
-                gActiveCAD.SetLineWidth(-1, udtObj.Width + 1)
+                ' udtObj.Width is the 0 to 4 button index, and SetLineWidth is given it as it is,
+                ' as the status bar's width box gives it.
+                gActiveCAD.SetLineWidth(-1, udtObj.Width)
                 gActiveCAD.SetLineType(-1, udtObj.Style)
                 sbcboStyles.EditValue = sType
                 sbColorEdit.EditValue = udtObj.Color

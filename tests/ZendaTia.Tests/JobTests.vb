@@ -494,6 +494,16 @@ Public Class JobTests
                    Assert.Equal(2, udtObj.Width)
                    Assert.Equal(2, CInt(F.frmPatterns.sbcboWidth.EditValue))
                    Assert.False(F.frmDockerOB.Created)
+                   ' Reset keeps that width for new lines.
+                   F.frmPatterns.btnObjectSettings.PerformClick()
+                   Ui.AnswerNextDialog("btn1")
+                   F.frmDockerOB.btnOPReset.PerformClick()
+                   gActiveCAD.AddLine(0, 0, 1, 1)
+                   gActiveCAD.SetSelectionFilter(1, -1, -1, -1, 2)
+                   gActiveCAD.SetSelectionFilterActive(True)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SetSelectionFilterActive(False)
+                   Assert.Equal(1, gActiveCAD.GetSelectionCount())
                End Sub)
     End Sub
 
