@@ -87,7 +87,7 @@ Module modSetUpperGarmentsVisible
                 Case "Casual Shirt", "Caftan", "Casual", "Oversized Shirt", "Oversized", "Hoodie"
 
                     udtStyle.ArmholeType = sArmhole.eDropShoulder
-                    udtStyle.SleeveStyle = sSleeveStyle.eSleeveless
+                    udtStyle.SleeveStyle = 11                              'straight sleeves
 
                     udtStyleText.SleeveStyle = "Straight"
 

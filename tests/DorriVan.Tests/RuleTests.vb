@@ -158,6 +158,11 @@ Public Class RuleTests
         SetNeckComponentCounts()
         Assert.Equal(18, udtStyle.CollarStyle)
         Assert.Equal("Notched", udtStyleText.CollarStyle)
+        ' A drop-shoulder style keeps the straight sleeve that its summary names.
+        udtStyleText.UStyle = "Casual"
+        SetGarmentArmType()
+        Assert.Equal("Straight", udtStyleText.SleeveStyle)
+        Assert.Equal(11, udtStyle.SleeveStyle)
     End Sub
 
     ' Lengths: the sheath length follows its option; the hem allowance is the hem width for a plain
