@@ -724,7 +724,7 @@ Module modMeasuresForm
         'toggle inches to cm
         If udtGlobal.iUnits = 0 Then
             udtGlobal.iUnits = 1
-            udtGlobal.dUnits = 2.5
+            udtGlobal.dUnits = 2.54
             frmMeasure.btnUnits.Text = "CM"
         Else
             udtGlobal.iUnits = 0

@@ -224,6 +224,10 @@ Public Class ChartsRuleTests
                               Assert.Equal("59", txtMeasure(10).Text)
                               Raise(ChartsJobTests.Measure.btnCmIn, "OnClick", EventArgs.Empty)
                               Assert.Equal("36", txtMeasure(1).Text)
+                              ' The units button switches to centimetres, 2.54 to the inch.
+                              Raise(ChartsJobTests.Measure.btnUnits, "OnClick", EventArgs.Empty)
+                              Assert.Equal("CM", ChartsJobTests.Measure.btnUnits.Text)
+                              Assert.Equal(2.54, udtGlobal.dUnits)
                               Main.Close()
                           End Using
                       End Sub)
