@@ -456,17 +456,17 @@ Module modGSSwimwear
 
         InsertStepTitleHTML(sStepTitle, sBodyText)
 
-        InsertStepLabelHTML("Make Straps", sBodyText)
+        InsertStepLabelHTML("Sew Seams", sBodyText)
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         AppendNumberedListItemHTML(
-            "With RIGHT sides together, .", sBodyText)
+            "With RIGHT sides together, sew the side seams.", sBodyText)
         AppendNumberedListItemHTML(
             "Stitch all seam allowances together with overlock or zig zag stitch.", sBodyText)
         AppendNumberedListItemHTML(
             "Trim seams close to stitching.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
 
-        InsertStepLabelHTML("Sew Seams", sBodyText)
+        InsertStepLabelHTML("Make Straps", sBodyText)
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
         AppendNumberedListItemHTML(
             "With RIGHT sides together, stitch around the strap leaving a small opening for turning.", sBodyText)

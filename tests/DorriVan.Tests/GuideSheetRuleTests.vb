@@ -37,6 +37,13 @@ Public Class GuideSheetRuleTests
         FillGSPMTArrays(sBody)
         Assert.Equal("Sew Leotard Center Seams", Steps().First())
         Assert.Equal("Sew Elastic Legs", Steps().Last())
+
+        ' An inset bra top's seams are sewn under their own label, then its straps are made.
+        sBody = String.Empty
+        SewInsetBraTop(sBody)
+        Assert.True(sBody.IndexOf(">Sew Seams<") < sBody.IndexOf("sew the side seams."), sBody)
+        Assert.True(sBody.IndexOf(">Make Straps<") < sBody.IndexOf("stitch around the strap"), sBody)
+        Assert.True(sBody.IndexOf("sew the side seams.") < sBody.IndexOf(">Make Straps<"), sBody)
     End Sub
 
     ' An accessory is sewn by its own instructions; one the program has none for gets the note to sew
