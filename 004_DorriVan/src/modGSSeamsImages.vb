@@ -147,8 +147,8 @@ Module modGSSeamsImages
                     sImageName = udtImagePath.GuideSheets & "SEAMS\SIDE\" & sGarment & "\" & sWaistFit & "\"
             End Select
 
-            'see if this is a Sundress and treat differently
-            If giGarmentType = 100 And udtStyleText.UStyle = "Sundress" Then
+            'see if this is a Sundress and treat differently; a flared sweep (HL02) takes the flared picture
+            If giGarmentType = 100 And udtStyleText.UStyle = "Sundress" And udtStyle.HemlineSweep <> eHemlineSweeps.HL02 Then
                 sImageName = udtImagePath.GuideSheets & "SEAMS\SIDE\SHEATH\UNFITTED\NCToddlerStraightSundress.png"
                 PlaceImageWithCaptionAboveHTML(sImageName)
             ElseIf giGarmentType = 100 And udtStyleText.UStyle = "Sundress" Then

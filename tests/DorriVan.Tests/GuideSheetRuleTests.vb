@@ -91,6 +91,29 @@ Public Class GuideSheetRuleTests
         Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
     End Sub
 
+    ' A toddler sundress's side seams are shown flared for a flared sweep, else straight.
+    <Fact>
+    Public Sub ToddlerSundress_SideSeamPictureFollowsTheSweep()
+        Reset()
+        Dim sFolder As String = Path.Combine(SystemPath, "Drawings", "GuideSheets", "SEAMS", "SIDE", "SHEATH", "UNFITTED")
+        Directory.CreateDirectory(sFolder)
+        For Each sName In {"NCToddlerStraightSundress.png", "NCToddlerFlaredSundress.png"}
+            Using bmp As New Bitmap(4, 4)
+                bmp.Save(Path.Combine(sFolder, sName), Imaging.ImageFormat.Png)
+            End Using
+        Next
+        udtImagePath.GuideSheets = gsSystemPath & "\Drawings\GuideSheets\"
+        giGarmentType = 100
+        udtStyleText = New NewStyleText With {.UStyle = "Sundress"}
+        Dim oBody = GetType(DorriVan.frmMain).Assembly.GetType("DorriVan.modGuideSheets").GetField("sBodyText", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        For Each iSweep In {1, 2}
+            udtStyle = New NewStyle With {.HemlineSweep = iSweep}
+            oBody.SetValue(Nothing, String.Empty)
+            UpperSideseamPics()
+            Assert.Contains(If(iSweep = 2, "NCToddlerFlaredSundress", "NCToddlerStraightSundress"), CStr(oBody.GetValue(Nothing)))
+        Next
+    End Sub
+
     ' Pull-on pants (no closure) with an elastic waist list the waist elastic in the notions.
     <Fact>
     Public Sub PullOnPantsWithElasticWaist_ListTheElastic()
