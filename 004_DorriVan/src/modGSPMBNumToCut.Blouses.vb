@@ -128,9 +128,8 @@ Partial Module modGSPMBNumToCut
                             Case Else
                                 Select Case udtStyle.UClosure
                                     Case 0, 7
-                                        ' Only the Strapless style adds front pieces on this path;
-                                        ' any other style reaching it with a front closure of 0 or
-                                        ' 7 gets no front entry here.
+                                        ' Only the Strapless style adds bra and lining pieces on this
+                                        ' path; any other style gets its front alone.
                                         Select Case udtStyleText.UStyle
                                             Case "Strapless"
                                                 Select Case udtStyle.FNeckline
@@ -147,6 +146,7 @@ Partial Module modGSPMBNumToCut
                                                 End Select
 
                                             Case Else
+                                                Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Front:  Cut 1 on fold", sBodyText)
                                         End Select
                                     Case Else
                                         Select Case udtStyleText.UStyle
@@ -164,6 +164,7 @@ Partial Module modGSPMBNumToCut
                                                         Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Front Lining: Cut 2", sBodyText)
                                                 End Select
                                             Case Else
+                                                Call modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor(), "Front:  Cut 2", sBodyText)
                                         End Select
                                 End Select
                         End Select

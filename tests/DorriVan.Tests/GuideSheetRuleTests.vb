@@ -91,6 +91,22 @@ Public Class GuideSheetRuleTests
         Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
     End Sub
 
+    ' The collections' cutting lists: a blouse of no named style lists its front; each historic
+    ' list closes the list it opens.
+    <Fact>
+    Public Sub CollectionCuttingLists_ListTheFrontAndCloseTheList()
+        Reset()
+        Dim sBody As String = String.Empty
+        udtStyle = New NewStyle With {.FNeckline = 1, .FDarts = 1, .UClosure = 1}
+        udtStyleText = New NewStyleText With {.UStyle = "Sundress"}
+        GetPMBBlousesNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front:  Cut 2"))
+        udtStyle.UClosure = 0
+        sBody = String.Empty
+        GetPMBBlousesNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front:  Cut 1 on fold"))
+    End Sub
+
     ' A toddler sundress's side seams are shown flared for a flared sweep, else straight.
     <Fact>
     Public Sub ToddlerSundress_SideSeamPictureFollowsTheSweep()
