@@ -451,5 +451,6 @@ Partial Module modGSHistoricNumToCut
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front Facing: Cut 2", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Front Lining: Cut 2", sBodyText)
         End Select
+        Call EndBulletListRowHTML(sBodyText)
     End Sub
 End Module

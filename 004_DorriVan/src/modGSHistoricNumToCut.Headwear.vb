@@ -76,5 +76,6 @@ Partial Module modGSHistoricNumToCut
                 AppendBulletItemHTMLArrow(GetArrowColor, "Wimple/Gorget: Cut 1", sBodyText)
 
         End Select
+        EndBulletListRowHTML(sBodyText)
     End Sub
 End Module

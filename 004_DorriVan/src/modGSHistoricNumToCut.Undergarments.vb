@@ -867,6 +867,8 @@ Partial Module modGSHistoricNumToCut
 
         End Select
 
+        Call EndBulletListRowHTML(sBodyText)
+
     End Sub
 
 #End Region

@@ -105,6 +105,17 @@ Public Class GuideSheetRuleTests
         sBody = String.Empty
         GetPMBBlousesNumToCut(sBody)
         Assert.Equal(1, Rows(sBody, "Front:  Cut 1 on fold"))
+
+        udtStyle = New NewStyle
+        For Each sStyle In {"Coif 3", "Surcote 4", "Roll Pad"}
+            udtStyleText = New NewStyleText With {.UStyle = sStyle}
+            sBody = String.Empty
+            HistoricGetPMB04NumToCut(sBody)
+            HistoricGetPMB02NumToCut(sBody)
+            HistoricGetPMB03NumToCut(sBody)
+            Assert.Equal(3, sBody.Split({"<ul "}, StringSplitOptions.None).Length - 1)
+            Assert.Equal(3, sBody.Split({"</ul>"}, StringSplitOptions.None).Length - 1)
+        Next
     End Sub
 
     ' A toddler sundress's side seams are shown flared for a flared sweep, else straight.
