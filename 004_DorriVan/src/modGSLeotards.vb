@@ -677,6 +677,7 @@ Friend Module modGSLeotards
         ' The front leg arrow takes its color from GetArrowColor, while the back leg arrow is
         ' always green. The length reduction text comes from modUtilties.SetUnitTextPositions.
         AppendBulletItemHTMLArrow("green", "Back Leg Opening - cut elastic " & modUtilties.SetUnitTextPositions("2", "5") & " less than measuremend back leg opening", sBodyText)
+        EndBulletListRowHTML(sBodyText)
 
         If udtStyle.CrotchPanel Then sPanel = "Panel"
         ' The elastic diagram is taken from the SWIMWEAR folder. A crotch panel adds the "Panel"

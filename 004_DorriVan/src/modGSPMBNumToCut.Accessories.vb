@@ -236,6 +236,7 @@ Partial Module modGSPMBNumToCut
                 modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Car Seat Cover: Cut 2", sBodyText)
                 modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Face Cover: Cut 2", sBodyText)
         End Select
+        modHTML.EndBulletListRowHTML(sBodyText)
 
     End Sub
 

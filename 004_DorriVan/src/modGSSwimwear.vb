@@ -971,6 +971,7 @@ Module modGSSwimwear
                     AppendBulletItemHTMLArrow("gold", "Staps - no elastic - clean finish or line straps or cut from decorative material", sBodyText)
                 End If
         End Select
+        EndBulletListRowHTML(sBodyText)
 
         ' Leg style 4 leaves cPantiesStyle empty. Example for Maillot with Straight: no leg style
         ' 4 plus a crotch panel gives "MaillotElasticPantiesPanel.png". Leg style 4 without a
@@ -1058,6 +1059,7 @@ Module modGSSwimwear
             AppendBulletItemHTMLArrow(GetArrowColor(), "Front Leg Opening - cut elastic the same length as measured front leg opening", sBodyText)
             AppendBulletItemHTMLArrow("green", "Back Leg Opening - cut elastic " & SetUnitTextPositions("2", "5") & " less than measuremend back leg opening", sBodyText)
         End If
+        EndBulletListRowHTML(sBodyText)
         ' Here cPantiesStyle holds "Panel", not "Panties" as in the other routines, because
         ' "Panties" is fixed in the file names. Example: a Leotard with a crotch panel asks for
         ' "MaillotElasticPantiesPanel.png"; without one, "MaillotElasticPanties.png".

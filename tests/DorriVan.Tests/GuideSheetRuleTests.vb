@@ -91,8 +91,8 @@ Public Class GuideSheetRuleTests
         Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
     End Sub
 
-    ' The collections' cutting lists: a blouse of no named style lists its front; each historic
-    ' list closes the list it opens.
+    ' The collections' cutting lists: a blouse of no named style lists its front; each historic,
+    ' accessory and elastic list closes the list it opens.
     <Fact>
     Public Sub CollectionCuttingLists_ListTheFrontAndCloseTheList()
         Reset()
@@ -113,8 +113,12 @@ Public Class GuideSheetRuleTests
             HistoricGetPMB04NumToCut(sBody)
             HistoricGetPMB02NumToCut(sBody)
             HistoricGetPMB03NumToCut(sBody)
-            Assert.Equal(3, sBody.Split({"<ul "}, StringSplitOptions.None).Length - 1)
-            Assert.Equal(3, sBody.Split({"</ul>"}, StringSplitOptions.None).Length - 1)
+            GetPMBAccessoriesNumToCut(sBody)
+            CutSwimwearElastic(sBody)
+            CutPantyElastic(sBody)
+            CutLeotardElastic(sBody)
+            Assert.Equal(7, sBody.Split({"<ul "}, StringSplitOptions.None).Length - 1)
+            Assert.Equal(7, sBody.Split({"</ul>"}, StringSplitOptions.None).Length - 1)
         Next
     End Sub
 
