@@ -1253,8 +1253,7 @@ NextLine:
         sbcboLineType.EditValue = ricboStyle.Items(GetLineStyle())
 
         gActiveCAD.SetColor(-1, udtObj.Color)
-        gActiveCAD.SetLineWidth(-1, udtObj.Width + 1)
-        'need to set "zero" line width to 2 - initial missed click
+        gActiveCAD.SetLineWidth(-1, udtObj.Width)
         gActiveCAD.SetLineType(-1, udtObj.Style)
         gActiveCAD.SetLayer(-1, udtObj.Layer)
 

@@ -510,6 +510,7 @@ Public Class JobTests
     <Fact>
     Public Sub TraceMode_TypedTurnsTheTraceSettingsOnAndGivesTheUsersBack()
         Ui.Run(Sub()
+                   F.frmPatterns.sbcboWidth.EditValue = 1
                    Dim colBefore As Color = udtObj.Color
                    Dim iLayer As Integer = udtObj.Layer
                    Dim miKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -546,6 +547,13 @@ Public Class JobTests
                    Assert.False(F.frmPatterns.chkTR.Checked)
                    Assert.Equal(colBefore, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
                    Assert.Equal(iLayer, udtObj.Layer)
+                   ' New lines take the user's width again.
+                   gActiveCAD.AddLine(0, 1, 1, 2)
+                   gActiveCAD.SetSelectionFilter(1, -1, -1, -1, 1)
+                   gActiveCAD.SetSelectionFilterActive(True)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SetSelectionFilterActive(False)
+                   Assert.Equal(1, gActiveCAD.GetSelectionCount())
                End Sub)
     End Sub
 
