@@ -43,10 +43,10 @@ Module modCADCommands
                     CADAll.TrimTool()
                 Case UserTool.FlipLeftRight
                     frmFullScreen.lblCmd.Text = String.Empty
-                    If CADAll.IsAnythingSelected Then FlipHorizontal()
+                    If CADAll.IsAnythingSelected Then FlipVertical()
                 Case UserTool.FlipUpDown
                     frmFullScreen.lblCmd.Text = String.Empty
-                    If CADAll.IsAnythingSelected Then FlipVertical()
+                    If CADAll.IsAnythingSelected Then FlipHorizontal()
 
                 Case UserTool.MovePointTool
                     sMsg = "Move Point: SNAP to the point to move.  CLICK " & _

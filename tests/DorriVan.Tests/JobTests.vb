@@ -81,6 +81,40 @@ Public Class JobTests
         Assert.False(File.Exists(sFile))
     End Sub
 
+    ' On the full screen, Flip Up/Down turns the selection over top to bottom and Flip
+    ' Left/Right side to side, each about the middle of the selection.
+    <Fact>
+    Public Sub FullScreen_FlipsTheSelectionAsItsButtonSays()
+        Reset()
+        RunOnUiThread(Sub()
+                          Using cad As New CADEngine.NET.CADControl
+                              cad.AddLine(0, 0, 4, 2)
+                              cad.SaveLAS(Path.Combine(SystemPath, "Contents", "Temp.las"))
+                          End Using
+                          Using drv As New DialogAnswerer
+                              Main.Show()
+                              gsFormFlag = "frmFullScreen"
+                              ShowForm()
+                              ' As the garment toolbar's Full Screen leaves it.
+                              Dim full As DorriVan.frmFullScreen = Forms.frmFullScreen
+                              gActiveCAD = full.CADAll
+                              Dim h As Integer
+                              Dim x, y As Double
+                              full.btnSelectAll.PerformClick()
+                              full.btnFlipUpDown.PerformClick()
+                              full.CADAll.First(h)
+                              full.CADAll.GetPoint(h, 0, x, y)
+                              Assert.Equal({0.0, 2.0}, {Math.Round(x, 6), Math.Round(y, 6)})
+                              full.btnSelectAll.PerformClick()
+                              full.btnFlipLeftRight.PerformClick()
+                              full.CADAll.First(h)
+                              full.CADAll.GetPoint(h, 0, x, y)
+                              Assert.Equal({4.0, 2.0}, {Math.Round(x, 6), Math.Round(y, 6)})
+                              Main.Close()
+                          End Using
+                      End Sub)
+    End Sub
+
     ' Each help page is written for its topic: an index entry, a setting of the dictionary,
     ' an article and a glossary term.
     <Fact>
