@@ -137,6 +137,8 @@ Public Class frmNotes
             txtNotes.Text = String.Empty
             udtNotes.GeneralNotes = String.Empty
             udtNotes.CustomNotes = False
+            udtMeas.Notes = String.Empty
+            frmMeasure.rtfNotes.Text = String.Empty
         End If
         ' Declining this prompt copies the current stored labels into the defaults rather than
         ' leaving the defaults untouched.
@@ -187,10 +189,8 @@ Public Class frmNotes
                 udtNotes.DNote10 = udtNotes.Note10
             End If
         End If
-        udtMeas.Notes = String.Empty
         UpdateConfigSettings()
         UpdateMeasurementChart()
-        frmMeasure.rtfNotes.Text = String.Empty
         ' CustomNotes is False here if the first prompt was accepted or if notes were never added.
         If udtNotes.CustomNotes = False Then
             frmMeasure.btnNotes.Caption = "Add Notes"

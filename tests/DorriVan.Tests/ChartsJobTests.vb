@@ -318,7 +318,8 @@ Public Class ChartsJobTests
         Assert.EndsWith("Ann_Lee_Chart.pdf", sAttachment)
     End Sub
 
-    ' Notes added for a ticked row are written to the chart record and shown on the chart.
+    ' Notes added for a ticked row are written to the chart record and shown on the chart; a
+    ' Clear that the user declines leaves them there.
     <Fact>
     Public Sub AddNotes_WritesThemToTheChart()
         Reset(AnnLee)
@@ -332,6 +333,12 @@ Public Class ChartsJobTests
                                                                                        f.txtNotes.Text = "Prefers loose fit"
                                                                                        Click(f.btnAdd)
                                                                                    End Sub)
+                                  Click(Measure.btnNotes)
+                              End Using
+                              Assert.Contains("Posture", Measure.rtfNotes.Text)
+                              ' Clear, declined, keeps them.
+                              drv.Answers.Enqueue(False)
+                              Using closer As New FormCloser(Of DorriVan.frmNotes)(Sub(f) Click(f.btnClear))
                                   Click(Measure.btnNotes)
                               End Using
                               Assert.Contains("Posture", Measure.rtfNotes.Text)
