@@ -141,6 +141,8 @@ Partial Public Class frmReport
                 ' extension, so only .docx is loaded.
                 If sExtension = ".docx" Then
                     RTFLoadDocument(rtfEdit, sFileName)
+                    ' Save and PDF export then write the opened document's own .docx and .pdf.
+                    gsReportName = IO.Path.ChangeExtension(sFileName, Nothing)
                 End If
                 bDocSaved = True
             End If
