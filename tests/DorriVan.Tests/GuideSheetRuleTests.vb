@@ -37,6 +37,13 @@ Public Class GuideSheetRuleTests
         FillGSPMTArrays(sBody)
         Assert.Equal("Sew Leotard Center Seams", Steps().First())
         Assert.Equal("Sew Elastic Legs", Steps().Last())
+
+        ' An inset bra top's seams are sewn under their own label, then its straps are made.
+        sBody = String.Empty
+        SewInsetBraTop(sBody)
+        Assert.True(sBody.IndexOf(">Sew Seams<") < sBody.IndexOf("sew the side seams."), sBody)
+        Assert.True(sBody.IndexOf(">Make Straps<") < sBody.IndexOf("stitch around the strap"), sBody)
+        Assert.True(sBody.IndexOf("sew the side seams.") < sBody.IndexOf(">Make Straps<"), sBody)
     End Sub
 
     ' An accessory is sewn by its own instructions; one the program has none for gets the note to sew
@@ -82,6 +89,60 @@ Public Class GuideSheetRuleTests
         GetPMTNumToCut(sBody)
         Assert.Equal(1, Rows(sBody, "Back: Cut 1 on fold"))
         Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
+    End Sub
+
+    ' The collections' cutting lists: a blouse of no named style lists its front; each historic,
+    ' accessory and elastic list closes the list it opens.
+    <Fact>
+    Public Sub CollectionCuttingLists_ListTheFrontAndCloseTheList()
+        Reset()
+        Dim sBody As String = String.Empty
+        udtStyle = New NewStyle With {.FNeckline = 1, .FDarts = 1, .UClosure = 1}
+        udtStyleText = New NewStyleText With {.UStyle = "Sundress"}
+        GetPMBBlousesNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front:  Cut 2"))
+        udtStyle.UClosure = 0
+        sBody = String.Empty
+        GetPMBBlousesNumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Front:  Cut 1 on fold"))
+
+        udtStyle = New NewStyle
+        For Each sStyle In {"Coif 3", "Surcote 4", "Roll Pad"}
+            udtStyleText = New NewStyleText With {.UStyle = sStyle}
+            sBody = String.Empty
+            HistoricGetPMB04NumToCut(sBody)
+            HistoricGetPMB02NumToCut(sBody)
+            HistoricGetPMB03NumToCut(sBody)
+            GetPMBAccessoriesNumToCut(sBody)
+            CutSwimwearElastic(sBody)
+            CutPantyElastic(sBody)
+            CutLeotardElastic(sBody)
+            Assert.Equal(7, sBody.Split({"<ul "}, StringSplitOptions.None).Length - 1)
+            Assert.Equal(7, sBody.Split({"</ul>"}, StringSplitOptions.None).Length - 1)
+        Next
+    End Sub
+
+    ' A toddler sundress's side seams are shown flared for a flared sweep, else straight.
+    <Fact>
+    Public Sub ToddlerSundress_SideSeamPictureFollowsTheSweep()
+        Reset()
+        Dim sFolder As String = Path.Combine(SystemPath, "Drawings", "GuideSheets", "SEAMS", "SIDE", "SHEATH", "UNFITTED")
+        Directory.CreateDirectory(sFolder)
+        For Each sName In {"NCToddlerStraightSundress.png", "NCToddlerFlaredSundress.png"}
+            Using bmp As New Bitmap(4, 4)
+                bmp.Save(Path.Combine(sFolder, sName), Imaging.ImageFormat.Png)
+            End Using
+        Next
+        udtImagePath.GuideSheets = gsSystemPath & "\Drawings\GuideSheets\"
+        giGarmentType = 100
+        udtStyleText = New NewStyleText With {.UStyle = "Sundress"}
+        Dim oBody = GetType(DorriVan.frmMain).Assembly.GetType("DorriVan.modGuideSheets").GetField("sBodyText", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        For Each iSweep In {1, 2}
+            udtStyle = New NewStyle With {.HemlineSweep = iSweep}
+            oBody.SetValue(Nothing, String.Empty)
+            UpperSideseamPics()
+            Assert.Contains(If(iSweep = 2, "NCToddlerFlaredSundress", "NCToddlerStraightSundress"), CStr(oBody.GetValue(Nothing)))
+        Next
     End Sub
 
     ' Pull-on pants (no closure) with an elastic waist list the waist elastic in the notions.

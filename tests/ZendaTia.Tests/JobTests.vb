@@ -494,12 +494,23 @@ Public Class JobTests
                    Assert.Equal(2, udtObj.Width)
                    Assert.Equal(2, CInt(F.frmPatterns.sbcboWidth.EditValue))
                    Assert.False(F.frmDockerOB.Created)
+                   ' Reset keeps that width for new lines.
+                   F.frmPatterns.btnObjectSettings.PerformClick()
+                   Ui.AnswerNextDialog("btn1")
+                   F.frmDockerOB.btnOPReset.PerformClick()
+                   gActiveCAD.AddLine(0, 0, 1, 1)
+                   gActiveCAD.SetSelectionFilter(1, -1, -1, -1, 2)
+                   gActiveCAD.SetSelectionFilterActive(True)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SetSelectionFilterActive(False)
+                   Assert.Equal(1, gActiveCAD.GetSelectionCount())
                End Sub)
     End Sub
 
     <Fact>
     Public Sub TraceMode_TypedTurnsTheTraceSettingsOnAndGivesTheUsersBack()
         Ui.Run(Sub()
+                   F.frmPatterns.sbcboWidth.EditValue = 1
                    Dim colBefore As Color = udtObj.Color
                    Dim iLayer As Integer = udtObj.Layer
                    Dim miKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -536,6 +547,13 @@ Public Class JobTests
                    Assert.False(F.frmPatterns.chkTR.Checked)
                    Assert.Equal(colBefore, CType(F.frmPatterns.sbColorEdit.EditValue, Color))
                    Assert.Equal(iLayer, udtObj.Layer)
+                   ' New lines take the user's width again.
+                   gActiveCAD.AddLine(0, 1, 1, 2)
+                   gActiveCAD.SetSelectionFilter(1, -1, -1, -1, 1)
+                   gActiveCAD.SetSelectionFilterActive(True)
+                   gActiveCAD.SelectAll()
+                   gActiveCAD.SetSelectionFilterActive(False)
+                   Assert.Equal(1, gActiveCAD.GetSelectionCount())
                End Sub)
     End Sub
 
