@@ -230,13 +230,11 @@ Public Class ChartsJobTests
         Assert.True(File.Exists(Path.Combine(SystemPath, "Charts", "Ann_Lee_Chart.docx")))
     End Sub
 
-    ' The report editor saves the document as .docx and .pdf under its report name, and a
-    ' document opened in it under that document's name.
+    ' The report editor saves the document as .docx and .pdf under its report name.
     <Fact>
     Public Sub ReportEditor_SavesDocxAndPdf()
         Reset()
         Dim sReport As String = Path.Combine(SystemPath, "Summaries", "Report")
-        Dim sOther As String = Path.Combine(SystemPath, "Summaries", "Other")
         RunOnUiThread(Sub()
                           Using drv As New DialogAnswerer
                               Dim frm As DorriVan.frmReport = OpenReportEditor(sReport)
@@ -244,27 +242,11 @@ Public Class ChartsJobTests
                               File.Delete(sReport & ".docx")
                               Click(frm.btnSaveDOCX)
                               Assert.Single(drv.Messages)
-                              ' A document opened in the editor is saved under its own name.
-                              Using srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
-                                  srv.Document.AppendText("Second fitting")
-                                  srv.SaveDocument(sOther & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
-                              End Using
-                              Dim Part As Func(Of String, Object) = Function(sName) GetType(FileDialog).GetField(sName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frm.CD1)
-                              Using picker As New FormCloser(Of Form)(Sub(f)
-                                                                          CType(Part("fileNameComboBox"), ComboBox).Text = sOther & ".docx"
-                                                                          CType(Part("openSaveButton"), Button).PerformClick()
-                                                                      End Sub, Function() CType(Part("form"), Form))
-                                  Click(frm.btnOpen)
-                              End Using
-                              frm.rtfEdit.Document.AppendText(" and sleeves")
-                              Click(frm.btnSaveDOCX)
                               Main.Close()
                           End Using
                       End Sub)
         Assert.Contains("Fitting notes and hem", DocxText(sReport & ".docx"))
         Assert.True(File.Exists(sReport & ".pdf"))
-        Assert.Contains("Second fitting and sleeves", DocxText(sOther & ".docx"))
-        Assert.True(File.Exists(sOther & ".pdf"))
     End Sub
 
     ' In the report editor of an own chart, a click on the end of the Weight line, a letter, Return and a

@@ -440,7 +440,7 @@ Public Class ChartsRuleTests
         Assert.Equal("Dunn_Cy_Photo1.png", Sql(ChartsDB, "SELECT Photo1 FROM Charts WHERE LastName = 'Dunn';"))
     End Sub
 
-    ' Open loads the .docx the user picks into the report editor.
+    ' Open loads the .docx the user picks into the report editor, and saves then write it under its own name.
     <Fact>
     Public Sub ReportEditor_OpensAnotherDocument()
         Reset()
@@ -459,9 +459,13 @@ Public Class ChartsRuleTests
                                   Click(frm.btnOpen)
                               End Using
                               Assert.Equal("Second fitting", frm.rtfEdit.Text.Trim())
+                              frm.rtfEdit.Document.AppendText(" and sleeves")
+                              Click(frm.btnSaveDOCX)
                               Main.Close()
                           End Using
                       End Sub)
+        Assert.Contains("Second fitting and sleeves", ChartsJobTests.DocxText(sOther))
+        Assert.True(File.Exists(Path.ChangeExtension(sOther, ".pdf")))
     End Sub
 
     ''' <summary>
