@@ -771,9 +771,6 @@ Module modMeasuresForm
             If udtGlobal.ProgramFlag = 1 Then
                 txtMeasure(100).Text = RoundNum(CDbl(txtMeasure(100).Text) * 2.54).ToString
             End If
-            If udtGlobal.ProgramFlag = 1 Then
-                txtMeasure(100).Text = RoundNum(CDbl(txtMeasure(100).Text) * 2.54).ToString
-            End If
 
             txtMeasure(3).Text = RoundNum(CDbl(txtMeasure(3).Text) * 2.54).ToString          'back width
             txtMeasure(4).Text = RoundNum(CDbl(txtMeasure(4).Text) * 2.54).ToString          'neck circumference
@@ -803,9 +800,6 @@ Module modMeasuresForm
             txtMeasure(2).Text = RoundNum(CDbl(txtMeasure(2).Text) / 2.54).ToString
 
             'bust-line length
-            If udtGlobal.ProgramFlag = 1 Then
-                txtMeasure(100).Text = RoundNum(CDbl(txtMeasure(100).Text) / 2.54).ToString
-            End If
             If udtGlobal.ProgramFlag = 1 Then
                 txtMeasure(100).Text = RoundNum(CDbl(txtMeasure(100).Text) / 2.54).ToString
             End If
