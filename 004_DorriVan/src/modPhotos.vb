@@ -157,11 +157,11 @@ Module modPhotos
             connection.Open()
 
 
-            ' No matching row gives Nothing, which MemoryStream rejects. A NULL column gives
-            ' DBNull, which DirectCast rejects. Neither is a SqlCeException, so both reach the
-            ' caller.
-            Dim bin As Byte() = DirectCast(command.ExecuteScalar(), Byte())
+            ' No matching row or a NULL (cleared) column gives no bytes, and the picture is left
+            ' as it is.
+            Dim bin As Byte() = TryCast(command.ExecuteScalar(), Byte())
             connection.Close()
+            If bin Is Nothing Then Exit Sub
 
             Using ms As New MemoryStream(bin)
                 picMeasPhoto(iImage).Image = Image.FromStream(ms)

@@ -288,7 +288,8 @@ Public Class ChartsRuleTests
                       End Sub)
     End Sub
 
-    ' Clearing a photo after confirming deletes its file from Charts\Photos.
+    ' Clearing a photo after confirming deletes its file from Charts\Photos; a photo cleared in the
+    ' chart record loads as no picture.
     <Fact>
     Public Sub ClearPhoto_DeletesItsFile()
         Reset(ChartsJobTests.AnnLee & "UPDATE Charts SET Photo1 = 'Lee_Ann_Photo1.png' WHERE LastName = 'Lee';")
@@ -300,6 +301,9 @@ Public Class ChartsRuleTests
                           Using drv As New DialogAnswerer
                               ChartsJobTests.OpenSavedChart("Lee Ann")
                               Raise(ChartsJobTests.Measure.btnClear0, "OnClick", EventArgs.Empty)
+                              DeleteMeasImageFromDB("Photo1")
+                              LoadMeasImageFromDB("Photo1", 1)
+                              Assert.Null(ChartsJobTests.Measure.picPhoto1.Image)
                               Main.Close()
                           End Using
                       End Sub)
