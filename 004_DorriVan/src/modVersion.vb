@@ -13,7 +13,7 @@ Module modVersion
 
         ' Declare the variables
         Dim sWebCheck As String = GetVersionLink()
-        Dim iWebCheck As Integer
+        Dim vWebCheck As Version
 
         Dim sLocalPath As String = gsSystemPath & "/version.txt"
 
@@ -68,13 +68,13 @@ Module modVersion
 
                 ' Read local file
                 Using local As New StreamReader(sLocalPath)
-                iWebCheck = local.ReadToEnd.Replace(".", String.Empty).Substring(0, 4)
+                vWebCheck = New Version(local.ReadToEnd.Trim)
                 local.Close()
                 End Using
 
-                Dim iLocalCheck As Integer = Application.ProductVersion.Replace(".", String.Empty)
+                Dim vLocalCheck As New Version(Application.ProductVersion)
 
-                If iWebCheck > iLocalCheck Then
+                If vWebCheck > vLocalCheck Then
                     CheckForUpdate = True
                 Else
                     CheckForUpdate = False
