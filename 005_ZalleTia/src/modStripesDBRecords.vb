@@ -897,10 +897,10 @@ CheckStripesInputExit:
         LoadStripesRecord()
 
         ' Set data
-        frmStripes.txtRepeatWidth.Text = udtStripe.StripeRepeatWidth.ToString
-        ' The repeat values are shown as stored, already divided by dUnits. For example, with
-        ' dUnits 2, a repeat typed as 10 shows here as 5.
-        frmStripes.txtRepeatLength.Text = udtStripe.StripeRepeatLength.ToString
+        frmStripes.txtRepeatWidth.Text = (udtStripe.StripeRepeatWidth * udtGlobal.dUnits).ToString
+        ' The repeat values are stored divided by dUnits, so they are shown multiplied by it again,
+        ' in the current units. For example, with dUnits 2.54, a repeat typed as 10 shows here as 10.
+        frmStripes.txtRepeatLength.Text = (udtStripe.StripeRepeatLength * udtGlobal.dUnits).ToString
         frmStripes.txtNumVStripes.Text = udtStripe.NumVertStripes.ToString
         frmStripes.txtNumHStripes.Text = udtStripe.NumHorzStripes.ToString
 

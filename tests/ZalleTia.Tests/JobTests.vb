@@ -256,6 +256,18 @@ Public Class JobTests
                               Assert.Equal(2, iPreview)
                               Assert.Single(Entities(Main.CAD1))
                               Assert.Same(Main.CAD1, gActiveCAD)
+                              ' In centimetres the record is loaded, saved again and loaded again.
+                              Main.btnUnits.PerformClick()
+                              Dim sRepeat As String = ""
+                              drv.OnForm(Of ZalleTia.frmStripes)(Sub(f)
+                                                                     f.lstStripes.SelectedIndex = 0
+                                                                     f.btnSave.PerformClick()
+                                                                     f.lstStripes.SelectedIndex = 0
+                                                                     sRepeat = f.txtRepeatWidth.Text
+                                                                     f.btnDone.PerformClick()
+                                                                 End Sub)
+                              Main.btnStripes.PerformClick()
+                              Assert.Equal("10.16", sRepeat)
                           End Using
                       End Sub)
         Assert.Equal("4.0|1|1|1.0|" & Color.Red.ToArgb() & "|2.0|" & Color.Blue.ToArgb(),
