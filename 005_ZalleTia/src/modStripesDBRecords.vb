@@ -564,7 +564,8 @@ CheckStripesInputExit:
     ''' <summary>
     ''' Draws one repeat on gActiveCAD. Vertical lines sit at x = width / dUnits and run from y = 0
     ''' down to minus the repeat length. Horizontal lines sit at y = -(length / dUnits) and run
-    ''' across the repeat width. Y is negative so the pattern hangs below the origin. Zero entries
+    ''' across the repeat width. The repeat sizes are stored already divided by dUnits, so they are
+    ''' used as they are. Y is negative so the pattern hangs below the origin. Zero entries
     ''' are skipped, so cleared rows draw nothing.
     ''' </summary>
     Friend Sub ShowStripePlaid()
@@ -584,14 +585,14 @@ CheckStripesInputExit:
         ' Check that the  vertical stipes width will fit in the repeat length
         For i = 0 To udtStripe.NumVertStripes
             If udtStripe.StripeWidth(i) <> 0 Then
-                If udtStripe.StripeWidth(i) <= udtStripe.StripeRepeatWidth Then
+                If udtStripe.StripeWidth(i) / udtGlobal.dUnits <= udtStripe.StripeRepeatWidth Then
 
                     ' Draw verticle stripes
                     pVertUL.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
                     pVertUL.Y = 0
 
                     pVertLR.X = udtStripe.StripeWidth(i) / udtGlobal.dUnits
-                    pVertLR.Y = -(udtStripe.StripeRepeatLength / udtGlobal.dUnits)
+                    pVertLR.Y = -udtStripe.StripeRepeatLength
 
                     ' Set line color
                     gActiveCAD.SetColor(-1, udtStripe.WidthColor(i))
@@ -612,13 +613,13 @@ CheckStripesInputExit:
         ' Check that the horizontal stripe length will fit in the repeat length
         For i = 0 To udtStripe.NumHorzStripes
             If udtStripe.StripeLength(i) <> 0 Then
-                If udtStripe.StripeLength(i) <= udtStripe.StripeRepeatLength Then
+                If udtStripe.StripeLength(i) / udtGlobal.dUnits <= udtStripe.StripeRepeatLength Then
 
                     ' Draw horizontal stripes
                     pHorzUL.X = 0
                     pHorzUL.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
-                    pHorzLR.X = udtStripe.StripeRepeatWidth / udtGlobal.dUnits
+                    pHorzLR.X = udtStripe.StripeRepeatWidth
                     pHorzLR.Y = -(udtStripe.StripeLength(i) / udtGlobal.dUnits)
 
                     ' Set line color

@@ -256,18 +256,24 @@ Public Class JobTests
                               Assert.Equal(2, iPreview)
                               Assert.Single(Entities(Main.CAD1))
                               Assert.Same(Main.CAD1, gActiveCAD)
-                              ' In centimetres the record is loaded, saved again and loaded again.
+                              ' In centimetres the record is loaded, saved again and loaded again;
+                              ' a stripe at 5 cm is previewed inside the 4 in (10.16 cm) repeat.
                               Main.btnUnits.PerformClick()
                               Dim sRepeat As String = ""
+                              Dim x0, y0, x1, y1 As Double
                               drv.OnForm(Of ZalleTia.frmStripes)(Sub(f)
                                                                      f.lstStripes.SelectedIndex = 0
                                                                      f.btnSave.PerformClick()
                                                                      f.lstStripes.SelectedIndex = 0
                                                                      sRepeat = f.txtRepeatWidth.Text
+                                                                     f.txtWidth0.Text = "5"
+                                                                     f.btnPreview.PerformClick()
+                                                                     f.CAD1.GetEntityExtents(Entities(f.CAD1).LastOrDefault().Handle, x0, y0, x1, y1)
                                                                      f.btnDone.PerformClick()
                                                                  End Sub)
                               Main.btnStripes.PerformClick()
                               Assert.Equal("10.16", sRepeat)
+                              Assert.Equal(4.0, x1, 6)
                           End Using
                       End Sub)
         Assert.Equal("4.0|1|1|1.0|" & Color.Red.ToArgb() & "|2.0|" & Color.Blue.ToArgb(),
