@@ -860,10 +860,11 @@ CheckStripesInputExit:
                         Select Case iResponse
                             Case MsgYes
                                 Call UpdateStripeRecord()
+                            Case Else
+                                Exit Sub
                         End Select
                     End If
-                    ' This message is shown after either branch, including when the overwrite is
-                    ' declined.
+                    ' A declined overwrite has returned above, so this message follows a save.
                     sMsg = "Stripe/plaid record has been saved."
                     CustomBox(sMsg, MsgBoxOk)
                 Case Else

@@ -264,6 +264,8 @@ Public Class JobTests
                               drv.OnForm(Of ZalleTia.frmStripes)(Sub(f)
                                                                      f.lstStripes.SelectedIndex = 0
                                                                      f.btnSave.PerformClick()
+                                                                     drv.Answers.Enqueue(MsgYes) : drv.Answers.Enqueue(MsgNo)
+                                                                     f.btnSave.PerformClick()
                                                                      f.lstStripes.SelectedIndex = 0
                                                                      sRepeat = f.txtRepeatWidth.Text
                                                                      f.txtWidth0.Text = "5"
@@ -273,6 +275,7 @@ Public Class JobTests
                                                                  End Sub)
                               Main.btnStripes.PerformClick()
                               Assert.Equal("10.16", sRepeat)
+                              Assert.Equal("Stripe/Plaid record already exists.  Save changes to record?", drv.Messages.Last())
                               Assert.Equal(4.0, x1, 6)
                           End Using
                       End Sub)
