@@ -204,8 +204,11 @@ Module modPhotos
             connection.Open()
 
 
-            Dim bin As Byte() = DirectCast(command.ExecuteScalar(), Byte())
+            ' No matching row or a NULL (cleared) column gives no bytes, and the picture is left
+            ' as it is.
+            Dim bin As Byte() = TryCast(command.ExecuteScalar(), Byte())
             connection.Close()
+            If bin Is Nothing Then Exit Sub
 
             Using ms As New MemoryStream(bin)
                 picPhoto(iImage).Image = Image.FromStream(ms)
