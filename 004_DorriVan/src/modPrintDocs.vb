@@ -263,8 +263,8 @@ Module modPrintDocs
 				' Link the footers of the remaining sections to the first section
 				For I As Integer = 1 To rtfCtrl.Document.Sections.Count - 1
 					Dim currSection As Section = rtfCtrl.Document.Sections(I)
-					' The value 0.25 is read in the current document unit.
-					currSection.Margins.Top = 0.25F
+					' A quarter inch in the unit that SetRTFPageStyle set: 6.35 in millimetres, 0.25 in inches.
+					currSection.Margins.Top = If(udtGlobal.iUnits = 1, 6.35F, 0.25F)
 					' Later sections share the first section's footer instead of getting their own
 					' copy.
 					currSection.LinkFooterToPrevious()
