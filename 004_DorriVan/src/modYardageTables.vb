@@ -246,13 +246,12 @@ Module modYardageTables
 
         Select Case udtGlobal.iUnits
           Case 1
-            ' The centimetre length times 0.01 gives whole metres. For example, 180 cm gives 1.8,
-            ' which rounds to 2.
-            sYardage = Math.Round(udtLayout.FLength * udtGlobal.dUnits * 0.01).ToString
+            ' The centimetre length times 0.01 gives metres. For example, 180 cm gives 1.8.
+            sYardage = RoundNum(udtLayout.FLength * udtGlobal.dUnits * 0.01).ToString
           Case Else
-            ' Divides by 36, the inches in a yard. For example, 90 gives 2.5, which Math.Round
-            ' takes to the even value 2.
-            sYardage = Math.Round(udtLayout.FLength / 36).ToString
+            ' Divides by 36, the inches in a yard. For example, 90 gives 2.5, which RoundNum
+            ' keeps.
+            sYardage = RoundNum(udtLayout.FLength / 36).ToString
         End Select
 
         Dim oRow As TableRow = oSourceRange.Rows.InsertAfter(iRow)

@@ -172,8 +172,8 @@ Public Class SaveJobTests
     End Sub
 
     ' The catalog lists the saved style; opened on it from the save, it shows the style's summary
-    ' and each tab (the guide sheet, the style's saved layout); the catalog page lists it; Open
-    ' Patterns brings it back on its garment screen.
+    ' and each tab (the guide sheet, the style's saved layout, its 2.5 yards in the yardage summary);
+    ' the catalog page lists it; Open Patterns brings it back on its garment screen.
     <Fact>
     Public Sub Catalog_ShowsSavedStyleTabs_AndOpensItsPatterns()
         Reset()
@@ -198,6 +198,7 @@ Public Class SaveJobTests
                               Assert.Contains("Sew", cat.rtfGS.Text)
                               Assert.Equal("Shirt_45", cat.cmbLayouts.Text)
                               Assert.Equal("2.5", cat.lblLengthYds.Text)
+                              Assert.Contains("2.5 " & udtGlobal.sYdUnits, cat.rtfYardage.Text)
                               Assert.Contains("Summer Shirt", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "catalog.htm")))
                               Click(cat.btnPatterns)
                               Application.DoEvents()
