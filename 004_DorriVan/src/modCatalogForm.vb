@@ -224,10 +224,10 @@ Module modCatalogForm
                         LoadLayoutsRecord()
                         frmCatalog.lblWidth.Text = (udtLayout.FWidth * udtGlobal.dUnits).ToString
                         frmCatalog.lblLength.Text = (udtLayout.FLength * udtGlobal.dUnits).ToString
-                        ' FLength is divided by 36 for the yardage label, so 90 gives 2.5 before
-                        ' RoundNum. Width, length and selvages instead go through
-                        ' udtGlobal.dUnits.
-                        frmCatalog.lblLengthYds.Text = RoundNum(udtLayout.FLength / 36).ToString
+                        ' The yardage label is in metres in centimetres (FLength * dUnits * 0.01), else
+                        ' FLength is divided by 36, so 90 gives 2.5 before RoundNum. Width, length and
+                        ' selvages go through udtGlobal.dUnits.
+                        frmCatalog.lblLengthYds.Text = RoundNum(If(udtGlobal.iUnits = 1, udtLayout.FLength * udtGlobal.dUnits * 0.01, udtLayout.FLength / 36)).ToString
 
                         frmCatalog.lblTop.Text = (udtLayout.TopSelvage * udtGlobal.dUnits).ToString
                         frmCatalog.lblBottom.Text = (udtLayout.BottomSelvage * udtGlobal.dUnits).ToString
@@ -1139,9 +1139,9 @@ Module modCatalogForm
 
             frmCatalog.lblWidth.Text = (udtLayout.FWidth * udtGlobal.dUnits).ToString
             frmCatalog.lblLength.Text = (udtLayout.FLength * udtGlobal.dUnits).ToString
-            ' FLength is divided by 36 for the yardage label, so 90 gives 2.5 before RoundNum. The
-            ' other labels are scaled by udtGlobal.dUnits.
-            frmCatalog.lblLengthYds.Text = RoundNum(udtLayout.FLength / 36).ToString
+            ' The yardage label is in metres in centimetres, else FLength is divided by 36, so 90
+            ' gives 2.5 before RoundNum. The other labels are scaled by udtGlobal.dUnits.
+            frmCatalog.lblLengthYds.Text = RoundNum(If(udtGlobal.iUnits = 1, udtLayout.FLength * udtGlobal.dUnits * 0.01, udtLayout.FLength / 36)).ToString
             frmCatalog.lblTop.Text = (udtLayout.TopSelvage * udtGlobal.dUnits).ToString
             frmCatalog.lblBottom.Text = (udtLayout.BottomSelvage * udtGlobal.dUnits).ToString
             frmCatalog.lblSpreadType.Text = "Spread Type: " & udtLayout.sSpread

@@ -199,6 +199,11 @@ Public Class SaveJobTests
                               Assert.Equal("Shirt_45", cat.cmbLayouts.Text)
                               Assert.Equal("2.5", cat.lblLengthYds.Text)
                               Assert.Contains("2.5 " & udtGlobal.sYdUnits, cat.rtfYardage.Text)
+                              ' In centimetres the label shows metres: 90 in is 2.3 m.
+                              udtGlobal.iUnits = 1 : udtGlobal.dUnits = 2.54 : udtGlobal.RoundUnits = 1
+                              LoadExistingLayout()
+                              Assert.Equal("2.3", cat.lblLengthYds.Text)
+                              udtGlobal.iUnits = 0 : udtGlobal.dUnits = 1 : udtGlobal.RoundUnits = 3
                               Assert.Contains("Summer Shirt", File.ReadAllText(Path.Combine(SystemPath, "Contents", "HTML", "catalog.htm")))
                               Click(cat.btnPatterns)
                               Application.DoEvents()
