@@ -254,7 +254,9 @@ Module modClassicShirtStyles
         GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
 
         gdBArmBot = LENGTHOFARC(ArmscyeTop, LArmMid, BArmDepth)
-        ' gdBArmTop is not set in this sub; the total uses whatever value an earlier sub stored.
+        ' The upper armhole is measured here, as DrawUpperBackArmhole draws it further down, so the
+        ' total takes this back's own upper length.
+        gdBArmTop = LENGTHOFARC(ShoulderPt, UArmMid, ArmscyeTop)
         gdBArmLength = gdBArmTop + gdBArmBot
 
         Dim UArmMid2 As Point2d, ArmscyeTop2 As Point2d, LArmMid2 As Point2d

@@ -344,6 +344,17 @@ Public Class DraftingRuleTests
         Assert.Equal(0.5, Math.Round(d(0) - d(1), 2))
     End Sub
 
+    ' The action pleat back's armhole, which the sleeve cap is fitted to, sums its own upper and
+    ' lower parts, not the upper part of the back drafted before it.
+    <Fact>
+    Public Sub ActionPleatBack_SumsItsOwnArmhole()
+        DraftAndCheck("btnShirts", Sub(cad)
+                                       gdBArmTop = 0
+                                       ShirtActionPleatBack()
+                                       Assert.Equal(gdBArmTop + gdBArmBot, gdBArmLength, 6)
+                                   End Sub, "Back Darts", "Action Pleat")
+    End Sub
+
     ' The princess jacket styles draft the princess seams their names give, front and back: the
     ' armscye princess has its side front (102) and side back (105), each within a mitred corner of
     ' its armhole, and its back (104) is shouldered from the back neck, narrower than half the body.
