@@ -231,7 +231,7 @@ Module modSetPantsVisible
     GalleryGrp = CType(galleryStyle.Gallery.Groups(0), GalleryItemGroup) 'design group
 
     ' Each style hides the waistlines it cannot use. If the current waistline is one of them, it
-    ' resets to 1 ("Waistband").
+    ' resets to 1 ("Waistband"), or to 3 ("Full Elastic") for the styles that hide the waistband.
     Select Case udtStyleText.LStyle 'make visible
       Case "Classic Jeans"
         SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'wb zipper
@@ -267,8 +267,8 @@ Module modSetPantsVisible
         SetGalleryItemVisible(GalleryGrp, 10, bVisible) 'wide yoke beads
         Select Case udtStyle.LWaist
           Case 1, 2, 4, 5, 6, 8, 9, 10 'waistband, wb zipper wide yoke options
-            udtStyle.LWaist = 1 'set to band
-            udtStyleText.LWaistline = "Waistband"
+            udtStyle.LWaist = 3 'set to elastic
+            udtStyleText.LWaistline = "Full Elastic"
         End Select
       Case "Briefs"
         SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'wb zipper

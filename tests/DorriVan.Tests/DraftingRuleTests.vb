@@ -75,7 +75,8 @@ Public Class DraftingRuleTests
     End Sub
 
     ' The pants waistline drafts by the waist treatment the designer shows: Contoured (6) drafts the
-    ' curved band on the waistband layer (135), not none.
+    ' curved band on the waistband layer (135), not none. A Panel style, which hides the waistband,
+    ' moves a waistline it hides to the full elastic waist (3) that it shows.
     <Fact>
     Public Sub PantsWaistline_DraftsByItsConstant()
         DesignerJobTests.Install()
@@ -91,6 +92,13 @@ Public Class DraftingRuleTests
                               Application.DoEvents()
                               Dim cad As CADEngine.NET.CADControl = Forms.frmPants.CAD1
                               Assert.Contains(DesignerJobTests.Entities(cad, 135), Function(h) cad.GetKind(h) = 8)
+                              Forms.frmPants.Dispose()
+                              DesignerJobTests.Home("btnPants")
+                              Click(Forms.frmDesigner.btnNext)
+                              udtStyleText.LStyle = "Panel"
+                              SetPantStylesVisible("Waistline")
+                              Assert.Equal(WaistCasing, udtStyle.LWaist)
+                              Assert.True(galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) CInt(i.Tag) = WaistCasing).Visible)
                               Assert.Equal("", DesignerJobTests.Errors(drv))
                           End Using
                       End Sub)
