@@ -286,7 +286,7 @@ Module modGSCollectionsNumToCut
 
         Select Case udtStyleText.LStyle
 
-            Case "Classic", "Gathered"
+            Case "Classic", "Gathered", "Gathered Side", "Side Drape"
                 ' On skirts, closure code 3 is also cut on the fold. The bodice fronts in this
                 ' module fold only for codes 0 and 7.
                 Select Case udtStyle.UClosure

@@ -91,8 +91,9 @@ Public Class GuideSheetRuleTests
         Assert.Contains("Yoke Back: Cut 2 on fold", sBody)
     End Sub
 
-    ' The collections' cutting lists: a blouse of no named style lists its front; each historic,
-    ' accessory and elastic list closes the list it opens.
+    ' The collections' cutting lists: a blouse of no named style lists its front; a top of a
+    ' non-dress length over a Gathered Side skirt lists the skirt; each historic, accessory and
+    ' elastic list closes the list it opens.
     <Fact>
     Public Sub CollectionCuttingLists_ListTheFrontAndCloseTheList()
         Reset()
@@ -105,6 +106,10 @@ Public Class GuideSheetRuleTests
         sBody = String.Empty
         GetPMBBlousesNumToCut(sBody)
         Assert.Equal(1, Rows(sBody, "Front:  Cut 1 on fold"))
+        udtStyleText = New NewStyleText With {.UStyle = "X Yoke", .LStyle = "Gathered Side"}
+        sBody = String.Empty
+        GetPMB05NumToCut(sBody)
+        Assert.Equal(1, Rows(sBody, "Skirt Back: Cut 1 on fold"))
 
         udtStyle = New NewStyle
         For Each sStyle In {"Coif 3", "Surcote 4", "Roll Pad"}
