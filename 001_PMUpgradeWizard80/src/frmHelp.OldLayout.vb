@@ -4,6 +4,6 @@ Imports System.Security.Cryptography.X509Certificates
 ''' All behaviour comes from the designer part, and the help text is loaded from the form's
 ''' resources.
 ''' </summary>
-Public Class frmHelp
+Public Class frmHelpOldLayout
 
 End Class

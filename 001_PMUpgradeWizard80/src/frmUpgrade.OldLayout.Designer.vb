@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Partial Class frmUpgrade
+Partial Class frmUpgradeOldLayout
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -12,6 +12,7 @@ Partial Class frmUpgrade
     End Sub
 
     'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -144,9 +145,11 @@ Partial Class frmUpgrade
     End Sub
 
     Friend WithEvents btnExit As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnBrowse As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnUpgradeNow As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents txtPathFrom As DevExpress.XtraEditors.TextEdit
     Friend WithEvents ToolTips As ToolTip
+    Friend WithEvents ProgressBar1 As DevExpress.XtraEditors.ProgressBarControl
     Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
 End Class

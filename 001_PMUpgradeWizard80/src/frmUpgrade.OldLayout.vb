@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors.Filtering.Templates
 
 ''' <summary>
-''' Module code uses this form's default instance, so its controls must stay Friend or wider.
+''' An older layout of frmUpgrade, whose default instance module code uses; its controls stay Friend or wider.
 ''' </summary>
-Public Class frmUpgrade
+Public Class frmUpgradeOldLayout
 End Class
