@@ -2,6 +2,9 @@ using System;
 using System.IO;
 using System.Windows.Forms;
 using lorrira;
+using Xunit;
+
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
 
 namespace lorrira.Tests
 {
@@ -65,7 +68,8 @@ namespace lorrira.Tests
 
         /// <summary>
         /// Runs the action while a timer answers each modal window that opens: answer gets the
-        /// window and returns the result to close it with. Returns how many windows were answered.
+        /// window and returns the result to close it with (each window once, however slow it is to close).
+        /// Returns how many windows were answered.
         /// </summary>
         public static int Answering(Action action, Func<Form, DialogResult> answer)
         {
@@ -77,7 +81,7 @@ namespace lorrira.Tests
                 {
                     foreach (Form f in Application.OpenForms)
                     {
-                        if (f.Visible && f.Modal)
+                        if (f.Visible && f.Modal && f.DialogResult == DialogResult.None)
                         {
                             f.DialogResult = answer(f);
                             answered++;
@@ -86,6 +90,9 @@ namespace lorrira.Tests
                     }
                 };
                 timer.Start();
+                // Under Mono a thread's first modal window can close at once on what its queue still holds;
+                // the program opens its windows from a running message loop, so the queue is emptied first.
+                Application.DoEvents();
                 action();
                 timer.Stop();
             }
