@@ -68,8 +68,7 @@ namespace lorrira.Tests
 
         /// <summary>
         /// Runs the action while a timer answers each modal window that opens: answer gets the
-        /// window and returns the result to close it with (each window once, however slow it is to close).
-        /// Returns how many windows were answered.
+        /// window and returns the result to close it with. Returns how many windows were answered.
         /// </summary>
         public static int Answering(Action action, Func<Form, DialogResult> answer)
         {
@@ -81,7 +80,7 @@ namespace lorrira.Tests
                 {
                     foreach (Form f in Application.OpenForms)
                     {
-                        if (f.Visible && f.Modal && f.DialogResult == DialogResult.None)
+                        if (f.Visible && f.Modal)
                         {
                             f.DialogResult = answer(f);
                             answered++;
